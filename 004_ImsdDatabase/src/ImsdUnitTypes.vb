@@ -1,0 +1,8 @@
+''' <summary>
+''' All is first, so it is 0 and the value of an unset variable.
+''' </summary>
+Public Enum ImsdUnitTypes
+    All
+    Metric
+    American
+End Enum

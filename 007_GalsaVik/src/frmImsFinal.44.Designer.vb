@@ -1,0 +1,56 @@
+Partial Class frmImsFinal
+    Inherits GalsaVik.frmBaseForms
+
+    Friend WithEvents ClsSegmentBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents Label20 As lsLabel
+    Friend WithEvents Label19 As lsLabel
+    Friend WithEvents Label18 As lsLabel
+    Friend WithEvents Label17 As lsLabel
+    Friend WithEvents Label11 As lsLabel
+    Friend WithEvents pnlMultipleAnalysis As System.Windows.Forms.Panel
+    Friend WithEvents DataGridView1 As System.Windows.Forms.DataGridView
+    Friend WithEvents clsCostBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents gbPressureWorkExchanger As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents tbERDLeak As TorroNex.imsTextBox
+    Friend WithEvents Label2 As lsLabel
+    Friend WithEvents Label3 As lsLabel
+    Friend WithEvents Label4 As lsLabel
+    Friend WithEvents Label5 As lsLabel
+    Friend WithEvents tbERDvolMix As TorroNex.imsTextBox
+    Friend WithEvents tbERDhpDiff As TorroNex.imsTextBox
+    Friend WithEvents tbERDboostPressure As TorroNex.imsTextBox
+    Friend WithEvents Label6 As lsLabel
+    Friend WithEvents Label7 As lsLabel
+    Friend WithEvents lblERDHpDiffUnit As lsLabel
+    Friend WithEvents lblERDBoostPressureUnit As lsLabel
+    Friend WithEvents lblERDType As lsLabel
+    Friend WithEvents tlpTurbo As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents lblERDBoostProByPumpUnit As lsLabel
+    Friend WithEvents lblERDBoostProByTurboUnit As lsLabel
+    Friend WithEvents tbERDTurboExauPressure As TorroNex.imsTextBox
+    Friend WithEvents tbERDboostProTurbo As TorroNex.imsTextBox
+    Friend WithEvents Label12 As lsLabel
+    Friend WithEvents Label13 As lsLabel
+    Friend WithEvents lblBoostPump As lsLabel
+    Friend WithEvents tbERDBoostPump As TorroNex.imsTextBox
+    Friend WithEvents lblERDTurbineExaustPreUnit As lsLabel
+    Friend WithEvents tlpConcPara As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents tbCalcTotConcTDS As TorroNex.imsTextBox
+    Friend WithEvents lblCalcTDS As lsLabel
+    Friend WithEvents lblDesLangelier As lsLabel
+    Friend WithEvents tbCalcStiffDavisSat As TorroNex.imsTextBox
+    Friend WithEvents lblCalcStiffDavis As lsLabel
+    Friend WithEvents tbDesLangelier As TorroNex.imsTextBox
+    Friend WithEvents tlpConcParameter As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents lblCalcPHSat As lsLabel
+    Friend WithEvents lblCalcIonicStrength As lsLabel
+    Friend WithEvents lblCalcSrSO4Sat As lsLabel
+    Friend WithEvents tbCalcCaSO4 As TorroNex.imsTextBox
+    Friend WithEvents tbCalcBaSO4 As TorroNex.imsTextBox
+    Friend WithEvents tbCalcSrSO4 As TorroNex.imsTextBox
+    Friend WithEvents tbCalcuSiO2 As TorroNex.imsTextBox
+    Friend WithEvents tbCalcIonicStrength As TorroNex.imsTextBox
+    Friend WithEvents tbCalcPh2 As TorroNex.imsTextBox
+    Friend WithEvents lblCalcCaSO4Sat As lsLabel
+    Friend WithEvents lblCalcBaSO4Sat As lsLabel
+End Class

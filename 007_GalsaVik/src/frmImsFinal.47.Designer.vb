@@ -1,0 +1,56 @@
+Partial Class frmImsFinal
+    Inherits GalsaVik.frmBaseForms
+
+    Friend WithEvents Panel11 As System.Windows.Forms.Panel
+    Friend WithEvents lblCalTDSPpm As GalsaVik.lsLabel
+    Friend WithEvents lblMATotalFlow As GalsaVik.lsLabel
+    Friend WithEvents tbStage2BypassFlow As TorroNex.imsTextBox
+    Friend WithEvents lblStage2BypassFlow As GalsaVik.lsLabel
+    Friend WithEvents tpPostTreatment As System.Windows.Forms.TabPage
+    Friend WithEvents tlpTreatment As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents nudCO2_7 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents nudHCl_6 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents nudH2SO4_5 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents nudCaOH2_4 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents nudNa2CO3_1 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents nudNaHCO3_2 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents nudNaOH_1 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents lblDoseHCL As GalsaVik.lsLabel
+    Friend WithEvents lblDoseCaOH2 As GalsaVik.lsLabel
+    Friend WithEvents lblDoseNa2CO3 As GalsaVik.lsLabel
+    Friend WithEvents lblDoseNaHCO3 As GalsaVik.lsLabel
+    Friend WithEvents lblDoseNaOH As GalsaVik.lsLabel
+    Friend WithEvents lblDoseCO2 As GalsaVik.lsLabel
+    Friend WithEvents lblDoseH2SO4 As GalsaVik.lsLabel
+    Friend WithEvents TableLayoutPanel13 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents tbPTIonicStrength As TorroNex.imsTextBox
+    Friend WithEvents Label94 As GalsaVik.lsLabel
+    Friend WithEvents Label95 As GalsaVik.lsLabel
+    Friend WithEvents tbPTCaculatedTDS As TorroNex.imsTextBox
+    Friend WithEvents Label96 As GalsaVik.lsLabel
+    Friend WithEvents lblPTCa3PO42 As GalsaVik.lsLabel
+    Friend WithEvents lblPTSaturationIndex As GalsaVik.lsLabel
+    Friend WithEvents Label99 As GalsaVik.lsLabel
+    Friend WithEvents Label100 As GalsaVik.lsLabel
+    Friend WithEvents Label101 As GalsaVik.lsLabel
+    Friend WithEvents tbPTBaSO4 As TorroNex.imsTextBox
+    Friend WithEvents Label102 As GalsaVik.lsLabel
+    Friend WithEvents tbPTCaPO42 As TorroNex.imsTextBox
+    Friend WithEvents tbPTSatuarationIndex As TorroNex.imsTextBox
+    Friend WithEvents tbPTCaSO4 As TorroNex.imsTextBox
+    Friend WithEvents tbPTOsmoticPressure As TorroNex.imsTextBox
+    Friend WithEvents Label103 As GalsaVik.lsLabel
+    Friend WithEvents Label104 As GalsaVik.lsLabel
+    Friend WithEvents Label105 As GalsaVik.lsLabel
+    Friend WithEvents Label106 As GalsaVik.lsLabel
+    Friend WithEvents tbPTSrSO4 As TorroNex.imsTextBox
+    Friend WithEvents lblPTSatIndexUnit As GalsaVik.lsLabel
+    Friend WithEvents Label108 As GalsaVik.lsLabel
+    Friend WithEvents tbPTSilica As TorroNex.imsTextBox
+    Friend WithEvents Label109 As GalsaVik.lsLabel
+    Friend WithEvents Label110 As GalsaVik.lsLabel
+    Friend WithEvents tbPTCaF2 As TorroNex.imsTextBox
+    Friend WithEvents TableLayoutPanel14 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents lblPTAnionTotalUnit As GalsaVik.lsLabel
+    Friend WithEvents ImsTextBox15 As TorroNex.imsTextBox
+End Class

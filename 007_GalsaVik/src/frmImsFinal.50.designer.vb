@@ -1,0 +1,5 @@
+Partial Class frmImsFinal
+    Inherits GalsaVik.frmBaseForms
+
+    Friend WithEvents GroupBox15 As TorroNex.lsGroupBox
+End Class

@@ -1,0 +1,4 @@
+Partial Class frmImsFinal
+    Inherits GalsaVik.frmBaseForms
+
+End Class

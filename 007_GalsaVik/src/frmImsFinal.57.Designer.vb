@@ -1,0 +1,5 @@
+Partial Class frmImsFinal
+    Inherits frmBaseForms
+
+    Friend WithEvents cmbCapitalCostUnit As TorroNex.lsLabel
+End Class

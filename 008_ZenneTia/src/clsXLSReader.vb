@@ -1,0 +1,239 @@
+''' <summary>
+''' Holds one application, workbook and sheet. Most failures are recorded in ErrorNo and
+''' ErrorMessage rather than thrown.
+''' </summary>
+Public Class clsXLSReader
+
+    Protected Friend xls As Object
+    Protected Friend wrk As Object
+    Protected Friend sht As Object
+    Dim m_ErrorMessage As String
+    Dim m_ErrorNo As Integer
+
+    Dim m_Filename As String
+    Dim bNewFile As Boolean
+
+
+    Public Function OpenFile(ByVal FileName As String, Optional ByVal Password As String = "", Optional ByVal WriteResPassword As String = "", Optional ByVal bCreate As Boolean = True) As Boolean
+        m_ErrorMessage = ""
+        m_ErrorNo = 0
+        Try
+            ' Each OpenFile call starts its own application instance; error 1 means it could not
+            ' be started.
+            xls = CreateObject("Excel.Application", "")
+        Catch e As Exception
+            m_ErrorMessage = e.Message
+            m_ErrorNo = 1
+            Return False
+        End Try
+        Try
+            If Password = "" And WriteResPassword = "" Then
+                wrk = xls.workbooks.open(FileName)
+            Else
+                ' The empty positions skip the optional open arguments that come before the two
+                ' passwords.
+                wrk = xls.workbooks.open(FileName,,,, Password, WriteResPassword)
+            End If
+            bNewFile = False
+        Catch e As Exception
+            ' If the open fails and bCreate is set, a blank workbook is used instead, and bNewFile
+            ' tells SaveFile to save it under the stored name.
+            If bCreate = True Then
+                wrk = xls.Workbooks.add()
+                bNewFile = True
+            Else
+                m_ErrorMessage = e.Message
+                m_ErrorNo = 2
+                Return False
+            End If
+        End Try
+        m_Filename = FileName
+        Return True
+    End Function
+    Public Function CloseFile() As Boolean
+        Try
+            wrk.close()
+        Catch e As Exception
+
+        End Try
+        ' Close errors are swallowed, so the references are released even when the close fails.
+        wrk = Nothing
+        xls = Nothing
+    End Function
+    Public Function SaveFile(Optional ByVal FileName As String = "") As Boolean
+        ' Only a new workbook falls back to the OpenFile name; an opened workbook with no name
+        ' given is saved in place.
+        If bNewFile Then
+            If FileName = "" Then FileName = m_Filename
+        End If
+        If FileName = "" Then
+            Try
+                wrk.save()
+            Catch e As Exception
+                MsgBox("Error: " & e.Message, MsgBoxStyle.Critical, "Save Data")
+            End Try
+        Else
+            Try
+                wrk.saveas(FileName)
+            Catch e As Exception
+                MsgBox("Error: " & e.Message, MsgBoxStyle.Critical, "Save Data")
+            End Try
+        End If
+    End Function
+    Public Function ActivateSheet(ByVal SheetNo As Integer) As Boolean
+        Try
+            sht = wrk.Sheets(SheetNo)
+            sht.activate()
+        Catch e As Exception
+            m_ErrorMessage = e.Message
+            m_ErrorNo = 3
+            Return False
+        End Try
+        Return True
+    End Function
+    Public Function ActivateSheet(ByVal SheetName As String) As Boolean
+        Try
+            sht = wrk.Sheets(SheetName)
+            sht.activate()
+        Catch e As Exception
+            m_ErrorMessage = e.Message
+            m_ErrorNo = 4
+            Return False
+        End Try
+        Return True
+    End Function
+    Public ReadOnly Property ActiveSheet() As Integer
+        Get
+            Return xls.ActiveSheet
+        End Get
+    End Property
+
+    Default Public Property Cell(ByVal CellNo As String) As String
+        Get
+            Dim v As String = ""
+            Try
+                m_ErrorMessage = ""
+                m_ErrorNo = 0
+                ' The cell is read through a selection, so every read moves the selection in the
+                ' running application.
+                xls.Range(CellNo).Select()
+                ' An empty cell leaves v as "", so the getter returns "" rather than Nothing.
+                If xls.ActiveCell.Value IsNot Nothing Then v = xls.ActiveCell.Value
+            Catch e As Exception
+                m_ErrorMessage = e.Message
+                m_ErrorNo = 5
+            End Try
+
+            Return v
+        End Get
+        Set(ByVal value As String)
+
+            Try
+                xls.Range(CellNo).Select()
+                xls.ActiveCell.Value = value
+            Catch e As Exception
+                m_ErrorMessage = e.Message
+                m_ErrorNo = 51
+            End Try
+
+        End Set
+    End Property
+    Default Public Property Cell(ByVal ColNo As Integer, ByVal RowNo As String) As String
+        Get
+            Dim v As String = ""
+            Try
+                m_ErrorMessage = ""
+                m_ErrorNo = 0
+                Dim cn As String = "A1"
+                If ColNo >= 1 And ColNo <= 26 Then
+                    ' Columns 1 to 26 map to letters A to Z by adding 64 to the number, so column
+                    ' 3 with row "7" gives "C7".
+                    cn = Chr(ColNo + 64) & RowNo
+                Else
+                    ' Numbers above 26 get an "A" prefix and the letter count restarts, so column
+                    ' 28 with row "5" gives "AB5".
+                    cn = "A" & Chr(ColNo - 26 + 64) & RowNo
+                End If
+                xls.Range(cn).Select()
+                If xls.ActiveCell.Value IsNot Nothing Then v = xls.ActiveCell.Value
+            Catch e As Exception
+                m_ErrorMessage = e.Message
+                m_ErrorNo = 5
+            End Try
+
+            Return v
+        End Get
+        Set(ByVal value As String)
+
+            Try
+                Dim cn As String = "A1"
+                If ColNo >= 1 And ColNo <= 26 Then
+                    cn = Chr(ColNo + 64) & RowNo
+                Else
+                    cn = "A" & Chr(ColNo - 26 + 64) & RowNo
+                End If
+                xls.Range(cn).Select()
+                xls.ActiveCell.Value = value
+            Catch e As Exception
+                m_ErrorMessage = e.Message
+                m_ErrorNo = 51
+            End Try
+
+        End Set
+    End Property
+    Public Property ColumnWidth(ByVal ColumnNo As String) As Integer
+        Get
+            Try
+                m_ErrorMessage = ""
+                m_ErrorNo = 0
+                ' A column letter such as "B" becomes the range "B:B"; a failure returns 0 with
+                ' error 6.
+                Return xls.Columns(ColumnNo & ":" & ColumnNo).ColumnWidth
+            Catch e As Exception
+                m_ErrorMessage = e.Message
+                m_ErrorNo = 6
+            End Try
+            Return 0
+        End Get
+        Set(ByVal value As Integer)
+            Try
+                xls.Columns(ColumnNo & ":" & ColumnNo).ColumnWidth = value
+            Catch e As Exception
+                m_ErrorMessage = e.Message
+                m_ErrorNo = 61
+            End Try
+        End Set
+    End Property
+
+    Public ReadOnly Property ErrorNo() As Integer
+        Get
+            Return m_ErrorNo
+        End Get
+    End Property
+
+    Public ReadOnly Property ErrorMessage() As String
+        Get
+            Return m_ErrorMessage
+        End Get
+    End Property
+
+    Public Function DeleteRow(ByVal rowNo As Integer) As Boolean
+        If Not xls Is Nothing Then
+            ' Delete row using Excel
+            Try
+                ' A row number becomes a whole-row address, so 4 gives "4:4".
+                xls.range(rowNo.ToString & ":" & rowNo.ToString).select()
+                xls.Selection.Delete()
+            Catch e As Exception
+                Return False
+            End Try
+        End If
+        Return True
+    End Function
+
+    Public Function Show() As Boolean
+        xls.visible = True
+        Return True
+    End Function
+
+End Class
