@@ -21,6 +21,8 @@ Public Class ClsModuleData
         CO2 = 2
         CO3 = 2
         Alkalinity = 3
+        ' Fits total carbon to the HCO3 the caller supplies.
+        CO2only = HCO3
     End Enum
     Public tcFlag As CalcTCFlag
     Public Temp, pH, Boron, TDS As Double

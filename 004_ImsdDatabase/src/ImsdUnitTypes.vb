@@ -5,4 +5,8 @@ Public Enum ImsdUnitTypes
     All
     Metric
     American
+    ''' <summary>
+    ''' No filter: a units list filtered on NONE gives every unit.
+    ''' </summary>
+    NONE
 End Enum

@@ -184,7 +184,7 @@ Public Class clsElementsFileList
                 .blank_25 = r.ReadString()
                 .blank_26 = r.ReadString()
                 .blank_27 = r.ReadString()
-                .blank_28 = r.ReadSingle()
+                .blank_28 = r.ReadString()
                 .description = r.ReadString()
                 .lang_in = r.ReadString()
                 .program_level = r.ReadString()

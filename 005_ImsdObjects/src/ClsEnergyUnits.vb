@@ -30,6 +30,17 @@ Public Class clsEnergyUnits
             End Select
         End Set
     End Property
+    ''' <summary>
+    ''' Lets callers write x(unit) for Value(unit).
+    ''' </summary>
+    Default Public Property Item(ByVal EnergyUnit As EnergyUnits) As Single
+        Get
+            Return Value(EnergyUnit)
+        End Get
+        Set(ByVal value As Single)
+            Me.Value(EnergyUnit) = value
+        End Set
+    End Property
     Public Overrides Function ToString() As String
         ToString = m_Energy.ToString("#0.00")
     End Function

@@ -1,8 +1,10 @@
-Public Enum dosingUnits
+Public Enum DosingUnits
     None = -1
     ppm = 0
     lbPerHour = 1
     KgPerHour = 2
+    ' The engine stores acid and base doses in mg/l.
+    Percent = ppm
 End Enum
 
 ''' <summary>
@@ -38,6 +40,17 @@ Public Class clsDosingUnits
                 Case DosingUnits.KgPerHour
                     m_DosingPPM = value / m_Flow * 1000
             End Select
+        End Set
+    End Property
+    ''' <summary>
+    ''' Lets callers write x(unit) for Value(unit).
+    ''' </summary>
+    Default Public Property Item(ByVal DosingUnit As DosingUnits) As Single
+        Get
+            Return Value(DosingUnit)
+        End Get
+        Set(ByVal value As Single)
+            Me.Value(DosingUnit) = value
         End Set
     End Property
     ''' <summary>

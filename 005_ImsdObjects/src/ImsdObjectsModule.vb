@@ -1,6 +1,7 @@
 Module modDBConstants
 
     Public Const MaxIonNos As Integer = 50
+    Public Const NUMBEROFCHEMICALS As Integer = MaxIonNos + 1
 
 End Module
 
@@ -20,6 +21,27 @@ Public Enum WaterTypes
     Waste_Conventional
     Waste_MF_UF
     RO_Permeate
+    Brackish
+    BrackishRO_NF
+    DrinkingWater
+    CombinedPermeate
+    INTERSTAGE_RO_PERMEATE
+    INTERMEDIATE_RO_PERMEATE
+    FINAL_RO_PERMEATE
+End Enum
+''' <summary>
+''' Ion indices into clsImsdPoint.Ion, the same as the program's ION_CONST_ values.
+''' </summary>
+Public Enum ionIndices
+    Na = 2
+    NH4 = 4
+    H = 24
+    CO3 = 30
+    HCO3 = 31
+    SO4 = 32
+    Cl = 33
+    OH = 45
+    B = 50
 End Enum
 ''' <summary>
 ''' These unit enums start at 1, so a zero value matches no member, and the unit classes return 0 on
@@ -33,6 +55,10 @@ Public Enum ErdCalculationTypes
     None = 0
     Turbo = 1
     PressureWorkExchanger = 2
+    Actual = PressureWorkExchanger
+    Design = Turbo
+    Pressure_Vessel = PressureWorkExchanger
+    ErdCondenser = PressureWorkExchanger
 End Enum
 Public Enum FlowUnits
     GallonsPerMinute = 1
@@ -42,6 +68,11 @@ Public Enum FlowUnits
     MeterCubicPerHour = 5
     MeterCubicPerDay = 6
     MLD = 7
+    GPM = GallonsPerMinute
+    USGal_D = GallonsPerDay
+    m3perhr = MeterCubicPerHour
+    flowm3_h = MeterCubicPerHour
+    m3d = MeterCubicPerDay
 End Enum
 
 Public Enum PressureUnits
@@ -49,22 +80,19 @@ Public Enum PressureUnits
     Bar = 2
     MPa = 3
     KPa = 4
-End Enum
-
-Public Enum DosingUnits
-    ppm = 1
-    lbPerHour = 2
-    KgPerHour = 3
+    BARS = Bar
 End Enum
 
 Public Enum CostUnits
     DollerPerLb = 1
     DollerPerKg = 2
+    lbs = DollerPerLb
 End Enum
 
 Public Enum EnergyUnits
     kwhrPerkgal = 1
     kwhrPerm3 = 2
+    kWh_per_m3_of_feed = kwhrPerm3
 End Enum
 
 Public Enum TemperatureTypes
@@ -74,4 +102,5 @@ End Enum
 Public Enum FluxUnits
     lmh = 1
     gfd = 2
+    gpd = gfd
 End Enum

@@ -10,7 +10,7 @@ Public Class clsCostUnits
     ''' <value></value>
     ''' <returns></returns>
     ''' <remarks></remarks>
-    Default Public Property Value(Optional ByVal CostUnit As CostUnits = CostUnits.DollerPerLb) As Single
+    Public Property Value(Optional ByVal CostUnit As CostUnits = CostUnits.DollerPerLb) As Single
         Get
             Select Case CostUnit
                 Case CostUnits.DollerPerLb
@@ -37,6 +37,17 @@ Public Class clsCostUnits
 
         End Set
 
+    End Property
+    ''' <summary>
+    ''' Lets callers write x(unit) for Value(unit).
+    ''' </summary>
+    Default Public Property Item(ByVal CostUnit As CostUnits) As Single
+        Get
+            Return Value(CostUnit)
+        End Get
+        Set(ByVal value As Single)
+            Me.Value(CostUnit) = value
+        End Set
     End Property
     ''' <summary>
     '''  returns cost unit in user defined cost unit

@@ -8,7 +8,7 @@ Public Class clsFlux
     Public Sub New()
 
     End Sub
-    Default Public Property Value(Optional ByVal FluxUnit As FluxUnits = FluxUnits.gfd) As Single
+    Public Property Value(Optional ByVal FluxUnit As FluxUnits = FluxUnits.gfd) As Single
         Get
             Select Case FluxUnit
                 Case FluxUnits.lmh
@@ -28,6 +28,17 @@ Public Class clsFlux
                 Case FluxUnits.gfd
                     m_Flux = value
             End Select
+        End Set
+    End Property
+    ''' <summary>
+    ''' Lets callers write x(unit) for Value(unit).
+    ''' </summary>
+    Default Public Property Item(ByVal FluxUnit As FluxUnits) As Single
+        Get
+            Return Value(FluxUnit)
+        End Get
+        Set(ByVal value As Single)
+            Me.Value(FluxUnit) = value
         End Set
     End Property
     ''' <summary>

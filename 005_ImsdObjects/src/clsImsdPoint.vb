@@ -265,7 +265,7 @@ Public Class clsImsdPoint
 	''' With AutoBalance set, this getter permanently adds the charge imbalance to ion 33 or ion 2,
 	''' the same way AutoBalance() does.
 	''' </summary>
-	ReadOnly Property OsmoticPressure(ByVal AutoBalance As Boolean) As clsPressure
+	ReadOnly Property OsmoticPressure(Optional ByVal AutoBalance As Boolean = False) As clsPressure
 		Get
 			Dim sum, Cations, Anions, R, Y As Single
 			Dim index As Integer

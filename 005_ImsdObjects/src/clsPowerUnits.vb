@@ -24,6 +24,17 @@ Public Class clsPowerUnits
             End Select
         End Set
     End Property
+    ''' <summary>
+    ''' Lets callers write x(unit) for Value(unit).
+    ''' </summary>
+    Default Public Property Item(ByVal PowerUnit As PowerUnits) As Single
+        Get
+            Return Value(PowerUnit)
+        End Get
+        Set(ByVal value As Single)
+            Me.Value(PowerUnit) = value
+        End Set
+    End Property
     Public Overrides Function ToString() As String
         ToString = m_Power.ToString("#0.00")
     End Function

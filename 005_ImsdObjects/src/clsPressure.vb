@@ -38,6 +38,17 @@ Public Class clsPressure
             End Select
         End Set
     End Property
+    ''' <summary>
+    ''' Lets callers write x(unit) for Value(unit).
+    ''' </summary>
+    Default Public Property Item(ByVal PressureUnit As PressureUnits) As Single
+        Get
+            Return Value(PressureUnit)
+        End Get
+        Set(ByVal value As Single)
+            Me.Value(PressureUnit) = value
+        End Set
+    End Property
     Public Overrides Function ToString() As String
         ToString = m_Pressure.ToString("#0.0")
     End Function

@@ -1,5 +1,5 @@
 Partial Class frmImsFinal
-    Inherits TorroNex.frmBaseForms
+    Inherits GalsaVik.frmBaseForms
 
     'NOTE: The following procedure is REQUIRED by the Windows Form Designer
     'It can be modified using the Windows Form Designer.  

@@ -6,44 +6,44 @@ Partial Class frmImsFinal
     Friend WithEvents tpDesign As System.Windows.Forms.TabPage
     Friend WithEvents tpAnalysis As System.Windows.Forms.TabPage
     Friend WithEvents tlpAnions As TableLayoutPanel
-    Friend WithEvents lblHCO3 As lsBaseForms.lsLabel
-    Friend WithEvents lblSO4 As lsBaseForms.lsLabel
-    Friend WithEvents lblCl As lsBaseForms.lsLabel
-    Friend WithEvents lblF As lsBaseForms.lsLabel
-    Friend WithEvents lblNO3 As lsBaseForms.lsLabel
-    Friend WithEvents lblPO4 As lsBaseForms.lsLabel
-    Friend WithEvents lblSiO2 As lsBaseForms.lsLabel
-    Friend WithEvents lblB As lsBaseForms.lsLabel
-    Friend WithEvents lblAnion As lsBaseForms.lsLabel
-    Friend WithEvents lblAnionCO3 As lsBaseForms.lsLabel
+    Friend WithEvents lblHCO3 As GalsaVik.lsLabel
+    Friend WithEvents lblSO4 As GalsaVik.lsLabel
+    Friend WithEvents lblCl As GalsaVik.lsLabel
+    Friend WithEvents lblF As GalsaVik.lsLabel
+    Friend WithEvents lblNO3 As GalsaVik.lsLabel
+    Friend WithEvents lblPO4 As GalsaVik.lsLabel
+    Friend WithEvents lblSiO2 As GalsaVik.lsLabel
+    Friend WithEvents lblB As GalsaVik.lsLabel
+    Friend WithEvents lblAnion As GalsaVik.lsLabel
+    Friend WithEvents lblAnionCO3 As GalsaVik.lsLabel
     Friend WithEvents tlpCations As TableLayoutPanel
-    Friend WithEvents lblMg As lsBaseForms.lsLabel
-    Friend WithEvents lblNa As lsBaseForms.lsLabel
-    Friend WithEvents lblK As lsBaseForms.lsLabel
-    Friend WithEvents lblNH4 As lsBaseForms.lsLabel
-    Friend WithEvents lblBa As lsBaseForms.lsLabel
-    Friend WithEvents lblSr As lsBaseForms.lsLabel
-    Friend WithEvents lblCat As lsBaseForms.lsLabel
-    Friend WithEvents lblCatCO3 As lsBaseForms.lsLabel
+    Friend WithEvents lblMg As GalsaVik.lsLabel
+    Friend WithEvents lblNa As GalsaVik.lsLabel
+    Friend WithEvents lblK As GalsaVik.lsLabel
+    Friend WithEvents lblNH4 As GalsaVik.lsLabel
+    Friend WithEvents lblBa As GalsaVik.lsLabel
+    Friend WithEvents lblSr As GalsaVik.lsLabel
+    Friend WithEvents lblCat As GalsaVik.lsLabel
+    Friend WithEvents lblCatCO3 As GalsaVik.lsLabel
     Friend WithEvents tbHCO3Ppm As TorroNex.imsTextBox
     Friend WithEvents tbHCO3PpmCaCO3 As TorroNex.imsTextBox
     Friend WithEvents tlpAnaCalc As TableLayoutPanel
-    Friend WithEvents lblIonicStrength As lsBaseForms.lsLabel
-    Friend WithEvents lblCalculatedTDS As lsBaseForms.lsLabel
-    Friend WithEvents lblCaSO4Sat As lsBaseForms.lsLabel
-    Friend WithEvents lblBaSO4Sat As lsBaseForms.lsLabel
-    Friend WithEvents lblPO4Sat As lsBaseForms.lsLabel
-    Friend WithEvents lblAnaLangelier As lsBaseForms.lsLabel
-    Friend WithEvents lblCalPpm As lsBaseForms.lsLabel
-    Friend WithEvents lblCaSO4Unit As lsBaseForms.lsLabel
-    Friend WithEvents lblBaSO4Unit As lsBaseForms.lsLabel
-    Friend WithEvents lblCaF2Sat As lsBaseForms.lsLabel
-    Friend WithEvents lblSrSO4Sat As lsBaseForms.lsLabel
-    Friend WithEvents lblSilicaSat As lsBaseForms.lsLabel
-    Friend WithEvents lblOsmoticPressure As lsBaseForms.lsLabel
-    Friend WithEvents lblSrSO4Unit As lsBaseForms.lsLabel
-    Friend WithEvents lblSilicaUnit As lsBaseForms.lsLabel
-    Friend WithEvents lblCa As lsBaseForms.lsLabel
+    Friend WithEvents lblIonicStrength As GalsaVik.lsLabel
+    Friend WithEvents lblCalculatedTDS As GalsaVik.lsLabel
+    Friend WithEvents lblCaSO4Sat As GalsaVik.lsLabel
+    Friend WithEvents lblBaSO4Sat As GalsaVik.lsLabel
+    Friend WithEvents lblPO4Sat As GalsaVik.lsLabel
+    Friend WithEvents lblAnaLangelier As GalsaVik.lsLabel
+    Friend WithEvents lblCalPpm As GalsaVik.lsLabel
+    Friend WithEvents lblCaSO4Unit As GalsaVik.lsLabel
+    Friend WithEvents lblBaSO4Unit As GalsaVik.lsLabel
+    Friend WithEvents lblCaF2Sat As GalsaVik.lsLabel
+    Friend WithEvents lblSrSO4Sat As GalsaVik.lsLabel
+    Friend WithEvents lblSilicaSat As GalsaVik.lsLabel
+    Friend WithEvents lblOsmoticPressure As GalsaVik.lsLabel
+    Friend WithEvents lblSrSO4Unit As GalsaVik.lsLabel
+    Friend WithEvents lblSilicaUnit As GalsaVik.lsLabel
+    Friend WithEvents lblCa As GalsaVik.lsLabel
     Friend WithEvents tbCaPpm As TorroNex.imsTextBox
     Friend WithEvents tbCaPpmCaCO3 As TorroNex.imsTextBox
     Friend WithEvents tbMgPpm As TorroNex.imsTextBox

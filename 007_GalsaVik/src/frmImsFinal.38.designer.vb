@@ -1,33 +1,33 @@
 Partial Class frmImsFinal
     Inherits GalsaVik.frmBaseForms
 
-    Friend WithEvents lblFeedPress As TorroNex.lsLabel
-    Friend WithEvents lblPumpFeedFlow As TorroNex.lsLabel
-    Friend WithEvents lblPwrReqPermeateFlow As TorroNex.lsLabel
+    Friend WithEvents lblFeedPress As GalsaVik.lsLabel
+    Friend WithEvents lblPumpFeedFlow As GalsaVik.lsLabel
+    Friend WithEvents lblPwrReqPermeateFlow As GalsaVik.lsLabel
     Friend WithEvents tbPwrFeedPressureMain As TorroNex.imsTextBox
     Friend WithEvents tbPwrPermeateFlowMain As TorroNex.imsTextBox
     Friend WithEvents tbPwrPumpFeedFlowMain As TorroNex.imsTextBox
-    Friend WithEvents lblPwrStgPass As TorroNex.lsLabel
-    Friend WithEvents lblTotPumpPwr As TorroNex.lsLabel
-    Friend WithEvents lblPumpingSpecEnergy As TorroNex.lsLabel
+    Friend WithEvents lblPwrStgPass As GalsaVik.lsLabel
+    Friend WithEvents lblTotPumpPwr As GalsaVik.lsLabel
+    Friend WithEvents lblPumpingSpecEnergy As GalsaVik.lsLabel
     Friend WithEvents tbPwrPowerStgPassMainKw As TorroNex.imsTextBox
     Friend WithEvents tbPwrTotalPumpPowerMainKw As TorroNex.imsTextBox
     Friend WithEvents tbPwrPumpSpecEnergyMain As TorroNex.imsTextBox
-    Friend WithEvents lblRecoveryRatio As TorroNex.lsLabel
-    Friend WithEvents lblPumpEfficiency As TorroNex.lsLabel
-    Friend WithEvents lblMotorEfficiency As TorroNex.lsLabel
+    Friend WithEvents lblRecoveryRatio As GalsaVik.lsLabel
+    Friend WithEvents lblPumpEfficiency As GalsaVik.lsLabel
+    Friend WithEvents lblMotorEfficiency As GalsaVik.lsLabel
     Friend WithEvents tbPwrRecoveryRatioMain As TorroNex.imsTextBox
     Friend WithEvents tbPwrPumpEfficiencyMain As TorroNex.imsTextBox
     Friend WithEvents plPwrReq As System.Windows.Forms.Panel
     Friend WithEvents tlpAnaInput As System.Windows.Forms.TableLayoutPanel
     Friend WithEvents tbCalculatedBy As System.Windows.Forms.TextBox
-    Friend WithEvents lblProject As TorroNex.lsLabel
+    Friend WithEvents lblProject As GalsaVik.lsLabel
     Friend WithEvents tbProjectName As System.Windows.Forms.TextBox
-    Friend WithEvents lblCalculatedBy As TorroNex.lsLabel
-    Friend WithEvents lblFeedWaterType As TorroNex.lsLabel
+    Friend WithEvents lblCalculatedBy As GalsaVik.lsLabel
+    Friend WithEvents lblFeedWaterType As GalsaVik.lsLabel
     Friend WithEvents cmbFeedWater As System.Windows.Forms.ComboBox
     Friend WithEvents cmbTempUnit As System.Windows.Forms.ComboBox
-    Friend WithEvents lblTemp As TorroNex.lsLabel
+    Friend WithEvents lblTemp As GalsaVik.lsLabel
     Friend WithEvents tbFeedWaterTemp As TorroNex.imsTextBox
     Friend WithEvents tbIonicStrength As TorroNex.imsTextBox
     Friend WithEvents tbCalculatedTDS As TorroNex.imsTextBox
@@ -44,18 +44,18 @@ Partial Class frmImsFinal
     Friend WithEvents tbAnaPH As TorroNex.imsTextBox
     Friend WithEvents tbEcond As TorroNex.imsTextBox
     Friend WithEvents tbCO3Ppm As TorroNex.imsTextBox
-    Friend WithEvents lblBoosterPressurePass1 As TorroNex.lsLabel
-    Friend WithEvents lblPermeatePressPass1 As TorroNex.lsLabel
-    Friend WithEvents lblVesselsPass2 As TorroNex.lsLabel
-    Friend WithEvents lblElementVesselsPass2 As TorroNex.lsLabel
-    Friend WithEvents lblElementTypePass2 As TorroNex.lsLabel
+    Friend WithEvents lblBoosterPressurePass1 As GalsaVik.lsLabel
+    Friend WithEvents lblPermeatePressPass1 As GalsaVik.lsLabel
+    Friend WithEvents lblVesselsPass2 As GalsaVik.lsLabel
+    Friend WithEvents lblElementVesselsPass2 As GalsaVik.lsLabel
+    Friend WithEvents lblElementTypePass2 As GalsaVik.lsLabel
     Friend WithEvents tbVesselsPass1Stg2 As TorroNex.imsTextBox
     Friend WithEvents tbElementpVesselsPass1Stg2 As TorroNex.imsTextBox
     Friend WithEvents tbEleTypeStg2Pass1 As TorroNex.imsElementsTextBox
     Friend WithEvents nudStagesPass2 As System.Windows.Forms.NumericUpDown
-    Friend WithEvents btnRecalcArray2 As TorroNex.lsButton
-    Friend WithEvents lblStagesPass2 As TorroNex.lsLabel
-    Friend WithEvents lblStages2 As TorroNex.lsLabel
+    Friend WithEvents btnRecalcArray2 As GalsaVik.lsButton
+    Friend WithEvents lblStagesPass2 As GalsaVik.lsLabel
+    Friend WithEvents lblStages2 As GalsaVik.lsLabel
     Friend WithEvents nudStagesPass1 As System.Windows.Forms.NumericUpDown
 
 End Class

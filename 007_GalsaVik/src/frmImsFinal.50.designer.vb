@@ -1,5 +1,5 @@
 Partial Class frmImsFinal
     Inherits GalsaVik.frmBaseForms
 
-    Friend WithEvents GroupBox15 As TorroNex.lsGroupBox
+    Friend WithEvents GroupBox15 As GalsaVik.lsGroupBox
 End Class

@@ -1,5 +1,5 @@
 Partial Class frmImsFinal
     Inherits frmBaseForms
 
-    Friend WithEvents cmbCapitalCostUnit As TorroNex.lsLabel
+    Friend WithEvents cmbCapitalCostUnit As GalsaVik.lsLabel
 End Class

@@ -1,5 +1,5 @@
 Partial Public Class frmImsFinal
-    Inherits TorroNex.frmBaseForms
+    Inherits GalsaVik.frmBaseForms
 
     'NOTE: The following procedure is required by the Windows Form Designer
     'It can be modified using the Windows Form Designer.  

@@ -46,7 +46,7 @@ Partial Class frmlangSel
         Me.lblPermeateFlux = New System.Windows.Forms.Label
         Me.cmbPressure = New System.Windows.Forms.ComboBox
         Me.rbCustomUnit = New System.Windows.Forms.RadioButton
-        Me.cmbFlow = New TorroNex.imsComboBoxUnits
+        Me.cmbFlow = New System.Windows.Forms.ComboBox
         Me.PictureBox4 = New System.Windows.Forms.PictureBox
         Me.cmbTemperature = New System.Windows.Forms.ComboBox
         Me.rbAmerican = New System.Windows.Forms.RadioButton
@@ -713,7 +713,7 @@ Partial Class frmlangSel
     Private WithEvents lblTemperature As System.Windows.Forms.Label
     Private WithEvents lblPermeateFlux As System.Windows.Forms.Label
     Private WithEvents cmbPressure As System.Windows.Forms.ComboBox
-    Private WithEvents cmbFlow As TorroNex.imsComboBoxUnits
+    Private WithEvents cmbFlow As System.Windows.Forms.ComboBox
     Private WithEvents cmbTemperature As System.Windows.Forms.ComboBox
     Private WithEvents cmbPermeateFlux As System.Windows.Forms.ComboBox
     Friend WithEvents chkDoNotAsk As System.Windows.Forms.CheckBox
