@@ -107,10 +107,11 @@ Public Class clsDatabase
 
     ''' <summary>
     ''' Stores Element as a custom element and saves all custom elements to CustomElement.dat. A
-    ''' custom element of the same name is replaced. A new one gets the next id above 100000 (the
-    ''' mark of a custom element in frmElementSelection), that id as its cus_identifier, and a name ending in "S" that no other element holds (frmElementInfo marks
-    ''' names ending in "S" as custom); Element's id, name and cus_identifier are set to the stored
-    ''' ones. An error writing the file is thrown to the caller.
+    ''' custom element of the same name is replaced. A new one gets the next id above 100000 and a
+    ''' name ending in "S" that no other element holds (the marks of a custom element in
+    ''' frmElementSelection and frmElementInfo), and that id as its cus_identifier. Element's id,
+    ''' name and cus_identifier are set to the stored ones. An error writing the file is thrown to
+    ''' the caller.
     ''' </summary>
     Public Function AddCustomElement(ByVal Element As clsElements) As Boolean
         Dim rec As clsElements = m_AllElements.Records.FirstOrDefault(Function(e) e.cus_identifier <> "0" AndAlso e.Ename.ToUpper.Trim = Element.Ename.ToUpper.Trim)

@@ -68,7 +68,9 @@ Public Enum FlowUnits
     MeterCubicPerHour = 5
     MeterCubicPerDay = 6
     MLD = 7
-    GPM = GallonsPerMinute
+    ' The calculation engine's flow unit: it works in gallons per day (element flows are this / 1440,
+    ' flux is this per ft2).
+    GPM = GallonsPerDay
     USGal_D = GallonsPerDay
     m3perhr = MeterCubicPerHour
     flowm3_h = MeterCubicPerHour

@@ -236,7 +236,7 @@ Public Class clsDesign
         Catch ex As Exception
             ' Any exception while reading elements or indexing the arrays ends here, and arrays
             ' may already be partly filled.
-            MsgBox("Error: Invalid data saved for Selected custom element.")
+            ErrorMessage = "Error: Invalid data saved for Selected custom element."
             FillMembraneFactors = False
         End Try
     End Function

@@ -46,6 +46,13 @@ Public Class imsElementsTextBox
     End Property
 #End Region
 
+#Region "Overridden Methods (.NET Component Model)"
+    Public Sub New()
+        ' The right button opens frmRight, not the text box menu.
+        ShortcutsEnabled = False
+    End Sub
+#End Region
+
 #Region "Functions"
     ''' <summary>
     ''' Adds the element with this id; ClearList False appends it, as a hybrid stage is loaded.
@@ -81,11 +88,6 @@ Public Class imsElementsTextBox
 #End Region
 
 #Region "Event Handlers"
-    Public Sub New()
-        ' The right button opens frmRight, not the text box menu.
-        ShortcutsEnabled = False
-    End Sub
-
     Private Sub imsElementsTextBox_MouseUp(ByVal sender As Object, ByVal e As MouseEventArgs) Handles Me.MouseUp
         PreClickValidationPassed = True
         RaiseEvent PreClickValidation()

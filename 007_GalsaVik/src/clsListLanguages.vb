@@ -10,7 +10,7 @@ Public Class clsListLanguages
         Dim t As New clsLanguageFileList
         System.Array.Clear(t.arr_LangSingle, 0, 1550)
         System.Array.Clear(lst_Languagearray, 0, 1550)
-        If t.Load(src, langNo, False) Then
+        If t.LoadLanguageList(src, langNo, False) Then
             ' Assigns the same array rather than a copy, so a change made through either reference
             ' shows in both.
             lst_Languagearray = t.arr_LangSingle

@@ -123,7 +123,7 @@ Partial Public Class frmDesignReport
         , Val(CType(ROStreams(RawWaterStreamNo), clsImsdPoint).IonicStrength).ToString("#0.00"), "" _
         , Val(CType(ROStreams(FeedWaterStreamNo), clsImsdPoint).IonicStrength).ToString("#0.00"), "" _
         , Val(CType(ROStreams(ConcentrateWaterStreamNo), clsImsdPoint).IonicStrength).ToString("#0.00"), "" _
-        , "", "")
+        , "")
 
         'Osmotic pressure
         If refDesForm.lblCalcResultOsmoticPressUnit.Text = "psi" Then
@@ -133,7 +133,7 @@ Partial Public Class frmDesignReport
                     , CType(ROStreams(RawWaterStreamNo), clsImsdPoint).OsmoticPressure.Value(PressureUnits.psi).ToString("#0.0"), "" _
                     , CType(ROStreams(FeedWaterStreamNo), clsImsdPoint).OsmoticPressure.Value(PressureUnits.psi).ToString("#0.0"), "" _
                     , CType(ROStreams(ConcentrateWaterStreamNo), clsImsdPoint).OsmoticPressure.Value(PressureUnits.psi).ToString("#0.0"), "" _
-                    , "", "")
+                    , "")
 
         Else
             ' The label text is passed as the unit name, so it must be a unit that ValueInUnits
@@ -142,7 +142,7 @@ Partial Public Class frmDesignReport
     , CType(ROStreams(RawWaterStreamNo), clsImsdPoint).OsmoticPressure.ValueInUnits(refDesForm.lblCalcResultOsmoticPressUnit.Text).ToString("#0.0"), "" _
     , CType(ROStreams(FeedWaterStreamNo), clsImsdPoint).OsmoticPressure.ValueInUnits(refDesForm.lblCalcResultOsmoticPressUnit.Text).ToString("#0.0"), "" _
     , CType(ROStreams(ConcentrateWaterStreamNo), clsImsdPoint).OsmoticPressure.ValueInUnits(refDesForm.lblCalcResultOsmoticPressUnit.Text).ToString("#0.0"), "" _
-    , "", "")
+    , "")
         End If
 
     End Sub

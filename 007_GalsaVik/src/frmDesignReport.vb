@@ -192,7 +192,7 @@ Partial Public Class frmDesignReport
             .Item(0)("fldName") = gLanguage.GetValue(LangSelected, "Temperature") & " : "
             ' Val turns the entered value into a number before formatting, giving one decimal,
             ' e.g. 25.0.
-            .Item(0)("fldPass1Value") = Val(CType(refDesForm.tbTemp, NumericTextBox).Value).ToString("#0.0")
+            .Item(0)("fldPass1Value") = Val(CType(refDesForm.tbTemp, TorroNex.imsTextBox).Value).ToString("#0.0")
             .Item(0)("fldUnit") = refDesForm.lblTempUnits.Text
         End With
     End Sub
@@ -215,10 +215,10 @@ Partial Public Class frmDesignReport
             ' Two or more passes show both ages in one cell, e.g. "2.0/1.5".
             If gPassCount.PassCount = 1 Then
                 .Item(0)("fldName") = gLanguage.GetValue(LangSelected, "Element age") & ", P1 : "
-                .Item(0)("fldPass1Value") = Val(CType(refDesForm.tbElementAge1, NumericTextBox).Value).ToString("#0.0")
+                .Item(0)("fldPass1Value") = Val(CType(refDesForm.tbElementAge1, TorroNex.imsTextBox).Value).ToString("#0.0")
             Else
                 .Item(0)("fldName") = gLanguage.GetValue(LangSelected, "Element age") & ", P1/P2 : "
-                .Item(0)("fldPass1Value") = Val(CType(refDesForm.tbElementAge1, NumericTextBox).Value).ToString("#0.0") & "/" & Val(CType(refDesForm.tbElementAge2, NumericTextBox).Value).ToString("#0.0")
+                .Item(0)("fldPass1Value") = Val(CType(refDesForm.tbElementAge1, TorroNex.imsTextBox).Value).ToString("#0.0") & "/" & Val(CType(refDesForm.tbElementAge2, TorroNex.imsTextBox).Value).ToString("#0.0")
             End If
             .Item(0)("fldUnit") = refDesForm.lblYearsDays.Text
         End With

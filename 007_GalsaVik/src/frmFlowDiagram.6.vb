@@ -17,7 +17,6 @@ Imports ImsdLibrary.AppControls
 Partial Public Class frmFlowDiagram
     Inherits frmBaseForms
 
-    Private Declare Function BitBlt Lib "gdi32.dll" (ByVal hDestDC As IntPtr, ByVal x As Integer, ByVal y As Integer, ByVal nWidth As Integer, ByVal nHeight As Integer, ByVal hSrcDC As IntPtr, ByVal xSrc As Integer, ByVal ySrc As Integer, ByVal dwRop As Int32) As Integer
 
 #Region "Form Event"
 

@@ -196,7 +196,7 @@ Partial Public Class frmImsFinal
                 .RecirculationFlow.ValueInUnits(.PermeateFlowUnit) = Me.tbRecFlow1.Value
                 ' Pass 1 never has a pass 2 recirculation flow, so it is always 0.
                 .RecirculationFlowpass2.Value(FlowUnits.gpm) = 0
-                .BlendingFlowUnit = CType(Me.cmbBlendingFlowUnit, GrayableComboBox).Text
+                .BlendingFlowUnit = CType(Me.cmbBlendingFlowUnit, ComboBox).Text
                 .BlendingFlow.ValueInUnits(.BlendingFlowUnit) = Me.tbBlendingFlow.Value
                 .ChemicalType = Me.cmbChemType1.Text
                 .ChemicalPercentage = Me.nudChemConc1.Value
@@ -237,7 +237,7 @@ Partial Public Class frmImsFinal
                             .PermeatePressureUnit = CType(Me.lblPermeatePressUnitPass1, Label).Text
                             .PermeatePressure.ValueInUnits(CType(Me.lblPermeatePressUnitPass1, Label).Text) = Me.tbPermeatePressPass1Stg1.Value
 
-                            .IsHybrid = CType(Me.tbEleTypeStg1Pass1, UserControls.ElementsControl).IsHybrid
+                            .IsHybrid = CType(Me.tbEleTypeStg1Pass1, TorroNex.imsElementsTextBox).IsHybrid
                             ' Val reads the vessel count from the text box and returns 0 for empty
                             ' or non-numeric text, so the stage then gets no tubes. With center
                             ' port on, 4 vessels become 8 tubes.
@@ -249,8 +249,8 @@ Partial Public Class frmImsFinal
                                 ' length is the number of entries in the element list. A
                                 ' non-hybrid stage reads its count from the elements-per-vessel
                                 ' text box.
-                                If CType(Me.tbEleTypeStg1Pass1, UserControls.ElementsControl).IsHybrid = True Then
-                                    ePerSection = CType(Me.tbEleTypeStg1Pass1, UserControls.ElementsControl).ElementsList.Count()
+                                If CType(Me.tbEleTypeStg1Pass1, TorroNex.imsElementsTextBox).IsHybrid = True Then
+                                    ePerSection = CType(Me.tbEleTypeStg1Pass1, TorroNex.imsElementsTextBox).ElementsList.Count()
                                 Else
                                     ePerSection = Val(CType(Me.tbElementpVesselsPass1Stg1, TextBox).Text)
                                 End If
@@ -266,12 +266,12 @@ Partial Public Class frmImsFinal
                                     Dim objM As New clsMembrane(ImsdData, 1)
                                     With objM
 
-                                        If CType(Me.tbEleTypeStg1Pass1, UserControls.ElementsControl).IsHybrid = True Then
+                                        If CType(Me.tbEleTypeStg1Pass1, TorroNex.imsElementsTextBox).IsHybrid = True Then
                                             ' ElementsList is indexed from 0, so position D3 in
                                             ' the vessel uses entry D3 - 1.
-                                            .ElementId = CType(Me.tbEleTypeStg1Pass1, UserControls.ElementsControl).ElementsList(D3 - 1).id
-                                            .ElementName = CType(Me.tbEleTypeStg1Pass1, UserControls.ElementsControl).ElementsList(D3 - 1).Ename
-                                            .Custom_Identifier = CType(Me.tbEleTypeStg1Pass1, UserControls.ElementsControl).ElementsList(D3 - 1).cus_identifier
+                                            .ElementId = CType(Me.tbEleTypeStg1Pass1, TorroNex.imsElementsTextBox).ElementsList(D3 - 1).id
+                                            .ElementName = CType(Me.tbEleTypeStg1Pass1, TorroNex.imsElementsTextBox).ElementsList(D3 - 1).Ename
+                                            .Custom_Identifier = CType(Me.tbEleTypeStg1Pass1, TorroNex.imsElementsTextBox).ElementsList(D3 - 1).cus_identifier
                                         Else
                                             ' A non-hybrid first stage always takes its element
                                             ' from the first entry of the list. An empty list
@@ -279,9 +279,9 @@ Partial Public Class frmImsFinal
                                             ' element selected. Stages 2 to 6 check Count first
                                             ' and leave the membrane without an element when the
                                             ' list is empty.
-                                            .ElementId = CType(Me.tbEleTypeStg1Pass1, UserControls.ElementsControl).ElementsList.First.id
-                                            .ElementName = CType(Me.tbEleTypeStg1Pass1, UserControls.ElementsControl).ElementsList.First.Ename
-                                            .Custom_Identifier = CType(Me.tbEleTypeStg1Pass1, UserControls.ElementsControl).ElementsList.First.cus_identifier
+                                            .ElementId = CType(Me.tbEleTypeStg1Pass1, TorroNex.imsElementsTextBox).ElementsList.First.id
+                                            .ElementName = CType(Me.tbEleTypeStg1Pass1, TorroNex.imsElementsTextBox).ElementsList.First.Ename
+                                            .Custom_Identifier = CType(Me.tbEleTypeStg1Pass1, TorroNex.imsElementsTextBox).ElementsList.First.cus_identifier
                                         End If
 
                                     End With
@@ -312,10 +312,10 @@ Partial Public Class frmImsFinal
                                 For D3 As Integer = 1 To ePerBank
                                     Dim objM As New clsMembrane(ImsdData, 1)
                                     With objM
-                                        If CType(Me.tbEleTypeStg2Pass1, UserControls.ElementsControl).ElementsList.Count > 0 Then
-                                            .ElementId = CType(Me.tbEleTypeStg2Pass1, UserControls.ElementsControl).ElementsList.First.id
-                                            .ElementName = CType(Me.tbEleTypeStg2Pass1, UserControls.ElementsControl).ElementsList.First.Ename
-                                            .Custom_Identifier = CType(Me.tbEleTypeStg2Pass1, UserControls.ElementsControl).ElementsList.First.cus_identifier
+                                        If CType(Me.tbEleTypeStg2Pass1, TorroNex.imsElementsTextBox).ElementsList.Count > 0 Then
+                                            .ElementId = CType(Me.tbEleTypeStg2Pass1, TorroNex.imsElementsTextBox).ElementsList.First.id
+                                            .ElementName = CType(Me.tbEleTypeStg2Pass1, TorroNex.imsElementsTextBox).ElementsList.First.Ename
+                                            .Custom_Identifier = CType(Me.tbEleTypeStg2Pass1, TorroNex.imsElementsTextBox).ElementsList.First.cus_identifier
                                         End If
                                     End With
                                     objT.MembraneList.Add(objM)
@@ -341,10 +341,10 @@ Partial Public Class frmImsFinal
                                 For D3 As Integer = 1 To ePerBank
                                     Dim objM As New clsMembrane(ImsdData, 1)
                                     With objM
-                                        If CType(Me.tbEleTypeStg3Pass1, UserControls.ElementsControl).ElementsList.Count > 0 Then
-                                            .ElementId = CType(Me.tbEleTypeStg3Pass1, UserControls.ElementsControl).ElementsList.First.id
-                                            .ElementName = CType(Me.tbEleTypeStg3Pass1, UserControls.ElementsControl).ElementsList.First.Ename
-                                            .Custom_Identifier = CType(Me.tbEleTypeStg3Pass1, UserControls.ElementsControl).ElementsList.First.cus_identifier
+                                        If CType(Me.tbEleTypeStg3Pass1, TorroNex.imsElementsTextBox).ElementsList.Count > 0 Then
+                                            .ElementId = CType(Me.tbEleTypeStg3Pass1, TorroNex.imsElementsTextBox).ElementsList.First.id
+                                            .ElementName = CType(Me.tbEleTypeStg3Pass1, TorroNex.imsElementsTextBox).ElementsList.First.Ename
+                                            .Custom_Identifier = CType(Me.tbEleTypeStg3Pass1, TorroNex.imsElementsTextBox).ElementsList.First.cus_identifier
                                         End If
                                     End With
                                     objT.MembraneList.Add(objM)
@@ -372,9 +372,9 @@ Partial Public Class frmImsFinal
                                     Dim objM As New clsMembrane(ImsdData, 1)
                                     With objM
                                         If Me.tbEleTypeStg4Pass1.ElementsList.Count > 0 Then
-                                            .ElementId = CType(Me.tbEleTypeStg4Pass1, UserControls.ElementsControl).ElementsList.First.id
-                                            .ElementName = CType(Me.tbEleTypeStg4Pass1, UserControls.ElementsControl).ElementsList.First.Ename
-                                            .Custom_Identifier = CType(Me.tbEleTypeStg4Pass1, UserControls.ElementsControl).ElementsList.First.cus_identifier
+                                            .ElementId = CType(Me.tbEleTypeStg4Pass1, TorroNex.imsElementsTextBox).ElementsList.First.id
+                                            .ElementName = CType(Me.tbEleTypeStg4Pass1, TorroNex.imsElementsTextBox).ElementsList.First.Ename
+                                            .Custom_Identifier = CType(Me.tbEleTypeStg4Pass1, TorroNex.imsElementsTextBox).ElementsList.First.cus_identifier
                                         End If
                                     End With
                                     objT.MembraneList.Add(objM)
@@ -403,10 +403,10 @@ Partial Public Class frmImsFinal
                                 For D3 As Integer = 1 To ePerBank
                                     Dim objM As New clsMembrane(ImsdData, 1)
                                     With objM
-                                        If CType(Me.tbEleTypeStg5Pass1, UserControls.ElementsControl).ElementsList.Count > 0 Then
-                                            .ElementId = CType(Me.tbEleTypeStg5Pass1, UserControls.ElementsControl).ElementsList.First.id
-                                            .ElementName = CType(Me.tbEleTypeStg5Pass1, UserControls.ElementsControl).ElementsList.First.Ename
-                                            .Custom_Identifier = CType(Me.tbEleTypeStg5Pass1, UserControls.ElementsControl).ElementsList.First.cus_identifier
+                                        If CType(Me.tbEleTypeStg5Pass1, TorroNex.imsElementsTextBox).ElementsList.Count > 0 Then
+                                            .ElementId = CType(Me.tbEleTypeStg5Pass1, TorroNex.imsElementsTextBox).ElementsList.First.id
+                                            .ElementName = CType(Me.tbEleTypeStg5Pass1, TorroNex.imsElementsTextBox).ElementsList.First.Ename
+                                            .Custom_Identifier = CType(Me.tbEleTypeStg5Pass1, TorroNex.imsElementsTextBox).ElementsList.First.cus_identifier
                                         End If
                                     End With
                                     objT.MembraneList.Add(objM)
@@ -437,10 +437,10 @@ Partial Public Class frmImsFinal
 
                                     Dim objM As New clsMembrane(ImsdData, 1)
                                     With objM
-                                        If CType(Me.tbEleTypeStg6Pass1, UserControls.ElementsControl).ElementsList.Count > 0 Then
-                                            .ElementId = CType(Me.tbEleTypeStg6Pass1, UserControls.ElementsControl).ElementsList.First.id
-                                            .ElementName = CType(Me.tbEleTypeStg6Pass1, UserControls.ElementsControl).ElementsList.First.Ename
-                                            .Custom_Identifier = CType(Me.tbEleTypeStg6Pass1, UserControls.ElementsControl).ElementsList.First.cus_identifier
+                                        If CType(Me.tbEleTypeStg6Pass1, TorroNex.imsElementsTextBox).ElementsList.Count > 0 Then
+                                            .ElementId = CType(Me.tbEleTypeStg6Pass1, TorroNex.imsElementsTextBox).ElementsList.First.id
+                                            .ElementName = CType(Me.tbEleTypeStg6Pass1, TorroNex.imsElementsTextBox).ElementsList.First.Ename
+                                            .Custom_Identifier = CType(Me.tbEleTypeStg6Pass1, TorroNex.imsElementsTextBox).ElementsList.First.cus_identifier
                                         End If
                                     End With
                                     objT.MembraneList.Add(objM)
@@ -472,17 +472,17 @@ Partial Public Class frmImsFinal
                     ' The recovery is rounded to two decimals before it is stored, so 85.456
                     ' becomes 85.46.
                     .PermeateRecoveryPercentage = System.Math.Round(Me.tbPermeateRecoveryPass2.Value, 2)
-                    .PermeateFlowUnit = CType(Me.cmbPermeateFlow, GrayableComboBox).Text
-                    .PermeateFlow.ValueInUnits(CType(Me.cmbPermeateFlow, GrayableComboBox).Text) = Me.tbPermeateFlowPass2.Value
+                    .PermeateFlowUnit = CType(Me.cmbPermeateFlow, ComboBox).Text
+                    .PermeateFlow.ValueInUnits(CType(Me.cmbPermeateFlow, ComboBox).Text) = Me.tbPermeateFlowPass2.Value
                     ' Pass 2 feed flow is read in the permeate flow unit, not in the unit of the
                     ' feed flow label that pass 1 uses.
-                    .FeedFlow.ValueInUnits(CType(Me.cmbPermeateFlow, GrayableComboBox).Text) = Me.tbFeedFlow2.Value
+                    .FeedFlow.ValueInUnits(CType(Me.cmbPermeateFlow, ComboBox).Text) = Me.tbFeedFlow2.Value
                     .RejectFlow.ValueInUnits(CType(Me.lblRejectFlowUnit, Label).Text) = Me.tbRejectFlow2.Value
                     .AverageFluxUnit = CType(Me.lblAvgFluxUnit, Label).Text
                     .AverageFlux.ValueInUnits(.AverageFluxUnit) = Me.tbAverageFluxRate2.Value
-                    .RecirculationFlow.ValueInUnits(CType(Me.cmbPermeateFlow, GrayableComboBox).Text) = Me.tbRecFlow2.Value
-                    .RecirculationFlowpass2.ValueInUnits(CType(Me.cmbPermeateFlow, GrayableComboBox).Text) = Me.tbRecFlowPass2.Value
-                    .BlendingFlowUnit = CType(Me.cmbBlendingFlowUnit, GrayableComboBox).Text
+                    .RecirculationFlow.ValueInUnits(CType(Me.cmbPermeateFlow, ComboBox).Text) = Me.tbRecFlow2.Value
+                    .RecirculationFlowpass2.ValueInUnits(CType(Me.cmbPermeateFlow, ComboBox).Text) = Me.tbRecFlowPass2.Value
+                    .BlendingFlowUnit = CType(Me.cmbBlendingFlowUnit, ComboBox).Text
                     ' Both passes store the same blending flow and unit from one shared text box.
                     .BlendingFlow.ValueInUnits(.BlendingFlowUnit) = Me.tbBlendingFlow.Value
                     .ChemicalType = Me.cmbChemType2.Text
@@ -525,9 +525,9 @@ Partial Public Class frmImsFinal
                                             ' This stage has no Count check, so an empty element
                                             ' list for pass 2 stage 1 makes First throw while the
                                             ' design is being built.
-                                            .ElementId = CType(Me.tbElementTypeStg1Pass2, UserControls.ElementsControl).ElementsList.First.id
-                                            .ElementName = CType(Me.tbElementTypeStg1Pass2, UserControls.ElementsControl).ElementsList.First.Ename
-                                            .Custom_Identifier = CType(Me.tbElementTypeStg1Pass2, UserControls.ElementsControl).ElementsList.First.cus_identifier
+                                            .ElementId = CType(Me.tbElementTypeStg1Pass2, TorroNex.imsElementsTextBox).ElementsList.First.id
+                                            .ElementName = CType(Me.tbElementTypeStg1Pass2, TorroNex.imsElementsTextBox).ElementsList.First.Ename
+                                            .Custom_Identifier = CType(Me.tbElementTypeStg1Pass2, TorroNex.imsElementsTextBox).ElementsList.First.cus_identifier
 
 
                                         End With
@@ -546,10 +546,10 @@ Partial Public Class frmImsFinal
                                     For D3 As Integer = 1 To ePerBank
                                         Dim objM As New clsMembrane(ImsdData, 1)
                                         With objM
-                                            If CType(Me.tbElementTypeStg2Pass2, UserControls.ElementsControl).ElementsList.Count > 0 Then
-                                                .ElementId = CType(Me.tbElementTypeStg2Pass2, UserControls.ElementsControl).ElementsList.First.id
-                                                .ElementName = CType(Me.tbElementTypeStg2Pass2, UserControls.ElementsControl).ElementsList.First.Ename
-                                                .Custom_Identifier = CType(Me.tbElementTypeStg2Pass2, UserControls.ElementsControl).ElementsList.First.cus_identifier
+                                            If CType(Me.tbElementTypeStg2Pass2, TorroNex.imsElementsTextBox).ElementsList.Count > 0 Then
+                                                .ElementId = CType(Me.tbElementTypeStg2Pass2, TorroNex.imsElementsTextBox).ElementsList.First.id
+                                                .ElementName = CType(Me.tbElementTypeStg2Pass2, TorroNex.imsElementsTextBox).ElementsList.First.Ename
+                                                .Custom_Identifier = CType(Me.tbElementTypeStg2Pass2, TorroNex.imsElementsTextBox).ElementsList.First.cus_identifier
                                             End If
                                         End With
                                         objT.MembraneList.Add(objM)
@@ -567,10 +567,10 @@ Partial Public Class frmImsFinal
                                     For D3 As Integer = 1 To ePerBank
                                         Dim objM As New clsMembrane(ImsdData, 1)
                                         With objM
-                                            If CType(Me.tbElementTypeStg3Pass2, UserControls.ElementsControl).ElementsList.Count > 0 Then
-                                                .ElementId = CType(Me.tbElementTypeStg3Pass2, UserControls.ElementsControl).ElementsList.First.id
-                                                .ElementName = CType(Me.tbElementTypeStg3Pass2, UserControls.ElementsControl).ElementsList.First.Ename
-                                                .Custom_Identifier = CType(Me.tbElementTypeStg3Pass2, UserControls.ElementsControl).ElementsList.First.cus_identifier
+                                            If CType(Me.tbElementTypeStg3Pass2, TorroNex.imsElementsTextBox).ElementsList.Count > 0 Then
+                                                .ElementId = CType(Me.tbElementTypeStg3Pass2, TorroNex.imsElementsTextBox).ElementsList.First.id
+                                                .ElementName = CType(Me.tbElementTypeStg3Pass2, TorroNex.imsElementsTextBox).ElementsList.First.Ename
+                                                .Custom_Identifier = CType(Me.tbElementTypeStg3Pass2, TorroNex.imsElementsTextBox).ElementsList.First.cus_identifier
                                             End If
 
                                         End With
@@ -589,10 +589,10 @@ Partial Public Class frmImsFinal
                                     For D3 As Integer = 1 To ePerBank
                                         Dim objM As New clsMembrane(ImsdData, 1)
                                         With objM
-                                            If CType(Me.tbElementTypeStg4Pass2, UserControls.ElementsControl).ElementsList.Count > 0 Then
-                                                .ElementId = CType(Me.tbElementTypeStg4Pass2, UserControls.ElementsControl).ElementsList.First.id
-                                                .ElementName = CType(Me.tbElementTypeStg4Pass2, UserControls.ElementsControl).ElementsList.First.Ename
-                                                .Custom_Identifier = CType(Me.tbElementTypeStg4Pass2, UserControls.ElementsControl).ElementsList.First.cus_identifier
+                                            If CType(Me.tbElementTypeStg4Pass2, TorroNex.imsElementsTextBox).ElementsList.Count > 0 Then
+                                                .ElementId = CType(Me.tbElementTypeStg4Pass2, TorroNex.imsElementsTextBox).ElementsList.First.id
+                                                .ElementName = CType(Me.tbElementTypeStg4Pass2, TorroNex.imsElementsTextBox).ElementsList.First.Ename
+                                                .Custom_Identifier = CType(Me.tbElementTypeStg4Pass2, TorroNex.imsElementsTextBox).ElementsList.First.cus_identifier
                                             End If
 
                                         End With
@@ -611,10 +611,10 @@ Partial Public Class frmImsFinal
                                     For D3 As Integer = 1 To ePerBank
                                         Dim objM As New clsMembrane(ImsdData, 1)
                                         With objM
-                                            If CType(Me.tbElementTypeStg5Pass2, UserControls.ElementsControl).ElementsList.Count > 0 Then
-                                                .ElementId = CType(Me.tbElementTypeStg5Pass2, UserControls.ElementsControl).ElementsList.First.id
-                                                .ElementName = CType(Me.tbElementTypeStg5Pass2, UserControls.ElementsControl).ElementsList.First.Ename
-                                                .Custom_Identifier = CType(Me.tbElementTypeStg5Pass2, UserControls.ElementsControl).ElementsList.First.cus_identifier
+                                            If CType(Me.tbElementTypeStg5Pass2, TorroNex.imsElementsTextBox).ElementsList.Count > 0 Then
+                                                .ElementId = CType(Me.tbElementTypeStg5Pass2, TorroNex.imsElementsTextBox).ElementsList.First.id
+                                                .ElementName = CType(Me.tbElementTypeStg5Pass2, TorroNex.imsElementsTextBox).ElementsList.First.Ename
+                                                .Custom_Identifier = CType(Me.tbElementTypeStg5Pass2, TorroNex.imsElementsTextBox).ElementsList.First.cus_identifier
                                             End If
 
                                         End With
@@ -633,10 +633,10 @@ Partial Public Class frmImsFinal
                                     For D3 As Integer = 1 To ePerBank
                                         Dim objM As New clsMembrane(ImsdData, 1)
                                         With objM
-                                            If CType(Me.tbElementTypeStg6Pass2, UserControls.ElementsControl).ElementsList.Count > 0 Then
-                                                .ElementId = CType(Me.tbElementTypeStg6Pass2, UserControls.ElementsControl).ElementsList.First.id
-                                                .ElementName = CType(Me.tbElementTypeStg6Pass2, UserControls.ElementsControl).ElementsList.First.Ename
-                                                .Custom_Identifier = CType(Me.tbElementTypeStg6Pass2, UserControls.ElementsControl).ElementsList.First.cus_identifier
+                                            If CType(Me.tbElementTypeStg6Pass2, TorroNex.imsElementsTextBox).ElementsList.Count > 0 Then
+                                                .ElementId = CType(Me.tbElementTypeStg6Pass2, TorroNex.imsElementsTextBox).ElementsList.First.id
+                                                .ElementName = CType(Me.tbElementTypeStg6Pass2, TorroNex.imsElementsTextBox).ElementsList.First.Ename
+                                                .Custom_Identifier = CType(Me.tbElementTypeStg6Pass2, TorroNex.imsElementsTextBox).ElementsList.First.cus_identifier
                                             End If
 
                                         End With

@@ -921,7 +921,7 @@ Partial Class frmImsFinal
     Private WithEvents clsPostTreatmentCations As System.Windows.Forms.BindingSource
     Private WithEvents TableLayoutPanel15 As System.Windows.Forms.TableLayoutPanel
     Private WithEvents LsLabel27 As lsLabel
-    Private WithEvents lblPTCation1 As lsLabel
+    Friend WithEvents lblPTCation1 As lsLabel
     Private WithEvents ImsTextBox35 As TorroNex.imsTextBox
     Private WithEvents ImsTextBox37 As TorroNex.imsTextBox
     Private WithEvents Label122 As lsLabel
@@ -933,7 +933,7 @@ Partial Class frmImsFinal
     Private WithEvents Label128 As lsLabel
     Private WithEvents Label129 As lsLabel
     Private WithEvents ImsTextBox38 As TorroNex.imsTextBox
-    Private WithEvents lblPTCationTotalUnit As lsLabel
+    Friend WithEvents lblPTCationTotalUnit As lsLabel
     Private WithEvents ImsTextBox39 As TorroNex.imsTextBox
     Private WithEvents ImsTextBox40 As TorroNex.imsTextBox
     Private WithEvents ImsTextBox41 As TorroNex.imsTextBox
@@ -946,15 +946,15 @@ Partial Class frmImsFinal
     Private WithEvents ImsTextBox48 As TorroNex.imsTextBox
     Private WithEvents Label130 As lsLabel
     Private WithEvents ImsTextBox49 As TorroNex.imsTextBox
-    Private WithEvents tbPTCationTotal As TorroNex.imsTextBox
-    Private WithEvents tbPTCIon1Ppm As TorroNex.imsTextBox
-    Private WithEvents tbPTCIon1PpmCaCO3 As TorroNex.imsTextBox
-    Private WithEvents tbPTCIon2Ppm As TorroNex.imsTextBox
-    Private WithEvents tbPTCIon2PpmCaCO3 As TorroNex.imsTextBox
-    Private WithEvents tbPTCIon3Ppm As TorroNex.imsTextBox
-    Private WithEvents tbPTCIon3PpmCaCO3 As TorroNex.imsTextBox
-    Private WithEvents lblPTCation2 As lsLabel
-    Private WithEvents lblPTCation3 As lsLabel
+    Friend WithEvents tbPTCationTotal As TorroNex.imsTextBox
+    Friend WithEvents tbPTCIon1Ppm As TorroNex.imsTextBox
+    Friend WithEvents tbPTCIon1PpmCaCO3 As TorroNex.imsTextBox
+    Friend WithEvents tbPTCIon2Ppm As TorroNex.imsTextBox
+    Friend WithEvents tbPTCIon2PpmCaCO3 As TorroNex.imsTextBox
+    Friend WithEvents tbPTCIon3Ppm As TorroNex.imsTextBox
+    Friend WithEvents tbPTCIon3PpmCaCO3 As TorroNex.imsTextBox
+    Friend WithEvents lblPTCation2 As lsLabel
+    Friend WithEvents lblPTCation3 As lsLabel
     Private WithEvents LsLabel48 As lsLabel
     Private WithEvents tbPTCO3ppmCaCO3 As TorroNex.imsTextBox
     Private WithEvents TableLayoutPanel11 As System.Windows.Forms.TableLayoutPanel
@@ -1211,7 +1211,7 @@ Partial Class frmImsFinal
     Private WithEvents StatusStrip1 As System.Windows.Forms.StatusStrip
     Private WithEvents tsslAnalysisFileName As System.Windows.Forms.ToolStripStatusLabel
     Private WithEvents tsslDesignFilename As System.Windows.Forms.ToolStripStatusLabel
-    Private WithEvents tsslVersion As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents tsslVersion As System.Windows.Forms.ToolStripStatusLabel
     Private WithEvents tsslRunningStatus As System.Windows.Forms.ToolStripStatusLabel
     Private WithEvents tsslblPelderix As System.Windows.Forms.ToolStripStatusLabel
     Private WithEvents tsslAnalysisFiles As System.Windows.Forms.ToolStripStatusLabel
@@ -1219,17 +1219,17 @@ Partial Class frmImsFinal
     Private WithEvents PrintDocument1 As System.Drawing.Printing.PrintDocument
     Private WithEvents PageSetupDialog1 As System.Windows.Forms.PageSetupDialog
     Private WithEvents Label15 As lsLabel
-    Private WithEvents tbCalculatedby2 As System.Windows.Forms.TextBox
+    Friend WithEvents tbCalculatedby2 As System.Windows.Forms.TextBox
     Private WithEvents lblProjectName As lsLabel
-    Private WithEvents tbProjectName2 As System.Windows.Forms.TextBox
+    Friend WithEvents tbProjectName2 As System.Windows.Forms.TextBox
     Private WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
     Private WithEvents SaveFileDialog1 As System.Windows.Forms.SaveFileDialog
     Private WithEvents Panel15 As System.Windows.Forms.Panel
     Private WithEvents lblDateText As lsLabel
-    Private WithEvents lblDateActual As lsLabel
+    Friend WithEvents lblDateActual As lsLabel
     Private WithEvents lblPTROPermeate As lsLabel
-    Private WithEvents lblTempUnits As lsLabel
-    Private WithEvents tbTemp As TorroNex.imsTextBox
+    Friend WithEvents lblTempUnits As lsLabel
+    Friend WithEvents tbTemp As TorroNex.imsTextBox
     Private WithEvents ClsTemperatureBindingSource As System.Windows.Forms.BindingSource
     Private WithEvents Label16 As lsLabel
     Private WithEvents ClsTemperatureBindingSource1 As System.Windows.Forms.BindingSource
@@ -1248,10 +1248,10 @@ Partial Class frmImsFinal
     Private WithEvents TableLayoutPanel31 As System.Windows.Forms.TableLayoutPanel
     Private WithEvents rbtOptions As System.Windows.Forms.CheckBox
     Private WithEvents rbtHelp As System.Windows.Forms.CheckBox
-    Private WithEvents rbtPostTreatment As System.Windows.Forms.CheckBox
-    Private WithEvents rbtCalculation As System.Windows.Forms.CheckBox
-    Private WithEvents rbtDesign As System.Windows.Forms.CheckBox
-    Private WithEvents rbtAnalysis As System.Windows.Forms.CheckBox
+    Friend WithEvents rbtPostTreatment As System.Windows.Forms.CheckBox
+    Friend WithEvents rbtCalculation As System.Windows.Forms.CheckBox
+    Friend WithEvents rbtDesign As System.Windows.Forms.CheckBox
+    Friend WithEvents rbtAnalysis As System.Windows.Forms.CheckBox
     Private WithEvents TableLayoutPanel28 As System.Windows.Forms.TableLayoutPanel
     Private WithEvents Label131 As System.Windows.Forms.Label
 
@@ -1281,9 +1281,9 @@ Partial Class frmImsFinal
     Private WithEvents PictureBox94 As System.Windows.Forms.PictureBox
     Private WithEvents rbpAnalysisSave As System.Windows.Forms.Label
     Private WithEvents tlpPanelAnalysisOptions As System.Windows.Forms.TableLayoutPanel
-    Private WithEvents rbPlantData As System.Windows.Forms.CheckBox
-    Private WithEvents rbCustomIon As System.Windows.Forms.CheckBox
-    Private WithEvents rbMultipleAnalysis As System.Windows.Forms.CheckBox
+    Friend WithEvents rbPlantData As System.Windows.Forms.CheckBox
+    Friend WithEvents rbCustomIon As System.Windows.Forms.CheckBox
+    Friend WithEvents rbMultipleAnalysis As System.Windows.Forms.CheckBox
     Private WithEvents PictureBox95 As System.Windows.Forms.PictureBox
     Private WithEvents PictureBox19 As System.Windows.Forms.PictureBox
     Private WithEvents rbpAnaOptions As System.Windows.Forms.Label
@@ -1295,26 +1295,26 @@ Partial Class frmImsFinal
     Private WithEvents PictureBox25 As System.Windows.Forms.PictureBox
     Private WithEvents tlpPanelDesignTwoPass As System.Windows.Forms.TableLayoutPanel
     Private WithEvents rbTwoPass As System.Windows.Forms.CheckBox
-    Private WithEvents rbPartialPass2 As System.Windows.Forms.CheckBox
-    Private WithEvents rbSplitPartial As System.Windows.Forms.CheckBox
+    Friend WithEvents rbPartialPass2 As System.Windows.Forms.CheckBox
+    Friend WithEvents rbSplitPartial As System.Windows.Forms.CheckBox
     Private WithEvents Tools As System.Windows.Forms.Label
     Private WithEvents PictureBox33 As System.Windows.Forms.PictureBox
     Private WithEvents PictureBox23 As System.Windows.Forms.PictureBox
     Private WithEvents tlpPanelDesignActions As System.Windows.Forms.TableLayoutPanel
-    Private WithEvents btnFlowDiagramSetup As System.Windows.Forms.Button
+    Friend WithEvents btnFlowDiagramSetup As System.Windows.Forms.Button
     Private WithEvents btnPrintSetup As System.Windows.Forms.Button
-    Private WithEvents rbFlowDiagram As System.Windows.Forms.Button
+    Friend WithEvents rbFlowDiagram As System.Windows.Forms.Button
     Private WithEvents rbDesignPrint As System.Windows.Forms.Button
     Private WithEvents rbRun As System.Windows.Forms.Button
-    Private WithEvents rbFloatDiagram As System.Windows.Forms.CheckBox
-    Private WithEvents rbSummaryCalc As System.Windows.Forms.CheckBox
+    Friend WithEvents rbFloatDiagram As System.Windows.Forms.CheckBox
+    Friend WithEvents rbSummaryCalc As System.Windows.Forms.CheckBox
     Private WithEvents tlpPanelDesignOptions As System.Windows.Forms.TableLayoutPanel
-    Private WithEvents rbConcRec As System.Windows.Forms.CheckBox
+    Friend WithEvents rbConcRec As System.Windows.Forms.CheckBox
     Private WithEvents rbPerThrott As System.Windows.Forms.CheckBox
-    Private WithEvents rbPerBlend As System.Windows.Forms.CheckBox
-    Private WithEvents rbManual As System.Windows.Forms.CheckBox
-    Private WithEvents rbERD As System.Windows.Forms.CheckBox
-    Private WithEvents rbHybrid As System.Windows.Forms.CheckBox
+    Friend WithEvents rbPerBlend As System.Windows.Forms.CheckBox
+    Friend WithEvents rbManual As System.Windows.Forms.CheckBox
+    Friend WithEvents rbERD As System.Windows.Forms.CheckBox
+    Friend WithEvents rbHybrid As System.Windows.Forms.CheckBox
     Private WithEvents rbpSplitPartial As System.Windows.Forms.Label
     Private WithEvents PictureBox22 As System.Windows.Forms.PictureBox
     Private WithEvents PictureBox21 As System.Windows.Forms.PictureBox
@@ -1324,10 +1324,10 @@ Partial Class frmImsFinal
     Private WithEvents rbtTools As System.Windows.Forms.Button
     Private WithEvents ContextMenuStrip2 As System.Windows.Forms.ContextMenuStrip
     Private WithEvents chkInterPassPump As System.Windows.Forms.ToolStripMenuItem
-    Private WithEvents chkInputRawWaterFlow As System.Windows.Forms.ToolStripMenuItem
-    Private WithEvents chkPermeateToService As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents chkInputRawWaterFlow As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents chkPermeateToService As System.Windows.Forms.ToolStripMenuItem
     Private WithEvents chkCenterPort As System.Windows.Forms.ToolStripMenuItem
-    Private WithEvents chkStage2bypass As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents chkStage2bypass As System.Windows.Forms.ToolStripMenuItem
     Private WithEvents rbStandardCalculator As System.Windows.Forms.CheckBox
     Private WithEvents PictureBox34 As System.Windows.Forms.PictureBox
     Private WithEvents rbpDesignOptions As System.Windows.Forms.Label
@@ -1340,7 +1340,7 @@ Partial Class frmImsFinal
     Private WithEvents tlpPanelCalculationOptions As System.Windows.Forms.TableLayoutPanel
     Private WithEvents rbCalculationPrint As System.Windows.Forms.CheckBox
     Private WithEvents TableLayoutPanel37 As System.Windows.Forms.TableLayoutPanel
-    Private WithEvents cmbCalculationSelectCurrency As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbCalculationSelectCurrency As System.Windows.Forms.ComboBox
     Private WithEvents LsLabel29 As lsLabel
     Private WithEvents rbDefaultValues As System.Windows.Forms.CheckBox
     Private WithEvents PictureBox64 As System.Windows.Forms.PictureBox

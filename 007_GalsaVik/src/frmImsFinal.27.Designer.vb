@@ -672,7 +672,7 @@ Partial Class frmImsFinal
         '
         'clsPostTreatmentCations
         '
-        Me.clsPostTreatmentCations.DataSource = GetType(ROIC.clsBaseCations)
+        Me.clsPostTreatmentCations.DataSource = GetType(clsBaseCations)
         '
         'TableLayoutPanel15
         '

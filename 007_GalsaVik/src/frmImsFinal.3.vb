@@ -7,7 +7,6 @@ Imports System.Configuration
 Partial Public Class frmImsFinal
     Inherits frmBaseForms
 
-    Public Property lblWaterType As String
 
     Friend WithEvents lblPTNH3 As lsLabel
 #Region "Declarations"

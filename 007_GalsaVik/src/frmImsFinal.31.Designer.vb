@@ -30,19 +30,19 @@ Partial Class frmImsFinal
         '
         'clsPlantAnionBindingSource
         '
-        Me.clsPlantAnionBindingSource.DataSource = GetType(ImsdObjects.clsBaseAnions)
+        Me.clsPlantAnionBindingSource.DataSource = GetType(clsBaseAnions)
         '
         'clsPlantCationBindingSource
         '
-        Me.clsPlantCationBindingSource.DataSource = GetType(ImsdObjects.clsBaseCations)
+        Me.clsPlantCationBindingSource.DataSource = GetType(clsBaseCations)
         '
         'clsAnalysisSaveAnions
         '
-        Me.clsAnalysisSaveAnions.DataSource = GetType(ImsdObjects.clsBaseAnions)
+        Me.clsAnalysisSaveAnions.DataSource = GetType(clsBaseAnions)
         '
         'clsAnalysisSaveCations
         '
-        Me.clsAnalysisSaveCations.DataSource = GetType(ImsdObjects.clsBaseCations)
+        Me.clsAnalysisSaveCations.DataSource = GetType(clsBaseCations)
         '
         'rbAS_Print
         '

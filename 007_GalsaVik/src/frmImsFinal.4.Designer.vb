@@ -47,7 +47,7 @@ Partial Public Class frmImsFinal
         '
         'ClsBaseCationsBindingSource
         '
-        Me.ClsBaseCationsBindingSource.DataSource = GetType(ImsdObjects.clsBaseCations)
+        Me.ClsBaseCationsBindingSource.DataSource = GetType(clsBaseCations)
         '
         'gbSaturation
         '

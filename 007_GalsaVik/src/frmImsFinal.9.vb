@@ -8,7 +8,6 @@ Partial Public Class frmImsFinal
   Private PostTreatmentInputs As clsSegment
   Private AnalysisSaveInputs As clsSegment
 
-  Public Property lblWaterType As String
 
 
   ''' <summary>

@@ -93,7 +93,7 @@ Partial Public Class frmSummaryCalc
     ''' left by one method is still there when the next method runs, unlike a local variable.
     ''' </summary>
     Dim i As Integer
-    Dim c As ComboBox
+    Dim c As Control
 
     ''' <summary>
     ''' Integer fields start at 0, and Boolean fields start False.

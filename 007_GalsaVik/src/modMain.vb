@@ -66,7 +66,7 @@ Module modMain
     Public bInterPassPump As Boolean = False
     Public bflag_Register As Boolean = False
     Public wtype As Integer = 0
-    Public gGTMembranesNumber As Integer = 1
+    Public gGTMembranesNumber As Integer
     Public gElementListShowAll As Boolean = False
     Public gElementListWaterType As Boolean = False
     Public gElementCellChecked As Boolean = False
@@ -179,6 +179,7 @@ Module modMain
         SetSplashStatus(splash, "Loading language texts...")
         gLanguage = New clsListLanguages
         gLanguage.LoadData(Path.Combine(dataFolder, LANGUAGE_FILE))
+        gLangNumber = gLanguage.GetLanguageNumber(LangSelected)
 
         SetSplashStatus(splash, "Loading limits...")
         gLimits = New clsListLimits

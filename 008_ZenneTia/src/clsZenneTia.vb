@@ -615,7 +615,7 @@ Public Class clsZenneTia
         Dim factorsFilled As Boolean = False
         Dim bpostrtrap As Boolean = False
 
-        OsmoPressure = ROStreams.OsmoticPressure.Value(ImsdObjects.PressureUnits.bar)
+        OsmoPressure = ROStreams.OsmoticPressure.Value(ImsdObjects.PressureUnits.psi)
         lTDS = ROStreams.Tds
         osmoStart = OsmoPressure
         Dim QRT As Double = ROStreams.Flow.Value(ImsdObjects.FlowUnits.gpm)
@@ -630,7 +630,7 @@ Public Class clsZenneTia
         REC = REC / 100
         c_Design.ArrayPbpSbp(PassNo, TQTY, PBP, SBP, SP_pHcorr, CorrFactors("bfact"))
         factorsFilled = c_Design.FillMembraneFactors(PassNo, SPCC, SPC, DPFC, SARC, rvpa, PSP, c_ImsdData)
-        If factorsFilled = False Then Exit Sub
+        If factorsFilled = False Then ErrorMessage = c_Design.ErrorMessage : Exit Sub
 
         Dim loopCondition As Integer = 0
         Dim debugRow As Integer = 1
@@ -651,17 +651,17 @@ Public Class clsZenneTia
         permOsmoPressure = 0
         ' Any positive input feed pressure switches the whole run to fixed-pressure mode
         ' (bpostrtrap).
-        If c_Pass.InputFeedPressure.Value(ImsdObjects.PressureUnits.bar) > 0 Then
+        If c_Pass.InputFeedPressure.Value(ImsdObjects.PressureUnits.psi) > 0 Then
             bpostrtrap = True
         End If
 
         If InternationNo = 1 Then
             If bpostrtrap Then
-                FP = c_Pass.InputFeedPressure.Value(ImsdObjects.PressureUnits.bar)
+                FP = c_Pass.InputFeedPressure.Value(ImsdObjects.PressureUnits.psi)
                 FPnano = FP
             Else
-                FP = c_Pass.FeedPressure.Value(ImsdObjects.PressureUnits.bar)
-                ' In target-flow mode FPnano starts at 100 bar and is stepped by the NF correction
+                FP = c_Pass.FeedPressure.Value(ImsdObjects.PressureUnits.psi)
+                ' In target-flow mode FPnano starts at 100 psi and is stepped by the NF correction
                 ' below.
                 FPnano = 100
             End If
@@ -1657,8 +1657,8 @@ CheckElementDone:
             If bpostrtrap = False Then
                 If c_Design.Is_nano Then
                     nfPermeateFlow = nfPermeateFlow + passPermeateFlow * 1440
-                    ' For NF families other than 20, FPnano steps up 5 bar when permeate is short
-                    ' and down 0.1 bar when it is over. Overshoots are therefore backed off in
+                    ' For NF families other than 20, FPnano steps up 5 psi when permeate is short
+                    ' and down 0.1 psi when it is over. Overshoots are therefore backed off in
                     ' small steps.
                     If Math.Abs(nfPermeateFlow - PF) >= 0.001 * PF Then
                         If family = 20 Then
@@ -1686,14 +1686,14 @@ CheckElementDone:
                         Exit For
                     End If
                     ' Permeate is taken as proportional to pressure. Example: last feed pressure
-                    ' 20 bar, target 100 and actual 80 give permeatebackpressure 25 and a next
-                    ' start of 22.5 bar.
+                    ' 20 psi, target 100 and actual 80 give permeatebackpressure 25 and a next
+                    ' start of 22.5 psi.
                     backpressure = CDbl(fcw(1))
                     permeatebackpressure = backpressure * (PF / 1440 / passPermeateFlow)
                 End If
             Else
                 ' Fixed-pressure mode with FeedPressureAdjust searches FP (FPnano for NF) in fixed
-                ' steps: +5 or +1 bar when short, −0.1 bar when over. Without FeedPressureAdjust a
+                ' steps: +5 or +1 psi when short, −0.1 psi when over. Without FeedPressureAdjust a
                 ' single pass is accepted.
                 If c_Design.FeedPressureAdjust = True Then
                     nfPermeateFlow = nfPermeateFlow + passPermeateFlow * 1440
@@ -1746,7 +1746,7 @@ CheckElementDone:
 
         FP = CSng(fcw(1))
         ' The stored input feed pressure changes only when FeedPressureAdjust is set.
-        c_Pass.InputFeedPressure.Value(ImsdObjects.PressureUnits.bar) = IIf(c_Design.FeedPressureAdjust, FP, c_Pass.InputFeedPressure.Value(ImsdObjects.PressureUnits.bar))
+        c_Pass.InputFeedPressure.Value(ImsdObjects.PressureUnits.psi) = IIf(c_Design.FeedPressureAdjust, FP, c_Pass.InputFeedPressure.Value(ImsdObjects.PressureUnits.psi))
 
         Dim IpumPRemp_N As Double = 0
 
@@ -1756,7 +1756,7 @@ CheckElementDone:
             IpumPRemp_N = 0
         Else
             If c_Design.Passes.Count > 1 Then
-                IpumPRemp_N = c_Design.Passes(1).FeedPressure.Value(ImsdObjects.PressureUnits.bar)
+                IpumPRemp_N = c_Design.Passes(1).FeedPressure.Value(ImsdObjects.PressureUnits.psi)
             End If
         End If
 
@@ -1782,10 +1782,10 @@ CheckElementDone:
         Next
 
 200:
-300:    c_Pass.FeedPressure.Value(ImsdObjects.PressureUnits.bar) = FP
+300:    c_Pass.FeedPressure.Value(ImsdObjects.PressureUnits.psi) = FP
         ' Applies in target-flow mode on the last call only. Negative flows or NDPs are zeroed,
         ' and zero flow or NDP propagates to the following elements of the stage.
-        If c_Pass.InputFeedPressure.Value(ImsdObjects.PressureUnits.bar) = 0 Then
+        If c_Pass.InputFeedPressure.Value(ImsdObjects.PressureUnits.psi) = 0 Then
             If IterationLimit = InternationNo Then
                 For NBPDS = 1 To c_Pass.StagesList.Count
                     Dim count12 As Integer = c_Pass.StagesList(NBPDS - 1).TubesList.FirstOrDefault.MembraneList.Count
@@ -1930,22 +1930,22 @@ CheckElementDone:
         Next
 
         Dim lop As Integer = 1
-        c_Pass.NDP.Value(ImsdObjects.PressureUnits.bar) = 0
+        c_Pass.NDP.Value(ImsdObjects.PressureUnits.psi) = 0
         PermeateFlowwhenInputFeedPressure = 0
         For Each stage1 As ImsdObjects.clsStage In c_Pass.StagesList
             stageArea(lop) = 0
 
-            stage1.DP.Value(ImsdObjects.PressureUnits.bar) = 0
+            stage1.DP.Value(ImsdObjects.PressureUnits.psi) = 0
             ' One tube per stage is modelled, so results go to the first tube only. The other
             ' tubes are not touched by this loop.
             For Each tube1 As ImsdObjects.clsTube In stage1.TubesList
-                tube1.NDP.Value(ImsdObjects.PressureUnits.bar) = 0
+                tube1.NDP.Value(ImsdObjects.PressureUnits.psi) = 0
                 tube1.Area = 0
                 Dim CMembraneTuber1 As Integer = 1
 
                 For Each memb1 As ImsdObjects.clsMembrane In tube1.MembraneList
-                    memb1.Feed.Pressure.Value(ImsdObjects.PressureUnits.bar) = FPA(lop, CMembraneTuber1)
-                    memb1.Reject.Pressure.Value(ImsdObjects.PressureUnits.bar) = RPA(lop, CMembraneTuber1)
+                    memb1.Feed.Pressure.Value(ImsdObjects.PressureUnits.psi) = FPA(lop, CMembraneTuber1)
+                    memb1.Reject.Pressure.Value(ImsdObjects.PressureUnits.psi) = RPA(lop, CMembraneTuber1)
 
                     Dim dpvert As Single = 0
                     If StopInnerCore = True Then
@@ -1954,17 +1954,17 @@ CheckElementDone:
 
                     dpvert += DPA(lop, CMembraneTuber1)
 
-                    memb1.PressureDrop.Value(ImsdObjects.PressureUnits.bar) = dpvert
-                    stage1.DP.Value(ImsdObjects.PressureUnits.bar) = stage1.DP.Value(ImsdObjects.PressureUnits.bar) + dpvert
+                    memb1.PressureDrop.Value(ImsdObjects.PressureUnits.psi) = dpvert
+                    stage1.DP.Value(ImsdObjects.PressureUnits.psi) = stage1.DP.Value(ImsdObjects.PressureUnits.psi) + dpvert
                     memb1.Permeate.Flow.Value(ImsdObjects.FlowUnits.gpm) = elementPermFlow(lop, CMembraneTuber1)
 
                     memb1.Feed.Flow.Value(ImsdObjects.FlowUnits.gpm) = FFA(lop, CMembraneTuber1)
                     memb1.Reject.Flow.Value(ImsdObjects.FlowUnits.gpm) = RFA(lop, CMembraneTuber1)
                     memb1.PermeateFlux.Value(ImsdObjects.FluxUnits.gpd) = Math.Round(elementPermFlow(lop, CMembraneTuber1) / c_ImsdData.ElementList.ElementDataByID(memb1.ElementId).area, 1)
 
-                    memb1.NDP.Value(ImsdObjects.PressureUnits.bar) = NDPA(lop, CMembraneTuber1)
+                    memb1.NDP.Value(ImsdObjects.PressureUnits.psi) = NDPA(lop, CMembraneTuber1)
                     memb1.Beta = Beta(lop, CMembraneTuber1)
-                    memb1.ConcOsmoPressure.Value(ImsdObjects.PressureUnits.bar) = concOsmo(lop, CMembraneTuber1)
+                    memb1.ConcOsmoPressure.Value(ImsdObjects.PressureUnits.psi) = concOsmo(lop, CMembraneTuber1)
 
                     For CPermeateI1 = 0 To 50
                         memb1.Permeate.Ion(CPermeateI1) = XAQTP_AA(lop, CMembraneTuber1, CPermeateI1)
@@ -1981,11 +1981,11 @@ CheckElementDone:
 
                     stageArea(lop) += c_ImsdData.ElementList.ElementDataByID(memb1.ElementId).area
                     tube1.Area = tube1.Area + c_ImsdData.ElementList.ElementDataByID(memb1.ElementId).area
-                    tube1.NDP.Value(ImsdObjects.PressureUnits.bar) = tube1.NDP.Value(ImsdObjects.PressureUnits.bar) + NDPA(lop, CMembraneTuber1) * elementPermFlow(lop, CMembraneTuber1)
+                    tube1.NDP.Value(ImsdObjects.PressureUnits.psi) = tube1.NDP.Value(ImsdObjects.PressureUnits.psi) + NDPA(lop, CMembraneTuber1) * elementPermFlow(lop, CMembraneTuber1)
                     CMembraneTuber1 += 1
                 Next
                 ' Tube NDP is the permeate-weighted mean of its elements' NDP.
-                tube1.NDP.Value(ImsdObjects.PressureUnits.bar) = tube1.NDP.Value(ImsdObjects.PressureUnits.bar) / PFtube(lop)
+                tube1.NDP.Value(ImsdObjects.PressureUnits.psi) = tube1.NDP.Value(ImsdObjects.PressureUnits.psi) / PFtube(lop)
                 Exit For
             Next
             If c_Design.SplitPartialPass1Flow.Value(ImsdObjects.FlowUnits.gpm) > 0 And PassNo = 1 And lop = 1 Then
@@ -2006,26 +2006,26 @@ CheckElementDone:
             stage1.Beta = Beta(lop, stage1.TubesList(0).MembraneList.Count)
 
             If c_Design.DesignOptions.InterPassPump Then
-                stage1.ThrotalPressure.Value(ImsdObjects.PressureUnits.bar) = PBP(lop)
+                stage1.ThrotalPressure.Value(ImsdObjects.PressureUnits.psi) = PBP(lop)
             Else
-                stage1.ThrotalPressure.Value(ImsdObjects.PressureUnits.bar) = PBP(lop) + Pass2FeedPressureForPass1
+                stage1.ThrotalPressure.Value(ImsdObjects.PressureUnits.psi) = PBP(lop) + Pass2FeedPressureForPass1
             End If
 
             stage1.FeedFlow.Value(ImsdObjects.FlowUnits.gpm) = Math.Round(FFA(lop, 1), 2)
             stage1.Feed.Flow.Value(ImsdObjects.FlowUnits.gpm) = Math.Round(FFA(lop, 1), 2)
-            stage1.FeedPressure.Value(ImsdObjects.PressureUnits.bar) = Math.Round(FPA(lop, 1), 2)
-            stage1.Feed.Pressure.Value(ImsdObjects.PressureUnits.bar) = Math.Round(FPA(lop, 1), 2)
+            stage1.FeedPressure.Value(ImsdObjects.PressureUnits.psi) = Math.Round(FPA(lop, 1), 2)
+            stage1.Feed.Pressure.Value(ImsdObjects.PressureUnits.psi) = Math.Round(FPA(lop, 1), 2)
             If PassNo = 1 Then
-                stage1.RejectPressure.Value(ImsdObjects.PressureUnits.bar) = Math.Round(RPA(lop, stage1.TubesList(0).MembraneList.Count), 2) + IpumPRemp_N
-                stage1.Concentrate.Pressure.Value(ImsdObjects.PressureUnits.bar) = Math.Round(RPA(lop, stage1.TubesList(0).MembraneList.Count), 2) + IpumPRemp_N
+                stage1.RejectPressure.Value(ImsdObjects.PressureUnits.psi) = Math.Round(RPA(lop, stage1.TubesList(0).MembraneList.Count), 2) + IpumPRemp_N
+                stage1.Concentrate.Pressure.Value(ImsdObjects.PressureUnits.psi) = Math.Round(RPA(lop, stage1.TubesList(0).MembraneList.Count), 2) + IpumPRemp_N
             Else
-                stage1.RejectPressure.Value(ImsdObjects.PressureUnits.bar) = Math.Round(RPA(lop, stage1.TubesList(0).MembraneList.Count), 2)
-                stage1.Concentrate.Pressure.Value(ImsdObjects.PressureUnits.bar) = Math.Round(RPA(lop, stage1.TubesList(0).MembraneList.Count), 2)
+                stage1.RejectPressure.Value(ImsdObjects.PressureUnits.psi) = Math.Round(RPA(lop, stage1.TubesList(0).MembraneList.Count), 2)
+                stage1.Concentrate.Pressure.Value(ImsdObjects.PressureUnits.psi) = Math.Round(RPA(lop, stage1.TubesList(0).MembraneList.Count), 2)
             End If
 
             ' Pass NDP is the permeate-weighted mean over stages, completed by the division after
             ' the loop.
-            c_Pass.NDP.Value(ImsdObjects.PressureUnits.bar) = c_Pass.NDP.Value(ImsdObjects.PressureUnits.bar) + stage1.TubesList.First.NDP.Value(ImsdObjects.PressureUnits.bar) * stage1.PermeateFlow.Value(ImsdObjects.FlowUnits.gpm)
+            c_Pass.NDP.Value(ImsdObjects.PressureUnits.psi) = c_Pass.NDP.Value(ImsdObjects.PressureUnits.psi) + stage1.TubesList.First.NDP.Value(ImsdObjects.PressureUnits.psi) * stage1.PermeateFlow.Value(ImsdObjects.FlowUnits.gpm)
             lop += 1
         Next
 
@@ -2037,12 +2037,12 @@ CheckElementDone:
             c_Pass.PermeateFlow.Value(ImsdObjects.FlowUnits.gpm) = PF
         End If
         If PassNo = 1 Then
-            c_Pass.FeedPressure.Value(ImsdObjects.PressureUnits.bar) = FP + IpumPRemp_N
+            c_Pass.FeedPressure.Value(ImsdObjects.PressureUnits.psi) = FP + IpumPRemp_N
         Else
-            c_Pass.FeedPressure.Value(ImsdObjects.PressureUnits.bar) = FP
+            c_Pass.FeedPressure.Value(ImsdObjects.PressureUnits.psi) = FP
         End If
 
-        c_Pass.NDP.Value(ImsdObjects.PressureUnits.bar) /= c_Pass.PermeateFlow.Value(ImsdObjects.FlowUnits.gpm)
+        c_Pass.NDP.Value(ImsdObjects.PressureUnits.psi) /= c_Pass.PermeateFlow.Value(ImsdObjects.FlowUnits.gpm)
 
         Dim ks_st As New IMSD2.ClsModuleData
         Dim pomcalcss2 = New IMSD2.ClsCalc

@@ -1,0 +1,99 @@
+Imports Xunit
+Imports ImsdObjects
+
+Namespace CoreTests
+
+    ''' <summary>
+    ''' One pass of one stage, six shipped elements per vessel, built as GetDesignObject builds it and
+    ''' run through clsCalculationEngine on the data files shipped in 007_GalsaVik/src/Data.
+    ''' </summary>
+    Public Class CalculationEngineTests
+
+        Private Shared ReadOnly Data As New ImsdDatabase.clsDatabase(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "007_GalsaVik", "src", "Data"))
+        ' mg/l by ion index: Ca, Mg, Na, HCO3, SO4, Cl, SiO2.
+        Private Shared ReadOnly Brackish As Single() = Ions(0, 60, 1, 20, 2, 300, 31, 200, 32, 150, 33, 450, 49, 15)
+        ' Ca, Mg, Na, K, HCO3, SO4, Cl, B.
+        Private Shared ReadOnly Sea As Single() = Ions(0, 410, 1, 1300, 2, 10800, 3, 390, 31, 140, 32, 2700, 33, 19400, 50, 4.5)
+
+        Private Shared Function Ions(ParamArray indexValue As Single()) As Single()
+            Dim mgl(50) As Single
+            For i As Integer = 0 To indexValue.Length - 1 Step 2
+                mgl(CInt(indexValue(i))) = indexValue(i + 1)
+            Next
+            Return mgl
+        End Function
+
+        Private Shared Function Run(ByVal element As String, ByVal water As WaterTypes, ByVal mgl As Single(), ByVal recovery As Single, ByVal vessels As Integer, Optional ByVal nano As Boolean = False) As ZenneTia.clsCalculationEngine
+            Dim engine As New ZenneTia.clsCalculationEngine(Data)
+            With engine.c_Input.Inputs
+                For i As Integer = 0 To 50
+                    .Ion(i) = mgl(i)
+                Next
+                .PH = 7.5 : .Temperature.Celsius = 25 : .WaterType = water
+                .AutoBalance()
+                ' The analysis tab holds the CO2 that pH and HCO3 imply.
+                Dim analysis As New IMSD2.ClsModuleData
+                analysis.pH = .PH : analysis.Temp = 25 : analysis.TDS = .Tds : analysis.HCO3 = .Ion(31) : analysis.IonicStrength = .IonicStrength
+                .Co2 = New IMSD2.ClsCalc().Calculate(IMSD2.OperationType.FeedPH, IMSD2.WaterType.Type1, analysis).CO2_2
+            End With
+            Dim design As New clsDesign
+            design.PassCount = 1 : design.Is_RO = Not nano : design.Is_nano = nano
+            Dim pass1 As New clsPass
+            pass1.PH = 7.5 : pass1.ChemicalType = "None" : pass1.FoulingFactor = 1
+            pass1.PermeateRecoveryPercentage = recovery
+            pass1.PermeateFlow.ValueInUnits("gpm") = 100
+            pass1.FeedFlow.ValueInUnits("gpm") = 100 * 100 / recovery
+            pass1.RejectFlow.ValueInUnits("gpm") = 100 * 100 / recovery - 100
+            Dim stage As New clsStage(Data)
+            For v As Integer = 1 To vessels
+                Dim tube As New clsTube
+                For e As Integer = 1 To 6
+                    Dim membrane As New clsMembrane(Data, 1)
+                    If element <> "" Then membrane.ElementId = Data.ElementList.ElementDataByName(element).id : membrane.ElementName = element
+                    tube.MembraneList.Add(membrane)
+                Next
+                stage.TubesList.Add(tube)
+            Next
+            pass1.StagesList.Add(stage)
+            design.Passes.Add(pass1)
+            engine.c_Design = design
+            engine.Calculate(New clsStream(100) {})
+            Return engine
+        End Function
+
+        <Fact>
+        Public Sub BrackishFeedGivesAFreshPermeateAtTheFlowsTheRecoveryAsks()
+            Dim engine = Run("GEN-BW8040-400", WaterTypes.Brackish_Well_NonFouling, Brackish, 75, 4)
+            Assert.Equal("", engine.ErrorMessage)
+            Assert.True(engine.ROStreams(47).Tds < engine.ROStreams(7).Tds / 20)
+            Assert.True(engine.c_Design.Passes(0).FeedPressure.ValueInUnits("psi") > 0)
+            Assert.Equal(100, engine.ROStreams(47).Flow.ValueInUnits("gpm"), 0)
+            Assert.Equal(33.3, engine.ROStreams(11).Flow.ValueInUnits("gpm"), 0)
+        End Sub
+
+        ' Sea water needs a feed pressure above the osmotic pressure of its concentrate, though not twice it.
+        <Fact>
+        Public Sub SeawaterIsPressedAboveItsConcentrateOsmoticPressure()
+            Dim engine = Run("GEN-SW8040-400", WaterTypes.Sea_Surface_Conventional, Sea, 45, 6)
+            Assert.True(engine.ROStreams(47).Tds < engine.ROStreams(7).Tds / 100)
+            Dim osmotic As Single = engine.ROStreams(11).OsmoticPressure.ValueInUnits("psi")
+            Assert.InRange(engine.c_Design.Passes(0).FeedPressure.ValueInUnits("psi"), osmotic, 2 * osmotic)
+        End Sub
+
+        ' The nanofiltration stage is solved by NFCalcEngine: sulfate is held, much of the sodium passes.
+        <Fact>
+        Public Sub NanofiltrationHoldsSulfateAndPassesSodium()
+            Dim engine = Run("GEN-NF8040-400", WaterTypes.Brackish_Well_NonFouling, Brackish, 75, 4, True)
+            Dim feed = engine.ROStreams(7), permeate = engine.ROStreams(47)
+            Assert.True(permeate.Ion(32) < feed.Ion(32) / 10)
+            Assert.True(permeate.Ion(2) > feed.Ion(2) / 4)
+        End Sub
+
+        <Fact>
+        Public Sub ADesignWithNoElementEndsInTheErrorMessage()
+            Assert.NotEqual("", Run("", WaterTypes.Brackish_Well_NonFouling, Brackish, 75, 4).ErrorMessage)
+        End Sub
+
+    End Class
+
+End Namespace
