@@ -14,6 +14,17 @@ Partial Public Class frmFlowDiagram
     ''' </summary>
     Public Sub DrawPass1FlowDiagram()
         LoadNew()
+        DrawPass1(pnl, Pass1StageCount, bChemicalDosePass1Checked, bPermeateBlendingChecked, Pass1FilterWidth, Pass1FilterHeight, P1_S1_FilterLeft, P1_S1_FilterTop, FirstConYLocation, pos_Conc_2_3, LastRejectConPointPass1, FinalPermeateConnector)
+        ERDPxFinalConPoint = LastRejectConPointPass1
+        ERDTurboFinalConPoint = LastRejectConPointPass1
+        pass1finalnumberctrl_top = 88
+    End Sub
+
+    ''' <summary>
+    ''' The drawing of DrawPass1FlowDiagram into pnl, which the floating diagram shares; the
+    ''' ByRef arguments receive the end points pass 2 continues from.
+    ''' </summary>
+    Friend Shared Sub DrawPass1(ByVal pnl As Control, ByVal Pass1StageCount As Integer, ByVal bChemicalDosePass1Checked As Boolean, ByVal bPermeateBlendingChecked As Boolean, ByRef Pass1FilterWidth As Integer, ByRef Pass1FilterHeight As Integer, ByRef P1_S1_FilterLeft As Integer, ByRef P1_S1_FilterTop As Integer, ByRef FirstConYLocation As Single, ByRef pos_Conc_2_3 As Integer, ByRef LastRejectConPointPass1 As Integer, ByRef FinalPermeateConnector As Integer)
         Pass1FilterWidth = 40
         Pass1FilterHeight = 60
         Dim x As Integer = 10
@@ -97,9 +108,6 @@ Partial Public Class frmFlowDiagram
                 filterTop = y + 2 - Pass1FilterHeight \ 2
             End If
         Next
-        ERDPxFinalConPoint = LastRejectConPointPass1
-        ERDTurboFinalConPoint = LastRejectConPointPass1
-
         ' The permeate line runs on past the last riser to the pass 1 product number.
         x = Math.Max(x + Pass1FilterWidth + 24, permeateRight)
         AddLine(P1_S1_FilterLeft + Pass1FilterWidth + 40, 95, x - (P1_S1_FilterLeft + Pass1FilterWidth + 40), 8, Color.Aqua, False, False)
@@ -112,7 +120,6 @@ Partial Public Class frmFlowDiagram
         AddNumber(x, 88, If(gPassCount.PassCount = 2, 36, 39), 1) : x += 22
         AddLine(x, 95, 24, 8, Color.Aqua, False, gPassCount.PassCount = 1) : x += 24
         FinalPermeateConnector = x
-        pass1finalnumberctrl_top = 88
     End Sub
 
     ''' <summary>

@@ -456,7 +456,7 @@ Partial Public Class frmImsFinal
     End Sub
 
 
-    Public Sub RefreshFloatingDiagramHandler()
+    Public Sub RefreshFloatingDiagramHandler() Handles Me.RefreshFloatingDiagram, nudStagesPass1.ValueChanged, nudStagesPass2.ValueChanged
         ' The diagram is refreshed by the timer 100 ms later, not immediately.
         tmrRefreshFloatDia.Interval = 100
         tmrRefreshFloatDia.Enabled = True

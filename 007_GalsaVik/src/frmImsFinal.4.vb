@@ -244,7 +244,7 @@ Partial Public Class frmImsFinal
 		End If
 
 	End Sub
-	Private Sub rbtOptions_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbtOptions.Click
+	Private Sub rbtOptions_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbtOptions.Click, rbIMSDOptions.Click
 
 		If gFloatDiagram.Visible = True Then Call HideFloatDiagram()
 
@@ -261,6 +261,8 @@ Partial Public Class frmImsFinal
 			Call ShowFloatDiagram(False)
 			fOptions.Close()
 		End If
+		' A language changed in the options' setup reloads the design in that language.
+		Call ReloadInLanguage()
 	End Sub
 	Private Sub rbtHelp_Click(ByVal sender As Object, ByVal e As EventArgs) Handles rbtHelp.Click
 		If gProgramrun = True Then

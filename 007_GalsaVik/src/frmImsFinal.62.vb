@@ -330,6 +330,7 @@ Partial Public Class frmImsFinal
             .refImsFinalForm = Me
             .LoadNew()
             .SetFlagsForFeatures()
+            .DrawPass1FlowDiagram()
             If gPassCount.PassCount = 2 Then .DrawPass2FlowDiagram()
             .RenumberingTotheNumberControl()
         End With
