@@ -153,9 +153,10 @@ Module modMain
         gMainForm.bLoadDesx = (fileName <> "")
         gMainForm.LoadDesxFileName = fileName
         If fileName <> "" Then
+            ' OpenDesxFile reads DesxFileName (.des or .desx) before it sets it.
             AddHandler gMainForm.Shown, Sub()
                                             gMainForm.DesxFileName = fileName
-                                            gMainForm.OpenDesxFile(fileName)
+                                            If gMainForm.OpenDesxFile(fileName) = False Then gMainForm.DesxFileName = ""
                                         End Sub
         End If
         AddHandler gMainForm.FormClosed, Sub() AddRecentProject(gMainForm)

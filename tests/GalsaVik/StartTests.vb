@@ -1,0 +1,69 @@
+Imports Xunit
+Imports GalsaVik
+
+Namespace GalsaVikTests
+
+    ''' <summary>
+    ''' The program's start (modMain), each test in a settings folder of its own, as on a first run.
+    ''' </summary>
+    Public Class StartTests
+
+        Public Sub New()
+            Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString()))
+        End Sub
+
+        <Fact>
+        Public Sub AFirstRunShowsThePrivacyStatementAndCancelEndsTheProgram()
+            Dim statement As String = Nothing
+            Dim tmr As New Timer With {.Interval = 200}
+            AddHandler tmr.Tick, Sub()
+                                     Dim f As frmPrivacy = Application.OpenForms.OfType(Of frmPrivacy).FirstOrDefault
+                                     If f Is Nothing OrElse Not f.Visible Then Exit Sub
+                                     tmr.Stop()
+                                     statement = f.rtb.Text
+                                     f.Button2.PerformClick()
+                                 End Sub
+            tmr.Start()
+            modMain.Main()
+
+            Assert.Contains("settings", statement)
+            Assert.Empty(Application.OpenForms.OfType(Of frmImsFinal))
+            Assert.Equal("False", modMain.gSysdata.GetData("PRIVACY_AGREED", "False"))
+        End Sub
+
+        <Fact>
+        Public Sub TheLoadingStepsLeadToTheMainWindowWithItsFiveTabsAndTheAnalysisTabActive()
+            modMain.LoadProgramData(Nothing)
+            Dim f As New frmImsFinal
+            f.Show()
+            Application.DoEvents()
+            Try
+                For Each tabName As String In {"rbtAnalysis", "rbtDesign", "rbtCalculation", "rbtPostTreatment", "rbtHelp"}
+                    Assert.True(f.Controls.Find(tabName, True).Single.Visible, tabName)
+                Next
+                Assert.True(f.rbtAnalysis.Checked)
+            Finally
+                f.Close()
+            End Try
+        End Sub
+
+        <Fact>
+        Public Sub AClosedDesignGoesOnTopOfTheRecentProjectsOnce()
+            modMain.LoadProgramData(Nothing)
+            Dim folder As String = Environment.GetEnvironmentVariable("XDG_CONFIG_HOME")
+            Dim f As New frmImsFinal
+            For Each name As String In {"a", "b", "a"}
+                f.DesxFileName = IO.Path.Combine(folder, name & ".desx")
+                IO.File.WriteAllText(f.DesxFileName, "")
+                f.tbProjectName2.Text = name
+                modMain.AddRecentProject(f)
+            Next
+            f.Dispose()
+
+            Assert.Equal({"a", "b", ""}, {modMain.RecentProject(1, 1), modMain.RecentProject(2, 1), modMain.RecentProject(3, 1)})
+            Assert.Equal(IO.Path.Combine(folder, "a.desx"), modMain.RecentProject(1, 5))
+        End Sub
+
+    End Class
+
+End Namespace
