@@ -147,6 +147,14 @@ Module modMain
         Dim fileName As String = startPage.DesxFileName
         If fileName = "" OrElse Not File.Exists(fileName) Then fileName = ""
 
+        Application.Run(CreateMainForm(fileName))
+    End Sub
+
+    ''' <summary>
+    ''' Makes gMainForm, the main window, with a new design when fileName is "", else with the file
+    ''' opened once the window shows.
+    ''' </summary>
+    Friend Function CreateMainForm(ByVal fileName As String) As frmImsFinal
         gMainForm = New frmImsFinal
         gFloatDiagram.refImsFinalForm = gMainForm
         gMainForm.bLoadNew = (fileName = "")
@@ -159,8 +167,8 @@ Module modMain
                                         End Sub
         End If
         AddHandler gMainForm.FormClosed, Sub() AddRecentProject(gMainForm)
-        Application.Run(gMainForm)
-    End Sub
+        Return gMainForm
+    End Function
 
     ''' <summary>
     ''' The loading steps of the start: settings, language texts, limits, element and ion data,
