@@ -33,17 +33,14 @@ Namespace GalsaVikTests
 
         <Fact>
         Public Sub TheLoadingStepsLeadToTheMainWindowWithItsFiveTabsAndTheAnalysisTabActive()
-            modMain.LoadProgramData(Nothing)
-            Dim f As New frmImsFinal
-            f.Show()
-            Application.DoEvents()
             Try
+                Dim f As frmImsFinal = MainWindow.Open()
                 For Each tabName As String In {"rbtAnalysis", "rbtDesign", "rbtCalculation", "rbtPostTreatment", "rbtHelp"}
                     Assert.True(f.Controls.Find(tabName, True).Single.Visible, tabName)
                 Next
                 Assert.True(f.rbtAnalysis.Checked)
             Finally
-                f.Close()
+                MainWindow.Close()
             End Try
         End Sub
 
