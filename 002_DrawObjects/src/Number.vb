@@ -485,4 +485,12 @@ Public Class Number
 
         Return sVB
     End Function
+    ''' <summary>
+    ''' The stream number, centred in a box of the fore colour.
+    ''' </summary>
+    Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
+        MyBase.OnPaint(e)
+        e.Graphics.DrawRectangle(New Pen(ForeColor, Thickness), 0, 0, Width - Thickness, Height - Thickness)
+        TextRenderer.DrawText(e.Graphics, Text, Font, ClientRectangle, ForeColor, TextFormatFlags.HorizontalCenter Or TextFormatFlags.VerticalCenter)
+    End Sub
 End Class

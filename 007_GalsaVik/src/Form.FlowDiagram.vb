@@ -57,7 +57,7 @@ Partial Public Class frmFlowDiagram
         ' Undoes the earlier call, so the bitmap shows the original stacking.
         Me.Reverse()
         For pass As Integer = 0 To 3
-            modDrawObject.pnl.DrawToBitmap(bmpCapture, imgDest)
+            DrawToBitmapWithChildren(modDrawObject.pnl, bmpCapture, imgDest)
         Next
 
         ' ======================================================

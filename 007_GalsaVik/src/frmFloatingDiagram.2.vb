@@ -36,7 +36,7 @@ Partial Public Class frmFloatingDiagram
         Dim bm As New Bitmap(dRect.Width, dRect.Height)
 
         Try
-            Me.pnlDia.DrawToBitmap(bm, r1)
+            DrawToBitmapWithChildren(Me.pnlDia, bm, r1)
         Catch ex As Exception
         End Try
         Me.Reverse()

@@ -125,7 +125,7 @@ Partial Public Class frmFlowDiagram
         r.Y = 0
         Dim bmp As New Bitmap(r.Width, r.Height)
 
-        Me.DrawToBitmap(bmp, r)
+        DrawToBitmapWithChildren(Me, bmp, r)
         My.Computer.Clipboard.SetImage(bmp)
 
         btnFlDgClipboard.Visible = True

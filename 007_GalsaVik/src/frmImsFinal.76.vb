@@ -55,11 +55,10 @@ Partial Public Class frmImsFinal
     ''' </summary>
     Public Function AskToSaveDesign() As Boolean
         If Not saved Then Return True
-        Select Case MsgBox(gLanguage.GetValue(LangSelected, "Do you want to save the changes?"), MsgBoxStyle.YesNoCancel Or MsgBoxStyle.Question, "MelriTix")
+        Select Case MsgBox(gLanguage.GetValue(LangSelected, "Do you want to save the changes to the design?"), MsgBoxStyle.YesNoCancel Or MsgBoxStyle.Question, "MelriTix")
             Case MsgBoxResult.Yes
-                bflag_Saved = False
                 SaveAxDxFiles(False)
-                Return bflag_Saved
+                Return Not saved
             Case MsgBoxResult.No
                 Return True
         End Select

@@ -81,7 +81,7 @@ Partial Public Class frmSummaryCalc
                                 Dim pass As clsPass = engine.c_Design.Passes(p - 1)
                                 Dim last As clsStage = pass.StagesList.Last
                                 Dim permeate As clsStream = engine._ROStreams(If(p = 1, 47, 34))
-                                values.AddRange({pass.FeedPressure.ValueInUnits(pressUnit), pass.FeedFlow.ValueInUnits(flowUnit), pass.StagesList(0).Feed.Tds,
+                                values.AddRange({pass.FeedPressure.ValueInUnits(pressUnit), pass.FeedFlow.ValueInUnits(flowUnit), engine._ROStreams(If(p = 1, 7, 28)).Tds,
                                                  SpecificEnergy(engine.c_Design, p), pass.PermeateFlow.ValueInUnits(flowUnit), permeate.Tds,
                                                  last.RejectPressure.ValueInUnits(pressUnit), pass.RejectFlow.ValueInUnits(flowUnit), last.Concentrate.Tds,
                                                  last.Concentrate.Saturations.Langlier, last.Concentrate.Saturations.StiffDavis})

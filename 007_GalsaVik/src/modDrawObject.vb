@@ -25,4 +25,17 @@ Module modDrawObject
         AddControlInContainer(lbl, container, bBringToFront)
     End Sub
 
+    ''' <summary>
+    ''' Control.DrawToBitmap with the child controls: Mono's paints the control alone, so there the
+    ''' children are painted over it in the order Windows paints them, index 0 first. A control on
+    ''' a hidden window draws all its children.
+    ''' </summary>
+    Public Sub DrawToBitmapWithChildren(ByVal ctl As Control, ByVal bmp As Bitmap, ByVal rect As Rectangle)
+        ctl.DrawToBitmap(bmp, rect)
+        If Type.GetType("Mono.Runtime") Is Nothing Then Exit Sub
+        For Each child As Control In ctl.Controls
+            If child.Visible Or Not ctl.Visible Then DrawToBitmapWithChildren(child, bmp, New Rectangle(rect.X + child.Left, rect.Y + child.Top, child.Width, child.Height))
+        Next
+    End Sub
+
 End Module

@@ -16,6 +16,11 @@ Module modMain
     Public Const SETTINGS_FILE As String = "Sysdata.hyd"
 
     Public gMainForm As frmImsFinal
+    ''' <summary>
+    ''' The message loop of the program, which ends with its main form; a new design replaces the
+    ''' main window (frmImsFinal.ReplaceMainWindow).
+    ''' </summary>
+    Public gAppContext As ApplicationContext
     Public gFloatDiagram As frmFloatingDiagram
     Public gLanguage As clsListLanguages
     ''' <summary>
@@ -147,7 +152,8 @@ Module modMain
         Dim fileName As String = startPage.DesxFileName
         If fileName = "" OrElse Not File.Exists(fileName) Then fileName = ""
 
-        Application.Run(CreateMainForm(fileName))
+        gAppContext = New ApplicationContext(CreateMainForm(fileName))
+        Application.Run(gAppContext)
     End Sub
 
     ''' <summary>

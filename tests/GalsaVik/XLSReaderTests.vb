@@ -1,0 +1,38 @@
+Imports Xunit
+Imports GalsaVik
+
+Namespace GalsaVikTests
+
+    Public Class XLSReaderTests
+
+        ' A sheet written as the summary calculation writes it (widths, a hidden column, texts and
+        ' numbers as text), saved, then opened again.
+        <Fact>
+        Public Sub ASavedSheetOpensAgainWithItsValues()
+            Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString() & ".xls")
+            Dim xls As New clsXLSReader
+            Assert.True(xls.OpenFile(file, "", "", True))
+            xls.ColumnWidth("A") = 17
+            xls("A1") = "Project Name"
+            xls("B4") = "12.50"
+            xls.ColumnWidth("C") = 0
+            xls.SaveFile(file)
+            xls.CloseFile()
+
+            Dim again As New clsXLSReader
+            Assert.True(again.OpenFile(file, "", "", False))
+            Assert.Equal("Project Name", again("A1"))
+            Assert.Equal(12.5, CDbl(again("B4")))
+            again.CloseFile()
+        End Sub
+
+        <Fact>
+        Public Sub AMissingFileIsNotOpenedUnlessItMayBeMade()
+            Dim xls As New clsXLSReader
+            Assert.False(xls.OpenFile(IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString() & ".xls"), "", "", False))
+            Assert.Equal(2, xls.ErrorNo)
+        End Sub
+
+    End Class
+
+End Namespace
