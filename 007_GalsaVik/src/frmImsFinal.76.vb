@@ -30,7 +30,7 @@ Partial Public Class frmImsFinal
             Exit Sub
         End If
         ' The results of the design shown go with it.
-        If gProgramrun Then rbRun.PerformClick()
+        If rbRun.Text = gLanguage.GetValue(LangSelected, "Return") Then rbRun.PerformClick()
         If OpenDesxFile(oDlg.FileName) = False Then Exit Sub
         DesxFileName = oDlg.FileName
         setSafeDesxFileName = oDlg.FileName
@@ -72,13 +72,17 @@ Partial Public Class frmImsFinal
     Public Sub ReplaceMainWindow(ByVal fileName As String)
         AddRecentProject(Me)
         HideFloatDiagram()
+        If gFloatDiagram IsNot Nothing Then RemoveOwnedForm(gFloatDiagram)
         Dim fNew As frmImsFinal = CreateMainForm(fileName)
         fNew.StartPosition = FormStartPosition.Manual
         fNew.Bounds = Me.Bounds
         fNew.WindowState = Me.WindowState
         If gAppContext IsNot Nothing Then gAppContext.MainForm = fNew
         fNew.Show()
-        Me.Dispose()
+        ' Asked already: the window goes without its question to save (and without the check of
+        ' every box that closing makes), once this click is done.
+        saved = False
+        BeginInvoke(New MethodInvoker(AddressOf Dispose))
     End Sub
 #End Region
 
