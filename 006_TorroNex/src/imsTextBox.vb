@@ -479,6 +479,8 @@ CheckReadOnly:
 
     Private Sub imsTextBox_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Validating
         If Me.ReadOnly Then Exit Sub
+        ' A box that never had the focus is checked too when its window closes (under Mono).
+        If ErrForm Is Nothing Then ErrForm = Me.FindForm()
         If IsNumeric = True Then
             If AllowBlank = True Then
                 If Me.Text = "" Then Exit Sub

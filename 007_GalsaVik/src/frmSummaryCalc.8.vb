@@ -45,10 +45,12 @@ Partial Public Class frmSummaryCalc
             tbRecoveryHigh.Value = .tbPermeateRecoveryPass1.Value
             tbFeedpHPass1Low.Value = .tbDesPh1.Value
             tbFeedpHPass1High.Value = .tbDesPh1.Value
-            tbFeedpHPass2Low.Value = .tbDesPh2.Value
-            tbFeedpHPass2High.Value = .tbDesPh2.Value
-            tbRecoveryPass2.Value = .tbPermeateRecoveryPass2.Value
         End With
+        If gPassCount.PassCount = 2 Then
+            tbFeedpHPass2Low.Value = refImsFinalForm.tbDesPh2.Value
+            tbFeedpHPass2High.Value = refImsFinalForm.tbDesPh2.Value
+            tbRecoveryPass2.Value = refImsFinalForm.tbPermeateRecoveryPass2.Value
+        End If
         lblCalculationStatus.Text = ""
     End Sub
 
@@ -173,7 +175,7 @@ Partial Public Class frmSummaryCalc
         If bCalcProgress Then
             bStopCalc = True
         Else
-            Me.Close()
+            Me.DialogResult = Windows.Forms.DialogResult.Cancel
         End If
     End Sub
 #End Region

@@ -1,0 +1,74 @@
+Imports Xunit
+Imports GalsaVik
+
+Namespace GalsaVikTests
+
+    Public Class SummaryCalcTests
+        Implements IDisposable
+
+        Private ReadOnly f As frmImsFinal = MainWindow.Open()
+
+        Public Sub New()
+            f.saved = False ' TEMP
+            If f.m_Inputs Is Nothing Then f.MakeAnalysisDataBlank() ' TEMP
+            f.InitializeElementTextBox() ' TEMP
+            m_Design = f.GetDesignObject() ' TEMP
+            EnterTwoStageBrackish(f)
+        End Sub
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+            MainWindow.Close()
+        End Sub
+
+        ''' <summary>
+        ''' Does Work on the summary form the main window's button opens, then closes it.
+        ''' </summary>
+        Private Sub OnSummary(ByVal Work As Action(Of frmSummaryCalc))
+            WhenShown("Summary Calc.", Sub(w)
+                                           Work(CType(w, frmSummaryCalc))
+                                           Click(w, "btnSumCancel")
+                                       End Sub, "frmSummaryCalc")
+            Click(f, "rbSummaryCalc")
+        End Sub
+
+        <Fact>
+        Public Sub ThreeTemperaturesAndTwoRecoveriesGiveOneCsvRowACase()
+            Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString() & ".csv")
+            OnSummary(Sub(s)
+                          s.tbTemperatureLow.Value = 15 : s.tbTemperatureHigh.Value = 25 : s.nudTemp.Value = 5
+                          s.tbRecoveryLow.Value = 70 : s.tbRecoveryHigh.Value = 75 : s.nudRecovery.Value = 5
+                          ChooseFile("Save As", file)
+                          Click(s, "btnSaveInCSV")
+                      End Sub)
+
+            Dim rows As List(Of String()) = IO.File.ReadAllLines(file).Select(Function(l) l.Split(","c)).ToList()
+            Assert.Equal(7, rows.Count)
+            Assert.Equal({"15.00", "15.00", "20.00", "20.00", "25.00", "25.00"}, rows.Skip(1).Select(Function(r) r(0)))
+            Assert.Equal({"70.00", "75.00", "70.00", "75.00", "70.00", "75.00"}, rows.Skip(1).Select(Function(r) r(2)))
+            ' A warmer feed lets more salt through, at either recovery.
+            Dim tds As Integer = Array.IndexOf(rows(0), "Permeate TDS (Pass1)")
+            For r As Integer = 1 To 2
+                Assert.True(CSng(rows(r)(tds)) < CSng(rows(r + 2)(tds)) And CSng(rows(r + 2)(tds)) < CSng(rows(r + 4)(tds)))
+            Next
+        End Sub
+
+        <Fact>
+        Public Sub ALowRecoveryAboveTheHighOneIsRefused()
+            Dim said As New List(Of String)
+            Dim low As Double
+            OnSummary(Sub(s)
+                          s.tbRecoveryHigh.Value = 70
+                          s.tbRecoveryLow.Focus()
+                          s.tbRecoveryLow.Text = "80"
+                          AnswerMessage("Summary Calc.", "OK", said)
+                          s.tbRecoveryHigh.Focus()
+                          Application.DoEvents()
+                          low = s.tbRecoveryLow.Value
+                      End Sub)
+            Assert.Equal({"Upper Limit must be greater than Lower Limit"}, said)
+            Assert.Equal(70, low)
+        End Sub
+
+    End Class
+
+End Namespace
