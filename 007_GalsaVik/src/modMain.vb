@@ -151,8 +151,8 @@ Module modMain
     End Sub
 
     ''' <summary>
-    ''' Makes gMainForm, the main window, with a new design when fileName is "", else with the file
-    ''' opened once the window shows.
+    ''' Makes gMainForm, the main window, with a new design when fileName is "", else with the file,
+    ''' which its Load opens.
     ''' </summary>
     Friend Function CreateMainForm(ByVal fileName As String) As frmImsFinal
         gMainForm = New frmImsFinal
@@ -160,12 +160,6 @@ Module modMain
         gMainForm.bLoadNew = (fileName = "")
         gMainForm.bLoadDesx = (fileName <> "")
         gMainForm.LoadDesxFileName = fileName
-        If fileName <> "" Then
-            AddHandler gMainForm.Shown, Sub()
-                                            gMainForm.DesxFileName = fileName
-                                            gMainForm.OpenDesxFile(fileName)
-                                        End Sub
-        End If
         AddHandler gMainForm.FormClosed, Sub() AddRecentProject(gMainForm)
         Return gMainForm
     End Function

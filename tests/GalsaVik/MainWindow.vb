@@ -19,6 +19,7 @@ Namespace GalsaVikTests
         ''' Disposes every open window, the main window without its question to save.
         ''' </summary>
         Public Sub Close()
+            If gMainForm IsNot Nothing Then gMainForm.saved = False
             For Each w As Form In Application.OpenForms.Cast(Of Form)().ToList()
                 w.Dispose()
             Next

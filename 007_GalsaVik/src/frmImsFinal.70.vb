@@ -1,0 +1,137 @@
+Partial Public Class frmImsFinal
+    Inherits frmBaseForms
+
+#Region "Start, size, keys and exit"
+    ''' <summary>
+    ''' Prepares the window the start shows: captions in the selected language, the features and
+    ''' units of the settings, the default values, a blank analysis and one pass; then the design
+    ''' file chosen on the start page (bLoadDesx). The analysis screen shows first, and nothing
+    ''' counts as changed yet.
+    ''' </summary>
+    Private Sub frmImsFinal_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        LoadResolutionCode()
+        SetLanguage()
+        InitializeElementTextBox()
+
+        ' The features the options dialog may hide.
+        rbCustomIon.Visible = gAllowCustomIons
+        rbMultipleAnalysis.Visible = gAllowMultipleAnalysis
+        rbPlantData.Visible = gAllowPlantData
+        rbPlantData.Enabled = False
+        rbSummaryCalc.Visible = gAllowSummaryCalCulation
+        rbHybrid.Visible = gAllowHybid
+        rbPerBlend.Visible = gAllowPermeateBlending
+        rbConcRec.Visible = gAllowConcentrateRecirculation
+        rbFlowDiagram.Visible = gAllowFlowDiagram
+        btnFlowDiagramSetup.Visible = gAllowFlowDiagram
+        rbFloatDiagram.Visible = gAllowFloatingDiagram
+        rbERD.Visible = gAllowERDPass1
+        rbSplitPartial.Visible = gAllowSplitPartial
+        rbPartialPass2.Visible = gAllowPartialPass2
+        chkPermeateToService.Visible = gAllowPass1PermeateToService
+        chkInputRawWaterFlow.Visible = gAllowRawWaterFlowInput
+        chkStage2bypass.Visible = gAllowStage2BypassFlow_Custmization
+
+        ' The units chosen at setup; metric where none is set, as the setup offers.
+        Dim flowUnit As String = gSysdata.GetData("FLOW_UNITS", "")
+        Dim pressureUnit As String = gSysdata.GetData("PRESSURE_UNITS", "")
+        Dim fluxUnit As String = gSysdata.GetData("FLUX_UNITS", "")
+        Dim tempUnit As String = gSysdata.GetData("TEMPERATURE_UNITS", "")
+        cmbPermeateFlow.Text = If(flowUnit = "", "m3/h", flowUnit)
+        For Each lbl As Control In {lblFeedFlowUnit, lblRejectFlowUnit, lblTotRawWaterFlowUnit, lblPass1SerUnit, lblRecirculationFlowUnit, lblRecirculationFlowUnitToPass1}
+            lbl.Text = cmbPermeateFlow.Text
+        Next
+        cmbBlendingFlowUnit.Text = cmbPermeateFlow.Text
+        cmbCalcuResultFlowUnit.Text = cmbPermeateFlow.Text
+        lblPwrPerFlowUnit.Text = cmbPermeateFlow.Text
+        For Each lbl As Control In {lblPermeatePressUnitPass1, lblPermeatePressUnitPass2, lblBoosterPreUnit1, lblERDHpDiffUnit, lblERDBoostPressureUnit, lblERDTurbineExaustPreUnit,
+                                    lblERDBoostProByPumpUnit, lblERDBoostProByTurboUnit, lblInterStagePipeLossUnitDesign, lblOsmoPressureUnit, lblCalcResultPressureUnit, lblPwrFeedPressureUnit}
+            lbl.Text = If(pressureUnit = "", "bar", pressureUnit)
+        Next
+        lblAvgFluxUnit.Text = If(fluxUnit = "", "lmh", fluxUnit)
+        lblCalcResultFluxUnit.Text = lblAvgFluxUnit.Text
+        lblTempUnits.Text = If(tempUnit = "", "°C", tempUnit)
+        SetLimitTOPressuredropDifference()
+        tbInterStagePipeLossDesign.Value = If(lblInterStagePipeLossUnitDesign.Text = "bar", gPressureDropDifference / 14.5038, gPressureDropDifference)
+        InterStagePipeLossVisibility(gShowInterStagePipeLossOnDesign)
+
+        ' The default values of a new design.
+        For Each tb As TorroNex.imsTextBox In {tbPwrPumpEfficiencyMain, tbPwrPumpEfficiencyPass2, tbPwrPumpEfficiencyErdBoost, tbPwrPumpEfficiencyBoosterStage2, tbPwrPumpEfficiencyBoosterStage3, tbPwrPumpEfficiencyBoosterStage4, tbPwrPumpEfficiencyBoosterStage5, tbPwrPumpEfficiencyBoosterStage6}
+            tb.Value = 87
+        Next
+        For Each tb As TorroNex.imsTextBox In {tbPwrMotorEfficiencyMain, tbPwrMotorEfficiencyPass2, tbPwrMotorEfficiencyERDBoost, tbPwrMotorEfficiencyBoosterstage2, tbPwrMotorEfficiencyBoosterstage3, tbPwrMotorEfficiencyBoosterstage4, tbPwrMotorEfficiencyBoosterstage5, tbPwrMotorEfficiencyBoosterstage6}
+            tb.Value = 95
+        Next
+        For Each tb As TorroNex.imsTextBox In {tbPwrVFDEfficiencyMain, tbPwrVFDEfficiencyPass2, tbPwrVFDEfficiencyERDBoost, tbPwrVFDEfficiencyBoosterStage2, tbPwrVFDEfficiencyBoosterStage3, tbPwrVFDEfficiencyBoosterStage4, tbPwrVFDEfficiencyBoosterStage5, tbPwrVFDEfficiencyBoosterStage6}
+            tb.Value = 97
+        Next
+        SetPowerReqFlowsMaxMin()
+        SetCostCalculationDefaultValues()
+        SetChemicalRequirementDefaultValues()
+        ERDDefaultValuesWithUnits()
+        cmbCalculationSelectCurrency.Text = SelectedCurrency
+        SetCurrencyToCalculation(True)
+
+        lblDateActual.Text = Date.Today.ToShortDateString
+        tbCalculatedby2.Text = txtOperator
+        MakeAnalysisDataBlank()
+        PassesEnableDisable(1)
+        LinearFluxDeclineEnableDisable()
+        AnalysisScreenTabSelection()
+        HeaderEnable()
+
+        If bLoadDesx Then OpenDesxFile(LoadDesxFileName)
+        saved = False
+        bChangeInAnalysis = False
+        bChangeInDesign = False
+    End Sub
+
+    ''' <summary>
+    ''' The floating diagram, a window of its own, goes away while this window is minimized and
+    ''' comes back with it.
+    ''' </summary>
+    Private Sub frmImsFinal_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+        If gFloatDiagram Is Nothing OrElse gFloatDiagram.IsDisposed Then Exit Sub
+        If WindowState = FormWindowState.Minimized Then
+            If gFloatDiagram.Visible Then
+                bFlDHide = True
+                HideFloatDiagram()
+            End If
+        ElseIf bFlDHide Then
+            bFlDHide = False
+            FloatDiagramShow(False, True)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Enter in a box moves on to the next box, as Tab does, so the value is checked and what
+    ''' depends on it recalculated.
+    ''' </summary>
+    Private Sub frmImsFinal_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+        If e.KeyCode = Keys.Enter AndAlso TypeOf ActiveControl Is TextBox Then
+            SelectNextControl(ActiveControl, True, True, True, True)
+            e.SuppressKeyPress = True
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' A changed design (saved is set by every change) is offered for saving first: Yes saves and
+    ''' closes only when the design was saved, Cancel keeps the window open.
+    ''' </summary>
+    Private Sub frmImsFinal_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        If Not saved Then Exit Sub
+        Select Case MsgBox(gLanguage.GetValue(LangSelected, "Do you want to save the changes to the design?"), MsgBoxStyle.YesNoCancel Or MsgBoxStyle.Question, "MelriTix")
+            Case MsgBoxResult.Yes
+                SaveAxDxFiles(False)
+                e.Cancel = saved
+            Case MsgBoxResult.Cancel
+                e.Cancel = True
+        End Select
+    End Sub
+
+    Private Sub rbIMSDExit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles rbIMSDExit.Click
+        Close()
+    End Sub
+#End Region
+
+End Class
