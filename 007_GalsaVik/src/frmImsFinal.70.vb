@@ -80,7 +80,11 @@ Partial Public Class frmImsFinal
         AnalysisScreenTabSelection()
         HeaderEnable()
 
-        If bLoadDesx Then OpenDesxFile(LoadDesxFileName)
+        ' OpenDesxFile reads DesxFileName (.des or .desx) before it sets it.
+        If bLoadDesx Then
+            DesxFileName = LoadDesxFileName
+            If Not OpenDesxFile(LoadDesxFileName) Then DesxFileName = ""
+        End If
         saved = False
         bChangeInAnalysis = False
         bChangeInDesign = False
