@@ -463,11 +463,11 @@ Partial Public Class frmImsFinal
         m_Inputs.CopyData(inputs)
         ValCations = New clsBaseCations(m_Inputs)
         ValAnions = New clsBaseAnions(m_Inputs)
+        tbAnaPH.Value = m_Inputs.PH
+        tbTemp.Value = If(lblTempUnits.Text.Contains("C"), m_Inputs.Temperature.Celsius, m_Inputs.Temperature.Farenheit)
         ClsSegmentBindingSource.DataSource = m_Inputs
         ClsBaseCationsBindingSource.DataSource = ValCations
         ClsBaseAnionsBindingSource.DataSource = ValAnions
-        tbAnaPH.Value = m_Inputs.PH
-        tbTemp.Value = If(lblTempUnits.Text.Contains("C"), m_Inputs.Temperature.Celsius, m_Inputs.Temperature.Farenheit)
     End Sub
 
     ''' <summary>

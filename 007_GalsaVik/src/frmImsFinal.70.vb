@@ -13,6 +13,8 @@ Partial Public Class frmImsFinal
         SetLanguage()
         InitializeElementTextBox()
 
+        ' The help ribbon (help, website, about) is reached through its tab.
+        rbtHelp.Visible = True
         ' The features the options dialog may hide.
         rbCustomIon.Visible = gAllowCustomIons
         rbMultipleAnalysis.Visible = gAllowMultipleAnalysis
@@ -77,6 +79,8 @@ Partial Public Class frmImsFinal
         MakeAnalysisDataBlank()
         PassesEnableDisable(1)
         LinearFluxDeclineEnableDisable()
+        ' The design the window shows, which the limits of a water type read.
+        m_Design = GetDesignObject()
         AnalysisScreenTabSelection()
         HeaderEnable()
 
@@ -132,6 +136,14 @@ Partial Public Class frmImsFinal
                 e.Cancel = True
         End Select
     End Sub
+
+    ''' <summary>
+    ''' Closing checks the box in hand only, as on Windows; Mono would check every box of the
+    ''' window, also those never touched, before FormClosing.
+    ''' </summary>
+    Public Overrides Function ValidateChildren() As Boolean
+        Return Validate()
+    End Function
 
     Private Sub rbIMSDExit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles rbIMSDExit.Click
         Close()
