@@ -54,7 +54,8 @@ Partial Public Class frmImsFinal
         lblCalcResultFluxUnit.Text = lblAvgFluxUnit.Text
         lblTempUnits.Text = If(tempUnit = "", "°C", tempUnit)
         SetLimitTOPressuredropDifference()
-        tbInterStagePipeLossDesign.Value = If(lblInterStagePipeLossUnitDesign.Text = "bar", gPressureDropDifference / 14.5038, gPressureDropDifference)
+        ' The inter-stage pipe loss of the options dialog: 3 psi (0.207 bar) when shown, else none.
+        tbInterStagePipeLossDesign.Value = If(Not gShowInterStagePipeLossOnDesign, 0, If(lblInterStagePipeLossUnitDesign.Text = "bar", 0.207, 3))
         InterStagePipeLossVisibility(gShowInterStagePipeLossOnDesign)
 
         ' The default values of a new design.
@@ -113,10 +114,10 @@ Partial Public Class frmImsFinal
 
     ''' <summary>
     ''' Enter in a box moves on to the next box, as Tab does, so the value is checked and what
-    ''' depends on it recalculated.
+    ''' depends on it recalculated. A cell of the analysis grid keeps its own Enter.
     ''' </summary>
     Private Sub frmImsFinal_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
-        If e.KeyCode = Keys.Enter AndAlso TypeOf ActiveControl Is TextBox Then
+        If e.KeyCode = Keys.Enter AndAlso TypeOf ActiveControl Is TextBox AndAlso Not TypeOf ActiveControl Is IDataGridViewEditingControl Then
             SelectNextControl(ActiveControl, True, True, True, True)
             e.SuppressKeyPress = True
         End If
