@@ -1,5 +1,6 @@
 Imports Xunit
 Imports GalsaVik
+Imports System.Reflection
 
 Namespace GalsaVikTests
 
@@ -9,9 +10,14 @@ Namespace GalsaVikTests
     Public Class ProjectFileTests
         Implements IDisposable
 
-        Private ReadOnly f As frmImsFinal = MainWindow.Open()
+        Private ReadOnly f As frmImsFinal
+
+        ''' <summary>
+        ''' Each test in a settings folder of its own, as the options and the summary save theirs.
+        ''' </summary>
         Public Sub New()
-            f.saved = False ' TEMP
+            Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString()))
+            f = MainWindow.Open()
         End Sub
 
         Public Sub Dispose() Implements IDisposable.Dispose
@@ -43,6 +49,21 @@ Namespace GalsaVikTests
             Assert.True(gMainForm.Visible)
             Assert.Equal("", gMainForm.tbProjectName2.Text)
             Assert.Equal(0, gMainForm.tbNaPpm.Value)
+        End Sub
+
+        ' The options reached from the program icon: the inter-stage pipe loss shows on the design
+        ' screen, in the pressure unit of the setup.
+        <Fact>
+        Public Sub AnOptionChangeShowsOnTheDesignScreenInTheSetupUnit()
+            gSysdata.SetData("PRESSURE_UNITS", "psi")
+            EnterTwoStageBrackish(f)
+            WhenShown("MelriTix Options", Sub(w)
+                                              CType(w.Controls.Find("chkShowInterStagePipeLoss", True)(0), CheckBox).Checked = True
+                                              CType(w.Controls.Find("btnOptionsOK", True)(0), Button).PerformClick()
+                                          End Sub)
+            CType(GetType(frmImsFinal).GetProperty("rbIMSDOptions", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), ToolStripItem).PerformClick()
+            Assert.True(f.tbInterStagePipeLossDesign.Visible)
+            Assert.Equal("psi", f.lblInterStagePipeLossUnitDesign.Text)
         End Sub
 
         <Fact>

@@ -6,13 +6,14 @@ Namespace GalsaVikTests
     Public Class SummaryCalcTests
         Implements IDisposable
 
-        Private ReadOnly f As frmImsFinal = MainWindow.Open()
+        Private ReadOnly f As frmImsFinal
 
+        ''' <summary>
+        ''' Each test in a settings folder of its own, as the options and the summary save theirs.
+        ''' </summary>
         Public Sub New()
-            f.saved = False ' TEMP
-            If f.m_Inputs Is Nothing Then f.MakeAnalysisDataBlank() ' TEMP
-            f.InitializeElementTextBox() ' TEMP
-            m_Design = f.GetDesignObject() ' TEMP
+            Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString()))
+            f = MainWindow.Open()
             EnterTwoStageBrackish(f)
         End Sub
 
