@@ -787,6 +787,7 @@ Partial Public Class frmImsFinal
             .AnalysisOptions.CopyData(m_AnlysisOption)
         End With
         designFile.AnalysisFileList.Add(anaxFile)
+        designFile.AnalysisCnt = designFile.AnalysisFileList.Count
         If ImsPlantData IsNot Nothing Then
             designFile.PlantDataFile = New clsPlantDataFile(ImsdData)
             designFile.PlantDataFile.PlantData = ImsPlantData

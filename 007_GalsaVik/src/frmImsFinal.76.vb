@@ -31,8 +31,13 @@ Partial Public Class frmImsFinal
         End If
         ' The results of the design shown go with it.
         If rbRun.Text = gLanguage.GetValue(LangSelected, "Return") Then rbRun.PerformClick()
-        If OpenDesxFile(oDlg.FileName) = False Then Exit Sub
+        ' OpenDesxFile tells an old .des from DesxFileName.
+        Dim sPrevious As String = DesxFileName
         DesxFileName = oDlg.FileName
+        If OpenDesxFile(oDlg.FileName) = False Then
+            DesxFileName = sPrevious
+            Exit Sub
+        End If
         setSafeDesxFileName = oDlg.FileName
         saved = False
         tsslDesignFilename.Text = "Design : " & Path.GetFileName(DesxFileName) & " | "
@@ -121,7 +126,7 @@ Partial Public Class frmImsFinal
         Dim sTransfer As String = gLanaguageTranferFile
         gLanaguageTranferFile = ""
         ReplaceMainWindow(sTransfer)
-        AddHandler gMainForm.Shown, Sub(s, ev) CType(s, frmImsFinal).DesxFileName = sFileName
+        gMainForm.DesxFileName = sFileName
     End Sub
 
     ''' <summary>

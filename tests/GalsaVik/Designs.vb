@@ -22,9 +22,9 @@ Namespace GalsaVikTests
             f.tbProjectName2.Text = "Plant A"
             f.tbCalculatedby2.Text = "Ada"
             CType(f.GetType().GetField("_NotSoftendToolStripMenuItem", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), ToolStripMenuItem).PerformClick()
-            Dim mgl As Integer() = {0, 60, 1, 20, 2, 300, 31, 200, 32, 150, 33, 450, 49, 15}
-            For i As Integer = 0 To mgl.Length - 1 Step 2
-                f.m_Inputs.Ion(mgl(i)) = mgl(i + 1)
+            ' Typed into the ion boxes, which hold the analysis.
+            For Each typed As KeyValuePair(Of TorroNex.imsTextBox, String) In New Dictionary(Of TorroNex.imsTextBox, String) From {{f.tbCaPpm, "60"}, {f.tbMgPpm, "20"}, {f.tbNaPpm, "300"}, {f.tbHCO3Ppm, "200"}, {f.tbSO4Ppm, "150"}, {f.tbClPpm, "450"}, {f.tbSiO2Ppm, "15"}}
+                typed.Key.Text = typed.Value
             Next
             f.tbAnaPH.Value = 7.5
             f.m_Inputs.PH = 7.5

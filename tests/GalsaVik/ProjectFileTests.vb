@@ -25,6 +25,27 @@ Namespace GalsaVikTests
         End Sub
 
         <Fact>
+        Public Sub ADesignSavedAndOpenedInANewWindowGivesBackItsInputs()
+            EnterTwoStageBrackish(f)
+            Dim waterType As String = f.lblWaterType
+            Assert.Equal(300.0F, f.m_Inputs.Ion(2)) ' DEBUG
+            Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString() & ".desx")
+            ChooseFile("Save As", file)
+            Click(f, "rbmiSaveAs")
+            Click(f, "rbmiNew")
+            Dim g As frmImsFinal = gMainForm
+            Assert.NotSame(f, g)
+            ChooseFile("Open", file)
+            Click(g, "rbmiOpen")
+
+            Assert.Equal(file, g.DesxFileName)
+            Assert.Equal({"Plant A", "Ada", waterType}, {g.tbProjectName2.Text, g.tbCalculatedby2.Text, g.lblWaterType})
+            Assert.Equal({300.0F, 450.0F}, {g.m_Inputs.Ion(2), g.m_Inputs.Ion(33)})
+            Assert.Equal({75.0, 100.0, 2.0, 4.0, 2.0}, {g.tbPermeateRecoveryPass1.Value, g.tbPermeateFlowPass1.Value, CDbl(g.nudStagesPass1.Value), g.tbVesselsPass1Stg1.Value, g.tbVesselsPass1Stg2.Value})
+            Assert.Equal("GEN-BW8040-400", g.tbEleTypeStg2Pass1.ElementName)
+        End Sub
+
+        <Fact>
         Public Sub OpeningAFileThatIsNotADesignGivesTheProgramsMessage()
             Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString() & ".desx")
             IO.File.WriteAllText(file, "not a design")
