@@ -811,13 +811,23 @@ Partial Public Class frmImsFinal
     End Sub
 
     ''' <summary>
-    ''' The checks a calculation run needs: with bCheckAnalysis the analysis guards, then the design
-    ''' data of each pass.
+    ''' The checks a calculation run needs: with bCheckAnalysis the analysis guards, then the
+    ''' recovery and design data of each pass.
     ''' </summary>
     Public Function CheckRunDataValidity(ByVal bCheckAnalysis As Boolean) As Boolean
         If bCheckAnalysis AndAlso Not (AddAnalysis() AndAlso MultipleAnalysisNotSelectedFile()) Then Return False
-        If Not CheckDesignDatapass1() Then Return False
-        Return gPassCount.PassCount = 1 OrElse CheckDesignDatapass2()
+        If Not (RecoveryInRange(tbPermeateRecoveryPass1) AndAlso CheckDesignDatapass1()) Then Return False
+        Return gPassCount.PassCount = 1 OrElse (RecoveryInRange(tbPermeateRecoveryPass2) AndAlso CheckDesignDatapass2())
+    End Function
+
+    ''' <summary>
+    ''' A recovery above zero and within the box's limits; otherwise the box's own message.
+    ''' </summary>
+    Private Function RecoveryInRange(ByVal tbRecovery As TorroNex.imsTextBox) As Boolean
+        If tbRecovery.Value > tbRecovery.Min And tbRecovery.Value <= tbRecovery.Max Then Return True
+        ShowErrorMessage(If(tbRecovery.Value > tbRecovery.Max, tbRecovery.ErrorMessageMaximumValue & tbRecovery.Max, tbRecovery.ErrorMessageMinimumValue & tbRecovery.Min), MsgBoxStyle.Critical, "MelriTix")
+        tbRecovery.Focus()
+        Return False
     End Function
 
     ''' <summary>

@@ -8,6 +8,7 @@ Partial Public Class frmImsFinal
     ''' The engine of the run in progress; its counter shows on pnlCalculation.
     ''' </summary>
     Private WithEvents RunEngine As ZenneTia.clsCalculationEngine
+    Private RunTick As Integer
 
 #Region "Run"
     ''' <summary>
@@ -20,8 +21,6 @@ Partial Public Class frmImsFinal
             ShowFloatDiagram(True)
             Exit Sub
         End If
-        ' The box being edited is validated first, as when the button takes the focus.
-        If Not Validate() Then Exit Sub
         If Not CheckRunDataValidity(True) Then Exit Sub
         If Not RunProjection() Then Exit Sub
 
@@ -78,6 +77,9 @@ Partial Public Class frmImsFinal
     End Function
 
     Private Sub RunEngine_CounterChangedEvent(ByVal Counter As Integer, ByVal PassNo As Integer, ByVal StageNo As Integer, ByVal ElementNo As Integer) Handles RunEngine.CounterChangedEvent
+        ' A tenth of a second between updates keeps the screen from slowing the engine.
+        If Environment.TickCount - RunTick < 100 Then Exit Sub
+        RunTick = Environment.TickCount
         lblPassNo.Text = gLanguage.GetValue(LangSelected, "Pass") & " " & PassNo
         lblCalcStageNo.Text = gLanguage.GetValue(LangSelected, "Stage") & " " & StageNo
         lblCalEleNo.Text = gLanguage.GetValue(LangSelected, "Element") & " " & ElementNo
@@ -123,6 +125,7 @@ Partial Public Class frmImsFinal
         dgvCalculationResult.Columns(6).HeaderText = "Flux (" & fluxUnit & ")"
         ' Writes the flows per vessel in the chosen flow unit.
         cmbCalcuResultFlowUnit_SelectedIndexChanged(cmbCalcuResultFlowUnit, EventArgs.Empty)
+        dgvCalculationResult.AutoResizeRows()
 
         Dim product As clsStream = ROStreams(If(m_Design.PassCount = 1, 47, 34))
         Dim ions As New Dictionary(Of TorroNex.imsTextBox, Integer) From {
@@ -201,7 +204,14 @@ Partial Public Class frmImsFinal
         RefreshFloatingDiagramHandler()
     End Sub
 
+    ''' <summary>
+    ''' Basic two-pass on (leaving partial or split partial) or off, back to one pass.
+    ''' </summary>
     Private Sub rbTwoPass_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles rbTwoPass.Click
+        If rbTwoPass.Checked Then
+            rbSplitPartial.Checked = False
+            rbPartialPass2.Checked = False
+        End If
         ' Level 5 designs one pass only.
         PassesEnableDisable(If(rbTwoPass.Checked And gLevel <> 5, 2, 1))
         reCalFlux(1, True)

@@ -1,0 +1,192 @@
+Imports Xunit
+Imports GalsaVik
+Imports System.Reflection
+
+Namespace GalsaVikTests
+
+    ''' <summary>
+    ''' Run on the main window: a brackish well analysis and a design typed into the boxes, then the
+    ''' result panel read.
+    ''' </summary>
+    Public Class RunTests
+
+        ' mg/l of the analysis: Ca, Mg, Na, HCO3, SO4, Cl, SiO2.
+        Private Shared ReadOnly Analysis As String(,) = {{"tbCaPpm", "60"}, {"tbMgPpm", "20"}, {"tbNaPpm", "300"}, {"tbHCO3Ppm", "200"}, {"tbSO4Ppm", "150"}, {"tbClPpm", "450"}, {"tbSiO2Ppm", "15"}}
+
+        ''' <summary>
+        ''' The window with the analysis and a one-pass design of two stages (4:2 vessels of six
+        ''' elements, 75 % recovery, 22.7 m3/h permeate), on the design screen.
+        ''' </summary>
+        Private Shared Function OpenWithDesign() As frmImsFinal
+            Dim f As frmImsFinal = MainWindow.Open()
+            CType(GetType(frmImsFinal).GetField("_NotSoftendToolStripMenuItem", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), ToolStripItem).PerformClick()
+            For i As Integer = 0 To Analysis.GetUpperBound(0)
+                Type(Box(f, Analysis(i, 0)), Analysis(i, 1))
+            Next
+            Click(Box(f, "rbtDesign"))
+            Type(f.tbPermeateRecoveryPass1, "75")
+            Type(f.tbPermeateFlowPass1, "22.7")
+            ' The stage count and the element selection dialog's choice, as their boxes take them.
+            f.nudStagesPass1.Value = 2
+            Dim id As Integer = ImsdData.ElementList.ElementDataByName("GEN-BW8040-400").id
+            f.tbEleTypeStg1Pass1.AddElement(id)
+            f.tbEleTypeStg2Pass1.AddElement(id)
+            Type(f.tbVesselsPass1Stg1, "4") : Type(f.tbElementpVesselsPass1Stg1, "6")
+            Type(f.tbVesselsPass1Stg2, "2") : Type(f.tbElementpVesselsPass1Stg2, "6")
+            Return f
+        End Function
+
+        Private Shared Function Box(ByVal f As Form, ByVal Name As String) As Control
+            Return f.Controls.Find(Name, True)(0)
+        End Function
+
+        ''' <summary>
+        ''' Types text into a box and leaves it: the key press, then the box's validation.
+        ''' </summary>
+        Private Shared Sub Type(ByVal c As Control, ByVal Text As String)
+            c.Text = Text
+            Raise(c, "OnKeyPress", New KeyPressEventArgs("0"c))
+            Raise(c, "OnValidating", New ComponentModel.CancelEventArgs)
+            Raise(c, "OnValidated", EventArgs.Empty)
+        End Sub
+
+        ''' <summary>
+        ''' A mouse click on a check box button (it has no PerformClick).
+        ''' </summary>
+        Private Shared Sub Click(ByVal c As Control)
+            Raise(c, "OnClick", EventArgs.Empty)
+        End Sub
+
+        Private Shared Sub Raise(ByVal c As Control, ByVal Method As String, ByVal e As EventArgs)
+            c.GetType().GetMethod(Method, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {e})
+        End Sub
+
+        ''' <summary>
+        ''' Runs (back on the inputs first if results show); the message boxes it raises are closed
+        ''' and their texts returned.
+        ''' </summary>
+        Private Shared Function Run(ByVal f As frmImsFinal) As List(Of String)
+            Dim messages As New List(Of String)
+            Dim rbRun As Button = CType(Box(f, "rbRun"), Button)
+            Using t As New Timer With {.Interval = 100}
+                AddHandler t.Tick, Sub()
+                                       For Each w As Form In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType().Name = "MessageBoxForm").ToList()
+                                           messages.Add(CStr(w.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(w)))
+                                           w.Close()
+                                       Next
+                                   End Sub
+                t.Start()
+                If rbRun.Text = "Return" Then rbRun.PerformClick()
+                rbRun.PerformClick()
+            End Using
+            Return messages
+        End Function
+
+        ''' <summary>
+        ''' Column values of the result grid, one row a stage.
+        ''' </summary>
+        Private Shared Function Rows(ByVal f As frmImsFinal, ByVal Column As String) As Single()
+            Return f.dgvCalculationResult.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CSng(r.Cells(Column).Value)).ToArray()
+        End Function
+
+        <Fact>
+        Public Sub AOnePassBrackishDesignRunsToTheResultPanelAndReturns()
+            Try
+                Dim f As frmImsFinal = OpenWithDesign()
+                Assert.Empty(Run(f))
+                Dim rbRun As Button = CType(Box(f, "rbRun"), Button)
+                Assert.Equal("Return", rbRun.Text)
+                Assert.True(f.gbCalculationResult.Visible)
+                Assert.Equal({"1-1", "1-2"}, f.dgvCalculationResult.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells("dgvArray").Value)))
+                ' Feed less concentrate of a vessel, times the vessels, is the permeate asked for.
+                Dim feed = Rows(f, "dgvFeedFlow"), conc = Rows(f, "dgvConcFlow"), vessels = Rows(f, "dgvVessels")
+                Assert.Equal(22.7, Enumerable.Range(0, 2).Sum(Function(s) (feed(s) - conc(s)) * vessels(s)), 1)
+                Assert.InRange(f.tbCalcTotPermeateTDS.Value, 1, f.m_Inputs.Tds / 20)
+                Dim pressure = Rows(f, "dgvFeedPressure")
+                Assert.True(pressure(0) > pressure(1) And pressure(1) > Rows(f, "dgvConcPressure")(1))
+                rbRun.PerformClick()
+                Assert.Equal("Run", rbRun.Text)
+                Assert.False(f.gbCalculationResult.Visible)
+            Finally
+                MainWindow.Close()
+            End Try
+        End Sub
+
+        ' Pass 2 treats the pass 1 permeate again; with partial pass 2 part of it passes pass 2 by.
+        <Fact>
+        Public Sub TwoPassesCleanThePermeateAndAPartialSecondPassLess()
+            Try
+                Dim f As frmImsFinal = OpenWithDesign()
+                Run(f)
+                Dim onePass As Double = f.tbCalcTotPermeateTDS.Value
+                Click(Box(f, "rbTwoPass"))
+                Type(f.tbPermeateRecoveryPass2, "85")
+                f.tbElementTypeStg1Pass2.AddElement(ImsdData.ElementList.ElementDataByName("GEN-BW8040-400").id)
+                Type(f.tbVesselsPass2Stg1, "3") : Type(f.tbElementpVesselsPass2Stg1, "6")
+                Assert.Empty(Run(f))
+                Assert.Equal("2-1", f.dgvCalculationResult.Rows(2).Cells("dgvArray").Value)
+                Dim twoPass As Double = f.tbCalcTotPermeateTDS.Value
+                Assert.True(twoPass < onePass / 5)
+                Click(Box(f, "rbPartialPass2"))
+                Type(Box(f, "nudPartialPass2"), "30")
+                Assert.Empty(Run(f))
+                Assert.InRange(f.tbCalcTotPermeateTDS.Value, twoPass * 2, onePass)
+            Finally
+                MainWindow.Close()
+            End Try
+        End Sub
+
+        ' The recirculated concentrate joins the feed: more flow through every vessel.
+        <Fact>
+        Public Sub ConcentrateRecirculationRaisesTheFlowsThroughTheVessels()
+            Try
+                Dim f As frmImsFinal = OpenWithDesign()
+                Run(f)
+                Dim feed = Rows(f, "dgvFeedFlow"), conc = Rows(f, "dgvConcFlow")
+                Click(Box(f, "rbConcRec"))
+                Type(Box(f, "tbRecFlow1"), "6")
+                Assert.Empty(Run(f))
+                ' 6 m3/h over the 4 vessels of stage 1, and out of the 2 of stage 2.
+                Assert.Equal(feed(0) + 1.5, Rows(f, "dgvFeedFlow")(0), 1)
+                Assert.Equal(conc(1) + 3, Rows(f, "dgvConcFlow")(1), 1)
+            Finally
+                MainWindow.Close()
+            End Try
+        End Sub
+
+        ' The pressure exchanger mixes some concentrate into the feed: saltier feed, saltier permeate.
+        <Fact>
+        Public Sub APressureExchangerMixesConcentrateIntoTheFeed()
+            Try
+                Dim f As frmImsFinal = OpenWithDesign()
+                f.nudStagesPass1.Value = 1
+                Run(f)
+                Dim permeate As Double = f.tbCalcTotPermeateTDS.Value, concentrate As Double = f.tbCalcTotConcTDS.Value
+                Click(Box(f, "rbERD"))
+                Assert.Equal(f.ERDTypePx, f.lblERDType.Text)
+                Assert.Empty(Run(f))
+                Assert.True(f.tbCalcTotPermeateTDS.Value > permeate * 1.03)
+                Assert.True(f.tbCalcTotConcTDS.Value > concentrate * 1.03)
+            Finally
+                MainWindow.Close()
+            End Try
+        End Sub
+
+        <Fact>
+        Public Sub ARecoveryOutOfRangeIsRefusedBeforeTheEngineRuns()
+            Try
+                Dim f As frmImsFinal = OpenWithDesign()
+                ROStreams = Nothing
+                ' Typed, and Run clicked before the box was left.
+                f.tbPermeateRecoveryPass1.Text = "99"
+                Assert.Equal({"Value more than Maximum: 95"}, Run(f))
+                Assert.Null(ROStreams)
+                Assert.Equal("Run", Box(f, "rbRun").Text)
+            Finally
+                MainWindow.Close()
+            End Try
+        End Sub
+
+    End Class
+
+End Namespace
