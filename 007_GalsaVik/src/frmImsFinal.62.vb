@@ -397,6 +397,7 @@ Partial Public Class frmImsFinal
         m_Inputs.Co2 = result.CO2_2
         m_Inputs.Alkalinity = result.Alkalinity
         m_Inputs.Acidity = result.Acidity
+        ClsBaseCationsBindingSource.ResetBindings(False)
         ClsBaseAnionsBindingSource.ResetBindings(False)
         AlkalinityOrAcidity(m_Inputs)
     End Sub
