@@ -176,12 +176,16 @@ Partial Public Class frmImsFinal
     End Sub
 
     ''' <summary>
-    ''' A hybrid first stage (pass 1) may hold different element types; leaving hybrid keeps the
-    ''' first of them.
+    ''' A hybrid first stage (pass 1) lists the element of each position of its vessels, of up to
+    ''' three types; it starts as the one element repeated. Leaving hybrid keeps the first of them.
     ''' </summary>
     Public Sub HybridEnableDisable()
         tbEleTypeStg1Pass1.IsHybrid = rbHybrid.Checked
-        If Not rbHybrid.Checked AndAlso tbEleTypeStg1Pass1.ElementsList.Count > 1 Then
+        If rbHybrid.Checked AndAlso tbEleTypeStg1Pass1.ElementsList.Count = 1 Then
+            For i As Integer = 2 To CInt(tbElementpVesselsPass1Stg1.Value)
+                tbEleTypeStg1Pass1.ElementsList.Add(tbEleTypeStg1Pass1.ElementsList(0))
+            Next
+        ElseIf Not rbHybrid.Checked AndAlso tbEleTypeStg1Pass1.ElementsList.Count > 1 Then
             Dim first As clsElements = tbEleTypeStg1Pass1.ElementsList(0)
             tbEleTypeStg1Pass1.ElementsList.Clear()
             tbEleTypeStg1Pass1.ElementsList.Add(first)

@@ -167,7 +167,8 @@ Partial Public Class frmImsFinal
         tbCalcOsmoticPressure.Value = conc.OsmoticPressure.ValueInUnits(lblCalcResultOsmoticPressUnit.Text)
         DiffRejectPressOsmoPress15psi()
 
-        ' The pH chemicals the engine chose and dosed.
+        ' The pH chemicals the engine chose and dosed, in mg/l unless another unit is chosen.
+        If cmbChemicalDoseRateUnit.Text = "" Then cmbChemicalDoseRateUnit.Text = "mg/l"
         cmbChemType1.Text = m_Design.Passes(0).ChemicalType
         tbChemDose1.Value = m_Design.Passes(0).ChemicalConcentrationPercentage.ValueInUnits(cmbChemicalDoseRateUnit.Text)
         If m_Design.PassCount = 2 Then
@@ -341,6 +342,10 @@ Partial Public Class frmImsFinal
     ''' of elements per vessel.
     ''' </summary>
     Private Sub chkCenterPort_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkCenterPort.Click
+        If chkCenterPort.Checked AndAlso Enumerable.Range(1, CInt(nudStagesPass1.Value)).Any(Function(s) CType(FindControl("tbElementpVesselsPass1Stg" & s), TorroNex.imsTextBox).Value Mod 2 <> 0) Then
+            ShowErrorMessage("Only EVEN values are allowed in Element / vessels when Center Port option selected.", MsgBoxStyle.Information, "Center Port")
+            chkCenterPort.Checked = False
+        End If
         DesignChanged()
     End Sub
 

@@ -62,24 +62,31 @@ Namespace GalsaVikTests
         End Sub
 
         ''' <summary>
-        ''' Runs (back on the inputs first if results show); the message boxes it raises are closed
-        ''' and their texts returned.
+        ''' Runs (back on the inputs first if results show); returns the texts of the message boxes
+        ''' it raised.
         ''' </summary>
         Private Shared Function Run(ByVal f As frmImsFinal) As List(Of String)
             Dim messages As New List(Of String)
             Dim rbRun As Button = CType(Box(f, "rbRun"), Button)
             Using t As New Timer With {.Interval = 100}
-                AddHandler t.Tick, Sub()
-                                       For Each w As Form In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType().Name = "MessageBoxForm").ToList()
-                                           messages.Add(CStr(w.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(w)))
-                                           w.Close()
-                                       Next
-                                   End Sub
+                AddHandler t.Tick, Sub() messages.AddRange(CloseMessageBoxes())
                 t.Start()
                 If rbRun.Text = "Return" Then rbRun.PerformClick()
                 rbRun.PerformClick()
             End Using
             Return messages
+        End Function
+
+        ''' <summary>
+        ''' Closes the open message boxes and returns their texts.
+        ''' </summary>
+        Private Shared Function CloseMessageBoxes() As List(Of String)
+            Dim texts As New List(Of String)
+            For Each w As Form In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType().Name = "MessageBoxForm").ToList()
+                texts.Add(CStr(w.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(w)))
+                w.Close()
+            Next
+            Return texts
         End Function
 
         ''' <summary>
@@ -182,6 +189,71 @@ Namespace GalsaVikTests
                 Assert.Equal({"Value more than Maximum: 95"}, Run(f))
                 Assert.Null(ROStreams)
                 Assert.Equal("Run", Box(f, "rbRun").Text)
+            Finally
+                MainWindow.Close()
+            End Try
+        End Sub
+
+
+        ' A feed pH below the analysis pH takes acid, which the run doses.
+        <Fact>
+        Public Sub AFeedPHBelowTheAnalysisIsReachedWithAcid()
+            Try
+                Dim f As frmImsFinal = OpenWithDesign()
+                Type(f.tbDesPh1, "6.5")
+                Assert.Equal("H2SO4", f.cmbChemType1.Text)
+                Assert.Empty(Run(f))
+                Assert.True(f.tbChemDose1.Value > 10)
+            Finally
+                MainWindow.Close()
+            End Try
+        End Sub
+
+        ' Recalc array sizes the vessels to the average flux limit, fewer in each later stage.
+        <Fact>
+        Public Sub RecalcArraySizesTheVesselsToTheFluxLimit()
+            Try
+                Dim f As frmImsFinal = OpenWithDesign()
+                Type(f.tbPermeateFlowPass1, "45")
+                Dim limit As Double = f.tbAverageFluxRate1.Max2
+                CType(Box(f, "btnRecalcArray1"), Button).PerformClick()
+                Assert.InRange(f.tbAverageFluxRate1.Value, limit * 0.7, limit)
+                Assert.True(f.tbVesselsPass1Stg1.Value > f.tbVesselsPass1Stg2.Value)
+            Finally
+                MainWindow.Close()
+            End Try
+        End Sub
+
+        ' A hybrid first stage lists an element per position: the vessels stay six elements long.
+        <Fact>
+        Public Sub AHybridFirstStageKeepsItsElementsPerVessel()
+            Try
+                Dim f As frmImsFinal = OpenWithDesign()
+                Run(f)
+                Dim flux = Rows(f, "dgvFlux")
+                Click(Box(f, "rbHybrid"))
+                Assert.Empty(Run(f))
+                Assert.Equal(flux, Rows(f, "dgvFlux"))
+            Finally
+                MainWindow.Close()
+            End Try
+        End Sub
+
+        ' A center port halves the vessels, so it takes an even number of elements per vessel.
+        <Fact>
+        Public Sub ACenterPortRefusesAnOddNumberOfElements()
+            Try
+                Dim f As frmImsFinal = OpenWithDesign()
+                Type(f.tbElementpVesselsPass1Stg1, "5")
+                Dim centerPort As ToolStripMenuItem = CType(GetType(frmImsFinal).GetField("_chkCenterPort", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), ToolStripMenuItem)
+                Dim messages As New List(Of String)
+                Using t As New Timer With {.Interval = 100}
+                    AddHandler t.Tick, Sub() messages.AddRange(CloseMessageBoxes())
+                    t.Start()
+                    centerPort.PerformClick()
+                End Using
+                Assert.Equal({"Only EVEN values are allowed in Element / vessels when Center Port option selected."}, messages)
+                Assert.False(centerPort.Checked)
             Finally
                 MainWindow.Close()
             End Try
