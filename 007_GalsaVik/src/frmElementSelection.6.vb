@@ -52,12 +52,12 @@ Partial Public Class frmElementSelection
                 Me.Size = New Size(980, 478)
 
                 ' Adding the column only when it is absent keeps the name "colCount" unique, so
-                ' the Cells("colCount") lookups below find one column. Width 0 and Visible False
-                ' keep it as data only.
+                ' the Cells("colCount") lookups below find one column. The narrowest width and
+                ' Visible False keep it as data only.
                 If dgv.Columns.Contains("colCount") = False Then
                     Dim r As Integer
                     r = dgv.Columns.Add("colCount", "Cnt")
-                    dgv.Columns(r).Width = 0
+                    dgv.Columns(r).Width = dgv.Columns(r).MinimumWidth
                     dgv.Columns(r).Visible = False
                 End If
 
