@@ -71,10 +71,10 @@ Partial Public Class frmElementSelection
                 ' Commas are removed, and the last remaining character picks the release-level
                 ' letter. Values other than 1 to 4 leave the cell unchanged.
                 Select Case tmpElement.program_level.Replace(",", "").Last
-                    Case "4" : dgv.Rows(lngRow).Cells(0).Value = "C" : dgv.Rows(lngRow).Cells("colNotSel").ToolTipText = "Customer"
-                    Case "3" : dgv.Rows(lngRow).Cells(0).Value = "S" : dgv.Rows(lngRow).Cells("colNotSel").ToolTipText = "Sales"
-                    Case "2" : dgv.Rows(lngRow).Cells(0).Value = "T" : dgv.Rows(lngRow).Cells("colNotSel").ToolTipText = "Technical"
-                    Case "1" : dgv.Rows(lngRow).Cells(0).Value = "D" : dgv.Rows(lngRow).Cells("colNotSel").ToolTipText = "Developer"
+                    Case "4" : .Rows(lngRow).Cells(0).Value = "C" : .Rows(lngRow).Cells(0).ToolTipText = "Customer"
+                    Case "3" : .Rows(lngRow).Cells(0).Value = "S" : .Rows(lngRow).Cells(0).ToolTipText = "Sales"
+                    Case "2" : .Rows(lngRow).Cells(0).Value = "T" : .Rows(lngRow).Cells(0).ToolTipText = "Technical"
+                    Case "1" : .Rows(lngRow).Cells(0).Value = "D" : .Rows(lngRow).Cells(0).ToolTipText = "Developer"
                 End Select
             End If
 
@@ -117,10 +117,10 @@ Partial Public Class frmElementSelection
                         .Rows(lngRow).Cells(0).ToolTipText = CustomElementText
                     Else
                         Select Case tmpElement.program_level.Replace(",", "").Last
-                            Case "4" : dgv.Rows(lngRow).Cells(0).Value = "C" : dgv.Rows(lngRow).Cells("colNotSel").ToolTipText = "Customer"
-                            Case "3" : dgv.Rows(lngRow).Cells(0).Value = "S" : dgv.Rows(lngRow).Cells("colNotSel").ToolTipText = "Sales"
-                            Case "2" : dgv.Rows(lngRow).Cells(0).Value = "T" : dgv.Rows(lngRow).Cells("colNotSel").ToolTipText = "Technical"
-                            Case "1" : dgv.Rows(lngRow).Cells(0).Value = "D" : dgv.Rows(lngRow).Cells("colNotSel").ToolTipText = "Developer"
+                            Case "4" : .Rows(lngRow).Cells(0).Value = "C" : .Rows(lngRow).Cells(0).ToolTipText = "Customer"
+                            Case "3" : .Rows(lngRow).Cells(0).Value = "S" : .Rows(lngRow).Cells(0).ToolTipText = "Sales"
+                            Case "2" : .Rows(lngRow).Cells(0).Value = "T" : .Rows(lngRow).Cells(0).ToolTipText = "Technical"
+                            Case "1" : .Rows(lngRow).Cells(0).Value = "D" : .Rows(lngRow).Cells(0).ToolTipText = "Developer"
                         End Select
                     End If
 

@@ -43,8 +43,8 @@ Partial Public Class frmImsFinal
     End Sub
 
     ''' <summary>
-    ''' A stage in use takes no typed 0, with the message the run's check gives; an accepted count
-    ''' recalculates the average flux of its pass.
+    ''' A stage in use (up to the stage count, its element chosen) takes no 0, with the message the
+    ''' run's check gives; an accepted count recalculates the average flux of its pass.
     ''' </summary>
     Private Sub tbVesselsPass1Stg1_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles tbVesselsPass1Stg1.Validating, tbVesselsPass1Stg2.Validating, tbVesselsPass1Stg3.Validating, tbVesselsPass1Stg4.Validating, tbVesselsPass1Stg5.Validating, tbVesselsPass1Stg6.Validating,
             tbVesselsPass2Stg1.Validating, tbVesselsPass2Stg2.Validating, tbVesselsPass2Stg3.Validating, tbVesselsPass2Stg4.Validating, tbVesselsPass2Stg5.Validating, tbVesselsPass2Stg6.Validating,
@@ -54,8 +54,10 @@ Partial Public Class frmImsFinal
         ' The names end in "Pass<n>Stg<m>".
         Dim PassNo As Integer = CInt(tb.Name.Substring(tb.Name.Length - 5, 1))
         Dim StageNo As Integer = CInt(tb.Name.Substring(tb.Name.Length - 1))
-        If tb.IsEdited And tb.Value = 0 And StageNo <= If(PassNo = 1, nudStagesPass1.Value, nudStagesPass2.Value) Then
+        Dim ele As TorroNex.imsElementsTextBox = FindControl(If(PassNo = 1, "tbEleTypeStg" & StageNo & "Pass1", "tbElementTypeStg" & StageNo & "Pass2"))
+        If tb.Value = 0 And StageNo <= If(PassNo = 1, nudStagesPass1.Value, nudStagesPass2.Value) And ele.ElementsList.Count > 0 Then
             ShowErrorMessage(If(VesselBoxes(PassNo).Contains(tb), "Enter Vessel for stage " & StageNo & ".", "Enter Element per vessel."), MsgBoxStyle.Information, "RO Design")
+            tb.Focus()
             e.Cancel = True
             Exit Sub
         End If
