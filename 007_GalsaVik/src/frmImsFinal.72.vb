@@ -109,7 +109,7 @@ Partial Public Class frmImsFinal
         If unit = "" Then Exit Sub
         If PrevPermeateFlowUnit <> "" And Not bflag_permflow Then
             Dim flow As New clsFlow
-            For Each tb As TorroNex.imsTextBox In {tbPermeateFlowPass1, tbFeedFlow1, tbRejectFlow1, tbRecFlow1, tbPermeateFlowPass2, tbFeedFlow2, tbRejectFlow2, tbRecFlow2, tbRecFlowPass2,
+            For Each tb As TorroNex.imsTextBox In {tbPermeateFlowPass1, tbFeedFlow1, tbRejectFlow1, tbRecFlow1, tbPermeateFlowPass2, tbFeedFlow2, tbRecFlow2, tbRejectFlow2, tbRecFlowPass2,
                                                   tbTotalProduct, tbPass1PermeateToService, tbTotalRawWaterFlow, tbPartialPass2, tbStage2BypassFlow}
                 flow.ValueInUnits(PrevPermeateFlowUnit) = CSng(tb.Value)
                 tb.Value = flow.ValueInUnits(unit)
@@ -172,10 +172,11 @@ Partial Public Class frmImsFinal
     End Sub
 
     ''' <summary>
-    ''' The pass 2 concentrate going back to pass 1 can be at most the pass 2 reject flow.
+    ''' The pass 2 reject goes back to pass 1, unless a flow was typed for it, as the flow
+    ''' calculations have it.
     ''' </summary>
     Private Sub tbRejectFlow2_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles tbRejectFlow2.TextChanged
-        tbRecFlow2.Max = tbRejectFlow2.Value
+        If Not bRecirculationFlowCalculation And Not bFlag_RecFlow2ToPass1 Then tbRecFlow2.Value = tbRejectFlow2.Value
     End Sub
 
     Private Sub tbRecFlow1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles tbRecFlow1.KeyPress, tbRecFlow2.KeyPress, tbRecFlowPass2.KeyPress
