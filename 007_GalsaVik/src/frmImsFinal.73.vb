@@ -287,6 +287,14 @@ Partial Public Class frmImsFinal
     End Sub
 
     ''' <summary>
+    ''' A click beside the fouling and blending inputs ends the entry in progress, as beside the
+    ''' design inputs.
+    ''' </summary>
+    Private Sub tlpDesignOutput_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tlpDesignOutput.Click
+        tbProjectName2.Focus()
+    End Sub
+
+    ''' <summary>
     ''' The exceeded limits are listed in the design report.
     ''' </summary>
     Private Sub lblDesignLimitsExceeded_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDesignLimitsExceeded.Click
@@ -309,7 +317,8 @@ Partial Public Class frmImsFinal
         chkCenterPort.Visible = gAllowCenterPort_Custmization
         chkCenterPort.Enabled = Not rbHybrid.Checked
         chkStage2bypass.Visible = gAllowStage2BypassFlow_Custmization
-        ContextMenuStrip2.Show(rbtTools, 0, rbtTools.Height)
+        ' A right click opens the same menu by itself.
+        If e.Button = MouseButtons.Left Then ContextMenuStrip2.Show(rbtTools, 0, rbtTools.Height)
     End Sub
 
     Private Sub chkInterPassPump_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkInterPassPump.Click
@@ -440,15 +449,19 @@ Partial Public Class frmImsFinal
     ''' from stage to stage (2:1, 4:2:1 ...).
     ''' </summary>
     Public Sub RecalcArray(ByVal PassNo As Integer)
-        If Not If(PassNo = 1, CheckPass1Stage1(), CheckPass2Stage1()) Then Exit Sub
+        Dim eleBox As TorroNex.imsElementsTextBox = FindControl(If(PassNo = 1, "tbEleTypeStg1Pass1", "tbElementTypeStg1Pass2"))
+        Dim perVessel As Double = CType(FindControl("tbElementpVesselsPass" & PassNo & "Stg1"), TorroNex.imsTextBox).Value
+        If eleBox.ElementsList.Count = 0 OrElse perVessel = 0 Then
+            ShowErrorMessage(If(perVessel = 0, "Enter Element per vessel.", "Please Select Element."), MsgBoxStyle.Information, gLanguage.GetValue(LangSelected, "RO Design"))
+            Exit Sub
+        End If
         Dim stages As Integer = CInt(If(PassNo = 1, nudStagesPass1.Value, nudStagesPass2.Value))
-        Dim ele As clsElements = CType(FindControl(If(PassNo = 1, "tbEleTypeStg1Pass1", "tbElementTypeStg1Pass2")), TorroNex.imsElementsTextBox).ElementsList(0)
+        Dim ele As clsElements = eleBox.ElementsList(0)
         Dim wt As New clsWaterTypes
         wt.SetWaterTypeValue(If(PassNo = 1, tmpwatertype1, "RO Permeate"))
         Dim flux As Single = gLimits.GetValue("system_avg_flux", wt.WaterType, gLevel, "gfd")
         Dim flow As New clsFlow
         flow.ValueInUnits(cmbPermeateFlow.Text) = CSng(If(PassNo = 1, tbPermeateFlowPass1.Value, tbPermeateFlowPass2.Value))
-        Dim perVessel As Double = CType(FindControl("tbElementpVesselsPass" & PassNo & "Stg1"), TorroNex.imsTextBox).Value
         If flux <= 0 Or ele.area <= 0 Then Exit Sub
         Dim vessels As Integer = CInt(Math.Ceiling(flow.Value(FlowUnits.GallonsPerDay) / (flux * ele.area * perVessel)))
         For s As Integer = 1 To stages
