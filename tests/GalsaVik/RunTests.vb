@@ -24,6 +24,7 @@ Namespace GalsaVikTests
                 Type(Box(f, Analysis(i, 0)), Analysis(i, 1))
             Next
             Click(Box(f, "rbtDesign"))
+            f.cmbPermeateFlow.Text = "m3/h"
             Type(f.tbPermeateRecoveryPass1, "75")
             Type(f.tbPermeateFlowPass1, "22.7")
             ' The stage count and the element selection dialog's choice, as their boxes take them.
