@@ -16,7 +16,8 @@ Namespace GalsaVikTests
         End Function
 
         ''' <summary>
-        ''' Disposes every open window, the main window without its question to save.
+        ''' Disposes every open window, the main window without its question to save, and gives the
+        ''' next test a settings folder of its own, as on a first run.
         ''' </summary>
         Public Sub Close()
             If gMainForm IsNot Nothing Then gMainForm.saved = False
@@ -26,6 +27,7 @@ Namespace GalsaVikTests
             If gFloatDiagram IsNot Nothing Then gFloatDiagram.Dispose()
             gMainForm = Nothing
             Application.DoEvents()
+            Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString()))
         End Sub
 
     End Module
