@@ -606,7 +606,23 @@ CheckReadOnly:
         End If
     End Sub
 
+    ''' <summary>
+    ''' Mono repaints a control whose window is enabled or disabled (as a modal dialog does to
+    ''' the others) through Refresh; that repaint leaves the text as it is, as on Windows.
+    ''' </summary>
+    Private bEnabledChanging As Boolean = False
+
+    Protected Overrides Sub OnEnabledChanged(ByVal e As System.EventArgs)
+        bEnabledChanging = True
+        MyBase.OnEnabledChanged(e)
+        bEnabledChanging = False
+    End Sub
+
     Public Overrides Sub Refresh()
+        If bEnabledChanging Then
+            MyBase.Refresh()
+            Exit Sub
+        End If
         Dim Formatter As String = "#0"
 
         ' With DecimalPlaces 2 the format is "#0.00", so 3.14159 is shown as "3.14". The leading

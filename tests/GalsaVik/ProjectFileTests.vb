@@ -1,52 +1,50 @@
 Imports Xunit
 Imports GalsaVik
 Imports System.Reflection
+Imports DrawObjects
 
 Namespace GalsaVikTests
 
     ''' <summary>
-    ''' The design file, setup, help and diagram buttons of the main window.
+    ''' The design file, options, help and diagram buttons of the main window.
     ''' </summary>
     Public Class ProjectFileTests
         Implements IDisposable
-
-        Private ReadOnly f As frmImsFinal
-
-        ''' <summary>
-        ''' Each test in a settings folder of its own, as the options and the summary save theirs.
-        ''' </summary>
-        Public Sub New()
-            Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString()))
-            f = MainWindow.Open()
-        End Sub
 
         Public Sub Dispose() Implements IDisposable.Dispose
             MainWindow.Close()
         End Sub
 
         <Fact>
-        Public Sub ADesignSavedAndOpenedInANewWindowGivesBackItsInputs()
-            EnterTwoStageBrackish(f)
+        Public Sub ADesignSavedAndOpenedInANewWindowGivesBackItsInputsAndResults()
+            Dim f As frmImsFinal = RunTests.OpenWithDesign()
+            f.tbProjectName2.Text = "Plant A"
+            f.tbCalculatedby2.Text = "Ada"
+            RunTests.Run(f)
             Dim waterType As String = f.lblWaterType
-            Assert.Equal(300.0F, f.m_Inputs.Ion(2)) ' DEBUG
+            Dim permeateTds As Double = f.tbCalcTotPermeateTDS.Value
             Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString() & ".desx")
             ChooseFile("Save As", file)
             Click(f, "rbmiSaveAs")
             Click(f, "rbmiNew")
             Dim g As frmImsFinal = gMainForm
-            Assert.NotSame(f, g)
+            Assert.True(f.IsDisposed)
             ChooseFile("Open", file)
             Click(g, "rbmiOpen")
 
             Assert.Equal(file, g.DesxFileName)
             Assert.Equal({"Plant A", "Ada", waterType}, {g.tbProjectName2.Text, g.tbCalculatedby2.Text, g.lblWaterType})
-            Assert.Equal({300.0F, 450.0F}, {g.m_Inputs.Ion(2), g.m_Inputs.Ion(33)})
-            Assert.Equal({75.0, 100.0, 2.0, 4.0, 2.0}, {g.tbPermeateRecoveryPass1.Value, g.tbPermeateFlowPass1.Value, CDbl(g.nudStagesPass1.Value), g.tbVesselsPass1Stg1.Value, g.tbVesselsPass1Stg2.Value})
+            Assert.Equal({60.0F, 300.0F, 450.0F}, {g.m_Inputs.Ion(0), g.m_Inputs.Ion(2), g.m_Inputs.Ion(33)})
+            Assert.Equal({75.0, 22.7, 2.0, 4.0, 2.0}, {g.tbPermeateRecoveryPass1.Value, Math.Round(g.tbPermeateFlowPass1.Value, 2), CDbl(g.nudStagesPass1.Value), g.tbVesselsPass1Stg1.Value, g.tbVesselsPass1Stg2.Value})
             Assert.Equal("GEN-BW8040-400", g.tbEleTypeStg2Pass1.ElementName)
+            Click(g, "rbtDesign")
+            Assert.Empty(RunTests.Run(g))
+            Assert.Equal(permeateTds, g.tbCalcTotPermeateTDS.Value)
         End Sub
 
         <Fact>
         Public Sub OpeningAFileThatIsNotADesignGivesTheProgramsMessage()
+            Dim f As frmImsFinal = MainWindow.Open()
             Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString() & ".desx")
             IO.File.WriteAllText(file, "not a design")
             Dim said As New List(Of String)
@@ -59,9 +57,7 @@ Namespace GalsaVikTests
 
         <Fact>
         Public Sub NewClearsTheDesign()
-            f.tbProjectName2.Text = "Plant A"
-            f.tbNaPpm.Text = "300"
-            f.saved = True
+            Dim f As frmImsFinal = RunTests.OpenWithDesign()
             Dim said As New List(Of String)
             AnswerMessage("MelriTix", "No", said)
             Click(f, "rbmiNew")
@@ -69,15 +65,16 @@ Namespace GalsaVikTests
             Assert.True(f.IsDisposed)
             Assert.True(gMainForm.Visible)
             Assert.Equal("", gMainForm.tbProjectName2.Text)
-            Assert.Equal(0, gMainForm.tbNaPpm.Value)
+            Assert.Equal({0.0, 0.0, 0.0}, {gMainForm.tbNaPpm.Value, gMainForm.tbPermeateFlowPass1.Value, gMainForm.tbVesselsPass1Stg1.Value})
         End Sub
 
         ' The options reached from the program icon: the inter-stage pipe loss shows on the design
         ' screen, in the pressure unit of the setup.
         <Fact>
         Public Sub AnOptionChangeShowsOnTheDesignScreenInTheSetupUnit()
+            LoadProgramData(Nothing)
             gSysdata.SetData("PRESSURE_UNITS", "psi")
-            EnterTwoStageBrackish(f)
+            Dim f As frmImsFinal = RunTests.OpenWithDesign()
             WhenShown("MelriTix Options", Sub(w)
                                               CType(w.Controls.Find("chkShowInterStagePipeLoss", True)(0), CheckBox).Checked = True
                                               CType(w.Controls.Find("btnOptionsOK", True)(0), Button).PerformClick()
@@ -87,8 +84,30 @@ Namespace GalsaVikTests
             Assert.Equal("psi", f.lblInterStagePipeLossUnitDesign.Text)
         End Sub
 
+        ' The flow diagram of the calculated design: feed, high pressure pump, two stages and their
+        ' streams, with the values the flow diagram setup asks for under each stream number.
+        <Fact>
+        Public Sub TheFlowDiagramOfACalculatedTwoStageDesignDrawsItsPumpsAndStages()
+            Dim f As frmImsFinal = RunTests.OpenWithDesign()
+            Dim drawn As New List(Of Control)
+            Dim names As New List(Of String)
+            WhenShown("Flow Diagram", Sub(w)
+                                          Dim fd As frmFlowDiagram = CType(w, frmFlowDiagram)
+                                          drawn.AddRange(fd.Panel1.Controls.Cast(Of Control))
+                                          names.AddRange(fd.dgvCalculationResult.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(0).Value)))
+                                          w.Close()
+                                      End Sub)
+            Click(f, "rbFlowDiagram")
+            Assert.Equal("Return", f.Controls.Find("rbRun", True)(0).Text)
+            Assert.Equal({1, 2}, drawn.OfType(Of FilterControl).Select(Function(c) c.StageNo).OrderBy(Function(s) s))
+            Assert.Single(drawn.OfType(Of Pump))
+            Assert.Equal(6, drawn.OfType(Of Number).Count)
+            Assert.Equal({"Flow (m3/h)", "Pressure (bar)", "TDS (mg/l)", "pH", "Econd (µs/cm)"}, names)
+        End Sub
+
         <Fact>
         Public Sub AboutShowsTheVersion()
+            Dim f As frmImsFinal = MainWindow.Open()
             Dim version As String = ""
             WhenShown("About IMSD.Net 2013", Sub(w)
                                                   version = w.Controls.Find("lblHelpVersion", True)(0).Text

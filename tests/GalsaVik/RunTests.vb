@@ -17,7 +17,7 @@ Namespace GalsaVikTests
         ''' The window with the analysis and a one-pass design of two stages (4:2 vessels of six
         ''' elements, 75 % recovery, 22.7 m3/h permeate), on the design screen.
         ''' </summary>
-        Private Shared Function OpenWithDesign() As frmImsFinal
+        Friend Shared Function OpenWithDesign() As frmImsFinal
             Dim f As frmImsFinal = MainWindow.Open()
             CType(GetType(frmImsFinal).GetField("_NotSoftendToolStripMenuItem", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), ToolStripItem).PerformClick()
             For i As Integer = 0 To Analysis.GetUpperBound(0)
@@ -66,7 +66,7 @@ Namespace GalsaVikTests
         ''' Runs (back on the inputs first if results show); returns the texts of the message boxes
         ''' it raised.
         ''' </summary>
-        Private Shared Function Run(ByVal f As frmImsFinal) As List(Of String)
+        Friend Shared Function Run(ByVal f As frmImsFinal) As List(Of String)
             Dim messages As New List(Of String)
             Dim rbRun As Button = CType(Box(f, "rbRun"), Button)
             Using t As New Timer With {.Interval = 100}

@@ -8,13 +8,8 @@ Namespace GalsaVikTests
 
         Private ReadOnly f As frmImsFinal
 
-        ''' <summary>
-        ''' Each test in a settings folder of its own, as the options and the summary save theirs.
-        ''' </summary>
         Public Sub New()
-            Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString()))
-            f = MainWindow.Open()
-            EnterTwoStageBrackish(f)
+            f = RunTests.OpenWithDesign()
         End Sub
 
         Public Sub Dispose() Implements IDisposable.Dispose
