@@ -104,7 +104,7 @@ Partial Public Class frmFloatingDiagram
         Pass1StageCount = Convert.ToInt32(refImsFinalForm.nudStagesPass1.Value)
         ' Stream 39 and pass 2 pH are read only for two-pass designs.
         If gPassCount.PassCount = 2 Then
-            If ROStreams(39) IsNot Nothing Then
+            If ROStreams IsNot Nothing AndAlso ROStreams(39) IsNot Nothing Then
                 Stream39Ph = Val(DirectCast(ROStreams(39), ImsdObjects.clsImsdPoint).PH)
             End If
 

@@ -230,6 +230,8 @@ Partial Public Class frmImsFinal
         f.m_imsddata = ImsdData
         f.m_Design = m_Design
         f.lstFlowIonsPrinting = lstFlowIonsPrintingImsFinal
+        ' Mono draws no text in a grid row lower than its font and borders need.
+        f.dgvCalculationResult.RowTemplate.Height = 20
         pnl = f.Panel1
         f.SetFlagsForFeatures()
         f.ShowDialog()
