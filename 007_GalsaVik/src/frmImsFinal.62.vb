@@ -461,13 +461,14 @@ Partial Public Class frmImsFinal
     Private Sub SetAnalysisInputs(ByVal inputs As clsImsdPoint)
         m_Inputs = New clsSegment(ImsdData)
         m_Inputs.CopyData(inputs)
+        ' Set first: the ion boxes' TextChanged autobalance reads pH and temperature back.
+        tbAnaPH.Value = m_Inputs.PH
+        tbTemp.Value = If(lblTempUnits.Text.Contains("C"), m_Inputs.Temperature.Celsius, m_Inputs.Temperature.Farenheit)
         ValCations = New clsBaseCations(m_Inputs)
         ValAnions = New clsBaseAnions(m_Inputs)
         ClsSegmentBindingSource.DataSource = m_Inputs
         ClsBaseCationsBindingSource.DataSource = ValCations
         ClsBaseAnionsBindingSource.DataSource = ValAnions
-        tbAnaPH.Value = m_Inputs.PH
-        tbTemp.Value = If(lblTempUnits.Text.Contains("C"), m_Inputs.Temperature.Celsius, m_Inputs.Temperature.Farenheit)
     End Sub
 
     ''' <summary>

@@ -18,7 +18,19 @@ Partial Public Class frmImsFinal
     ''' just calculated, and the choice of a stream to save as an analysis.
     ''' </summary>
     Public Sub CalculateAfterRun()
+        If lblPwrPerFlowUnit.Text = "" Then lblPwrPerFlowUnit.Text = cmbPermeateFlow.Text
         CalculatePowerRequirement()
+        ' The flows the chemical doses go with, in the design's flow unit.
+        Dim unit As String = cmbPermeateFlow.Text
+        tbChemFeedFlow_Pass1.Value = m_Design.Passes(0).FeedFlow.ValueInUnits(unit)
+        tbChemPermeateFlow_Pass1.Value = m_Design.Passes(0).PermeateFlow.ValueInUnits(unit)
+        tbChemTotalProductFlow_Pass1.Value = ROStreams(39).Flow.ValueInUnits(unit)
+        pnlChemPass2Flows.Visible = m_Design.PassCount = 2
+        If m_Design.PassCount = 2 Then
+            tbChemFeedFlow_Pass2.Value = m_Design.Passes(1).FeedFlow.ValueInUnits(unit)
+            tbChemPermeateFlow_Pass2.Value = m_Design.Passes(1).PermeateFlow.ValueInUnits(unit)
+            tbChemTotalProductFlow_Pass2.Value = ROStreams(35).Flow.ValueInUnits(unit)
+        End If
         ChemicalOutputValueAssignment()
         CostCalculation()
         PostTreatmentCalculation()
@@ -160,7 +172,7 @@ Partial Public Class frmImsFinal
     ''' A click beside the boxes confirms the value being edited.
     ''' </summary>
     Private Sub Panel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tlpChemical.Click, gbASEnterAnalysis.Click
-        Validate()
+        ActiveControl = Nothing
     End Sub
 #End Region
 
