@@ -1,0 +1,186 @@
+Imports System.ComponentModel
+Imports System.Reflection
+Imports Xunit
+Imports GalsaVik
+Imports ImsdObjects
+
+Namespace GalsaVikTests
+
+    ''' <summary>
+    ''' The main window after a run of a one-pass, two-stage brackish design (25 m3/h of permeate at
+    ''' 75 %, feed acidified to pH 6.5 with H2SO4), and the user's ways into its boxes.
+    ''' </summary>
+    Friend Module DesignRun
+
+        Private Function Find(Of T As Control)(ByVal f As Form, ByVal name As String) As T
+            Return CType(f.Controls.Find(name, True)(0), T)
+        End Function
+
+        Friend Function Box(ByVal f As Form, ByVal name As String) As TorroNex.imsTextBox
+            Return Find(Of TorroNex.imsTextBox)(f, name)
+        End Function
+
+        ''' <summary>
+        ''' Boxes show (and hold) their value rounded to their decimals.
+        ''' </summary>
+        Friend Sub Near(ByVal expected As Double, ByVal tb As TorroNex.imsTextBox)
+            Assert.InRange(tb.Value, expected - 0.6 * 10 ^ -tb.DecimalPlaces, expected + 0.6 * 10 ^ -tb.DecimalPlaces)
+        End Sub
+
+        Friend Sub Raise(ByVal c As Control, ByVal onEvent As String, ByVal e As EventArgs)
+            GetType(Control).GetMethod(onEvent, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {e})
+        End Sub
+
+        Friend Sub Click(ByVal f As Form, ByVal name As String)
+            Raise(Find(Of Control)(f, name), "OnClick", EventArgs.Empty)
+        End Sub
+
+        ''' <summary>
+        ''' Entering the box, typing a value and leaving it.
+        ''' </summary>
+        Friend Sub Type(ByVal tb As TorroNex.imsTextBox, ByVal text As String)
+            Raise(tb, "OnGotFocus", EventArgs.Empty)
+            Raise(tb, "OnKeyPress", New KeyPressEventArgs("0"c))
+            tb.Text = text
+            Raise(tb, "OnValidating", New CancelEventArgs)
+        End Sub
+
+        ''' <summary>
+        ''' The title of the message box the action shows, closed as soon as it shows.
+        ''' </summary>
+        Friend Function MessageTitle(ByVal action As Action) As String
+            Dim title As String = Nothing
+            Using t As New Timer With {.Interval = 100}
+                AddHandler t.Tick, Sub()
+                                       For Each w As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                                           If w.GetType().Name.Contains("MessageBox") Then title = w.Text : w.Close()
+                                       Next
+                                   End Sub
+                t.Start()
+                action()
+            End Using
+            Return title
+        End Function
+
+        ''' <summary>
+        ''' Stand-in for rbRun.Click until Run lands on main: the design entered in the window is
+        ''' calculated by the engine as Run does (GetDesignObject, clsCalculationEngine over
+        ''' ROStreams), and the calculation tabs are filled as after Run.
+        ''' </summary>
+        Friend Function RunDesign() As frmImsFinal
+            Dim f As frmImsFinal = MainWindow.Open()
+            If f.m_Inputs Is Nothing Then f.MakeAnalysisDataBlank()
+            f.InitializeElementTextBox()
+            f.m_Inputs.Ion(0) = 60 : f.m_Inputs.Ion(1) = 20 : f.m_Inputs.Ion(2) = 300 : f.m_Inputs.Ion(31) = 200
+            f.m_Inputs.Ion(32) = 150 : f.m_Inputs.Ion(33) = 450 : f.m_Inputs.Ion(49) = 15
+            f.tbAnaPH.Value = 7.5 : f.m_Inputs.PH = 7.5 : f.tbTemp.Value = 25 : f.m_Inputs.Temperature.Celsius = 25
+            f.Autobalance()
+            f.CalculateAlklinityCO3HCO3(f.tbAnaPH, 0)
+            f.cmbPermeateFlow.Text = "m3/h"
+            For Each unit As String In {"lblFeedFlowUnit", "lblRejectFlowUnit", "lblTotProUnit"}
+                Find(Of Label)(f, unit).Text = "m3/h"
+            Next
+            f.tbPermeateRecoveryPass1.Value = 75 : f.tbPermeateFlowPass1.Value = 25 : f.tbTotalProduct.Value = 25
+            f.tbFeedFlow1.Value = 33.33 : f.tbRejectFlow1.Value = 8.33
+            f.tbDesPh1.Value = 6.5 : f.cmbChemType1.Text = "H2SO4"
+            f.nudStagesPass1.Value = 2
+            Dim element As Integer = ImsdData.ElementList.ElementDataByName("GEN-BW8040-400").id
+            f.tbEleTypeStg1Pass1.AddElement(element) : f.tbEleTypeStg2Pass1.AddElement(element)
+            f.tbVesselsPass1Stg1.Text = "4" : f.tbElementpVesselsPass1Stg1.Text = "6"
+            f.tbVesselsPass1Stg2.Text = "2" : f.tbElementpVesselsPass1Stg2.Text = "6"
+            Box(f, "tbPwrPumpEfficiencyMain").Value = 87 : Box(f, "tbPwrMotorEfficiencyMain").Value = 95 : Box(f, "tbPwrVFDEfficiencyMain").Value = 97
+
+            Dim engine As New ZenneTia.clsCalculationEngine(ImsdData)
+            engine.c_Design = f.GetDesignObject(False)
+            engine.c_Input.Inputs.CopyData(f.m_Inputs)
+            Dim streams(100) As clsStream
+            engine.Calculate(streams)
+            Assert.Equal("", engine.ErrorMessage)
+            ROStreams = streams
+            m_Design = engine.c_Design
+            GetType(frmImsFinal).GetField("bRunReturn", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(f, True)
+            f.CalculateAfterRun()
+            Return f
+        End Function
+
+    End Module
+
+    Public Class CalculationTabTests
+
+        <Fact>
+        Public Sub APumpEfficiencyTypedAfterARunChangesThePowerInInverseProportion()
+            Try
+                Dim f As frmImsFinal = RunDesign()
+                Dim power As TorroNex.imsTextBox = Box(f, "tbPwrPowerStgPassMainKw")
+                Dim at87 As Double = power.Value
+                Assert.True(at87 > 0)
+                Type(Box(f, "tbPwrPumpEfficiencyMain"), "75")
+                Near(at87 * 87 / 75, power)
+            Finally
+                MainWindow.Close()
+            End Try
+        End Sub
+
+        ' The H2SO4 the run doses to reach pH 6.5, per hour of feed, as solution of the strength given.
+        <Fact>
+        Public Sub TheAcidDoseAndItsSolutionStrengthGiveTheConsumption()
+            Try
+                Dim f As frmImsFinal = RunDesign()
+                Dim dose As Double = Box(f, "tbChemDoseH2SO4Pass1").Value
+                Dim feed As Single = m_Design.Passes(0).FeedFlow.ValueInUnits("m3/h")
+                Assert.True(dose > 0)
+                Type(Box(f, "tbChemSolutionConcH2SO4Pass1"), "49")
+                Near(feed * dose / 1000 / 0.49, Box(f, "tbChemConsumptionH2SO4_Pass1"))
+            Finally
+                MainWindow.Close()
+            End Try
+        End Sub
+
+        <Fact>
+        Public Sub CapacityPowerMembraneCostAndInterestGiveTheWaterCost()
+            Try
+                Dim f As frmImsFinal = RunDesign()
+                Dim inputs As New Dictionary(Of String, String) From {
+                    {"tbSpecificInvestment", "200000"}, {"tbPlantFactor", "90"}, {"tbPlantLife", "15"}, {"tbMaintenance", "0"},
+                    {"tbMembraneLife", "5"}, {"tbMembraneCost", "60000"}, {"tbPowerCost", "0.5"}, {"tbPwrConsumption", "2"}, {"tbInterestRate", "4"}}
+                For Each i In inputs
+                    Box(f, i.Key).Text = i.Value
+                Next
+                Dim capitalAt4 As Double = Box(f, "tbCapitalCost").Value
+                Box(f, "tbInterestRate").Text = "8"
+
+                ' Per m3 of permeate: 25 m3/h, 36 elements.
+                Assert.Equal("m3", f.cmbCapitalCostUnit.Text.Split("/"c).Last)
+                Assert.Equal(25, Box(f, "tbPlantCapacity").Value, 3)
+                Dim crf = Function(i As Double) i * (1 + i) ^ 15 / ((1 + i) ^ 15 - 1)
+                Assert.InRange(Box(f, "tbCapitalCost").Value / capitalAt4, crf(0.08) / crf(0.04) - 0.01, crf(0.08) / crf(0.04) + 0.01)
+                Near(1.0, Box(f, "tbCalculatePowerCost"))
+                Near(60000 * 36 / (5 * 8760 * 25 * 0.9), Box(f, "tbMembraneReplacement"))
+                Dim parts As Double = {"tbCapitalCost", "tbCalculatePowerCost", "tbChemCost", "tbMembraneReplacement", "tbCalcMaintenance"}.Sum(Function(n) Box(f, n).Value)
+                Near(parts, Box(f, "tbTotWtrCost"))
+            Finally
+                MainWindow.Close()
+            End Try
+        End Sub
+
+        <Fact>
+        Public Sub ANegativeCostIsRefusedWithTheProgramsMessage()
+            Try
+                Dim f As frmImsFinal = RunDesign()
+                Dim powerCost As TorroNex.imsTextBox = Box(f, "tbPowerCost")
+                Box(f, "tbPwrConsumption").Text = "0.8"
+                powerCost.Value = 0.1
+                Dim total As Double = Box(f, "tbTotWtrCost").Value
+                Assert.True(total > 0)
+                Dim title As String = MessageTitle(Sub() Type(powerCost, "-1"))
+                Assert.Equal(gLanguage.GetValue(LangSelected, "MelriTix"), title)
+                Assert.Equal(0.1, powerCost.Value, 5)
+                Assert.Equal(total, Box(f, "tbTotWtrCost").Value, 5)
+            Finally
+                MainWindow.Close()
+            End Try
+        End Sub
+
+    End Class
+
+End Namespace
