@@ -194,15 +194,18 @@ Partial Public Class frmImsFinal
     Private Sub cmbCalculationSelectCurrency_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbCalculationSelectCurrency.SelectedIndexChanged
         SetCurrencyToCalculation(False)
         If m_Design IsNot Nothing Then m_Design.CurrencyCode = PrevCurrencyCode
-        CostCalculation()
+        SetCostUnit(cmbCapitalCostUnit.Text.EndsWith("/kgal"))
+    End Sub
+
+    Private Sub cmbCapitalCostUnit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbCapitalCostUnit.Click
+        SetCostUnit(Not cmbCapitalCostUnit.Text.EndsWith("/kgal"))
     End Sub
 
     ''' <summary>
-    ''' The water cost is shown per m3 or per kgal of permeate.
+    ''' The water cost is shown per m3 or per kgal of permeate, in the calculation's currency.
     ''' </summary>
-    Private Sub cmbCapitalCostUnit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbCapitalCostUnit.Click
-        Dim code As String = If(PrevCurrencyCode = "", SelectedCurrencyCode, PrevCurrencyCode)
-        cmbCapitalCostUnit.Text = code & If(cmbCapitalCostUnit.Text.EndsWith("/m3"), "/kgal", "/m3")
+    Private Sub SetCostUnit(ByVal bPerKgal As Boolean)
+        cmbCapitalCostUnit.Text = If(PrevCurrencyCode = "", SelectedCurrencyCode, PrevCurrencyCode) & If(bPerKgal, "/kgal", "/m3")
         For Each lbl As Label In {Label11, Label17, Label18, Label19, Label20}
             lbl.Text = cmbCapitalCostUnit.Text
         Next

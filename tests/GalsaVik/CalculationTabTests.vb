@@ -98,7 +98,9 @@ Namespace GalsaVikTests
             Assert.Equal("", engine.ErrorMessage)
             ROStreams = streams
             m_Design = engine.c_Design
-            GetType(frmImsFinal).GetField("bRunReturn", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(f, True)
+            For Each flag As String In {"bRunReturn", "bChangeInDesign", "bChangeInAnalysis"}
+                GetType(frmImsFinal).GetField(flag, BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(f, flag = "bRunReturn")
+            Next
             f.CalculateAfterRun()
             Return f
         End Function
