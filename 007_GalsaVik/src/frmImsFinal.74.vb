@@ -9,7 +9,7 @@ Partial Public Class frmImsFinal
     Private bCostCalculating As Boolean = False
 
     ''' <summary>
-    ''' US gallons per thousand in m3: a per-kgal figure is the per-m3 figure times this.
+    ''' m3 in a thousand US gallons: a per-kgal figure is the per-m3 figure times this.
     ''' </summary>
     Private Const M3PerKgal As Single = 3.785411784
 
