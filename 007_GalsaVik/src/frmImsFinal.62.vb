@@ -466,6 +466,8 @@ Partial Public Class frmImsFinal
         tbTemp.Value = If(lblTempUnits.Text.Contains("C"), m_Inputs.Temperature.Celsius, m_Inputs.Temperature.Farenheit)
         ValCations = New clsBaseCations(m_Inputs)
         ValAnions = New clsBaseAnions(m_Inputs)
+        tbAnaPH.Value = m_Inputs.PH
+        tbTemp.Value = If(lblTempUnits.Text.Contains("C"), m_Inputs.Temperature.Celsius, m_Inputs.Temperature.Farenheit)
         ClsSegmentBindingSource.DataSource = m_Inputs
         ClsBaseCationsBindingSource.DataSource = ValCations
         ClsBaseAnionsBindingSource.DataSource = ValAnions
