@@ -88,7 +88,6 @@ Namespace GalsaVikTests
             f.tbEleTypeStg1Pass1.AddElement(element) : f.tbEleTypeStg2Pass1.AddElement(element)
             f.tbVesselsPass1Stg1.Text = "4" : f.tbElementpVesselsPass1Stg1.Text = "6"
             f.tbVesselsPass1Stg2.Text = "2" : f.tbElementpVesselsPass1Stg2.Text = "6"
-            Box(f, "tbPwrPumpEfficiencyMain").Value = 87 : Box(f, "tbPwrMotorEfficiencyMain").Value = 95 : Box(f, "tbPwrVFDEfficiencyMain").Value = 97
 
             Dim engine As New ZenneTia.clsCalculationEngine(ImsdData)
             engine.c_Design = f.GetDesignObject(False)
