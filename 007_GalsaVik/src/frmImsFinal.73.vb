@@ -29,6 +29,7 @@ Partial Public Class frmImsFinal
         bChangeInDesign = False
         bChangeInAnalysis = False
         bAnaSaveApply = False
+        CalculateAfterRun()
         rbRun.Text = gLanguage.GetValue(LangSelected, "Return")
         rbRun.Image = My.Resources.IMSD_Design_Return
         tsslRunningStatus.Visible = True

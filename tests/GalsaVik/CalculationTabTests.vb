@@ -38,11 +38,12 @@ Namespace GalsaVikTests
         ''' <summary>
         ''' Entering the box, typing a value and leaving it.
         ''' </summary>
-        Friend Sub Type(ByVal tb As TorroNex.imsTextBox, ByVal text As String)
+        Friend Sub Type(ByVal tb As TextBox, ByVal text As String)
             Raise(tb, "OnGotFocus", EventArgs.Empty)
             Raise(tb, "OnKeyPress", New KeyPressEventArgs("0"c))
             tb.Text = text
             Raise(tb, "OnValidating", New CancelEventArgs)
+            Raise(tb, "OnValidated", EventArgs.Empty)
         End Sub
 
         ''' <summary>
@@ -63,44 +64,27 @@ Namespace GalsaVikTests
         End Function
 
         ''' <summary>
-        ''' Stand-in for rbRun.Click until Run lands on main: the design entered in the window is
-        ''' calculated by the engine as Run does (GetDesignObject, clsCalculationEngine over
-        ''' ROStreams), and the calculation tabs are filled as after Run.
+        ''' The analysis and design typed into the window, then Run.
         ''' </summary>
         Friend Function RunDesign() As frmImsFinal
             Dim f As frmImsFinal = MainWindow.Open()
-            If f.m_Inputs Is Nothing Then f.MakeAnalysisDataBlank()
-            f.InitializeElementTextBox()
-            f.m_Inputs.Ion(0) = 60 : f.m_Inputs.Ion(1) = 20 : f.m_Inputs.Ion(2) = 300 : f.m_Inputs.Ion(31) = 200
-            f.m_Inputs.Ion(32) = 150 : f.m_Inputs.Ion(33) = 450 : f.m_Inputs.Ion(49) = 15
-            f.tbAnaPH.Value = 7.5 : f.m_Inputs.PH = 7.5 : f.tbTemp.Value = 25 : f.m_Inputs.Temperature.Celsius = 25
-            f.Autobalance()
-            f.CalculateAlklinityCO3HCO3(f.tbAnaPH, 0)
-            f.cmbPermeateFlow.Text = "m3/h"
-            For Each unit As String In {"lblFeedFlowUnit", "lblRejectFlowUnit", "lblTotProUnit"}
-                Find(Of Label)(f, unit).Text = "m3/h"
+            CType(GetType(frmImsFinal).GetField("_NotSoftendToolStripMenuItem", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), ToolStripItem).PerformClick()
+            For Each ion In New Dictionary(Of String, String) From {{"tbCaPpm", "60"}, {"tbMgPpm", "20"}, {"tbNaPpm", "300"}, {"tbHCO3Ppm", "200"}, {"tbSO4Ppm", "150"}, {"tbClPpm", "450"}, {"tbSiO2Ppm", "15"}}
+                Type(Box(f, ion.Key), ion.Value)
             Next
-            f.tbPermeateRecoveryPass1.Value = 75 : f.tbPermeateFlowPass1.Value = 25 : f.tbTotalProduct.Value = 25
-            f.tbFeedFlow1.Value = 33.33 : f.tbRejectFlow1.Value = 8.33
-            f.tbDesPh1.Value = 6.5 : f.cmbChemType1.Text = "H2SO4"
+            Click(f, "rbtDesign")
+            f.cmbPermeateFlow.Text = "m3/h"
+            Type(f.tbPermeateRecoveryPass1, "75")
+            Type(f.tbPermeateFlowPass1, "25")
+            Type(f.tbDesPh1, "6.5")
             f.nudStagesPass1.Value = 2
             Dim element As Integer = ImsdData.ElementList.ElementDataByName("GEN-BW8040-400").id
             f.tbEleTypeStg1Pass1.AddElement(element) : f.tbEleTypeStg2Pass1.AddElement(element)
-            f.tbVesselsPass1Stg1.Text = "4" : f.tbElementpVesselsPass1Stg1.Text = "6"
-            f.tbVesselsPass1Stg2.Text = "2" : f.tbElementpVesselsPass1Stg2.Text = "6"
-
-            Dim engine As New ZenneTia.clsCalculationEngine(ImsdData)
-            engine.c_Design = f.GetDesignObject(False)
-            engine.c_Input.Inputs.CopyData(f.m_Inputs)
-            Dim streams(100) As clsStream
-            engine.Calculate(streams)
-            Assert.Equal("", engine.ErrorMessage)
-            ROStreams = streams
-            m_Design = engine.c_Design
-            For Each flag As String In {"bRunReturn", "bChangeInDesign", "bChangeInAnalysis"}
-                GetType(frmImsFinal).GetField(flag, BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(f, flag = "bRunReturn")
-            Next
-            f.CalculateAfterRun()
+            Type(f.tbVesselsPass1Stg1, "4") : Type(f.tbElementpVesselsPass1Stg1, "6")
+            Type(f.tbVesselsPass1Stg2, "2") : Type(f.tbElementpVesselsPass1Stg2, "6")
+            Dim run As Button = Find(Of Button)(f, "rbRun")
+            run.PerformClick()
+            Assert.Equal(gLanguage.GetValue(LangSelected, "Return"), run.Text)
             Return f
         End Function
 
