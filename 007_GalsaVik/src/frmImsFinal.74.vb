@@ -169,10 +169,11 @@ Partial Public Class frmImsFinal
     End Sub
 
     ''' <summary>
-    ''' A click beside the boxes confirms the value being edited.
+    ''' A click beside the boxes ends the entry in progress: focus goes to the first box of the page,
+    ''' as when the page opens.
     ''' </summary>
-    Private Sub Panel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tlpChemical.Click, gbASEnterAnalysis.Click
-        ActiveControl = Nothing
+    Private Sub tlpChemical_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tlpChemical.Click
+        tbChemSolutionConcSMBSPass1.Focus()
     End Sub
 #End Region
 

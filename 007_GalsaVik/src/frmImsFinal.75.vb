@@ -250,6 +250,13 @@ Partial Public Class frmImsFinal
         ShowAnalysisSaveInputs(AnalysisSaveInputs)
     End Sub
 
+    ''' <summary>
+    ''' A click beside the choices ends the entry in progress, as a click beside the design inputs.
+    ''' </summary>
+    Private Sub gbASEnterAnalysis_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles gbASEnterAnalysis.Click
+        tbProjectName2.Focus()
+    End Sub
+
     Private Sub ShowAnalysisSaveInputs(ByVal inputs As clsImsdPoint)
         Dim changed As Boolean = bChangeInAnalysis
         SetAnalysisInputs(inputs)
