@@ -486,9 +486,9 @@ Partial Public Class frmImsFinal
             tbAverageFluxRate2.Max = (CDbl(Val(max2.ValueInUnits(lblAvgFluxUnit.Text)).ToString("#0.0")))
         End If
 
-        ' Pass 1 flux is taken from the design in the display unit. Pass 2 is recalculated only
-        ' when there are two passes.
-        tbAverageFluxRate1.Value = m_Design.Passes(0).AverageFlux.ValueInUnits(lblAvgFluxUnit.Text)
+        ' Pass 1 flux is taken from the design, once it holds a pass, in the display unit. Pass 2 is
+        ' recalculated only when there are two passes.
+        If m_Design.Passes.Count > 0 Then tbAverageFluxRate1.Value = m_Design.Passes(0).AverageFlux.ValueInUnits(lblAvgFluxUnit.Text)
 
         If gPassCount.PassCount = 2 Then
             reCalFlux(2, False)

@@ -397,6 +397,7 @@ Partial Public Class frmImsFinal
         m_Inputs.Co2 = result.CO2_2
         m_Inputs.Alkalinity = result.Alkalinity
         m_Inputs.Acidity = result.Acidity
+        tbCo2.Value = m_Inputs.Co2
         ClsBaseAnionsBindingSource.ResetBindings(False)
         AlkalinityOrAcidity(m_Inputs)
     End Sub
@@ -461,13 +462,14 @@ Partial Public Class frmImsFinal
     Private Sub SetAnalysisInputs(ByVal inputs As clsImsdPoint)
         m_Inputs = New clsSegment(ImsdData)
         m_Inputs.CopyData(inputs)
+        ' pH and temperature show first: the ion boxes rebalance as they bind, reading both boxes.
+        tbAnaPH.Value = m_Inputs.PH
+        tbTemp.Value = If(lblTempUnits.Text.Contains("C"), m_Inputs.Temperature.Celsius, m_Inputs.Temperature.Farenheit)
         ValCations = New clsBaseCations(m_Inputs)
         ValAnions = New clsBaseAnions(m_Inputs)
         ClsSegmentBindingSource.DataSource = m_Inputs
         ClsBaseCationsBindingSource.DataSource = ValCations
         ClsBaseAnionsBindingSource.DataSource = ValAnions
-        tbAnaPH.Value = m_Inputs.PH
-        tbTemp.Value = If(lblTempUnits.Text.Contains("C"), m_Inputs.Temperature.Celsius, m_Inputs.Temperature.Farenheit)
     End Sub
 
     ''' <summary>

@@ -101,12 +101,17 @@ Partial Public Class frmImsFinal
     End Sub
 
     ''' <summary>
-    ''' A pH outside the box's limits was refused by the box itself, with its message; the flag
-    ''' stays, so the corrected entry recalculates.
+    ''' A pH outside the box's limits was refused by the box itself, with its message, and the
+    ''' previous pH restored; the analysis takes that one back, as ion boxes redrawn behind the
+    ''' message may have rebalanced it with the refused pH.
     ''' </summary>
     Private Sub tbAnaPH_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles tbAnaPH.Validating
-        If e.Cancel Or Not pHChanged Then Exit Sub
-        RecalculateAnalysis(tbAnaPH)
+        If Not pHChanged Then Exit Sub
+        If e.Cancel Then
+            Autobalance()
+        Else
+            RecalculateAnalysis(tbAnaPH)
+        End If
         pHChanged = False
     End Sub
 
@@ -279,7 +284,8 @@ Partial Public Class frmImsFinal
         MultipleDataEnableDisable()
         ' Another analysis is opened only while a single one is shown.
         rbOpenAnalysis.Enabled = Not rbMultipleAnalysis.Checked
-        If rbMultipleAnalysis.Checked Then AddAnalysis() Else AlkalinityOrAcidity(m_Inputs)
+        If rbMultipleAnalysis.Checked Then AddAnalysis()
+        AlkalinityOrAcidity(m_Inputs)
         CalculationResultVisibleFalse()
     End Sub
 
@@ -304,8 +310,10 @@ Partial Public Class frmImsFinal
                 Continue For
             End Try
             Dim flow As Single = anax.Analysis.Inputs.Flow.ValueInUnits(unit)
-            ' The file column holds the full path: AddAnalysis reads the file from it.
-            DataGridView1.Rows.Add(flow > 0, fname, flow.ToString("#0.00"), unit, "")
+            ' The file column holds the full path: AddAnalysis reads the file from it. The tick
+            ' comes last, once the row is complete.
+            Dim row As Integer = DataGridView1.Rows.Add(False, fname, flow.ToString("#0.00"), unit, "")
+            DataGridView1.Rows(row).Cells(0).Value = flow > 0
         Next
         MultipleAnalysisFlows()
         AddAnalysis()
@@ -329,10 +337,11 @@ Partial Public Class frmImsFinal
     End Sub
 
     ''' <summary>
-    ''' A tick or a unit counts at once; a flow once its cell is left.
+    ''' A tick or a unit counts at once, a flow once its cell is left. Mono raises no dirty state
+    ''' for a tick, only its content click.
     ''' </summary>
-    Private Sub DataGridView1_CurrentCellDirtyStateChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DataGridView1.CurrentCellDirtyStateChanged
-        If DataGridView1.IsCurrentCellDirty And DataGridView1.CurrentCell.ColumnIndex <> 2 Then DataGridView1.CommitEdit(DataGridViewDataErrorContexts.Commit)
+    Private Sub DataGridView1_CurrentCellDirtyStateChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DataGridView1.CurrentCellDirtyStateChanged, DataGridView1.CellContentClick
+        If DataGridView1.CurrentCell.ColumnIndex <> 2 Then DataGridView1.EndEdit()
     End Sub
 
     Private Sub DataGridView1_CellValueChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellValueChanged

@@ -1,0 +1,126 @@
+Imports System.Reflection
+Imports Xunit
+Imports GalsaVik
+Imports TorroNex
+
+Namespace GalsaVikTests
+
+    ''' <summary>
+    ''' The feed water analysis tab of the main window as the start makes it.
+    ''' </summary>
+    Public Class AnalysisTabTests
+        Implements IDisposable
+
+        Private ReadOnly f As frmImsFinal = MainWindow.Open()
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+            MainWindow.Close()
+        End Sub
+
+        ''' <summary>
+        ''' As a user types: the box gets the focus, the text and a key, then the focus moves on, so
+        ''' the box validates.
+        ''' </summary>
+        Private Sub Type(ByVal box As imsTextBox, ByVal text As String)
+            box.Focus()
+            Application.DoEvents()
+            box.Text = text
+            GetType(Control).GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(box, {New KeyPressEventArgs(text.Last)})
+            f.tbProjectName2.Focus()
+        End Sub
+
+        Private Sub Click(ByVal name As String)
+            GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.Controls.Find(name, True).Single, {EventArgs.Empty})
+        End Sub
+
+        Private Sub TypeAnalysis()
+            Type(f.tbCaPpm, "80")
+            Type(f.tbNaPpm, "250")
+            Type(f.tbSO4Ppm, "120")
+            Type(f.tbClPpm, "300")
+            Type(f.tbHCO3Ppm, "200")
+            Type(f.tbAnaPH, "7.6")
+            Type(f.tbTemp, "18")
+        End Sub
+
+        <Fact>
+        Public Sub ATypedAnalysisBalancesAndShowsTdsAndSaturations()
+            TypeAnalysis()
+            Assert.Equal(7.6, f.m_Inputs.PH, 3)
+            Assert.Equal(18, f.m_Inputs.Temperature.Celsius, 3)
+            Assert.False(f.lblAutobalanceErrmsg.Visible)
+            Assert.InRange(f.tbCalculatedTDS.Value, 950, 960)
+            Assert.True(f.tbCaSO4Sat.Value > 0)
+            ' The carbonate of 200 mg/l HCO3 at pH 7.6.
+            Assert.InRange(f.tbCO3Ppm.Value, 0.3, 1)
+            Assert.InRange(f.tbCo2.Value, 5, 15)
+        End Sub
+
+        <Fact>
+        Public Sub ASavedAnalysisOpensWithTheSameValues()
+            TypeAnalysis()
+            f.AnaxFileName = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString() & ".anx")
+            Click("rbAnalysisSave_anx")
+            f.MakeAnalysisDataBlank()
+            f.OpenAnaxFile(f.AnaxFileName)
+            Assert.Equal({7.6, 18, 80, 250, 120, 300, 200}, {f.tbAnaPH.Value, f.tbTemp.Value, f.tbCaPpm.Value, f.tbNaPpm.Value, f.tbSO4Ppm.Value, f.tbClPpm.Value, f.tbHCO3Ppm.Value}.Select(Function(v) Math.Round(v, 2)))
+        End Sub
+
+        <Fact>
+        Public Sub ResetLeavesTheBlankAnalysis()
+            TypeAnalysis()
+            Click("rbResetAnalysis")
+            Assert.Equal({7, 25, 0, 0, 0.1}, {f.tbAnaPH.Value, f.tbTemp.Value, f.tbCaPpm.Value, f.tbClPpm.Value, f.tbHCO3Ppm.Value}.Select(Function(v) Math.Round(v, 2)))
+        End Sub
+
+        <Fact>
+        Public Sub ACustomIonPickedInOneCationPickerLeavesTheOthersAndTakesItsValue()
+            Click("rbCustomIon")
+            f.cmbCation1.SelectedItem = "Cu"
+            Assert.DoesNotContain("Cu", f.cmbCation2.Items.Cast(Of String))
+            Assert.DoesNotContain("Cu", f.cmbCation3.Items.Cast(Of String))
+            Type(f.tbCIon1Ppm, "2.5")
+            Assert.Equal(2.5, f.m_Inputs.Ion(ION_CONST_Cu), 3)
+        End Sub
+
+        <Fact>
+        Public Sub TwoAnalysesInTheMultipleAnalysisGridBlendByFlow()
+            Dim files As New List(Of String)
+            For Each na As Single In {100, 500}
+                Dim anax As New ImsdObjects.clsAnalysisFile(ImsdData)
+                With anax.Analysis.Inputs
+                    .PH = 7 : .Temperature.Celsius = 25
+                    .Ion(ION_CONST_Na) = na : .Ion(ION_CONST_Cl) = na * 35.45 / 23 : .Ion(ION_CONST_HCO3) = 50
+                End With
+                files.Add(IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString() & ".anx"))
+                anax.SaveFile(files.Last)
+            Next
+            Click("rbMultipleAnalysis")
+            f.DataGridView1.Rows.Add(False, files(0), "30", "m3/h", "")
+            f.DataGridView1.Rows.Add(False, files(1), "10", "m3/h", "")
+            f.DataGridView1.Rows(0).Cells(0).Value = True
+            f.DataGridView1.Rows(1).Cells(0).Value = True
+            Assert.Equal({"75.00", "25.00"}, From r As DataGridViewRow In f.DataGridView1.Rows Select CStr(r.Cells(4).Value))
+            Assert.Equal((100 * 30 + 500 * 10) / 40, f.m_Inputs.Ion(ION_CONST_Na), 1)
+        End Sub
+
+        <Fact>
+        Public Sub APHBeyondItsLimitIsRefusedWithTheProgramsMessage()
+            Dim title As String = Nothing
+            Using t As New Timer With {.Interval = 100}
+                AddHandler t.Tick, Sub()
+                                       For Each w As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                                           If w IsNot f AndAlso w.Modal Then title = w.Text : w.Close()
+                                       Next
+                                   End Sub
+                t.Start()
+                Type(f.tbAnaPH, "14")
+            End Using
+            Assert.Equal("MelriTix", title)
+            Assert.Equal(7.0, f.tbAnaPH.Value)
+            Assert.Equal(7.0F, f.m_Inputs.PH)
+        End Sub
+
+    End Class
+
+End Namespace
