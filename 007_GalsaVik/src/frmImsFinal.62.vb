@@ -176,12 +176,16 @@ Partial Public Class frmImsFinal
     End Sub
 
     ''' <summary>
-    ''' A hybrid first stage (pass 1) may hold different element types; leaving hybrid keeps the
-    ''' first of them.
+    ''' A hybrid first stage (pass 1) lists the element of each position of its vessels, of up to
+    ''' three types; it starts as the one element repeated. Leaving hybrid keeps the first of them.
     ''' </summary>
     Public Sub HybridEnableDisable()
         tbEleTypeStg1Pass1.IsHybrid = rbHybrid.Checked
-        If Not rbHybrid.Checked AndAlso tbEleTypeStg1Pass1.ElementsList.Count > 1 Then
+        If rbHybrid.Checked AndAlso tbEleTypeStg1Pass1.ElementsList.Count = 1 Then
+            For i As Integer = 2 To CInt(tbElementpVesselsPass1Stg1.Value)
+                tbEleTypeStg1Pass1.ElementsList.Add(tbEleTypeStg1Pass1.ElementsList(0))
+            Next
+        ElseIf Not rbHybrid.Checked AndAlso tbEleTypeStg1Pass1.ElementsList.Count > 1 Then
             Dim first As clsElements = tbEleTypeStg1Pass1.ElementsList(0)
             tbEleTypeStg1Pass1.ElementsList.Clear()
             tbEleTypeStg1Pass1.ElementsList.Add(first)
@@ -398,6 +402,7 @@ Partial Public Class frmImsFinal
         m_Inputs.Alkalinity = result.Alkalinity
         m_Inputs.Acidity = result.Acidity
         tbCo2.Value = m_Inputs.Co2
+        ClsBaseCationsBindingSource.ResetBindings(False)
         ClsBaseAnionsBindingSource.ResetBindings(False)
         AlkalinityOrAcidity(m_Inputs)
     End Sub
@@ -462,11 +467,10 @@ Partial Public Class frmImsFinal
     Private Sub SetAnalysisInputs(ByVal inputs As clsImsdPoint)
         m_Inputs = New clsSegment(ImsdData)
         m_Inputs.CopyData(inputs)
-        ' pH and temperature show first: the ion boxes rebalance as they bind, reading both boxes.
-        tbAnaPH.Value = m_Inputs.PH
-        tbTemp.Value = If(lblTempUnits.Text.Contains("C"), m_Inputs.Temperature.Celsius, m_Inputs.Temperature.Farenheit)
         ValCations = New clsBaseCations(m_Inputs)
         ValAnions = New clsBaseAnions(m_Inputs)
+        tbAnaPH.Value = m_Inputs.PH
+        tbTemp.Value = If(lblTempUnits.Text.Contains("C"), m_Inputs.Temperature.Celsius, m_Inputs.Temperature.Farenheit)
         ClsSegmentBindingSource.DataSource = m_Inputs
         ClsBaseCationsBindingSource.DataSource = ValCations
         ClsBaseAnionsBindingSource.DataSource = ValAnions
@@ -813,13 +817,23 @@ Partial Public Class frmImsFinal
     End Sub
 
     ''' <summary>
-    ''' The checks a calculation run needs: with bCheckAnalysis the analysis guards, then the design
-    ''' data of each pass.
+    ''' The checks a calculation run needs: with bCheckAnalysis the analysis guards, then the
+    ''' recovery and design data of each pass.
     ''' </summary>
     Public Function CheckRunDataValidity(ByVal bCheckAnalysis As Boolean) As Boolean
         If bCheckAnalysis AndAlso Not (AddAnalysis() AndAlso MultipleAnalysisNotSelectedFile()) Then Return False
-        If Not CheckDesignDatapass1() Then Return False
-        Return gPassCount.PassCount = 1 OrElse CheckDesignDatapass2()
+        If Not (RecoveryInRange(tbPermeateRecoveryPass1) AndAlso CheckDesignDatapass1()) Then Return False
+        Return gPassCount.PassCount = 1 OrElse (RecoveryInRange(tbPermeateRecoveryPass2) AndAlso CheckDesignDatapass2())
+    End Function
+
+    ''' <summary>
+    ''' A recovery above zero and within the box's limits; otherwise the box's own message.
+    ''' </summary>
+    Private Function RecoveryInRange(ByVal tbRecovery As TorroNex.imsTextBox) As Boolean
+        If tbRecovery.Value > tbRecovery.Min And tbRecovery.Value <= tbRecovery.Max Then Return True
+        ShowErrorMessage(If(tbRecovery.Value > tbRecovery.Max, tbRecovery.ErrorMessageMaximumValue & tbRecovery.Max, tbRecovery.ErrorMessageMinimumValue & tbRecovery.Min), MsgBoxStyle.Critical, "MelriTix")
+        tbRecovery.Focus()
+        Return False
     End Function
 
     ''' <summary>

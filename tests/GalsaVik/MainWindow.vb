@@ -16,15 +16,18 @@ Namespace GalsaVikTests
         End Function
 
         ''' <summary>
-        ''' Disposes every open window, the main window without its question to save.
+        ''' Disposes every open window, the main window without its question to save, and gives the
+        ''' next test a settings folder of its own, as on a first run.
         ''' </summary>
         Public Sub Close()
+            If gMainForm IsNot Nothing Then gMainForm.saved = False
             For Each w As Form In Application.OpenForms.Cast(Of Form)().ToList()
                 w.Dispose()
             Next
             If gFloatDiagram IsNot Nothing Then gFloatDiagram.Dispose()
             gMainForm = Nothing
             Application.DoEvents()
+            Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString()))
         End Sub
 
     End Module
