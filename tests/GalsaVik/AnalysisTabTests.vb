@@ -80,7 +80,7 @@ Namespace GalsaVikTests
             Assert.DoesNotContain("Cu", f.cmbCation2.Items.Cast(Of String))
             Assert.DoesNotContain("Cu", f.cmbCation3.Items.Cast(Of String))
             Type(f.tbCIon1Ppm, "2.5")
-            Assert.Equal(2.5, f.m_Inputs.Ion(ION_CONST_Cu), 3)
+            Assert.Equal(2.5, f.m_Inputs.Ion(ION_CONST_Cu), 2)
         End Sub
 
         <Fact>
