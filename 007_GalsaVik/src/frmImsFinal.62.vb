@@ -401,6 +401,7 @@ Partial Public Class frmImsFinal
         m_Inputs.Co2 = result.CO2_2
         m_Inputs.Alkalinity = result.Alkalinity
         m_Inputs.Acidity = result.Acidity
+        tbCo2.Value = m_Inputs.Co2
         ClsBaseCationsBindingSource.ResetBindings(False)
         ClsBaseAnionsBindingSource.ResetBindings(False)
         AlkalinityOrAcidity(m_Inputs)
