@@ -9,14 +9,6 @@ Namespace GalsaVikTests
     Public Module Dialogs
 
         ''' <summary>
-        ''' A click on a control of the window, as the mouse gives it.
-        ''' </summary>
-        Public Sub Click(ByVal w As Form, ByVal Name As String)
-            GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(w.Controls.Find(Name, True)(0), {EventArgs.Empty})
-            Application.DoEvents()
-        End Sub
-
-        ''' <summary>
         ''' Runs Answer on the next window captioned Title that shows (of the class Kind, if given).
         ''' </summary>
         Public Sub WhenShown(ByVal Title As String, ByVal Answer As Action(Of Form), Optional ByVal Kind As String = "")

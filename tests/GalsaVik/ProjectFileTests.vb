@@ -27,6 +27,7 @@ Namespace GalsaVikTests
             ChooseFile("Save As", file)
             Click(f, "rbmiSaveAs")
             Click(f, "rbmiNew")
+            Application.DoEvents()
             Dim g As frmImsFinal = gMainForm
             Assert.True(f.IsDisposed)
             ChooseFile("Open", file)
@@ -61,6 +62,7 @@ Namespace GalsaVikTests
             Dim said As New List(Of String)
             AnswerMessage("MelriTix", "No", said)
             Click(f, "rbmiNew")
+            Application.DoEvents()
             Assert.Equal({"Do you want to save the changes to the design?"}, said)
             Assert.True(f.IsDisposed)
             Assert.True(gMainForm.Visible)
