@@ -1493,8 +1493,12 @@ Public Class frmAnalysisPrintReport
             Stream = SaveReportFile.OpenFile()
             Stream.Close()
             ReportViewer1.ExportDialog(e.Extension, e.DeviceInfo, SaveReportFile.FileName)
-            ' Opens the exported file with the application Windows associates with its extension.
-            System.Diagnostics.Process.Start(SaveReportFile.FileName)
+            ' Opens the exported file with the application associated with its extension; where
+            ' there is none (Mono then throws) the written file stands.
+            Try
+                System.Diagnostics.Process.Start(SaveReportFile.FileName)
+            Catch ex As System.ComponentModel.Win32Exception
+            End Try
         End If
     End Sub
 

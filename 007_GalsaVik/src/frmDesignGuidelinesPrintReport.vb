@@ -203,8 +203,12 @@ Public Class frmDesignGuidelinesPrintReport
             stream.Close()
 
             ReportViewer1.ExportDialog(e.Extension, e.DeviceInfo, saveFileDlg.FileName)
-            ' Opens the exported file with the program Windows associates with its extension.
-            System.Diagnostics.Process.Start(saveFileDlg.FileName)
+            ' Opens the exported file with the program associated with its extension; where there
+            ' is none (Mono then throws) the written file stands.
+            Try
+                System.Diagnostics.Process.Start(saveFileDlg.FileName)
+            Catch ex As System.ComponentModel.Win32Exception
+            End Try
         End If
         Return
     End Sub

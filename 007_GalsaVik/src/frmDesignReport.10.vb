@@ -363,11 +363,11 @@ Partial Public Class frmDesignReport
         ' PermeateQuality 0, 1 and 2 build a localized "Permeate (...)" heading and 4 leaves it
         ' empty. Any other value adds no value to the parameter before it is set.
         If PermeateQuality = 0 Then
-            sdp.Values.Add(gLanguage.GetValue(LangSelected, "Permeate") & " (" & gLanguage.GetValue(LangSelected, "Passwise cumulative") & ")")
+            sdp.Values.Add(gLanguage.GetValue(LangSelected, "Permeate") & " (" & gLanguage.GetValue(LangSelected, "Individual element") & ")")
         ElseIf PermeateQuality = 1 Then
             sdp.Values.Add(gLanguage.GetValue(LangSelected, "Permeate") & " (" & gLanguage.GetValue(LangSelected, "Stagewise cumulative") & ")")
         ElseIf PermeateQuality = 2 Then
-            sdp.Values.Add(gLanguage.GetValue(LangSelected, "Permeate") & " (" & gLanguage.GetValue(LangSelected, "Individual element") & ")")
+            sdp.Values.Add(gLanguage.GetValue(LangSelected, "Permeate") & " (" & gLanguage.GetValue(LangSelected, "Passwise cumulative") & ")")
         ElseIf PermeateQuality = 4 Then
             sdp.Values.Add("")
         End If

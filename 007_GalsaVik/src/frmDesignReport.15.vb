@@ -103,7 +103,12 @@ Partial Public Class frmDesignReport
         If SaveReportFile.ShowDialog() = Windows.Forms.DialogResult.OK Then
             SaveReportFile.OpenFile().Close()
             ReportViewer1.ExportDialog(E1.Extension, E1.DeviceInfo, SaveReportFile.FileName)
-            System.Diagnostics.Process.Start(SaveReportFile.FileName)
+            ' Opened with the program associated with its extension; where there is none (Mono
+            ' then throws) the written file stands.
+            Try
+                System.Diagnostics.Process.Start(SaveReportFile.FileName)
+            Catch ex As System.ComponentModel.Win32Exception
+            End Try
         End If
     End Sub
 
@@ -330,9 +335,9 @@ Partial Public Class frmDesignReport
                     m += 1
                     Dim Perm As clsImsdPoint = Element.Permeate
                     Select Case PermeateQuality
-                        Case 0 : Perm = Element.PermeatePass
+                        Case 0 : Perm = Element.PermeateElement
                         Case 1 : Perm = Element.PermeateStage
-                        Case 2 : Perm = Element.PermeateElement
+                        Case 2 : Perm = Element.PermeatePass
                     End Select
                     Dim Row As DataRow = dtSecondPageData.Rows.Add((p + 1) & "-" & (s + 1) & "-" & m, Element.ElementName,
                         Element.Feed.Flow.ValueInUnits(FlowUnit).ToString("#0.00"), Element.Permeate.Flow.ValueInUnits(FlowUnit).ToString("#0.00"),

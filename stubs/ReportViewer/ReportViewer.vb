@@ -230,6 +230,14 @@ Namespace Microsoft.Reporting.WinForms
                 BackColor = Color.White
                 Font = New Font(FontFamily.GenericMonospace, 9)
             End Sub
+
+            ''' <summary>
+            ''' The page shows unselected when it takes the focus.
+            ''' </summary>
+            Protected Overrides Sub OnGotFocus(ByVal e As EventArgs)
+                MyBase.OnGotFocus(e)
+                SelectionLength = 0
+            End Sub
         End Class
     End Class
 

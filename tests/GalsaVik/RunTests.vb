@@ -11,13 +11,13 @@ Namespace GalsaVikTests
     Public Class RunTests
 
         ' mg/l of the analysis: Ca, Mg, Na, HCO3, SO4, Cl, SiO2.
-        Private Shared ReadOnly Analysis As String(,) = {{"tbCaPpm", "60"}, {"tbMgPpm", "20"}, {"tbNaPpm", "300"}, {"tbHCO3Ppm", "200"}, {"tbSO4Ppm", "150"}, {"tbClPpm", "450"}, {"tbSiO2Ppm", "15"}}
+        Friend Shared ReadOnly Analysis As String(,) = {{"tbCaPpm", "60"}, {"tbMgPpm", "20"}, {"tbNaPpm", "300"}, {"tbHCO3Ppm", "200"}, {"tbSO4Ppm", "150"}, {"tbClPpm", "450"}, {"tbSiO2Ppm", "15"}}
 
         ''' <summary>
         ''' The window with the analysis and a one-pass design of two stages (4:2 vessels of six
         ''' elements, 75 % recovery, 22.7 m3/h permeate), on the design screen.
         ''' </summary>
-        Private Shared Function OpenWithDesign() As frmImsFinal
+        Friend Shared Function OpenWithDesign() As frmImsFinal
             Dim f As frmImsFinal = MainWindow.Open()
             CType(GetType(frmImsFinal).GetField("_NotSoftendToolStripMenuItem", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), ToolStripItem).PerformClick()
             For i As Integer = 0 To Analysis.GetUpperBound(0)
@@ -37,14 +37,14 @@ Namespace GalsaVikTests
             Return f
         End Function
 
-        Private Shared Function Box(ByVal f As Form, ByVal Name As String) As Control
+        Friend Shared Function Box(ByVal f As Form, ByVal Name As String) As Control
             Return f.Controls.Find(Name, True)(0)
         End Function
 
         ''' <summary>
         ''' Types text into a box and leaves it: the key press, then the box's validation.
         ''' </summary>
-        Private Shared Sub Type(ByVal c As Control, ByVal Text As String)
+        Friend Shared Sub Type(ByVal c As Control, ByVal Text As String)
             c.Text = Text
             Raise(c, "OnKeyPress", New KeyPressEventArgs("0"c))
             Raise(c, "OnValidating", New ComponentModel.CancelEventArgs)
@@ -54,7 +54,7 @@ Namespace GalsaVikTests
         ''' <summary>
         ''' A mouse click on a check box button (it has no PerformClick).
         ''' </summary>
-        Private Shared Sub Click(ByVal c As Control)
+        Friend Shared Sub Click(ByVal c As Control)
             Raise(c, "OnClick", EventArgs.Empty)
         End Sub
 
@@ -66,7 +66,7 @@ Namespace GalsaVikTests
         ''' Runs (back on the inputs first if results show); returns the texts of the message boxes
         ''' it raised.
         ''' </summary>
-        Private Shared Function Run(ByVal f As frmImsFinal) As List(Of String)
+        Friend Shared Function Run(ByVal f As frmImsFinal) As List(Of String)
             Dim messages As New List(Of String)
             Dim rbRun As Button = CType(Box(f, "rbRun"), Button)
             Using t As New Timer With {.Interval = 100}
@@ -81,7 +81,7 @@ Namespace GalsaVikTests
         ''' <summary>
         ''' Closes the open message boxes and returns their texts.
         ''' </summary>
-        Private Shared Function CloseMessageBoxes() As List(Of String)
+        Friend Shared Function CloseMessageBoxes() As List(Of String)
             Dim texts As New List(Of String)
             For Each w As Form In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType().Name = "MessageBoxForm").ToList()
                 texts.Add(CStr(w.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(w)))

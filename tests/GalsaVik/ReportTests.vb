@@ -1,0 +1,138 @@
+Imports Xunit
+Imports GalsaVik
+Imports Microsoft.Reporting.WinForms
+
+Namespace GalsaVikTests
+
+    ''' <summary>
+    ''' Reports opened from their buttons on the main window, read as their viewer shows them.
+    ''' </summary>
+    Public Class ReportTests
+
+        ''' <summary>
+        ''' Clicks a report button; Act runs on each window that shows over the main window and the
+        ''' floating diagram (the report, then its dialogs), until it returns True. Returns the
+        ''' report's viewer, filled by the report's Load.
+        ''' </summary>
+        Private Shared Function Report(ByVal f As frmImsFinal, ByVal Button As String, ByVal Act As Func(Of Form, Boolean)) As ReportViewer
+            Dim viewer As ReportViewer = Nothing
+            Dim done As Boolean = False
+            Using t As New Timer With {.Interval = 300}
+                AddHandler t.Tick, Sub()
+                                       Dim w As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(x) x IsNot f AndAlso x.Visible AndAlso Not TypeOf x Is frmFloatingDiagram)
+                                       If w Is Nothing Or done Then Exit Sub
+                                       viewer = If(viewer, Controls(w).OfType(Of ReportViewer)().FirstOrDefault())
+                                       done = Act(w)
+                                       If done Then w.Close()
+                                   End Sub
+                t.Start()
+                RunTests.Click(RunTests.Box(f, Button))
+            End Using
+            Return viewer
+        End Function
+
+        Private Shared Function Report(ByVal f As frmImsFinal, ByVal Button As String) As ReportViewer
+            Return Report(f, Button, Function(w) True)
+        End Function
+
+        Private Shared Function Controls(ByVal c As Control) As IEnumerable(Of Control)
+            Return c.Controls.Cast(Of Control)().SelectMany(Function(x) {x}.Concat(Controls(x)))
+        End Function
+
+        Private Shared Function Table(ByVal viewer As ReportViewer, ByVal Name As String) As DataTable
+            Return CType(viewer.LocalReport.DataSources.First(Function(d) d.Name = Name).Value, DataTable)
+        End Function
+
+        Private Shared Function Row(ByVal dt As DataTable, ByVal Column As String, ByVal Value As String) As DataRow
+            Return dt.Rows.Cast(Of DataRow)().Single(Function(r) CStr(r(Column)) = Value)
+        End Function
+
+        ' Stage flows of the result grid, feed, permeate and concentrate of the result panel.
+        <Fact>
+        Public Sub TheDesignReportHoldsTheFiguresOfTheResultPanel()
+            Try
+                Dim f As frmImsFinal = RunTests.OpenWithDesign()
+                Assert.Empty(RunTests.Run(f))
+                Dim viewer As ReportViewer = Report(f, "rbDesignPrint")
+                Dim stages As DataTable = Table(viewer, "FirstPageStageData")
+                For Each r As DataGridViewRow In f.dgvCalculationResult.Rows
+                    Dim stage As DataRow = Row(stages, "StageNo", CStr(r.Cells("dgvArray").Value))
+                    Assert.Equal(CSng(r.Cells("dgvFeedFlow").Value), CSng(stage("FlowFeedActual")), 2)
+                    Assert.Equal(CSng(r.Cells("dgvConcFlow").Value), CSng(stage("FlowConcActual")), 2)
+                Next
+                Dim ions As DataTable = Table(viewer, "IonData")
+                Assert.Equal(f.m_Inputs.Tds, CDbl(ions.Rows(0)("FeedWaterTDS")), 1)
+                Assert.Equal(f.tbCalcTotPermeateTDS.Value, CDbl(ions.Rows(0)("PermeateWaterTDS")), 1)
+                Assert.Equal(f.tbCalcTotConcTDS.Value, CDbl(ions.Rows(0)("ConcentrateWaterTDS2")), 1)
+                Assert.Equal(f.tbCalcCa.Value, CDbl(Row(ions, "IonName", "Ca")("PermeateWaterValue")), 3)
+            Finally
+                MainWindow.Close()
+            End Try
+        End Sub
+
+        <Fact>
+        Public Sub TheAnalysisReportHoldsTheEnteredIons()
+            Try
+                Dim f As frmImsFinal = RunTests.OpenWithDesign()
+                Dim viewer As ReportViewer = Report(f, "rbAnaPrint")
+                Dim ions As DataTable = Table(viewer, "Header2").Copy()
+                ions.Merge(Table(viewer, "Header3"))
+                For i As Integer = 0 To RunTests.Analysis.GetUpperBound(0)
+                    ' tbCaPpm is the box of Ca.
+                    Dim Name As String = RunTests.Analysis(i, 0).Substring(2, RunTests.Analysis(i, 0).Length - 5)
+                    Assert.Equal(CDbl(RunTests.Analysis(i, 1)), CDbl(Row(ions, "IonName", Name)("ppmValue")), 2)
+                Next
+            Finally
+                MainWindow.Close()
+            End Try
+        End Sub
+
+        ' Export, PDF, then a file name in the save dialog: the report is written there.
+        <Fact>
+        Public Sub ExportWritesTheReportToTheChosenFile()
+            Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString() & ".pdf")
+            Try
+                Dim f As frmImsFinal = RunTests.OpenWithDesign()
+                RunTests.Run(f)
+                Dim exported As Boolean = False
+                Report(f, "rbDesignPrint", Function(w)
+                                               If w.Text = "Save As" Then
+                                                   Controls(w).OfType(Of ComboBox)().First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = file
+                                                   Controls(w).OfType(Of Button)().First(Function(b) b.Text = "Save").PerformClick()
+                                                   exported = True
+                                               ElseIf Not exported Then
+                                                   Dim export As ToolStripDropDownButton = Controls(w).OfType(Of ToolStrip)().First().Items.OfType(Of ToolStripDropDownButton)().First()
+                                                   w.BeginInvoke(New Action(Sub() export.DropDownItems("PDF").PerformClick()))
+                                               End If
+                                               Return exported And IO.File.Exists(file)
+                                           End Function)
+                Assert.Contains("FirstPageStageData", IO.File.ReadAllText(file))
+            Finally
+                MainWindow.Close()
+                IO.File.Delete(file)
+            End Try
+        End Sub
+
+        ' The print setup's individual element (0): the element rows of the design report carry
+        ' each element's own permeate, under that heading.
+        <Fact>
+        Public Sub IndividualElementPermeateIsPrintedPerElement()
+            Try
+                Dim f As frmImsFinal = RunTests.OpenWithDesign()
+                RunTests.Run(f)
+                f.lstIonsPrinting = "Na,"
+                f.permeateQuality = 0
+                Dim viewer As ReportViewer = Report(f, "rbDesignPrint")
+                Dim last As ImsdObjects.clsMembrane = m_Design.Passes(0).StagesList(0).TubesList(0).MembraneList(5)
+                Dim element As DataRow = Row(Table(viewer, "SecondPageMembraneData"), "ElementNo", "1-1-6")
+                Assert.Equal(last.PermeateElement.Tds.ToString("#0.00"), element("PermeateTDS"))
+                Assert.NotEqual(last.PermeatePass.Tds.ToString("#0.00"), element("PermeateTDS"))
+                Assert.Contains("permeateQuality: Permeate (Individual element)", Controls(viewer).Single(Function(c) c.GetType().Name = "RenderingPanel").Text)
+            Finally
+                MainWindow.Close()
+            End Try
+        End Sub
+
+    End Class
+
+End Namespace
