@@ -44,7 +44,7 @@ Namespace GalsaVikTests
         End Function
 
         Private Shared Function Row(ByVal dt As DataTable, ByVal Column As String, ByVal Value As String) As DataRow
-            Return dt.Rows.Cast(Of DataRow)().Single(Function(r) CStr(r(Column)) = Value)
+            Return dt.Rows.Cast(Of DataRow)().Single(Function(r) r(Column).ToString() = Value)
         End Function
 
         ' Stage flows of the result grid, feed, permeate and concentrate of the result panel.
@@ -102,7 +102,7 @@ Namespace GalsaVikTests
                                                    exported = True
                                                ElseIf Not exported Then
                                                    Dim export As ToolStripDropDownButton = Controls(w).OfType(Of ToolStrip)().First().Items.OfType(Of ToolStripDropDownButton)().First()
-                                                   w.BeginInvoke(New Action(Sub() export.DropDownItems("PDF").PerformClick()))
+                                                   w.BeginInvoke(New Action(Sub() export.DropDownItems.Cast(Of ToolStripItem)().First(Function(i) i.Text = "PDF").PerformClick()))
                                                End If
                                                Return exported And IO.File.Exists(file)
                                            End Function)
