@@ -401,6 +401,7 @@ Partial Public Class frmImsFinal
         m_Inputs.Co2 = result.CO2_2
         m_Inputs.Alkalinity = result.Alkalinity
         m_Inputs.Acidity = result.Acidity
+        tbCo2.Value = m_Inputs.Co2
         ClsBaseCationsBindingSource.ResetBindings(False)
         ClsBaseAnionsBindingSource.ResetBindings(False)
         AlkalinityOrAcidity(m_Inputs)
@@ -466,6 +467,9 @@ Partial Public Class frmImsFinal
     Private Sub SetAnalysisInputs(ByVal inputs As clsImsdPoint)
         m_Inputs = New clsSegment(ImsdData)
         m_Inputs.CopyData(inputs)
+        ' Set first: the ion boxes' TextChanged autobalance reads pH and temperature back.
+        tbAnaPH.Value = m_Inputs.PH
+        tbTemp.Value = If(lblTempUnits.Text.Contains("C"), m_Inputs.Temperature.Celsius, m_Inputs.Temperature.Farenheit)
         ValCations = New clsBaseCations(m_Inputs)
         ValAnions = New clsBaseAnions(m_Inputs)
         tbAnaPH.Value = m_Inputs.PH
