@@ -479,6 +479,8 @@ CheckReadOnly:
 
     Private Sub imsTextBox_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Validating
         If Me.ReadOnly Then Exit Sub
+        ' A box that never had the focus is checked too when its window closes (under Mono).
+        If ErrForm Is Nothing Then ErrForm = Me.FindForm()
         If IsNumeric = True Then
             If AllowBlank = True Then
                 If Me.Text = "" Then Exit Sub
@@ -604,7 +606,23 @@ CheckReadOnly:
         End If
     End Sub
 
+    ''' <summary>
+    ''' Mono repaints a control whose window is enabled or disabled (as a modal dialog does to
+    ''' the others) through Refresh; that repaint leaves the text as it is, as on Windows.
+    ''' </summary>
+    Private bEnabledChanging As Boolean = False
+
+    Protected Overrides Sub OnEnabledChanged(ByVal e As System.EventArgs)
+        bEnabledChanging = True
+        MyBase.OnEnabledChanged(e)
+        bEnabledChanging = False
+    End Sub
+
     Public Overrides Sub Refresh()
+        If bEnabledChanging Then
+            MyBase.Refresh()
+            Exit Sub
+        End If
         Dim Formatter As String = "#0"
 
         ' With DecimalPlaces 2 the format is "#0.00", so 3.14159 is shown as "3.14". The leading

@@ -334,6 +334,7 @@ Partial Public Class frmImsFinal
             .refImsFinalForm = Me
             .LoadNew()
             .SetFlagsForFeatures()
+            .DrawPass1FlowDiagram()
             If gPassCount.PassCount = 2 Then .DrawPass2FlowDiagram()
             .RenumberingTotheNumberControl()
         End With
@@ -795,6 +796,7 @@ Partial Public Class frmImsFinal
             .AnalysisOptions.CopyData(m_AnlysisOption)
         End With
         designFile.AnalysisFileList.Add(anaxFile)
+        designFile.AnalysisCnt = designFile.AnalysisFileList.Count
         If ImsPlantData IsNot Nothing Then
             designFile.PlantDataFile = New clsPlantDataFile(ImsdData)
             designFile.PlantDataFile.PlantData = ImsPlantData
