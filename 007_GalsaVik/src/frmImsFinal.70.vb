@@ -84,6 +84,8 @@ Partial Public Class frmImsFinal
         m_Design = GetDesignObject()
         AnalysisScreenTabSelection()
         HeaderEnable()
+        ' The analysis print until a run offers streams to save.
+        AnalysisSaveVisibility(False)
 
         ' OpenDesxFile reads DesxFileName (.des or .desx) before it sets it.
         If bLoadDesx Then

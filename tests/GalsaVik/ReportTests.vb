@@ -74,6 +74,8 @@ Namespace GalsaVikTests
         Public Sub TheAnalysisReportHoldsTheEnteredIons()
             Try
                 Dim f As frmImsFinal = RunTests.OpenWithDesign()
+                RunTests.Click(RunTests.Box(f, "rbtAnalysis"))
+                Assert.True(RunTests.Box(f, "rbAnaPrint").Visible)
                 Dim viewer As ReportViewer = Report(f, "rbAnaPrint")
                 Dim ions As DataTable = Table(viewer, "Header2").Copy()
                 ions.Merge(Table(viewer, "Header3"))
