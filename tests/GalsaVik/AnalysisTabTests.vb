@@ -29,10 +29,6 @@ Namespace GalsaVikTests
             f.tbProjectName2.Focus()
         End Sub
 
-        Private Sub Click(ByVal name As String)
-            GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.Controls.Find(name, True).Single, {EventArgs.Empty})
-        End Sub
-
         Private Sub TypeAnalysis()
             Type(f.tbCaPpm, "80")
             Type(f.tbNaPpm, "250")
@@ -60,7 +56,7 @@ Namespace GalsaVikTests
         Public Sub ASavedAnalysisOpensWithTheSameValues()
             TypeAnalysis()
             f.AnaxFileName = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString() & ".anx")
-            Click("rbAnalysisSave_anx")
+            Click(f, "rbAnalysisSave_anx")
             f.MakeAnalysisDataBlank()
             f.OpenAnaxFile(f.AnaxFileName)
             Assert.Equal({7.6, 18, 80, 250, 120, 300, 200}, {f.tbAnaPH.Value, f.tbTemp.Value, f.tbCaPpm.Value, f.tbNaPpm.Value, f.tbSO4Ppm.Value, f.tbClPpm.Value, f.tbHCO3Ppm.Value}.Select(Function(v) Math.Round(v, 2)))
@@ -69,13 +65,13 @@ Namespace GalsaVikTests
         <Fact>
         Public Sub ResetLeavesTheBlankAnalysis()
             TypeAnalysis()
-            Click("rbResetAnalysis")
+            Click(f, "rbResetAnalysis")
             Assert.Equal({7, 25, 0, 0, 0.1}, {f.tbAnaPH.Value, f.tbTemp.Value, f.tbCaPpm.Value, f.tbClPpm.Value, f.tbHCO3Ppm.Value}.Select(Function(v) Math.Round(v, 2)))
         End Sub
 
         <Fact>
         Public Sub ACustomIonPickedInOneCationPickerLeavesTheOthersAndTakesItsValue()
-            Click("rbCustomIon")
+            Click(f, "rbCustomIon")
             f.cmbCation1.SelectedItem = "Cu"
             Assert.DoesNotContain("Cu", f.cmbCation2.Items.Cast(Of String))
             Assert.DoesNotContain("Cu", f.cmbCation3.Items.Cast(Of String))
@@ -95,7 +91,7 @@ Namespace GalsaVikTests
                 files.Add(IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString() & ".anx"))
                 anax.SaveFile(files.Last)
             Next
-            Click("rbMultipleAnalysis")
+            Click(f, "rbMultipleAnalysis")
             f.DataGridView1.Rows.Add(False, files(0), "30", "m3/h", "")
             f.DataGridView1.Rows.Add(False, files(1), "10", "m3/h", "")
             f.DataGridView1.Rows(0).Cells(0).Value = True

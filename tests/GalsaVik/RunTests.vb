@@ -58,10 +58,6 @@ Namespace GalsaVikTests
             Raise(c, "OnClick", EventArgs.Empty)
         End Sub
 
-        Private Shared Sub Raise(ByVal c As Control, ByVal Method As String, ByVal e As EventArgs)
-            c.GetType().GetMethod(Method, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {e})
-        End Sub
-
         ''' <summary>
         ''' Runs (back on the inputs first if results show); returns the texts of the message boxes
         ''' it raised.
