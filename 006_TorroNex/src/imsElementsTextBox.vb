@@ -97,6 +97,8 @@ Public Class imsElementsTextBox
         If frm Is Nothing OrElse (e.Button = MouseButtons.Right AndAlso ElementsList.Count = 0) Then Exit Sub
         frm.txtMembraneValue = Me
         frm.ShowDialog(FindForm())
+        ' The elements may have changed: the host takes them as it does a typed value.
+        OnValidating(New System.ComponentModel.CancelEventArgs)
     End Sub
 #End Region
 End Class

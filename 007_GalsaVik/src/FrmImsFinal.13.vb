@@ -95,6 +95,7 @@ Partial Public Class frmImsFinal
             lblStagesPass2.Visible = True
             nudStagesPass2.Visible = True
             btnRecalcArray2.Visible = True
+            btnRecalcArray2.Enabled = True
 
             pnlPass2Stage1.Visible = True
 

@@ -550,11 +550,12 @@ Partial Public Class frmElementSelection
 
     ''' <summary>
     ''' Commits a checkbox edit at once, so CellValueChanged fires on the click itself instead of
-    ''' waiting for the cell to lose focus.
+    ''' waiting for the cell to lose focus (which would commit it again). Mono marks no cell dirty:
+    ''' there the click on a tick box that takes it commits, once the box has toggled.
     ''' </summary>
-    Private Sub dgv_CurrentCellDirtyStateChanged(sender As Object, e As System.EventArgs) Handles dgv.CurrentCellDirtyStateChanged
-        If dgv.IsCurrentCellDirty Then
-            dgv.CommitEdit(DataGridViewDataErrorContexts.Commit)
+    Private Sub dgv_CurrentCellDirtyStateChanged(sender As Object, e As System.EventArgs) Handles dgv.CurrentCellDirtyStateChanged, dgv.CellContentClick
+        If dgv.IsCurrentCellDirty OrElse (dgv.CurrentCell.ColumnIndex = 1 AndAlso Not dgv.CurrentCell.ReadOnly) Then
+            dgv.EndEdit()
         End If
     End Sub
 

@@ -486,9 +486,8 @@ Partial Public Class frmImsFinal
             tbAverageFluxRate2.Max = (CDbl(Val(max2.ValueInUnits(lblAvgFluxUnit.Text)).ToString("#0.0")))
         End If
 
-        ' Pass 1 flux is taken from the design, once it holds a pass, in the display unit. Pass 2 is
-        ' recalculated only when there are two passes.
-        If m_Design.Passes.Count > 0 Then tbAverageFluxRate1.Value = m_Design.Passes(0).AverageFlux.ValueInUnits(lblAvgFluxUnit.Text)
+        ' The flux follows the inputs against the new limits; pass 2 only when there are two passes.
+        reCalFlux(1, False)
 
         If gPassCount.PassCount = 2 Then
             reCalFlux(2, False)
@@ -538,6 +537,10 @@ Partial Public Class frmImsFinal
                 End If
             End If
         End If
+        ' Gold (near the limit) asks for antiscalant, red (over it) for the antiscalant supplier.
+        Dim scaling As TorroNex.imsTextBox() = {tbCalcCaSO4, tbCalcBaSO4, tbCalcSrSO4, tbCalcuSiO2, tbCalcCaF2, tbCalcCa3PO42, tbDesLangelier}
+        lblAntiscalentRequired.Visible = bSatAndSalesOfficeCall AndAlso scaling.Any(Function(t) t.BackColor = System.Drawing.Color.Gold)
+        lblAntiscalentSupplier.Visible = bSatAndSalesOfficeCall AndAlso scaling.Any(Function(t) t.BackColor = System.Drawing.Color.Red)
         ' The panel is shown if any of the three sources is active: flux warnings, the inter-pass
         ' pump flag, or a scaling warning.
         If bWarningCount > 0 Or bFlag_WarningForInterPassPump = True Or bSatAndSalesOfficeCall = True Then

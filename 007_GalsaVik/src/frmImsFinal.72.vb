@@ -96,6 +96,15 @@ Partial Public Class frmImsFinal
         Next
     End Sub
 
+    ''' <summary>
+    ''' The elements a stage box takes (the box's dialog closed) recalculate the average flux of its
+    ''' pass, as a vessel count typed does.
+    ''' </summary>
+    Private Sub tbEleTypeStg1Pass1_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles tbEleTypeStg1Pass1.Validating, tbEleTypeStg2Pass1.Validating, tbEleTypeStg3Pass1.Validating, tbEleTypeStg4Pass1.Validating, tbEleTypeStg5Pass1.Validating, tbEleTypeStg6Pass1.Validating,
+            tbElementTypeStg1Pass2.Validating, tbElementTypeStg2Pass2.Validating, tbElementTypeStg3Pass2.Validating, tbElementTypeStg4Pass2.Validating, tbElementTypeStg5Pass2.Validating, tbElementTypeStg6Pass2.Validating
+        reCalFlux(CInt(sender.Name.Substring(sender.Name.Length - 1)), True)
+    End Sub
+
 #End Region
 
 #Region "Flows and flux"

@@ -177,6 +177,13 @@ Partial Public Class frmImsFinal
             tbChemDose2.Value = m_Design.Passes(1).ChemicalConcentrationPercentage.ValueInUnits(cmbChemicalDoseRateUnit.Text)
         End If
 
+        ' The ERD boost: the turbo's as the engine worked it out; the pressure exchanger's from the
+        ' last stage's pressures, which CalculateERDPxBoosterPressure keeps in the unit of the HP
+        ' differential, the box's.
+        If m_Design.DesignOptions.ERD = ErdCalculationTypes.PressureWorkExchanger Then m_Design.CalculateERDPxBoosterPressure()
+        tbERDboostPressure.Value = m_Design.ERDPressureWorkExchanger.BoostPressure(PressureUnits.PSI)
+        tbERDboostProTurbo.Value = m_Design.ERDTurbo.BoostProvidedByTurbo.ValueInUnits(lblERDBoostProByTurboUnit.Text)
+
         gbCalculationResult.Visible = True
         ' Near-limit saturations turn gold and the Langelier index shows where it applies, now
         ' the panel shows.
@@ -187,11 +194,12 @@ Partial Public Class frmImsFinal
     ''' <summary>
     ''' Red when Value passes the limit of the user's level, orange when it passes the customer
     ''' (level 4) limit; bLower: the limit is a minimum. A limit the list lacks (0) marks nothing.
+    ''' A marked cell is a design limit exceeded, which the warning panel tells.
     ''' </summary>
     Private Sub MarkCell(ByVal cell As DataGridViewCell, ByVal Value As Single, ByVal LimitName As String, ByVal WaterType As Integer, ByVal Unit As String, ByVal bLower As Boolean)
         For Each limit In {Tuple.Create(LevelLowLimit.Low, Color.Orange), Tuple.Create(CType(gLevel, LevelLowLimit), Color.Red)}
             Dim v As Single = gLimits.GetValue(LimitName, WaterType, limit.Item1, Unit)
-            If v > 0 AndAlso If(bLower, Value < v, Value > v) Then cell.Style.BackColor = limit.Item2
+            If v > 0 AndAlso If(bLower, Value < v, Value > v) Then cell.Style.BackColor = limit.Item2 : bWarningCount += 1 : lblDesignLimitsExceeded.Visible = True
         Next
     End Sub
 #End Region

@@ -36,12 +36,14 @@ Namespace GalsaVikTests
             GetType(Control).GetMethod("OnMouseUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
         End Sub
 
-        <Fact>
-        Public Sub VesselsAndElementsPerVesselOfTwoStagesGiveTheElementCountAndTheAverageFlux()
+        ''' <summary>
+        ''' 100 gpm of permeate from two stages of 4 and 2 vessels of six elements, the element of
+        ''' stage 1 given and the counts typed.
+        ''' </summary>
+        Private Function TypeTwoStages() As ImsdDatabase.clsElements
             Dim element As ImsdDatabase.clsElements = modMain.ImsdData.ElementList.Records.First
             f.nudStagesPass1.Value = 2
             f.tbEleTypeStg1Pass1.AddElement(element.id)
-            f.tbEleTypeStg2Pass1.AddElement(element.id)
             f.cmbPermeateFlow.Text = "gpm"
             f.tbPermeateFlowPass1.Value = 100
 
@@ -49,6 +51,13 @@ Namespace GalsaVikTests
             Type(f.tbVesselsPass1Stg1, "4", f.tbElementpVesselsPass1Stg2)
             Type(f.tbElementpVesselsPass1Stg2, "6", f.tbVesselsPass1Stg2)
             Type(f.tbVesselsPass1Stg2, "2", f.tbProjectName2)
+            Return element
+        End Function
+
+        <Fact>
+        Public Sub VesselsAndElementsPerVesselOfTwoStagesGiveTheElementCountAndTheAverageFlux()
+            f.tbEleTypeStg2Pass1.AddElement(modMain.ImsdData.ElementList.Records.First.id)
+            Dim element As ImsdDatabase.clsElements = TypeTwoStages()
 
             Assert.Equal(36, f.tbNumberOfElement.Value)
             Dim flux As New clsFlux
@@ -56,25 +65,52 @@ Namespace GalsaVikTests
             Assert.Equal(flux.ValueInUnits(f.lblAvgFluxUnit.Text), f.tbAverageFluxRate1.Value, 1)
         End Sub
 
+        ''' <summary>
+        ''' The element of the selection's second row, chosen with OK in the box's element selection.
+        ''' </summary>
+        Private Shared Function Choose(ByVal box As TorroNex.imsElementsTextBox) As ImsdDatabase.clsElements
+            Dim chosen As ImsdDatabase.clsElements = Nothing
+            WhenShown("Element Selection", Sub(w)
+                                               Dim s As frmElementSelection = CType(w, frmElementSelection)
+                                               s.dgv.CurrentCell = s.dgv.Rows(1).Cells(2)
+                                               chosen = s.dgv.Rows(1).Tag
+                                               s.btnEleOK.PerformClick()
+                                           End Sub)
+            Click(box)
+            Return chosen
+        End Function
+
         <Fact>
         Public Sub AnElementChosenInTheSelectionLandsInItsStageBox()
-            Dim chosen As ImsdDatabase.clsElements = Nothing
-            Using tmr As New Timer With {.Interval = 200}
-                AddHandler tmr.Tick, Sub()
-                                         Dim s As frmElementSelection = Application.OpenForms.OfType(Of frmElementSelection).FirstOrDefault
-                                         If s Is Nothing OrElse Not s.Visible Then Exit Sub
-                                         tmr.Stop()
-                                         s.dgv.CurrentCell = s.dgv.Rows(1).Cells(2)
-                                         chosen = s.dgv.Rows(1).Tag
-                                         s.btnEleOK.PerformClick()
-                                     End Sub
-                tmr.Start()
-                Click(f.tbEleTypeStg2Pass1)
-            End Using
+            Dim chosen As ImsdDatabase.clsElements = Choose(f.tbEleTypeStg2Pass1)
 
             Assert.Same(chosen, f.tbEleTypeStg2Pass1.ElementsList.Single)
             Assert.Equal(chosen.Ename, f.tbEleTypeStg2Pass1.Text)
             Assert.Empty(f.tbEleTypeStg1Pass1.ElementsList)
+        End Sub
+
+        ' The average flux follows the inputs when the element of stage 2 is chosen last.
+        <Fact>
+        Public Sub AnElementChosenForStage2AddsItsAreaToTheAverageFlux()
+            Dim element As ImsdDatabase.clsElements = TypeTwoStages()
+            Dim chosen As ImsdDatabase.clsElements = Choose(f.tbEleTypeStg2Pass1)
+
+            Dim flux As New clsFlux
+            flux.ValueInUnits("gfd") = CSng(100 * 1440 / (24 * element.area + 12 * chosen.area))
+            Assert.Equal(flux.ValueInUnits(f.lblAvgFluxUnit.Text), f.tbAverageFluxRate1.Value, 1)
+        End Sub
+
+        ' A water type chosen after the design keeps the average flux of the inputs.
+        <Fact>
+        Public Sub AWaterTypeChosenKeepsTheAverageFluxOfTheInputs()
+            Dim element As ImsdDatabase.clsElements = TypeTwoStages()
+
+            CType(GetType(frmImsFinal).GetField("_NotSoftendToolStripMenuItem", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f), ToolStripItem).PerformClick()
+
+            Dim flux As New clsFlux
+            ' Stage 2 has no element yet: the 24 elements of stage 1 make the permeate.
+            flux.ValueInUnits("gfd") = CSng(100 * 1440 / (24 * element.area))
+            Assert.Equal(flux.ValueInUnits(f.lblAvgFluxUnit.Text), f.tbAverageFluxRate1.Value, 1)
         End Sub
 
         <Fact>

@@ -166,11 +166,28 @@ Namespace GalsaVikTests
                 f.nudStagesPass1.Value = 1
                 Run(f)
                 Dim permeate As Double = f.tbCalcTotPermeateTDS.Value, concentrate As Double = f.tbCalcTotConcTDS.Value
+                ' The pressure unit the setup of a first run gives.
+                gSysdata.SetData("PRESSURE_UNITS", "bar")
                 Click(Box(f, "rbERD"))
                 Assert.Equal(f.ERDTypePx, f.lblERDType.Text)
                 Assert.Empty(Run(f))
                 Assert.True(f.tbCalcTotPermeateTDS.Value > permeate * 1.03)
                 Assert.True(f.tbCalcTotConcTDS.Value > concentrate * 1.03)
+                Assert.True(f.tbERDboostPressure.Value > 0)
+            Finally
+                MainWindow.Close()
+            End Try
+        End Sub
+
+        ' With two stages the ERD is a turbo: the run shows the boost it gives.
+        <Fact>
+        Public Sub ATurboShowsTheBoostItGives()
+            Try
+                Dim f As frmImsFinal = OpenWithDesign()
+                gSysdata.SetData("PRESSURE_UNITS", "bar")
+                Click(Box(f, "rbERD"))
+                Assert.Empty(Run(f))
+                Assert.True(f.tbERDboostProTurbo.Value > 0)
             Finally
                 MainWindow.Close()
             End Try
@@ -216,6 +233,62 @@ Namespace GalsaVikTests
                 CType(Box(f, "btnRecalcArray1"), Button).PerformClick()
                 Assert.InRange(f.tbAverageFluxRate1.Value, limit * 0.7, limit)
                 Assert.True(f.tbVesselsPass1Stg1.Value > f.tbVesselsPass1Stg2.Value)
+            Finally
+                MainWindow.Close()
+            End Try
+        End Sub
+
+        ' Results past the limits open the warning panel with the message of each warning: a
+        ' single stage of four vessels takes too little concentrate flow, and calcium carbonate
+        ' saturates.
+        <Fact>
+        Public Sub TheWarningPanelOfARunTellsItsWarnings()
+            Try
+                Dim f As frmImsFinal = OpenWithDesign()
+                f.nudStagesPass1.Value = 1
+                Assert.Empty(Run(f))
+                Assert.True(f.pnlDesignScreenWarnings.Visible)
+                Assert.True(f.lblDesignLimitsExceeded.Visible)
+                Assert.True(f.lblAntiscalentRequired.Visible)
+            Finally
+                MainWindow.Close()
+            End Try
+        End Sub
+
+        ' Ticking an element's trial-run box in the element selection runs the design with it at once.
+        <Fact>
+        Public Sub TickingAnElementsTrialRunBoxRunsItAtOnce()
+            Try
+                Dim f As frmImsFinal = OpenWithDesign()
+                Dim feedPressure As Object = Nothing
+                WhenShown("Element Selection", Sub(w)
+                                                   Dim dgv As DataGridView = CType(w, frmElementSelection).dgv
+                                                   Dim box As Rectangle = dgv.Rows(0).Cells(1).ContentBounds
+                                                   box.Offset(dgv.GetCellDisplayRectangle(1, 0, False).Location)
+                                                   Dim tick As New MouseEventArgs(MouseButtons.Left, 1, box.X + box.Width \ 2, box.Y + box.Height \ 2, 0)
+                                                   For Each m In {"OnMouseDown", "OnMouseUp", "OnMouseClick"}
+                                                       Raise(dgv, m, tick)
+                                                   Next
+                                                   feedPressure = dgv.Rows(0).Cells("colFP").Value
+                                                   w.Close()
+                                               End Sub)
+                Raise(f.tbEleTypeStg1Pass1, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+                Assert.NotNull(feedPressure)
+            Finally
+                MainWindow.Close()
+            End Try
+        End Sub
+
+        ' Recalc array sizes the vessels of pass 2 as it does those of pass 1.
+        <Fact>
+        Public Sub RecalcArrayOfPass2SizesItsVessels()
+            Try
+                Dim f As frmImsFinal = OpenWithDesign()
+                Click(Box(f, "rbTwoPass"))
+                f.tbElementTypeStg1Pass2.AddElement(ImsdData.ElementList.ElementDataByName("GEN-BW8040-400").id)
+                Type(f.tbElementpVesselsPass2Stg1, "6")
+                CType(Box(f, "btnRecalcArray2"), Button).PerformClick()
+                Assert.True(f.tbVesselsPass2Stg1.Value > 0)
             Finally
                 MainWindow.Close()
             End Try
