@@ -144,10 +144,10 @@ Public Class frmBaseLists
         End Try
         Try
             For Each it As ListViewItem In lv.Items
-                callr = callr + 1
                 callc = 0
                 Dim coloum As Integer = 0
                 If it.Checked = True Then
+                    callr = callr + 1
                     'Exporting Data 
                     Try
 
