@@ -129,8 +129,9 @@ Partial Public Class frmImsFinal
             .PermeateToService = chkPermeateToService.Checked
 
             .Stage2BypassFlow.ValueInUnits(CType(Me.lblStage2BypassFlowUnit, Label).Text) = Me.tbStage2BypassFlow.Value
-            .Is_RO = True
-            .Is_nano = False
+            ' Elements of the families the engine solves as nanofiltration (10, 11, 20) make an NF design.
+            .Is_nano = CType(Me.tbEleTypeStg1Pass1, TorroNex.imsElementsTextBox).ElementsList.Exists(Function(e) e IsNot Nothing AndAlso {10, 11, 20}.Contains(e.Family))
+            .Is_RO = Not .Is_nano
 
         End With
         ' Vessel doubling only applies when building for calculation. A design built for saving
@@ -178,7 +179,6 @@ Partial Public Class frmImsFinal
             ' The pass 1 train count always ends up as the common train count, whichever branch
             ' above ran.
             .NoTrainsPass1 = tbNumberTrainsCommonForPass.Value
-            .Is_nano = False
             Obj_Pass1 = New clsPass
             Obj_Pass2 = New clsPass
 

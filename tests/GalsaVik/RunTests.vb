@@ -176,6 +176,22 @@ Namespace GalsaVikTests
             End Try
         End Sub
 
+        ' Nanofiltration elements run as NF: results, at a lower pressure than RO elements need.
+        <Fact>
+        Public Sub ANanofiltrationDesignRunsBelowTheROPressure()
+            Try
+                Dim f As frmImsFinal = OpenWithDesign()
+                Run(f)
+                Dim roPressure As Single = Rows(f, "dgvFeedPressure")(0)
+                Dim nf As Integer = ImsdData.ElementList.ElementDataByName("GEN-NF8040-400").id
+                f.tbEleTypeStg1Pass1.AddElement(nf) : f.tbEleTypeStg2Pass1.AddElement(nf)
+                Assert.Empty(Run(f))
+                Assert.InRange(Rows(f, "dgvFeedPressure")(0), 0.1, roPressure / 2)
+            Finally
+                MainWindow.Close()
+            End Try
+        End Sub
+
         <Fact>
         Public Sub ARecoveryOutOfRangeIsRefusedBeforeTheEngineRuns()
             Try
