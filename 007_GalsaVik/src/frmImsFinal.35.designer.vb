@@ -109,6 +109,7 @@ Partial Public Class frmImsFinal
         'frmImsFinal
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(9.0!, 17.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.BackColor = System.Drawing.Color.White
         Me.ClientSize = New System.Drawing.Size(1296, 955)
         Me.Controls.Add(Me.pnlRibbon)

@@ -45,6 +45,15 @@ Namespace GalsaVikTests
         End Sub
 
         <Fact>
+        Public Sub TheMainWindowShowsItsBoxesAtTheirDesignedSize()
+            Try
+                Assert.Equal(New Size(549, 187), MainWindow.Open().gbSaturation.Size)
+            Finally
+                MainWindow.Close()
+            End Try
+        End Sub
+
+        <Fact>
         Public Sub AClosedDesignGoesOnTopOfTheRecentProjectsOnce()
             modMain.LoadProgramData(Nothing)
             Dim folder As String = Environment.GetEnvironmentVariable("XDG_CONFIG_HOME")
