@@ -394,7 +394,7 @@ Partial Class frmImsFinal
         Me.tlpPanelDesignActions.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle())
         Me.tlpPanelDesignActions.Controls.Add(Me.btnFlowDiagramSetup, 6, 1)
         Me.tlpPanelDesignActions.Controls.Add(Me.btnPrintSetup, 4, 1)
-        Me.tlpPanelDesignActions.Controls.Add(Me.rbFlowDiagram, 4, 1)
+        Me.tlpPanelDesignActions.Controls.Add(Me.rbFlowDiagram, 5, 1)
         Me.tlpPanelDesignActions.Controls.Add(Me.rbDesignPrint, 3, 1)
         Me.tlpPanelDesignActions.Controls.Add(Me.rbRun, 0, 1)
         Me.tlpPanelDesignActions.Controls.Add(Me.rbFloatDiagram, 1, 1)

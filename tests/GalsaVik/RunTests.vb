@@ -94,6 +94,18 @@ Namespace GalsaVikTests
         End Function
 
         <Fact>
+        Public Sub TheRunButtonLiesInsideItsRibbonGroup()
+            Try
+                Dim f As frmImsFinal = MainWindow.Open()
+                Click(Box(f, "rbtDesign"))
+                Dim rbRun As Control = Box(f, "rbRun")
+                Assert.InRange(rbRun.Bottom, 1, rbRun.Parent.Height)
+            Finally
+                MainWindow.Close()
+            End Try
+        End Sub
+
+        <Fact>
         Public Sub AOnePassBrackishDesignRunsToTheResultPanelAndReturns()
             Try
                 Dim f As frmImsFinal = OpenWithDesign()
