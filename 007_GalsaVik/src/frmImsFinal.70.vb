@@ -12,6 +12,10 @@ Partial Public Class frmImsFinal
         LoadResolutionCode()
         SetLanguage()
         InitializeElementTextBox()
+        ' Mono docks a spinner's text box first, under its arrows, which hide the right-aligned digits.
+        For Each nud As NumericUpDown In GetAllControls(Me).OfType(Of NumericUpDown)()
+            nud.Controls(0).SendToBack()
+        Next
 
         ' The help ribbon (help, website, about) is reached through its tab.
         rbtHelp.Visible = True

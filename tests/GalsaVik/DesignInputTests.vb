@@ -100,6 +100,12 @@ Namespace GalsaVikTests
         End Sub
 
         <Fact>
+        Public Sub TheStagesSpinnerShowsItsDigitsBesideItsArrows()
+            Dim digits As Control = f.nudStagesPass1.Controls.OfType(Of TextBox).Single
+            Assert.True(digits.Right <= f.nudStagesPass1.Controls.Cast(Of Control).Single(Function(c) c IsNot digits).Left)
+        End Sub
+
+        <Fact>
         Public Sub AUnitChangedOnTheFlowComboConvertsTheShownFlows()
             f.cmbPermeateFlow.Text = "gpm"
             f.tbPermeateFlowPass1.Value = 100
