@@ -294,11 +294,11 @@ Partial Public Class frmDesignReport
             ' mgd, migd and mld, and two for gpm and m3/h. Any other unit text leaves the value
             ' cell empty.
             If refDesForm.cmbPlantCapcityUnit.Text = "gpd" Or refDesForm.cmbPlantCapcityUnit.Text = "m3/d" Then
-                .Item(0).Item("CostfldPassValue") = m_CostCalculation.cstPlantCapacity.Value(FlowUnits.m3d).ToString("#0.0")
+                .Item(0).Item("CostfldPassValue") = m_CostCalculation.cstPlantCapacity.Value(FlowUnits.GallonsPerDay).ToString("#0.0")
             ElseIf refDesForm.cmbPlantCapcityUnit.Text = "mgd" Or refDesForm.cmbPlantCapcityUnit.Text = "migd" Or refDesForm.cmbPlantCapcityUnit.Text = "mld" Then
-                .Item(0).Item("CostfldPassValue") = m_CostCalculation.cstPlantCapacity.Value(FlowUnits.m3d).ToString("#0.000")
+                .Item(0).Item("CostfldPassValue") = m_CostCalculation.cstPlantCapacity.Value(FlowUnits.GallonsPerDay).ToString("#0.000")
             ElseIf refDesForm.cmbPlantCapcityUnit.Text = "gpm" Or refDesForm.cmbPlantCapcityUnit.Text = "m3/h" Then
-                .Item(0).Item("CostfldPassValue") = m_CostCalculation.cstPlantCapacity.Value(FlowUnits.m3d).ToString("#0.00")
+                .Item(0).Item("CostfldPassValue") = m_CostCalculation.cstPlantCapacity.Value(FlowUnits.GallonsPerDay).ToString("#0.00")
             End If
 
             ' The unit column repeats the combo text unchanged, so the label always matches what

@@ -629,7 +629,6 @@ Partial Class frmImsFinal
         Me.tbPTEcond.BackColor = System.Drawing.Color.White
         Me.tbPTEcond.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.tbPTEcond.CommaAsDecimal = False
-        Me.tbPTEcond.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.ClsSegmentBindingSource, "EConductivity", True))
         Me.tbPTEcond.DecimalPlaces = 1
         Me.tbPTEcond.Enabled = False
         Me.tbPTEcond.ErrorForeColorMax = System.Drawing.Color.Red

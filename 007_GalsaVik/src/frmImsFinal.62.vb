@@ -954,6 +954,9 @@ Partial Public Class frmImsFinal
         For Each entry In CostInputs()
             entry.Key.Value = entry.Value
         Next
+        ' Doses in mg/l, prices per kg.
+        cmbInhibitorDosing.SelectedIndex = 0 : cmbAcidDosing.SelectedIndex = 0
+        cmbInhibitorCost.SelectedIndex = 1 : cmbAcidCost.SelectedIndex = 1
         bCostDefaultsChange = False
     End Sub
 

@@ -44,8 +44,6 @@ Partial Public Class frmImsFinal
             tbPTpH.Value = .PH
             tbPTCO2.Value = .Co2
             tbPTNH3.Value = .NH3
-            ' The designer bound this box to the feed analysis.
-            tbPTEcond.DataBindings.Clear()
             tbPTEcond.Value = .EConductivity
             tbPTCaculatedTDS.Value = .Tds
             tbPTIonicStrength.Value = Val(.IonicStrength)
@@ -106,8 +104,9 @@ Partial Public Class frmImsFinal
     ''' </summary>
     Private Sub nudPostTreatment_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles nudNaOH_1.Click, nudNaOH_1.MouseUp, nudNaHCO3_2.Click, nudNaHCO3_2.MouseUp,
         nudNa2CO3_1.Click, nudNa2CO3_1.MouseUp, nudCaOH2_4.Click, nudCaOH2_4.MouseUp, nudH2SO4_5.Click, nudH2SO4_5.MouseUp, nudHCl_6.Click, nudHCl_6.MouseUp,
-        nudCO2_7.Click, nudCO2_7.MouseUp, nudPTNaOCl.Click, nudPTNaOCl.MouseUp, nudPTNaOCl.Validating
-        PostTreatmentCalculation()
+        nudCO2_7.Click, nudCO2_7.MouseUp, nudPTNaOCl.Click, nudPTNaOCl.MouseUp, nudPTNaOCl.Validating,
+        nudNaOH_1.ValueChanged, nudNaHCO3_2.ValueChanged, nudNa2CO3_1.ValueChanged, nudCaOH2_4.ValueChanged, nudH2SO4_5.ValueChanged, nudHCl_6.ValueChanged, nudCO2_7.ValueChanged, nudPTNaOCl.ValueChanged
+        If bRunReturn Then PostTreatmentCalculation()
     End Sub
 
     ''' <summary>

@@ -148,6 +148,18 @@ Namespace GalsaVikTests
             End Try
         End Sub
 
+        ' 100 mg/l of inhibitor at 2.20 a kg, per m3 of permeate at 75 % recovery; no acid.
+        <Fact>
+        Public Sub AnInhibitorDoseInMglOfANewProjectGivesItsChemicalCost()
+            Try
+                Dim f As frmImsFinal = RunDesign()
+                Box(f, "tbInhibitorDosing").Text = "100"
+                Near(100 / 1000 * 2.2 / 0.75, Box(f, "tbChemCost"))
+            Finally
+                MainWindow.Close()
+            End Try
+        End Sub
+
         <Fact>
         Public Sub ANegativeCostIsRefusedWithTheProgramsMessage()
             Try

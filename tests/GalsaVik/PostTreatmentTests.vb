@@ -32,6 +32,31 @@ Namespace GalsaVikTests
             End Try
         End Sub
 
+        ' Ten steps of the arrows of the NaOH box, 1 mg/l each.
+        <Fact>
+        Public Sub ADoseSetWithTheArrowsRecalculatesTheWater()
+            Try
+                Dim f As frmImsFinal = RunDesign()
+                For i As Integer = 1 To 10
+                    f.nudNaOH_1.UpButton()
+                Next
+                Assert.True(Box(f, "tbPTpH").Value > ROStreams(39).PH + 0.3)
+            Finally
+                MainWindow.Close()
+            End Try
+        End Sub
+
+        <Fact>
+        Public Sub TheTabStartsWithThePermeatesConductivity()
+            Try
+                Dim f As frmImsFinal = RunDesign()
+                Click(f, "rbtPostTreatment")
+                Assert.Equal(ROStreams(39).EConductivity, Val(Box(f, "tbPTEcond").Text), 1)
+            Finally
+                MainWindow.Close()
+            End Try
+        End Sub
+
         <Fact>
         Public Sub RestoreGivesBackTheUndosedWater()
             Try

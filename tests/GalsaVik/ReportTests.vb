@@ -115,6 +115,21 @@ Namespace GalsaVikTests
             End Try
         End Sub
 
+        ' The calculation print of the cost screen: plant capacity as the screen shows it.
+        <Fact>
+        Public Sub TheCostPrintHoldsThePlantCapacityOfTheScreen()
+            Try
+                Dim f As frmImsFinal = RunDesign()
+                Click(f, "rbtCalculation")
+                Click(f, "rbCost")
+                Dim capacity As DataRow = Table(Report(f, "rbCalculationPrint"), "CostInputData").Rows(0)
+                Assert.Equal(f.tbPlantCapacity.Value, CDbl(capacity("CostfldPassValue")), 2)
+                Assert.Equal(f.cmbPlantCapcityUnit.Text, capacity("CostfldUnit"))
+            Finally
+                MainWindow.Close()
+            End Try
+        End Sub
+
         ' The print setup's individual element (0): the element rows of the design report carry
         ' each element's own permeate, under that heading.
         <Fact>
