@@ -439,6 +439,10 @@ Partial Public Class frmImsFinal
             lblCationTotalUnit.Text = .CationTotalUnit
             lblAnionTotalUnit.Text = .AnionTotalUnit
             m_AnlysisOption.CopyData(.AnalysisOptions)
+            ' The file's ions stand until its own TDS/conductivity flags are set below, not the ones
+            ' of a TDS typed before (Autobalance would rebuild the ions from that TDS box).
+            bInputInTDSTextBox = False
+            bInputInEcondTextBox = False
             SetAnalysisInputs(.Inputs)
             InitializeCustomCations(cmbCation1)
             InitializeCustomCations(cmbCation2)
@@ -475,6 +479,7 @@ Partial Public Class frmImsFinal
         ValAnions = New clsBaseAnions(m_Inputs)
         tbAnaPH.Value = m_Inputs.PH
         tbTemp.Value = If(lblTempUnits.Text.Contains("C"), m_Inputs.Temperature.Celsius, m_Inputs.Temperature.Farenheit)
+        tbCo2.Value = m_Inputs.Co2
         ClsSegmentBindingSource.DataSource = m_Inputs
         ClsBaseCationsBindingSource.DataSource = ValCations
         ClsBaseAnionsBindingSource.DataSource = ValAnions

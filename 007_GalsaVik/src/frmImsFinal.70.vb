@@ -77,6 +77,13 @@ Partial Public Class frmImsFinal
 
         lblDateActual.Text = Date.Today.ToShortDateString
         tbCalculatedby2.Text = txtOperator
+        ' Mono's New Binding drops formattingEnabled, and an ion box it can't parse (emptied) then
+        ' throws out of TextChanged. With it, as on .NET, the analysis keeps its value and the box's
+        ' own checks answer. "R" keeps the text Mono showed: Mono writes what it shows back.
+        For Each b As Binding In ClsBaseCationsBindingSource.CurrencyManager.Bindings.Cast(Of Binding).Concat(ClsBaseAnionsBindingSource.CurrencyManager.Bindings.Cast(Of Binding))
+            b.FormatString = "R"
+            b.FormattingEnabled = True
+        Next
         MakeAnalysisDataBlank()
         PassesEnableDisable(1)
         LinearFluxDeclineEnableDisable()

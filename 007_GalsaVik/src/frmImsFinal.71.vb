@@ -4,6 +4,7 @@ Partial Public Class frmImsFinal
     Inherits frmBaseForms
 
     Private bInputInAlkalinity As Boolean = False
+    Private bInComboSel As Boolean = False
 
 #Region "Analysis files"
     Private Sub rbOpenAnalysis_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles rbOpenAnalysis.Click
@@ -255,8 +256,13 @@ Partial Public Class frmImsFinal
     ''' the analysis, as the post-treatment screen binds them.
     ''' </summary>
     Private Sub cmbCation1_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbCation1.SelectedIndexChanged, cmbCation2.SelectedIndexChanged, cmbCation3.SelectedIndexChanged, cmbAnion1.SelectedIndexChanged, cmbAnion2.SelectedIndexChanged
+        ' Under Mono a picker that ComboSel takes an ion out of raises this too, mid-removal, with
+        ' that ion as its pick: its own ion stays.
+        If bInComboSel Then Exit Sub
         Dim cmb As TorroNex.imsCmbCustomIons = sender
+        bInComboSel = True
         ComboSel(cmb)
+        bInComboSel = False
         Dim bAnion As Boolean = cmb Is cmbAnion1 Or cmb Is cmbAnion2
         Dim boxes As TorroNex.imsTextBox() = {tbCIon1Ppm, tbCIon1PpmCaCO3}
         If cmb Is cmbCation2 Then boxes = {tbCIon2Ppm, tbCIon2PpmCaCO3}
@@ -272,7 +278,11 @@ Partial Public Class frmImsFinal
             Dim source As BindingSource = If(bAnion, ClsBaseAnionsBindingSource, ClsBaseCationsBindingSource)
             Dim ion As String = FindCustomIon(cmb.Text, If(bAnion, "-", "+")).Trim
             boxes(0).DataBindings.Add("Text", source, ion & "Ppm", True, DataSourceUpdateMode.OnPropertyChanged, Nothing, "#0.000")
-            boxes(1).DataBindings.Add("Text", source, ion & "AsCaCo3", True, DataSourceUpdateMode.OnPropertyChanged, Nothing, "#0.00")
+            ' As on .NET, what the binding shows in the CaCO3 box (two decimals) isn't written back:
+            ' under Mono it would be, and round the typed mg/l. Typing in the box still writes.
+            Dim caco3 As Binding = boxes(1).DataBindings.Add("Text", source, ion & "AsCaCo3", True, DataSourceUpdateMode.OnPropertyChanged, Nothing, "#0.00")
+            AddHandler caco3.Format, Sub() caco3.DataSourceUpdateMode = DataSourceUpdateMode.Never
+            AddHandler caco3.BindingComplete, Sub() caco3.DataSourceUpdateMode = DataSourceUpdateMode.OnPropertyChanged
         End If
         If m_Inputs IsNot Nothing Then EventTextChangedForIons()
     End Sub

@@ -63,6 +63,18 @@ Namespace GalsaVikTests
         End Sub
 
         <Fact>
+        Public Sub AnAnalysisOpenedAfterATypedTdsKeepsItsIons()
+            TypeAnalysis()
+            f.AnaxFileName = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString() & ".anx")
+            Click(f, "rbAnalysisSave_anx")
+            Click(f, "rbResetAnalysis")
+            Raise(f.tbCalculatedTDS, "OnKeyDown", New KeyEventArgs(Keys.D9))
+            Type(f.tbCalculatedTDS, "998")
+            f.OpenAnaxFile(f.AnaxFileName)
+            Assert.Equal({80, 250}, {f.m_Inputs.Ion(ION_CONST_Ca), f.m_Inputs.Ion(ION_CONST_Na)}.Select(Function(v) Math.Round(v, 2)))
+        End Sub
+
+        <Fact>
         Public Sub ResetLeavesTheBlankAnalysis()
             TypeAnalysis()
             Click(f, "rbResetAnalysis")
@@ -76,7 +88,23 @@ Namespace GalsaVikTests
             Assert.DoesNotContain("Cu", f.cmbCation2.Items.Cast(Of String))
             Assert.DoesNotContain("Cu", f.cmbCation3.Items.Cast(Of String))
             Type(f.tbCIon1Ppm, "2.5")
-            Assert.Equal(2.5, f.m_Inputs.Ion(ION_CONST_Cu), 2)
+            Assert.Equal(2.5F, f.m_Inputs.Ion(ION_CONST_Cu))
+        End Sub
+
+        <Fact>
+        Public Sub APickInAnotherCustomIonPickerLeavesTheFirstPickersIon()
+            Click(f, "rbCustomIon")
+            f.cmbCation1.SelectedItem = "Fe"
+            Type(f.tbCIon1Ppm, "7.2")
+            f.cmbCation2.SelectedItem = "Cu"
+            Assert.Equal(7.2, f.m_Inputs.Ion(ION_CONST_Fe), 2)
+        End Sub
+
+        <Fact>
+        Public Sub AnEmptiedIonBoxLeavesTheProgramRunningAndCountsAsZero()
+            Type(f.tbCaPpm, "80")
+            DesignRun.Type(f.tbCaPpm, "")
+            Assert.Equal(0, f.m_Inputs.Ion(ION_CONST_Ca))
         End Sub
 
         <Fact>
@@ -86,7 +114,7 @@ Namespace GalsaVikTests
                 Dim anax As New ImsdObjects.clsAnalysisFile(ImsdData)
                 With anax.Analysis.Inputs
                     .PH = 7 : .Temperature.Celsius = 25
-                    .Ion(ION_CONST_Na) = na : .Ion(ION_CONST_Cl) = na * 35.45 / 23 : .Ion(ION_CONST_HCO3) = 50
+                    .Ion(ION_CONST_Na) = na : .Ion(ION_CONST_Cl) = na * 35.45 / 23 : .Ion(ION_CONST_HCO3) = 50 : .Co2 = na / 10
                 End With
                 files.Add(IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString() & ".anx"))
                 anax.SaveFile(files.Last)
@@ -98,6 +126,7 @@ Namespace GalsaVikTests
             f.DataGridView1.Rows(1).Cells(0).Value = True
             Assert.Equal({"75.00", "25.00"}, From r As DataGridViewRow In f.DataGridView1.Rows Select CStr(r.Cells(4).Value))
             Assert.Equal((100 * 30 + 500 * 10) / 40, f.m_Inputs.Ion(ION_CONST_Na), 1)
+            Assert.Equal((10 * 30 + 50 * 10) / 40, f.tbCo2.Value, 2)
         End Sub
 
         <Fact>
