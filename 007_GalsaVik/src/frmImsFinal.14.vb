@@ -550,6 +550,9 @@ Partial Public Class frmImsFinal
             tbChemSumPass2PermeateMillionUSgal.Visible = False
             tbChemSumPass2PermeateMillionM3.Visible = False
             tbChemSumPass2PermeateAcreFt.Visible = False
+            pnlCR_H2SO4_Pass2.Visible = False
+            pnlCR_HCl_Pass2.Visible = False
+            pnlCR_NaOH_Pass2.Visible = False
 
         End If
         'Release objects

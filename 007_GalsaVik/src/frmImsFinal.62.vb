@@ -988,6 +988,10 @@ Partial Public Class frmImsFinal
         tbH2SO4.Value = If(chem = "H2SO4", dose, 0)
         tbHCl.Value = If(chem = "HCL", dose, 0)
         tbNaOH.Value = If(chem = "NAOH", dose, 0)
+        ' The chemical page shows the boxes (the pass's panel) of the chemical dosed only.
+        tbH2SO4.Parent.Visible = chem = "H2SO4"
+        tbHCl.Parent.Visible = chem = "HCL"
+        tbNaOH.Parent.Visible = chem = "NAOH"
         With pass.FeedChemicals
             .Flow = pass.FeedFlow
             .H2SO4.Dose = CSng(tbH2SO4.Value)

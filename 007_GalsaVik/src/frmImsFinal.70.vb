@@ -82,6 +82,10 @@ Partial Public Class frmImsFinal
         lblDateActual.Text = Date.Today.ToShortDateString
         tbCalculatedby2.Text = txtOperator
         MakeAnalysisDataBlank()
+        ' The totals start in meq/l, as their underlined labels; a label click shows mg/l CaCO3 instead.
+        For Each tb As TorroNex.imsTextBox In {tbTotalCationPpmCaCO3, tbTotalsAnionsPpmCaCO3, tbPTCationTotalPpmCaCO3, tbPTAnionTotalPpmCaCO3}
+            tb.Visible = False
+        Next
         PassesEnableDisable(1)
         LinearFluxDeclineEnableDisable()
         ' The design the window shows, which the limits of a water type read.

@@ -40,6 +40,8 @@ Partial Public Class frmImsFinal
             Next
         Next
         tbNumberOfElement.Value = total
+        ' A count changed (not a box only visited) makes the last run out of date.
+        bChangeInDesign = True
     End Sub
 
     ''' <summary>
@@ -62,7 +64,6 @@ Partial Public Class frmImsFinal
             Exit Sub
         End If
         reCalFlux(PassNo, True)
-        bChangeInDesign = True
         tmrRefreshFloatDia.Enabled = True
     End Sub
 

@@ -62,6 +62,15 @@ Namespace GalsaVikTests
             Assert.Equal({7.6, 18, 80, 250, 120, 300, 200}, {f.tbAnaPH.Value, f.tbTemp.Value, f.tbCaPpm.Value, f.tbNaPpm.Value, f.tbSO4Ppm.Value, f.tbClPpm.Value, f.tbHCO3Ppm.Value}.Select(Function(v) Math.Round(v, 2)))
         End Sub
 
+        ' Each total shows in one box: meq/l, until the underlined unit is clicked for mg/l CaCO3.
+        <Fact>
+        Public Sub EachTotalShowsInOneBoxOfItsUnit()
+            Assert.True(f.tbTotalCations.Visible And f.tbTotalAnions.Visible)
+            Assert.False(f.tbTotalCationPpmCaCO3.Visible Or f.tbTotalsAnionsPpmCaCO3.Visible)
+            Click(f, "lblCationTotalUnit")
+            Assert.True(f.tbTotalCationPpmCaCO3.Visible And Not f.tbTotalCations.Visible)
+        End Sub
+
         <Fact>
         Public Sub ResetLeavesTheBlankAnalysis()
             TypeAnalysis()

@@ -148,6 +148,32 @@ Namespace GalsaVikTests
             End Try
         End Sub
 
+        ' The run doses H2SO4 to reach pH 6.5: the chemical page shows its boxes, not those of NaOH.
+        <Fact>
+        Public Sub TheChemicalPageShowsTheAcidTheRunDosed()
+            Try
+                Dim f As frmImsFinal = RunDesign()
+                Click(f, "rbtCalculation")
+                Click(f, "rbChemicalRequirement")
+                Assert.True(Box(f, "tbChemDoseH2SO4Pass1").Visible)
+                Assert.False(Box(f, "tbChemDoseNaOHPass1").Visible)
+            Finally
+                MainWindow.Close()
+            End Try
+        End Sub
+
+        ' A vessel box only visited after the run, not changed, leaves the run current.
+        <Fact>
+        Public Sub AVesselBoxVisitedAfterARunLeavesTheCalculationTabOpen()
+            Try
+                Dim f As frmImsFinal = RunDesign()
+                Raise(Box(f, "tbVesselsPass1Stg1"), "OnValidating", New CancelEventArgs)
+                Assert.Null(MessageTitle(Sub() Click(f, "rbtCalculation")))
+            Finally
+                MainWindow.Close()
+            End Try
+        End Sub
+
         ' 100 mg/l of inhibitor at 2.20 a kg, per m3 of permeate at 75 % recovery; no acid.
         <Fact>
         Public Sub AnInhibitorDoseInMglOfANewProjectGivesItsChemicalCost()
