@@ -257,7 +257,7 @@ Partial Class frmImsFinal
         Me.Panel26.Location = New System.Drawing.Point(73, 29)
         Me.Panel26.Margin = New System.Windows.Forms.Padding(4)
         Me.Panel26.Name = "Panel26"
-        Me.Panel26.Size = New System.Drawing.Size(1221, 30)
+        Me.Panel26.Size = New System.Drawing.Size(1221, 22)
         Me.Panel26.TabIndex = 32
         '
         'TableLayoutPanel31
@@ -434,7 +434,7 @@ Partial Class frmImsFinal
         Me.TableLayoutPanel28.RowCount = 2
         Me.TableLayoutPanel28.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Absolute, 105.0!))
         Me.TableLayoutPanel28.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Absolute, 13.0!))
-        Me.TableLayoutPanel28.Size = New System.Drawing.Size(180, 124)
+        Me.TableLayoutPanel28.Size = New System.Drawing.Size(167, 124)
         Me.TableLayoutPanel28.TabIndex = 33
         '
         'Label131
@@ -764,6 +764,7 @@ Partial Class frmImsFinal
         Me.TabControl2.Controls.Add(Me.tpPostTreatmentRibbon)
         Me.TabControl2.Controls.Add(Me.tpHelpRibbon)
         Me.TabControl2.Font = New System.Drawing.Font("Verdana", 6.0!)
+        Me.TabControl2.ItemSize = New System.Drawing.Size(0, 20)
         Me.TabControl2.Location = New System.Drawing.Point(162, 31)
         Me.TabControl2.Margin = New System.Windows.Forms.Padding(4)
         Me.TabControl2.Name = "TabControl2"

@@ -54,6 +54,24 @@ Namespace GalsaVikTests
         End Sub
 
         <Fact>
+        Public Sub NoRibbonButtonLiesUnderTheStripOfTabHeadersOrTheProjectFilePanel()
+            Try
+                Dim f As frmImsFinal = MainWindow.Open()
+                Dim ribbon As TabControl = f.Controls.Find("TabControl2", True).Single
+                For Each page As TabPage In ribbon.TabPages
+                    ribbon.SelectedTab = page
+                    For Each b As Control In {"rbCustomIon", "rbAna_StandardCalculator", "rbPerBlend", "rbPerThrott", "rbHybrid", "rbSummaryCalc", "rbPwrReq", "rbDegasser", "rbAbout"}.SelectMany(Function(n) page.Controls.Find(n, True))
+                        For Each cover As Control In {"Panel26", "TableLayoutPanel28"}.Select(Function(n) f.Controls.Find(n, True).Single)
+                            Assert.False(b.RectangleToScreen(b.ClientRectangle).IntersectsWith(cover.RectangleToScreen(cover.ClientRectangle)), b.Name & " under " & cover.Name)
+                        Next
+                    Next
+                Next
+            Finally
+                MainWindow.Close()
+            End Try
+        End Sub
+
+        <Fact>
         Public Sub AClosedDesignGoesOnTopOfTheRecentProjectsOnce()
             modMain.LoadProgramData(Nothing)
             Dim folder As String = Environment.GetEnvironmentVariable("XDG_CONFIG_HOME")
