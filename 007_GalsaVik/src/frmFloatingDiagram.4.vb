@@ -7,7 +7,7 @@ Partial Public Class frmFloatingDiagram
     ''' </summary>
     Public Sub DrawPass1FlowDiagram()
         LoadNew()
-        frmFlowDiagram.DrawPass1(pnlDia, Pass1StageCount, bChemicalDosePass1Checked, bPermeateBlendingChecked, Pass1FilterWidth, Pass1FilterHeight, P1_S1_FilterLeft, P1_S1_FilterTop, FirstConYLocation, pos_Conc_2_3, LastRejectConPointPass1, FinalPermeateConnector)
+        frmFlowDiagram.DrawPass1(pnlDia, Pass1StageCount, bChemicalDosePass1Checked, bPermeateBlendingChecked, bConcRecirculationPass1Checked, bERDChecked, bPumpChecked, bPostTreatmentNew, Pass1FilterWidth, Pass1FilterHeight, P1_S1_FilterLeft, P1_S1_FilterTop, FirstConYLocation, pos_Conc_2_3, LastRejectConPointPass1, FinalPermeateConnector)
         ERDPxFinalConPoint = LastRejectConPointPass1
         ERDTurboFinalConPoint = LastRejectConPointPass1
     End Sub

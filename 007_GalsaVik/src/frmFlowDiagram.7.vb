@@ -14,7 +14,7 @@ Partial Public Class frmFlowDiagram
     ''' </summary>
     Public Sub DrawPass1FlowDiagram()
         LoadNew()
-        DrawPass1(pnl, Pass1StageCount, bChemicalDosePass1Checked, bPermeateBlendingChecked, Pass1FilterWidth, Pass1FilterHeight, P1_S1_FilterLeft, P1_S1_FilterTop, FirstConYLocation, pos_Conc_2_3, LastRejectConPointPass1, FinalPermeateConnector)
+        DrawPass1(pnl, Pass1StageCount, bChemicalDosePass1Checked, bPermeateBlendingChecked, bConcRecirculationPass1Checked, bERDChecked, bPumpChecked, bPostTreatmentNew, Pass1FilterWidth, Pass1FilterHeight, P1_S1_FilterLeft, P1_S1_FilterTop, FirstConYLocation, pos_Conc_2_3, LastRejectConPointPass1, FinalPermeateConnector)
         ERDPxFinalConPoint = LastRejectConPointPass1
         ERDTurboFinalConPoint = LastRejectConPointPass1
         pass1finalnumberctrl_top = 88
@@ -22,9 +22,10 @@ Partial Public Class frmFlowDiagram
 
     ''' <summary>
     ''' The drawing of DrawPass1FlowDiagram into pnl, which the floating diagram shares; the
-    ''' ByRef arguments receive the end points pass 2 continues from.
+    ''' ByRef arguments receive the end points pass 2 continues from. Recirculation, booster
+    ''' pumps, ERD and (with one pass) post-treatment are drawn as the second pass draws its own.
     ''' </summary>
-    Friend Shared Sub DrawPass1(ByVal pnl As Control, ByVal Pass1StageCount As Integer, ByVal bChemicalDosePass1Checked As Boolean, ByVal bPermeateBlendingChecked As Boolean, ByRef Pass1FilterWidth As Integer, ByRef Pass1FilterHeight As Integer, ByRef P1_S1_FilterLeft As Integer, ByRef P1_S1_FilterTop As Integer, ByRef FirstConYLocation As Single, ByRef pos_Conc_2_3 As Integer, ByRef LastRejectConPointPass1 As Integer, ByRef FinalPermeateConnector As Integer)
+    Friend Shared Sub DrawPass1(ByVal pnl As Control, ByVal Pass1StageCount As Integer, ByVal bChemicalDosePass1Checked As Boolean, ByVal bPermeateBlendingChecked As Boolean, ByVal bConcRecirculationPass1Checked As Boolean, ByVal bERDChecked As Boolean, ByVal bPumpChecked As Boolean, ByVal bPostTreatmentNew As Boolean, ByRef Pass1FilterWidth As Integer, ByRef Pass1FilterHeight As Integer, ByRef P1_S1_FilterLeft As Integer, ByRef P1_S1_FilterTop As Integer, ByRef FirstConYLocation As Single, ByRef pos_Conc_2_3 As Integer, ByRef LastRejectConPointPass1 As Integer, ByRef FinalPermeateConnector As Integer)
         Pass1FilterWidth = 40
         Pass1FilterHeight = 60
         Dim x As Integer = 10
@@ -59,11 +60,15 @@ Partial Public Class frmFlowDiagram
             x += 24
             AddNumber(x, 89, 98, 1) : x += 22
         End If
+        ' The recirculated concentrate (stream 15) rises into the feed line here.
+        Dim recX As Integer = x + 6
+        If bConcRecirculationPass1Checked Then AddLine(x, 96, 24, 8, Color.Aqua, False, False) : x += 24 : AddNumber(x, 89, 4, 1) : x += 22
         AddLine(x, 96, 20, 8, Color.Aqua, False, False) : x += 20
         Dim hpPump As New Pump
         hpPump.SetProperties(x, 83, 30, 30, 2, 0, Color.Black, Color.White, 0, "")
         AddControlInContainer(hpPump, pnl, False)
         x += hpPump.Width
+        Dim erdX As Integer = x + 1
         AddLine(x, 96, 13, 8, Color.Aqua, False, False) : x += 13
         AddNumber(x, 89, 7, 1) : x += 22
         AddLine(x, 94, 20, 12, Color.Aqua, False, True) : x += 20
@@ -73,6 +78,7 @@ Partial Public Class frmFlowDiagram
         P1_S1_FilterTop = filterTop
         FirstConYLocation = 100
         Dim permeateRight As Integer = 0
+        Dim rx As Integer = 0
         For s As Integer = 1 To Math.Min(Pass1StageCount, 6)
             Dim fc As New FilterControl
             fc.SetProperties(x, filterTop, Pass1FilterWidth, Pass1FilterHeight, 1, 0, Color.Black, Color.White, 0, "")
@@ -102,12 +108,46 @@ Partial Public Class frmFlowDiagram
             If bLast Then
                 AddLine(cx - 2, y, 11, 18, Color.Lime, True, True)
                 LastRejectConPointPass1 = y + 18
+                rx = cx
+            ElseIf bPumpChecked AndAlso modMain.m_Design.Passes(0).StagesList(s).BoosterTurboPressure.ValueInUnits(gMainForm.lblBoosterPreUnit1.Text) > 0 Then
+                ' The booster pump before the next stage, with the next stage's feed number.
+                Dim booster As New BoosterPumpNew
+                booster.SetProperties(cx - 11, y, 30, 30, 2, 0, Color.Black, Color.White, 1, "")
+                booster.xOffsetLeft = 6 : booster.xOffsetRight = 6 : booster.yOffsetTop = 6 : booster.yOffsetBottom = 6
+                AddControlInContainer(booster, pnl, False)
+                AddLine(cx + 3, y + 30, 8, 10, Color.Lime, True, False)
+                AddLine(cx + 3, y + 40, 24, 8, Color.Lime, False, False)
+                With AddNumber(cx + 27, y + 32, 0, s + 1) : .Feed = True : .InterstagePump = True : End With
+                AddLine(cx + 49, y + 35, 29, 12, Color.Lime, False, True)
+                x = cx + 78
+                filterTop = y + 41 - Pass1FilterHeight \ 2
             Else
                 AddLine(cx, y - 4, 52, 12, Color.Lime, False, True)
                 x = cx + 52
                 filterTop = y + 2 - Pass1FilterHeight \ 2
             End If
         Next
+        ' The recirculation leaves the reject for the feed line, the rest goes to drain (stream 17);
+        ' the ERD takes the reject and returns its pressure to the pump outlet.
+        Dim y2 As Integer = LastRejectConPointPass1
+        If bConcRecirculationPass1Checked AndAlso gMainForm.tbRecFlow1.Value > 0 Then
+            AddLine(recX + 4, y2, rx - recX, 8, Color.Lime, False, False)
+            With AddLine(recX, 100, 11, 40, Color.Lime, True, True) : .EndArrow = False : .StartArrow = True : End With
+            AddNumber(recX - 5, 140, 15, 1)
+            AddLine(recX + 4, 159, 8, y2 - 159, Color.Lime, True, False)
+            AddLine(rx, y2 + 8, 8, 15, Color.Lime, True, False)
+            AddNumber(rx - 7, y2 + 23, 17, 1)
+            AddLine(rx - 2, y2 + 42, 11, 18, Color.Lime, True, True) : y2 += 60
+        End If
+        If bERDChecked Then
+            Dim erd As doControl = If(Pass1StageCount = 1 And gMainForm.lblERDType.Text = gMainForm.ERDTypePx, New Px, CType(New TurboNew, doControl))
+            erd.SetProperties(rx - 22, y2, 53, 62, 2, 0, Color.Black, Color.White, 0, "")
+            AddControlInContainer(erd, pnl, False)
+            AddLine(erdX + 4, y2 + 27, rx - 26 - erdX, 8, Color.Aqua, False, False)
+            With AddLine(erdX, 100, 11, y2 - 73, Color.Aqua, True, True) : .EndArrow = False : .StartArrow = True : End With
+            AddLine(rx - 2, y2 + 62, 11, 18, Color.Lime, True, True) : y2 += 80
+        End If
+        LastRejectConPointPass1 = y2
         ' The permeate line runs on past the last riser to the pass 1 product number.
         x = Math.Max(x + Pass1FilterWidth + 24, permeateRight)
         AddLine(P1_S1_FilterLeft + Pass1FilterWidth + 40, 95, x - (P1_S1_FilterLeft + Pass1FilterWidth + 40), 8, Color.Aqua, False, False)
@@ -116,6 +156,16 @@ Partial Public Class frmFlowDiagram
             AddLine(x + 7, 59, 11, 36, Color.Aqua, True, True)
             x += 24
             AddLine(x - 24, 95, 24, 8, Color.Aqua, False, False)
+        End If
+        If bPostTreatmentNew And gPassCount.PassCount = 1 Then
+            AddNumber(x, 88, 47, 1)
+            AddLine(x + 22, 95, 27, 8, Color.Aqua, False, False)
+            With AddLine(x + 30, 64, 11, 30, Color.DarkRed, True, True) : .PassNo = 1 : .PostTreatment = True : End With
+            With gMainForm
+                Dim doses() As Decimal = {.nudNaOH_1.Value, .nudNaHCO3_2.Value, .nudNa2CO3_1.Value, .nudCaOH2_4.Value, .nudH2SO4_5.Value, .nudHCl_6.Value, .nudCO2_7.Value, .nudPTNaOCl.Value}
+                pnl.Controls.Add(New Label With {.Font = New Font("Verdana", 7), .ForeColor = Color.DarkRed, .AutoSize = True, .Left = x + 15, .Top = 40, .Text = String.Join(", ", {"NaOH", "NaHCO3", "Na2CO3", "Ca(OH)2", "H2SO4", "HCl", "CO2", "NaOCl"}.Where(Function(n, i) doses(i) <> 0))})
+            End With
+            x += 49
         End If
         AddNumber(x, 88, If(gPassCount.PassCount = 2, 36, 39), 1) : x += 22
         AddLine(x, 95, 24, 8, Color.Aqua, False, gPassCount.PassCount = 1) : x += 24

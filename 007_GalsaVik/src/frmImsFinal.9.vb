@@ -3,7 +3,7 @@ Imports ImsdObjects
 Partial Public Class frmImsFinal
   Inherits GalsaVik.frmBaseForms
 
-  Public tmpwatertype1 As String
+  Public tmpwatertype1 As String = "None"
 
   Private PostTreatmentInputs As clsSegment
   Private AnalysisSaveInputs As clsSegment

@@ -107,6 +107,24 @@ Namespace GalsaVikTests
             Assert.Equal({"Flow (m3/h)", "Pressure (bar)", "TDS (mg/l)", "pH", "Econd (µs/cm)"}, names)
         End Sub
 
+        ' Concentrate recirculation of a one-pass design: the diagram returns the recirculated
+        ' concentrate (stream 15) to the feed line and sends the rest to drain (stream 17).
+        <Fact>
+        Public Sub TheFlowDiagramOfAOnePassDesignDrawsItsRecirculation()
+            Dim f As frmImsFinal = RunTests.OpenWithDesign()
+            RunTests.Click(f.rbConcRec)
+            RunTests.Type(f.tbRecFlow1, "5")
+            Assert.Empty(RunTests.Run(f))
+            Dim streams As New List(Of Integer)
+            WhenShown("Flow Diagram", Sub(w)
+                                          streams.AddRange(CType(w, frmFlowDiagram).Panel1.Controls.OfType(Of Number).Select(Function(n) n.StreamNumber))
+                                          w.Close()
+                                      End Sub)
+            Click(f, "rbFlowDiagram")
+            Assert.Contains(15, streams)
+            Assert.Contains(17, streams)
+        End Sub
+
         <Fact>
         Public Sub AboutShowsTheVersion()
             Dim f As frmImsFinal = MainWindow.Open()

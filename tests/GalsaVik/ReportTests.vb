@@ -70,6 +70,19 @@ Namespace GalsaVikTests
             End Try
         End Sub
 
+        ' A new project where no water type was picked: Print after Run opens the report.
+        <Fact>
+        Public Sub TheDesignReportOfANewProjectWithNoWaterTypeHoldsTheRun()
+            Try
+                Dim f As frmImsFinal = RunTests.OpenWithDesign(False)
+                Assert.Empty(RunTests.Run(f))
+                Dim viewer As ReportViewer = Report(f, "rbDesignPrint")
+                Assert.Equal(f.tbCalcTotPermeateTDS.Value, CDbl(Table(viewer, "IonData").Rows(0)("PermeateWaterTDS")), 1)
+            Finally
+                MainWindow.Close()
+            End Try
+        End Sub
+
         <Fact>
         Public Sub TheAnalysisReportHoldsTheEnteredIons()
             Try

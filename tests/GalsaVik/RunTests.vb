@@ -15,11 +15,12 @@ Namespace GalsaVikTests
 
         ''' <summary>
         ''' The window with the analysis and a one-pass design of two stages (4:2 vessels of six
-        ''' elements, 75 % recovery, 22.7 m3/h permeate), on the design screen.
+        ''' elements, 75 % recovery, 22.7 m3/h permeate), on the design screen; brackish well water
+        ''' unless WaterType is False, when none is picked.
         ''' </summary>
-        Friend Shared Function OpenWithDesign() As frmImsFinal
+        Friend Shared Function OpenWithDesign(Optional ByVal WaterType As Boolean = True) As frmImsFinal
             Dim f As frmImsFinal = MainWindow.Open()
-            CType(GetType(frmImsFinal).GetField("_NotSoftendToolStripMenuItem", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), ToolStripItem).PerformClick()
+            If WaterType Then CType(GetType(frmImsFinal).GetField("_NotSoftendToolStripMenuItem", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), ToolStripItem).PerformClick()
             For i As Integer = 0 To Analysis.GetUpperBound(0)
                 Type(Box(f, Analysis(i, 0)), Analysis(i, 1))
             Next
