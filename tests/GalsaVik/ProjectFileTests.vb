@@ -125,6 +125,26 @@ Namespace GalsaVikTests
             Assert.Contains(17, streams)
         End Sub
 
+        ' Print of the flow diagram on the stand-in printer: page setup, then the print preview of
+        ' the diagram's document.
+        <Fact>
+        Public Sub FlowDiagramPrintShowsThePageSetupAndThePreview()
+            Dim f As frmImsFinal = RunTests.OpenWithDesign()
+            Assert.Empty(RunTests.Run(f))
+            Dim previewed As Printing.PrintDocument = Nothing
+            WhenShown("Flow Diagram", Sub(w)
+                                          WhenShown("Page Setup", Sub(s) s.AcceptButton.PerformClick())
+                                          WhenShown("", Sub(p)
+                                                                         previewed = CType(p, PrintPreviewDialog).Document
+                                                                         p.Close()
+                                                                         w.Close()
+                                                                     End Sub, "PrintPreviewDialog")
+                                          CType(w.Controls.Find("btnFlDgPrint", True)(0), Button).PerformClick()
+                                      End Sub)
+            Click(f, "rbFlowDiagram")
+            Assert.True(previewed.PrinterSettings.IsValid)
+        End Sub
+
         <Fact>
         Public Sub AboutShowsTheVersion()
             Dim f As frmImsFinal = MainWindow.Open()
