@@ -21,6 +21,8 @@ Partial Public Class frmSummaryCalc
         For k As Integer = 0 To SelectionKeys.Length - 1
             boxes(k).Checked = gSysdata.GetData(SelectionKeys(k), CStr(boxes(k).Checked)).ToLower = "true"
         Next
+        dgvCationList.Rows.Clear()
+        dgvAnionList.Rows.Clear()
         For i As Integer = 0 To ION_CONST_B
             Dim IonName As String = ImsdData.IonsDataName(i)
             If IonName.Trim = "" Then Continue For

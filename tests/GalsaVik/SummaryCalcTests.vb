@@ -49,6 +49,20 @@ Namespace GalsaVikTests
         End Sub
 
         <Fact>
+        Public Sub OpenedAgainTheSummaryExportsEachPermeateIonOnce()
+            Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString() & ".csv")
+            OnSummary(Sub(s)
+                      End Sub)
+            OnSummary(Sub(s)
+                          ChooseFile("Save As", file)
+                          Click(s, "btnSaveInCSV")
+                      End Sub)
+
+            Dim headers() As String = IO.File.ReadAllLines(file)(0).Split(","c).Where(Function(h) h <> "").ToArray()
+            Assert.Equal(headers.Distinct().Count(), headers.Length)
+        End Sub
+
+        <Fact>
         Public Sub ALowRecoveryAboveTheHighOneIsRefused()
             Dim said As New List(Of String)
             Dim low As Double
