@@ -92,7 +92,7 @@ Partial Public Class frmFlowDiagram
             Else
                 AddLine(x + Pass1FilterWidth, filterTop + Pass1FilterHeight \ 2, 12, 8, Color.Aqua, False, False)
                 AddLine(x + Pass1FilterWidth + 8, 103, 8, filterTop + Pass1FilterHeight \ 2 - 95, Color.Aqua, True, False)
-                AddNumber(x + Pass1FilterWidth + 1, 122, 0, s).Permeate = True
+                With AddNumber(x + Pass1FilterWidth + 1, 122, 0, s) : .Permeate = True : .BringToFront() : End With
             End If
             permeateRight = x + Pass1FilterWidth + 40
             ' Concentrate: valve, number, valve from the filter bottom centre.
@@ -109,8 +109,10 @@ Partial Public Class frmFlowDiagram
                 AddLine(cx - 2, y, 11, 18, Color.Lime, True, True)
                 LastRejectConPointPass1 = y + 18
                 rx = cx
-            ElseIf bPumpChecked AndAlso modMain.m_Design.Passes(0).StagesList(s).BoosterTurboPressure.ValueInUnits(gMainForm.lblBoosterPreUnit1.Text) > 0 Then
-                ' The booster pump before the next stage, with the next stage's feed number.
+            ElseIf bPumpChecked AndAlso {gMainForm.tbBoosterPrePass1stage2, gMainForm.tbBoosterPrePass1stage3, gMainForm.tbBoosterPrePass1stage4, gMainForm.tbBoosterPrePass1stage5, gMainForm.tbBoosterPrePass1stage6}(s - 1).Value > 0 Then
+                ' The booster pump before the next stage, with the next stage's feed number. Its pressure
+                ' is the screen's: the floating diagram draws before a run, while m_Design holds the last
+                ' run's design, maybe with fewer stages.
                 Dim booster As New BoosterPumpNew
                 booster.SetProperties(cx - 11, y, 30, 30, 2, 0, Color.Black, Color.White, 1, "")
                 booster.xOffsetLeft = 6 : booster.xOffsetRight = 6 : booster.yOffsetTop = 6 : booster.yOffsetBottom = 6

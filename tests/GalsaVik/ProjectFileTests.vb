@@ -125,6 +125,26 @@ Namespace GalsaVikTests
             Assert.Contains(17, streams)
         End Sub
 
+        ' A stage-2 booster stands between the stages of the diagram; the number of the stage 2
+        ' permeate shows in front of the riser it sits on.
+        <Fact>
+        Public Sub TheFlowDiagramDrawsAStage2BoosterAndShowsTheStage2PermeateNumber()
+            Dim f As frmImsFinal = RunTests.OpenWithDesign()
+            gSysdata.SetData("PRESSURE_UNITS", "bar")
+            RunTests.Click(f.rbManual)
+            RunTests.Type(f.tbBoosterPrePass1stage2, "1")
+            Assert.Empty(RunTests.Run(f))
+            Dim drawn As New List(Of Control)
+            WhenShown("Flow Diagram", Sub(w)
+                                          drawn.AddRange(CType(w, frmFlowDiagram).Panel1.Controls.Cast(Of Control))
+                                          w.Close()
+                                      End Sub)
+            Click(f, "rbFlowDiagram")
+            Assert.Single(drawn.OfType(Of BoosterPumpNew))
+            Dim n As Number = drawn.OfType(Of Number).Single(Function(c) c.Permeate)
+            Assert.DoesNotContain(drawn.Take(drawn.IndexOf(n)), Function(c) c.Bounds.IntersectsWith(n.Bounds))
+        End Sub
+
         ' Print of the flow diagram on the stand-in printer: page setup, then the print preview of
         ' the diagram's document.
         <Fact>

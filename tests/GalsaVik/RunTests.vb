@@ -338,6 +338,26 @@ Namespace GalsaVikTests
             End Try
         End Sub
 
+        ' A 1 bar booster before stage 2, entered before the first run, lifts the stage 2 feed 1 bar
+        ' over the stage 1 concentrate; without it stage 1 needs more.
+        <Fact>
+        Public Sub AStage2BoosterLiftsItsFeedOverTheStage1Concentrate()
+            Try
+                Dim f As frmImsFinal = OpenWithDesign()
+                gSysdata.SetData("PRESSURE_UNITS", "bar")
+                Click(Box(f, "rbManual"))
+                Type(f.tbBoosterPrePass1stage2, "1")
+                Assert.Empty(Run(f))
+                Dim pressure = Rows(f, "dgvFeedPressure")
+                Assert.InRange(pressure(1) - Rows(f, "dgvConcPressure")(0), 0.8, 1.2)
+                Type(f.tbBoosterPrePass1stage2, "0")
+                Assert.Empty(Run(f))
+                Assert.True(Rows(f, "dgvFeedPressure")(0) > pressure(0))
+            Finally
+                MainWindow.Close()
+            End Try
+        End Sub
+
         ' A center port halves the vessels, so it takes an even number of elements per vessel.
         <Fact>
         Public Sub ACenterPortRefusesAnOddNumberOfElements()
