@@ -98,6 +98,7 @@ Partial Public Class frmImsFinal
             btnRecalcArray2.Enabled = True
 
             pnlPass2Stage1.Visible = True
+            For Each pnl As Panel In {pnlPass2Stage2, pnlPass2Stage3, pnlPass2Stage4, pnlPass2Stage5, pnlPass2Stage6} : pnl.Visible = True : Next
 
             ' Unit labels follow the permeate-flow unit chosen in cmbPermeateFlow.
             lblTotProUnit.Text = cmbPermeateFlow.Text
@@ -259,6 +260,7 @@ Partial Public Class frmImsFinal
 
             SystemGroupBoxVisibility()
             pnlPass2Stage1.Visible = False
+            For Each pnl As Panel In {pnlPass2Stage2, pnlPass2Stage3, pnlPass2Stage4, pnlPass2Stage5, pnlPass2Stage6} : pnl.Visible = False : Next
 
             lblTotProUnit.Visible = False
             lblPass1SerUnit.Visible = False

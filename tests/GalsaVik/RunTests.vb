@@ -136,7 +136,10 @@ Namespace GalsaVikTests
                 Dim f As frmImsFinal = OpenWithDesign()
                 Run(f)
                 Dim onePass As Double = f.tbCalcTotPermeateTDS.Value
+                Click(Box(f, "rbRun"))
+                Assert.False(f.tbElementTypeStg5Pass2.Visible)
                 Click(Box(f, "rbTwoPass"))
+                Assert.True(f.tbElementTypeStg5Pass2.Visible)
                 Type(f.tbPermeateRecoveryPass2, "85")
                 f.tbElementTypeStg1Pass2.AddElement(ImsdData.ElementList.ElementDataByName("GEN-BW8040-400").id)
                 Type(f.tbVesselsPass2Stg1, "3") : Type(f.tbElementpVesselsPass2Stg1, "6")
