@@ -121,6 +121,8 @@ Namespace GalsaVikTests
                 Assert.InRange(f.tbCalcTotPermeateTDS.Value, 1, f.m_Inputs.Tds / 20)
                 Dim pressure = Rows(f, "dgvFeedPressure")
                 Assert.True(pressure(0) > pressure(1) And pressure(1) > Rows(f, "dgvConcPressure")(1))
+                ' The concentrate's osmotic pressure is shown in the setup's unit, below the feed pressure.
+                Assert.InRange(f.tbCalcOsmoticPressure.Value, 1, pressure(0))
                 rbRun.PerformClick()
                 Assert.Equal("Run", rbRun.Text)
                 Assert.False(f.gbCalculationResult.Visible)
