@@ -359,10 +359,11 @@ Partial Public Class frmSummaryCalc
             Next
             Dim bCheckCation As Boolean = False
             Dim strCationCheckbox As String = ""
-            ' Checks 19 columns from the start. A column stays visible only when its header equals
-            ' a grid ion name, trimmed, plus " (Pass1)", and that grid row is ticked. A column
-            ' that matches no grid row is hidden as well.
-            For i = colStartCation To colStartCation + 18
+            ' Checks one index for each grid row, and index 26, which names no column (up to 26 an
+            ' index i is column Chr(i + 65), above it AA is 27). A column stays visible only when
+            ' its header equals a grid ion name, trimmed, plus " (Pass1)", and that grid row is
+            ' ticked. A column that matches no grid row is hidden as well.
+            For i = colStartCation To colStartCation + dgvCationList.RowCount
                 bCheckCation = False
                 For j = 0 To dgvCationList.RowCount - 1
                     ' Every grid row needs a name in colIonList, because Trim on a Nothing value
@@ -429,9 +430,9 @@ Partial Public Class frmSummaryCalc
                 Next
                 bCheckCation = False
                 strCationCheckbox = ""
-                ' The Pass2 cation block is checked over 18 columns, one fewer than the Pass1
-                ' block.
-                For i = colStartCation1 To colStartCation1 + 17
+                ' The Pass2 cation block lies past Z, so it is checked over one column for each
+                ' grid row.
+                For i = colStartCation1 To colStartCation1 + dgvCationList.RowCount - 1
                     bCheckCation = False
                     For j = 0 To dgvCationList.RowCount - 1
                         Dim strCation As String = dgvCationList.Rows(j).Cells("colIonList").Value
@@ -443,7 +444,7 @@ Partial Public Class frmSummaryCalc
                                         bCheckCation = True
                                         Exit For
                                     Else
-                                        strCationCheckbox = Chr(Int(i / 26) + 64) & Chr(i - 26 + 64) & CStr(4)
+                                        strCationCheckbox = Chr(Int((i - 26) / 26) + 64) & "Z"
                                         XlsObj.ColumnWidth(strCationCheckbox) = 0
                                     End If
                                 End If
@@ -454,7 +455,7 @@ Partial Public Class frmSummaryCalc
                                         bCheckCation = True
                                         Exit For
                                     Else
-                                        strCationCheckbox = Chr(Int(i / 26) + 64) & Chr(i / 26 + 64) & CStr(4)
+                                        strCationCheckbox = Chr(Int(i / 26) + 64) & Chr((i Mod 26) + 64) & CStr(4)
                                         XlsObj.ColumnWidth(strCationCheckbox) = 0
                                     End If
                                 End If
@@ -516,23 +517,23 @@ Partial Public Class frmSummaryCalc
             colStartAnion = iRowCol
             Dim bCheckAnion As Boolean = False
             Dim strAnionCheckbox As String = ""
-            ' Same keep-or-hide rule as the cation block, over 12 columns starting at the first
-            ' "CO3" Pass1 header.
-            For i = colStartAnion To colStartAnion + 11
+            ' Same keep-or-hide rule as the cation block, over one column for each grid row
+            ' starting at the first "CO3" Pass1 header.
+            For i = colStartAnion To colStartAnion + dgvAnionList.RowCount - 1
                 bCheckAnion = False
                 For j = 0 To dgvAnionList.RowCount - 1
                     ' Every anion row needs a name in colAnionList, because Trim on a Nothing
                     ' value throws.
                     Dim strAnion As String = dgvAnionList.Rows(j).Cells("colAnionList").Value
                     If (i > 26) Then
-                        If (XlsObj(Chr(Int(i / 26) + 64) & Chr(i - 26 + 64) & CStr(4)).Equals(strAnion.Trim & " (Pass1)")) And (XlsObj(Chr(Int(i / 26) + 64) & Chr(i - 26 + 64) & CStr(4)).Contains("Pass1")) Then
+                        If (XlsObj(Chr(Int((i - 1) / 26) + 64) & Chr((i - 1) Mod 26 + 65) & CStr(4)).Equals(strAnion.Trim & " (Pass1)")) And (XlsObj(Chr(Int((i - 1) / 26) + 64) & Chr((i - 1) Mod 26 + 65) & CStr(4)).Contains("Pass1")) Then
                             If dgvAnionList.Rows(j).Cells(0).Value Then
                                 colStartAnion = i
                                 bCheckAnion = True
-                                strAnionCheckbox = Chr(Int(i / 26) + 64) & Chr(i - 26 + 64)
+                                strAnionCheckbox = Chr(Int((i - 1) / 26) + 64) & Chr((i - 1) Mod 26 + 65)
                                 Exit For
                             Else
-                                strAnionCheckbox = Chr(Int(i / 26) + 64) & Chr(i - 26 + 64) & CStr(4)
+                                strAnionCheckbox = Chr(Int((i - 1) / 26) + 64) & Chr((i - 1) Mod 26 + 65) & CStr(4)
                                 XlsObj.ColumnWidth(strAnionCheckbox) = 0
                             End If
                         End If
@@ -552,7 +553,7 @@ Partial Public Class frmSummaryCalc
                 Next
                 If bCheckAnion = False Then
                     If (i > 26) Then
-                        strAnionCheckbox = Chr(Int(i / 26) + 64) & Chr(i - 26 + 64)
+                        strAnionCheckbox = Chr(Int((i - 1) / 26) + 64) & Chr((i - 1) Mod 26 + 65)
                     Else
                         strAnionCheckbox = Chr(i + 65)
                     End If
@@ -562,7 +563,7 @@ Partial Public Class frmSummaryCalc
 
             If gPassCount.PassCount = 2 Then
                 Dim colStartAnion1 As Integer = 0
-                For i = 1 To 81
+                For i = 1 To 100
                     If i > 26 Then
                         If (i Mod 26) = 0 Then
                             If (XlsObj(Chr(Int((i - 26) / 26) + 64) & "Z" & CStr(4)).Contains("CO3")) And (XlsObj(Chr(Int((i - 26) / 26) + 64) & "Z" & CStr(4)).Contains("Pass2")) Then
@@ -585,7 +586,7 @@ Partial Public Class frmSummaryCalc
 
                 bCheckAnion = False
                 strAnionCheckbox = ""
-                For i = colStartAnion1 To colStartAnion1 + 11
+                For i = colStartAnion1 To colStartAnion1 + dgvAnionList.RowCount - 1
                     bCheckAnion = False
 
                     For j = 0 To dgvAnionList.RowCount - 1

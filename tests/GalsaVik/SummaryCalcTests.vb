@@ -62,6 +62,25 @@ Namespace GalsaVikTests
             Assert.Equal(headers.Distinct().Count(), headers.Length)
         End Sub
 
+        ' Unticked permeate ions hide their own sheet columns, a cation past Ni and an anion past
+        ' SiO2 too, and every ticked one shows.
+        <Fact>
+        Public Sub EachUntickedPermeateIonAndOnlyItIsHiddenInTheSheet()
+            Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString() & ".xls")
+            OnSummary(Sub(s)
+                          s.dgvCationList.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CStr(r.Cells(1).Value) = "Ag").Cells(0).Value = False
+                          s.dgvAnionList.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CStr(r.Cells(1).Value) = "B").Cells(0).Value = False
+                          ChooseFile("Save As", file)
+                          Click(s, "btnSaveInExcel")
+                      End Sub)
+
+            Dim sheet As NPOI.SS.UserModel.ISheet
+            Using fs As New IO.FileStream(file, IO.FileMode.Open)
+                sheet = New NPOI.HSSF.UserModel.HSSFWorkbook(fs).GetSheetAt(0)
+            End Using
+            Assert.Equal({"Ag (Pass1)", "B (Pass1)"}, sheet.GetRow(3).Cells.Where(Function(c) sheet.IsColumnHidden(c.ColumnIndex)).Select(Function(c) c.StringCellValue))
+        End Sub
+
         <Fact>
         Public Sub ALowRecoveryAboveTheHighOneIsRefused()
             Dim said As New List(Of String)
