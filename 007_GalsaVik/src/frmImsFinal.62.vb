@@ -911,6 +911,7 @@ Partial Public Class frmImsFinal
             End If
             tbPwrFeedPressureMain.Value = .pwrFeedPressureMain.ValueInUnits(lblPwrFeedPressureUnit.Text)
             tbPwrPumpFeedFlowMain.Value = .pwrPumpFeedFlowMain.ValueInUnits(lblPwrPerFlowUnit.Text)
+            lblPwrPumpFeedFlow.Text = lblPwrPerFlowUnit.Text
             tbPwrPermeateFlowMain.Value = .pwrPermeateFlowMain.ValueInUnits(lblPwrPerFlowUnit.Text)
             tbPwrRecoveryRatioMain.Value = .pwrRecoveryRatioMain
             If m_Design.PassCount = 2 Then

@@ -99,6 +99,7 @@ Namespace GalsaVikTests
                 Dim power As TorroNex.imsTextBox = Box(f, "tbPwrPowerStgPassMainKw")
                 Dim at87 As Double = power.Value
                 Assert.True(at87 > 0)
+                Assert.Equal("m3/h", f.Controls.Find("lblPwrPumpFeedFlow", True)(0).Text)
                 Type(Box(f, "tbPwrPumpEfficiencyMain"), "75")
                 Near(at87 * 87 / 75, power)
             Finally
