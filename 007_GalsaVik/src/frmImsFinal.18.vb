@@ -512,8 +512,6 @@ Partial Public Class frmImsFinal
         reCalFlux(2, True)
 
         FlowEnableTrue()
-
-        bChangeInDesign = True
     End Sub
 
     Private Sub tbTrainsCountPass2_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles tbTrainsCountPass2.Validating
@@ -549,8 +547,6 @@ Partial Public Class frmImsFinal
                 tbProjectName2.Focus()
             End If
         End If
-
-        bChangeInDesign = True
     End Sub
 
     Public Sub AlkalinityOrAcidity(ByRef tmpInputs As clsSegment)

@@ -341,8 +341,14 @@ Partial Public Class frmImsFinal
             Case "tbPermeatePressPass2Stg5" : PermeatePressureAlert(bHigh, pbpP2S5)
             Case "tbPermeatePressPass2Stg6" : PermeatePressureAlert(bHigh, pbpP2S6)
         End Select
-        bChangeInDesign = True
         tmrRefreshFloatDia.Enabled = True
+    End Sub
+
+    ' A pressure or train count changed (not a box only visited) makes the last run out of date.
+    Private Sub tbPermeatePressPass1Stg1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles tbPermeatePressPass1Stg1.TextChanged, tbPermeatePressPass1Stg2.TextChanged, tbPermeatePressPass1Stg3.TextChanged, tbPermeatePressPass1Stg4.TextChanged, tbPermeatePressPass1Stg5.TextChanged, tbPermeatePressPass1Stg6.TextChanged,
+            tbPermeatePressPass2Stg1.TextChanged, tbPermeatePressPass2Stg2.TextChanged, tbPermeatePressPass2Stg3.TextChanged, tbPermeatePressPass2Stg4.TextChanged, tbPermeatePressPass2Stg5.TextChanged, tbPermeatePressPass2Stg6.TextChanged,
+            tbTrainsCountPass1.TextChanged, tbTrainsCountPass2.TextChanged
+        bChangeInDesign = True
     End Sub
 
     Private Sub PermeatePressureAlert(ByVal bHigh As Boolean, ByRef bShown As Boolean)

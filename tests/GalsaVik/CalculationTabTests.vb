@@ -162,12 +162,14 @@ Namespace GalsaVikTests
             End Try
         End Sub
 
-        ' A vessel box only visited after the run, not changed, leaves the run current.
+        ' A vessel, permeate pressure or train box only visited after the run, not changed, leaves the run current.
         <Fact>
         Public Sub AVesselBoxVisitedAfterARunLeavesTheCalculationTabOpen()
             Try
                 Dim f As frmImsFinal = RunDesign()
-                Raise(Box(f, "tbVesselsPass1Stg1"), "OnValidating", New CancelEventArgs)
+                For Each name As String In {"tbVesselsPass1Stg1", "tbPermeatePressPass1Stg1", "tbPermeatePressPass2Stg1", "tbTrainsCountPass1", "tbTrainsCountPass2"}
+                    Raise(Box(f, name), "OnValidating", New CancelEventArgs)
+                Next
                 Assert.Null(MessageTitle(Sub() Click(f, "rbtCalculation")))
             Finally
                 MainWindow.Close()
