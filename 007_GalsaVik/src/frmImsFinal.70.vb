@@ -94,6 +94,8 @@ Partial Public Class frmImsFinal
             tb.Visible = False
         Next
         PassesEnableDisable(1)
+        ' Without Perm. Blending the blending unit hides with its label and box.
+        cmbBlendingFlowUnit.Visible = False
         LinearFluxDeclineEnableDisable()
         ' The design the window shows, which the limits of a water type read.
         m_Design = GetDesignObject()

@@ -139,7 +139,7 @@ Namespace GalsaVikTests
                 Run(f)
                 Dim onePass As Double = f.tbCalcTotPermeateTDS.Value
                 Click(Box(f, "rbRun"))
-                Assert.False(f.tbElementTypeStg5Pass2.Visible)
+                Assert.False(f.tbElementTypeStg5Pass2.Visible Or f.cmbBlendingFlowUnit.Visible)
                 Click(Box(f, "rbTwoPass"))
                 Assert.True(f.tbElementTypeStg5Pass2.Visible)
                 Type(f.tbPermeateRecoveryPass2, "85")
