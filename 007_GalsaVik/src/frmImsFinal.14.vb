@@ -371,8 +371,8 @@ Partial Public Class frmImsFinal
         objChem = Nothing
         'clsChemicals.CO2
         objChem = PostChems.CO2
-        ' CO2 gets only a dose and a cost; its concentration and gravity are not written from the
-        ' form.
+        ' CO2 has no strength box: it is dosed pure, so its consumption is the dose times the flow.
+        objChem.SolutionConcentration = 100
         objChem.Dose = tbPTChemDose_CO2.Value
         objChem.SolutionCost = tbPTChem_SolCost_CO2.Value
         objChem = Nothing
@@ -464,6 +464,7 @@ Partial Public Class frmImsFinal
             objChem = Nothing
             'clsChemicals.CO2
             objChem = PostChems.CO2
+            objChem.SolutionConcentration = 100
             objChem.Dose = tbPTChemDose_CO2.Value
             objChem.SolutionCost = tbPTChem_SolCost_CO2.Value
             objChem = Nothing

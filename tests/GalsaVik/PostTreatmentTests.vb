@@ -46,6 +46,18 @@ Namespace GalsaVikTests
             End Try
         End Sub
 
+        ' CO2 is dosed pure: 5 mg/l in the 25 m3/h of product is 0.125 kg/h.
+        <Fact>
+        Public Sub ACarbonDioxideDoseIsConsumedAtTheDoseTimesTheFlow()
+            Try
+                Dim f As frmImsFinal = RunDesign()
+                Dose(f.nudCO2_7, 5)
+                Assert.Equal(0.125, Box(f, "tbPTChemConsumption_CO2").Value, 2)
+            Finally
+                MainWindow.Close()
+            End Try
+        End Sub
+
         <Fact>
         Public Sub TheTabStartsWithThePermeatesConductivity()
             Try
