@@ -51,7 +51,7 @@ Partial Public Class frmImsFinal
         cmbCalcuResultFlowUnit.Text = cmbPermeateFlow.Text
         lblPwrPerFlowUnit.Text = cmbPermeateFlow.Text
         For Each lbl As Control In {lblPermeatePressUnitPass1, lblPermeatePressUnitPass2, lblBoosterPreUnit1, lblERDHpDiffUnit, lblERDBoostPressureUnit, lblERDTurbineExaustPreUnit,
-                                    lblERDBoostProByPumpUnit, lblERDBoostProByTurboUnit, lblInterStagePipeLossUnitDesign, lblOsmoPressureUnit, lblCalcResultPressureUnit, lblCalcResultOsmoticPressUnit, lblPwrFeedPressureUnit}
+                                    lblERDBoostProByPumpUnit, lblERDBoostProByTurboUnit, lblInterStagePipeLossUnitDesign, lblOsmoPressureUnit, lblCalcResultPressureUnit, lblCalcResultOsmoticPressUnit, lblPTOsmoticPressureUnit, lblPwrFeedPressureUnit}
             lbl.Text = If(pressureUnit = "", "bar", pressureUnit)
         Next
         lblAvgFluxUnit.Text = If(fluxUnit = "", "lmh", fluxUnit)

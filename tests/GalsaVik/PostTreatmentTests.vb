@@ -64,6 +64,8 @@ Namespace GalsaVikTests
                 Dim f As frmImsFinal = RunDesign()
                 Click(f, "rbtPostTreatment")
                 Assert.Equal(ROStreams(39).EConductivity, Val(Box(f, "tbPTEcond").Text), 1)
+                ' Its osmotic pressure is in the setup's pressure unit.
+                Assert.Equal(f.lblPermeatePressUnitPass1.Text, f.lblPTOsmoticPressureUnit.Text)
             Finally
                 MainWindow.Close()
             End Try
