@@ -311,7 +311,7 @@ Partial Public Class frmDesignReport
                 Stage.FeedFlow.ValueInUnits(FlowUnit).ToString("#0.0"), CStr(Stage.FeedFlow.ValueInUnits(FlowUnit)), "",
                 Stage.ConcentrateFlow.ValueInUnits(FlowUnit).ToString("#0.0"), CStr(Stage.ConcentrateFlow.ValueInUnits(FlowUnit)),
                 Stage.Flux.ValueInUnits(FluxUnit).ToString("#0.0"), "", Stage.Beta.ToString("#0.00"), BetaLimit.ToString("#0.00"),
-                Stage.DP.ValueInUnits(PressUnit).ToString("#0.0"), Stage.NDP.ValueInUnits(PressUnit).ToString("#0.0"),
+                Stage.DP.ValueInUnits(PressUnit).ToString("#0.0"), Stage.TubesList(0).NDP.ValueInUnits(PressUnit).ToString("#0.0"),
                 Stage.PermeatePressure.ValueInUnits(PressUnit).ToString("#0.0"), Stage.BoosterTurboPressure.ValueInUnits(PressUnit).ToString("#0.0"),
                 Stage.RejectPressure.ValueInUnits(PressUnit).ToString("#0.0"), Stage.Permeate.Tds.ToString("#0.0"),
                 String.Join("/", Elements.Select(Function(m) m.ElementName).Distinct()), CStr(Stage.TubesList.Count * Elements.Count),

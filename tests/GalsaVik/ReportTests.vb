@@ -70,6 +70,20 @@ Namespace GalsaVikTests
             End Try
         End Sub
 
+        ' The net driving pressure of a stage lies among those of its elements.
+        <Fact>
+        Public Sub TheDesignReportGivesEachStageTheNetDrivingPressureOfItsElements()
+            Try
+                Dim f As frmImsFinal = RunTests.OpenWithDesign()
+                RunTests.Run(f)
+                Dim viewer As ReportViewer = Report(f, "rbDesignPrint")
+                Dim elements = Table(viewer, "SecondPageMembraneData").Rows.Cast(Of DataRow)().Where(Function(r) r("ElementNo").ToString().StartsWith("1-2-")).Select(Function(r) CDbl(r("NDP")))
+                Assert.InRange(CDbl(Row(Table(viewer, "FirstPageStageData"), "StageNo", "1-2")("NDP")), elements.Min, elements.Max)
+            Finally
+                MainWindow.Close()
+            End Try
+        End Sub
+
         ' A new project where no water type was picked: Print after Run opens the report.
         <Fact>
         Public Sub TheDesignReportOfANewProjectWithNoWaterTypeHoldsTheRun()
