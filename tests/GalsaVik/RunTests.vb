@@ -139,7 +139,7 @@ Namespace GalsaVikTests
                 Run(f)
                 Dim onePass As Double = f.tbCalcTotPermeateTDS.Value
                 Click(Box(f, "rbRun"))
-                Assert.False(f.tbElementTypeStg5Pass2.Visible Or f.cmbBlendingFlowUnit.Visible)
+                Assert.False(f.tbElementTypeStg5Pass2.Visible Or f.cmbBlendingFlowUnit.Visible Or f.tbPermeatePressPass1Stg1.Visible Or f.tbBoosterPrePass1stage2.Visible)
                 Click(Box(f, "rbTwoPass"))
                 Assert.True(f.tbElementTypeStg5Pass2.Visible)
                 Type(f.tbPermeateRecoveryPass2, "85")
