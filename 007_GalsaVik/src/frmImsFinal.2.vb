@@ -531,7 +531,6 @@ Partial Public Class frmImsFinal
 		Me.tbPass1PermeateToService.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
 		Me.tbPass1PermeateToService.CommaAsDecimal = False
 		Me.tbPass1PermeateToService.DecimalPlaces = 0
-		Me.tbPass1PermeateToService.Enabled = False
 		Me.tbPass1PermeateToService.ErrorForeColorMax = System.Drawing.Color.Red
 		Me.tbPass1PermeateToService.ErrorForeColorMin = System.Drawing.Color.Blue
 		Me.tbPass1PermeateToService.ErrorMessageMaximumValue = "Value more than Maximum: "

@@ -696,7 +696,6 @@ Partial Class frmImsFinal
         Me.tbTotalRawWaterFlow.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.tbTotalRawWaterFlow.CommaAsDecimal = False
         Me.tbTotalRawWaterFlow.DecimalPlaces = 0
-        Me.tbTotalRawWaterFlow.Enabled = False
         Me.tbTotalRawWaterFlow.ErrorForeColorMax = System.Drawing.Color.Red
         Me.tbTotalRawWaterFlow.ErrorForeColorMin = System.Drawing.Color.Blue
         Me.tbTotalRawWaterFlow.ErrorMessageMaximumValue = "Value more than Maximum: "

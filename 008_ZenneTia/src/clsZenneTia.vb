@@ -2013,8 +2013,8 @@ CheckElementDone:
 
             stage1.FeedFlow.Value(ImsdObjects.FlowUnits.gpm) = Math.Round(FFA(lop, 1), 2)
             stage1.Feed.Flow.Value(ImsdObjects.FlowUnits.gpm) = Math.Round(FFA(lop, 1), 2)
-            stage1.FeedPressure.Value(ImsdObjects.PressureUnits.psi) = Math.Round(FPA(lop, 1), 2)
-            stage1.Feed.Pressure.Value(ImsdObjects.PressureUnits.psi) = Math.Round(FPA(lop, 1), 2)
+            stage1.FeedPressure.Value(ImsdObjects.PressureUnits.psi) = Math.Round(FPA(lop, 1), 2) + If(PassNo = 1, IpumPRemp_N, 0)
+            stage1.Feed.Pressure.Value(ImsdObjects.PressureUnits.psi) = Math.Round(FPA(lop, 1), 2) + If(PassNo = 1, IpumPRemp_N, 0)
             If PassNo = 1 Then
                 stage1.RejectPressure.Value(ImsdObjects.PressureUnits.psi) = Math.Round(RPA(lop, stage1.TubesList(0).MembraneList.Count), 2) + IpumPRemp_N
                 stage1.Concentrate.Pressure.Value(ImsdObjects.PressureUnits.psi) = Math.Round(RPA(lop, stage1.TubesList(0).MembraneList.Count), 2) + IpumPRemp_N

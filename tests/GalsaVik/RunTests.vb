@@ -158,6 +158,23 @@ Namespace GalsaVikTests
             End Try
         End Sub
 
+        ' Without an inter-pass pump pass 1 pushes its permeate into pass 2: its stages are fed
+        ' above their concentrate, at the pressure pass 2 needs on top.
+        <Fact>
+        Public Sub APass1StageOfTwoPassesIsFedAboveItsConcentrate()
+            Try
+                Dim f As frmImsFinal = OpenWithDesign()
+                Click(Box(f, "rbTwoPass"))
+                Type(f.tbVesselsPass2Stg1, "3") : Type(f.tbElementpVesselsPass2Stg1, "6")
+                f.tbElementTypeStg1Pass2.AddElement(ImsdData.ElementList.ElementDataByName("GEN-BW8040-400").id)
+                Assert.Empty(Run(f))
+                Dim feed = Rows(f, "dgvFeedPressure"), conc = Rows(f, "dgvConcPressure")
+                Assert.True(feed(0) > conc(0) And feed(1) > conc(1))
+            Finally
+                MainWindow.Close()
+            End Try
+        End Sub
+
         ' The recirculated concentrate joins the feed: more flow through every vessel.
         <Fact>
         Public Sub ConcentrateRecirculationRaisesTheFlowsThroughTheVessels()
@@ -358,6 +375,22 @@ Namespace GalsaVikTests
                 Type(f.tbBoosterPrePass1stage2, "0")
                 Assert.Empty(Run(f))
                 Assert.True(Rows(f, "dgvFeedPressure")(0) > pressure(0))
+            Finally
+                MainWindow.Close()
+            End Try
+        End Sub
+
+        ' The tools menu's raw water flow and permeate to service take the flow the user types.
+        <Fact>
+        Public Sub TheRawWaterAndPermeateToServiceFlowsOfTheToolsMenuCanBeTyped()
+            Try
+                Dim f As frmImsFinal = OpenWithDesign()
+                Click(Box(f, "rbTwoPass"))
+                For Each item In {"_chkInputRawWaterFlow", "_chkPermeateToService"}
+                    CType(GetType(frmImsFinal).GetField(item, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), ToolStripMenuItem).PerformClick()
+                Next
+                Assert.True(f.tbTotalRawWaterFlow.Visible And f.tbTotalRawWaterFlow.Enabled)
+                Assert.True(f.tbPass1PermeateToService.Visible And f.tbPass1PermeateToService.Enabled)
             Finally
                 MainWindow.Close()
             End Try
