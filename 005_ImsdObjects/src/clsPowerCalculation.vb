@@ -155,9 +155,10 @@ Public Class clsPowerCalculation
             ' flow and efficiencies.
             Dim ERDPumpPower As Single = PumpPower(tmpPressure, pwrPumpFeedFlowPass2, pwrPumpEfficiencyPass2, pwrMotorEfficiencyPass2, pwrVFDEfficiencyPass2)
 
-            ' The stage figure for pass 2 is stored net of the tmpPressure power. The total on the
-            ' next line adds the gross p2passPower.
-            pwrPowerStagePassPass2(PowerUnits.kw) = (p2passPower - ERDPumpPower)
+            ' Pass 2 is counted net of the tmpPressure power (without an inter-pass pump the pass 1
+            ' pump already delivers it), in its stage figure and in the totals.
+            p2passPower = p2passPower - ERDPumpPower
+            pwrPowerStagePassPass2(PowerUnits.kw) = p2passPower
             pwrPumpingPowerMain(PowerUnits.kw) = (p1passPower + p2passPower)  'TotalPumpPower for Both Pass
         End If
 

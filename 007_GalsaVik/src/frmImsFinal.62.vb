@@ -416,12 +416,12 @@ Partial Public Class frmImsFinal
         blank.Ion(ION_CONST_HCO3) = tmpDefaultHco3ppm
         blank.PH = 7
         blank.Temperature.Celsius = 25
+        bInputInTDSTextBox = False
+        bInputInEcondTextBox = False
         SetAnalysisInputs(blank)
         For Each cmb As ComboBox In {cmbCation1, cmbCation2, cmbCation3, cmbAnion1, cmbAnion2}
             cmb.Text = ""
         Next
-        bInputInTDSTextBox = False
-        bInputInEcondTextBox = False
         Autobalance()
         TDSEnableDisable()
     End Sub

@@ -91,6 +91,14 @@ Namespace GalsaVikTests
         End Sub
 
         <Fact>
+        Public Sub ResetAfterATypedConductivityLeavesTheBlankAnalysis()
+            Raise(f.tbEcond, "OnKeyDown", New KeyEventArgs(Keys.D1))
+            Type(f.tbEcond, "1500")
+            Click(f, "rbResetAnalysis")
+            Assert.Equal({0, 0, 0.1}, {f.m_Inputs.Ion(ION_CONST_Na), f.m_Inputs.Ion(ION_CONST_Cl), f.m_Inputs.Ion(ION_CONST_HCO3)}.Select(Function(v) Math.Round(v, 2)))
+        End Sub
+
+        <Fact>
         Public Sub ACustomIonPickedInOneCationPickerLeavesTheOthersAndTakesItsValue()
             Click(f, "rbCustomIon")
             f.cmbCation1.SelectedItem = "Cu"
@@ -154,6 +162,7 @@ Namespace GalsaVikTests
             Assert.Equal(7.0, f.tbAnaPH.Value)
             Assert.Equal(7.0F, f.m_Inputs.PH)
         End Sub
+
 
     End Class
 

@@ -107,6 +107,25 @@ Namespace GalsaVikTests
             End Try
         End Sub
 
+        ' Without an inter-pass pump the pass 1 pump delivers the pass 2 feed pressure: the total is
+        ' the sum of the pumps' powers, not that plus a pass 2 pump at full pressure.
+        <Fact>
+        Public Sub TheTwoPassTotalPowerIsThePass1AndPass2Powers()
+            Try
+                Dim f As frmImsFinal = RunDesign()
+                Click(f, "rbRun")
+                Click(f, "rbTwoPass")
+                Type(f.tbPermeateRecoveryPass2, "85")
+                f.tbElementTypeStg1Pass2.AddElement(ImsdData.ElementList.ElementDataByName("GEN-BW8040-400").id)
+                Type(f.tbVesselsPass2Stg1, "3") : Type(f.tbElementpVesselsPass2Stg1, "6")
+                Assert.Empty(RunTests.Run(f))
+                Dim sum As Double = Box(f, "tbPwrPowerStgPassMainKw").Value + Box(f, "tbPwrPowerStgPass2Kw").Value
+                Assert.InRange(Box(f, "tbPwrTotalPumpPowerMainKw").Value, sum - 0.15, sum + 0.15)
+            Finally
+                MainWindow.Close()
+            End Try
+        End Sub
+
         ' The H2SO4 the run doses to reach pH 6.5, per hour of feed, as solution of the strength given.
         <Fact>
         Public Sub TheAcidDoseAndItsSolutionStrengthGiveTheConsumption()
