@@ -195,11 +195,10 @@ Partial Public Class frmSummaryCalc
             Dim tw As New StreamWriter(filename)
             Dim strLine As String = ""
             ' ArrayCtr is one past the last filled row, and Csv is indexed from 1. For example,
-            ' ArrayCtr = 5 writes rows 1 to 4. Each line takes only columns 1 to 81, while the
-            ' sheet below takes 100.
+            ' ArrayCtr = 5 writes rows 1 to 4. Each line takes every column, as the sheet below.
             For i1 = 1 To ArrayCtr - 1
                 strLine = ""
-                For j1 = 1 To 81
+                For j1 = 1 To CsvColumns
                     If j1 = 1 Then
                         strLine = Csv(i1, j1)
                     Else
@@ -247,7 +246,7 @@ Partial Public Class frmSummaryCalc
             ' every search below reads. Rows 1 and 2 hold the project name and date, and row 3
             ' stays empty.
             For i = 1 To ArrayCtr - 1
-                For j = 1 To 100
+                For j = 1 To CsvColumns
                     If j > 26 Then
                         If (j Mod 26) = 0 Then
                             ' A multiple of 26 has remainder 0, which would give Chr(64). It is

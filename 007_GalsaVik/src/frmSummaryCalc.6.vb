@@ -4,6 +4,11 @@ Partial Public Class frmSummaryCalc
     Inherits frmBaseForms
 
     ''' <summary>
+    ''' The columns of a Csv row, headers and values alike.
+    ''' </summary>
+    Private CsvColumns As Integer
+
+    ''' <summary>
     ''' Runs the design of the main window once for every feed temperature, element age, pass 1
     ''' recovery and feed pH (pass 1 and 2) in the ranges and steps chosen, and writes one Csv row
     ''' a run: the inputs, then per pass the feed, permeate and brine results and the permeate
@@ -36,6 +41,7 @@ Partial Public Class frmSummaryCalc
         For c As Integer = 1 To headers.Count
             Csv(1, c) = headers(c - 1)
         Next
+        CsvColumns = headers.Count
         ArrayCtr = 2
 
         bCalcProgress = True

@@ -62,6 +62,22 @@ Namespace GalsaVikTests
             Assert.Equal(headers.Distinct().Count(), headers.Length)
         End Sub
 
+        <Fact>
+        Public Sub ATwoPassSummaryCsvHoldsThePass2IonsToTheLast()
+            Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString() & ".csv")
+            Click(f, "rbTwoPass")
+            Type(f.tbVesselsPass2Stg1, "3") : Type(f.tbElementpVesselsPass2Stg1, "6")
+            f.tbElementTypeStg1Pass2.AddElement(ImsdData.ElementList.ElementDataByName("GEN-BW8040-400").id)
+            OnSummary(Sub(s)
+                          ChooseFile("Save As", file)
+                          Click(s, "btnSaveInCSV")
+                      End Sub)
+
+            Dim rows() As String = IO.File.ReadAllLines(file)
+            Assert.Equal("B (Pass2)", rows(0).Split(","c).Last())
+            Assert.NotEqual("", rows(1).Split(","c).Last())
+        End Sub
+
         ' Unticked permeate ions hide their own sheet columns, a cation past Ni and an anion past
         ' SiO2 too, and every ticked one shows.
         <Fact>
