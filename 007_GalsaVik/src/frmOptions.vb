@@ -330,6 +330,8 @@ Public Class frmOptions
 
         End If
 
+        If chkTotalSystemData.Checked = False Then gSysdata.SetData("TOTAL_SYSTEM_DATA", False) Else gSysdata.SetData("TOTAL_SYSTEM_DATA", True)
+
         '--- Hide checkbox of split partial
         If chkSplitPartial.Checked = False And gMainForm.rbSplitPartial.Checked = True Then
             gSysdata.SetData("SPLIT_PARTIAL", False)

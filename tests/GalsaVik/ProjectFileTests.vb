@@ -86,6 +86,26 @@ Namespace GalsaVikTests
             Assert.Equal("psi", f.lblInterStagePipeLossUnitDesign.Text)
         End Sub
 
+        ' The two-pass total plant data option, saved, shows as saved when the options open again.
+        <Fact>
+        Public Sub TheTotalPlantDataOptionIsKeptAsSaved()
+            Dim f As frmImsFinal = MainWindow.Open()
+            Dim kept As Boolean = True
+            Dim options As ToolStripItem = CType(GetType(frmImsFinal).GetProperty("rbIMSDOptions", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), ToolStripItem)
+            WhenShown("MelriTix Options", Sub(w)
+                                              CType(w.Controls.Find("chkTotalSystemData", True)(0), CheckBox).Checked = False
+                                              CType(w.Controls.Find("btnOptionsOK", True)(0), Button).PerformClick()
+                                          End Sub)
+            options.PerformClick()
+            LoadProgramData(Nothing)
+            WhenShown("MelriTix Options", Sub(w)
+                                              kept = CType(w.Controls.Find("chkTotalSystemData", True)(0), CheckBox).Checked
+                                              w.Close()
+                                          End Sub)
+            options.PerformClick()
+            Assert.False(kept)
+        End Sub
+
         ' The flow diagram of the calculated design: feed, high pressure pump, two stages and their
         ' streams, with the values the flow diagram setup asks for under each stream number.
         <Fact>
