@@ -94,11 +94,11 @@ Partial Public Class frmImsFinal
             tb.Visible = False
         Next
         PassesEnableDisable(1)
-        ' Without Perm. Blending the blending unit hides with its label and box; the permeate and
-        ' booster pressure rows show only with their options, as for an opened design.
-        cmbBlendingFlowUnit.Visible = False
+        ' The permeate pressure, booster and blending inputs show only with their options, as for
+        ' an opened design.
         PermeateThrottlingEnableDisable()
         PumpEnableDisable()
+        PermeateBlendingEnableDisable()
         LinearFluxDeclineEnableDisable()
         ' The design the window shows, which the limits of a water type read.
         m_Design = GetDesignObject()
