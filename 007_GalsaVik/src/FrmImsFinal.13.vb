@@ -71,6 +71,7 @@ Partial Public Class frmImsFinal
 
             tbFluxDecline2.Visible = True
             tbFoulingFactor2.Visible = True
+            tbFoulingFactor2.Value = GetFluxLoss(tbFluxDecline2.Value, tbElementAge2.Value, 2, False)
             tbSPincrease2.Visible = True
             tbElementTypeStg1Pass2.Visible = True
             tbElementTypeStg2Pass2.Visible = True

@@ -376,7 +376,7 @@ Partial Public Class frmImsFinal
         bFlag_setPh_focus = True
         tbProjectName2.Focus()
 
-        If WaterTypesToolStripMenuItem.Text <> lblWaterType Then
+        If lblWaterType <> "" AndAlso WaterTypesToolStripMenuItem.Text <> lblWaterType Then
             WaterTypesToolStripMenuItem.Text = lblWaterType
         End If
 

@@ -147,6 +147,14 @@ Namespace GalsaVikTests
         End Sub
 
         <Fact>
+        Public Sub TheWaterTypeButtonKeepsItsCaptionBackFromTheDesignTabWithNoTypeChosen()
+            TypeAnalysis()
+            Click(f, "rbtDesign")
+            Click(f, "rbtAnalysis")
+            Assert.Equal("Water Type ▼", CType(GetType(frmImsFinal).GetField("_WaterTypesToolStripMenuItem", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), ToolStripItem).Text)
+        End Sub
+
+        <Fact>
         Public Sub APHBeyondItsLimitIsRefusedWithTheProgramsMessage()
             Dim title As String = Nothing
             Using t As New Timer With {.Interval = 100}

@@ -135,6 +135,14 @@ Namespace GalsaVikTests
             Assert.True(f.tbVesselsPass1Stg1.Focused)
         End Sub
 
+        ' Pass 2 takes the age of one pass; Two Pass shows its fouling from that age and its flux decline.
+        <Fact>
+        Public Sub TwoPassShowsTheFoulingOfPass2sAgeAndFluxDecline()
+            DesignRun.Type(f.tbElementAge1, "3")
+            DesignRun.Click(f, "rbTwoPass")
+            Assert.Equal(0.91, f.tbFoulingFactor2.Value, 2)
+        End Sub
+
         <Fact>
         Public Sub TheStagesSpinnerShowsItsDigitsBesideItsArrows()
             Dim digits As Control = f.nudStagesPass1.Controls.OfType(Of TextBox).Single
