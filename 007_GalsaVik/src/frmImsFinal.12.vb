@@ -454,6 +454,13 @@ Partial Public Class frmImsFinal
     End Sub
 
     ''' <summary>
+    ''' A stage count changed in manual booster mode shows the booster fields of the stages in use.
+    ''' </summary>
+    Private Sub nudStagesPass1_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles nudStagesPass1.ValueChanged
+        If rbManual.Checked Then PumpForPass1()
+    End Sub
+
+    ''' <summary>
     ''' Manual booster mode enables every stage field and lets PumpForPass1 hide the unused ones.
     ''' Any other mode hides booster labels, zeroes all booster pressures and the ERD boost pump
     ''' value.

@@ -141,6 +141,18 @@ Namespace GalsaVikTests
             Assert.True(digits.Right <= f.nudStagesPass1.Controls.Cast(Of Control).Single(Function(c) c IsNot digits).Left)
         End Sub
 
+        ' A stage added with manual booster pumps on gets its booster box; the boost typed stays.
+        <Fact>
+        Public Sub AStageAddedWithManualBoostersShowsItsBoosterBoxAndKeepsTheBoosts()
+            f.nudStagesPass1.Value = 2
+            RunTests.Click(f.rbManual)
+            RunTests.Type(f.tbBoosterPrePass1stage2, "1")
+            f.nudStagesPass1.Value = 3
+
+            Assert.True(f.tbBoosterPrePass1stage3.Visible)
+            Assert.Equal(1, f.tbBoosterPrePass1stage2.Value)
+        End Sub
+
         <Fact>
         Public Sub AUnitChangedOnTheFlowComboConvertsTheShownFlows()
             f.cmbPermeateFlow.Text = "gpm"
