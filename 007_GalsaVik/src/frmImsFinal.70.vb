@@ -83,10 +83,13 @@ Partial Public Class frmImsFinal
         tbCalculatedby2.Text = txtOperator
         ' Mono's New Binding drops formattingEnabled, and an ion box it can't parse (emptied) then
         ' throws out of TextChanged. With it, as on .NET, the analysis keeps its value and the box's
-        ' own checks answer. "R" keeps the text Mono showed: Mono writes what it shows back.
+        ' own checks answer. What a box shows (its designer decimals) isn't written back, as on .NET:
+        ' Mono would write it back and round the typed mg/l. Typing in the box still writes.
         For Each b As Binding In ClsBaseCationsBindingSource.CurrencyManager.Bindings.Cast(Of Binding).Concat(ClsBaseAnionsBindingSource.CurrencyManager.Bindings.Cast(Of Binding))
-            b.FormatString = "R"
             b.FormattingEnabled = True
+            Dim mode As DataSourceUpdateMode = b.DataSourceUpdateMode
+            AddHandler b.Format, Sub() b.DataSourceUpdateMode = DataSourceUpdateMode.Never
+            AddHandler b.BindingComplete, Sub() b.DataSourceUpdateMode = mode
         Next
         MakeAnalysisDataBlank()
         ' The totals start in meq/l, as their underlined labels; a label click shows mg/l CaCO3 instead.

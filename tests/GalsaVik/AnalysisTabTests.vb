@@ -84,6 +84,13 @@ Namespace GalsaVikTests
         End Sub
 
         <Fact>
+        Public Sub IonBoxesShowTheirDecimalsAndKeepTheTypedValue()
+            Type(f.tbSrPpm, "2")
+            Assert.Equal({"2.000", "2.28", "0.05"}, {f.tbSrPpm.Text, f.tbSrPpmCaCO3.Text, f.tbTotalCations.Text})
+            Assert.Equal(2.0F, f.m_Inputs.Ion(ION_CONST_Sr))
+        End Sub
+
+        <Fact>
         Public Sub ResetLeavesTheBlankAnalysis()
             TypeAnalysis()
             Click(f, "rbResetAnalysis")
