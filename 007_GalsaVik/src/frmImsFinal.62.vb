@@ -587,7 +587,7 @@ Partial Public Class frmImsFinal
     ''' Part of the flux left after Age at FluxDecline %, as clsDesign.ArrayPbpSbp works it out: per
     ''' year linear, first year on the decaying curve.
     ''' </summary>
-    Private Function FoulingFactor(ByVal FluxDecline As Single, ByVal Age As Single) As Single
+    Public Function FoulingFactor(ByVal FluxDecline As Single, ByVal Age As Single) As Single
         Age = AgeInYears(Age)
         If FluxDecline = 0 Or Age = 0 Then Return 1
         If lblFluxDeclineUnit.Text = FluxDeclineText Then Return 1 - FluxDecline / 100 * Age

@@ -67,6 +67,7 @@ Partial Public Class frmSummaryCalc
                             If lblTempUnit2.Text.Contains("C") Then engine.c_Inputs.Temperature.Celsius = temp Else engine.c_Inputs.Temperature.Farenheit = temp
                             For Each pass As clsPass In engine.c_Design.Passes
                                 pass.MembraneAge = age
+                                pass.FoulingFactor = refImsFinalForm.FoulingFactor(pass.FluxDeclinePercentage, age)
                             Next
                             With engine.c_Design.Passes(0)
                                 .PH = ph1

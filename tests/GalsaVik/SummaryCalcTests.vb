@@ -48,6 +48,21 @@ Namespace GalsaVikTests
             Next
         End Sub
 
+        ' Each age runs with the fouling that age gives, so older elements need more pressure.
+        <Fact>
+        Public Sub AnOlderElementAgeNeedsMoreFeedPressure()
+            Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString() & ".csv")
+            OnSummary(Sub(s)
+                          s.tbAgeLow.Value = 0 : s.tbAgeHigh.Value = 2 : s.nudAge.Value = 2
+                          ChooseFile("Save As", file)
+                          Click(s, "btnSaveInCSV")
+                      End Sub)
+
+            Dim rows As List(Of String()) = IO.File.ReadAllLines(file).Select(Function(l) l.Split(","c)).ToList()
+            Dim p As Integer = Array.IndexOf(rows(0), "Feed pressure (Pass1)")
+            Assert.True(CSng(rows(2)(p)) > CSng(rows(1)(p)) * 1.05)
+        End Sub
+
         <Fact>
         Public Sub OpenedAgainTheSummaryExportsEachPermeateIonOnce()
             Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString() & ".csv")
