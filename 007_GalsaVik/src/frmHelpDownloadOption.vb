@@ -27,11 +27,13 @@ Public Class frmHelpDownloadOption
     End Sub
 
     Public Sub done(ByVal sender As Object, ByVal e As AsyncCompletedEventArgs)
-        ' The form closes only on success; after an error it stays open so the user can retry.
+        ' The form closes only on success; after an error it stays open so the user can retry, and
+        ' the file Mono leaves (empty) is deleted so the retry is not refused as existing.
         If e.Error Is Nothing Then
             MsgBox("Download completed!", , "Download Help")
             Me.Close()
         Else
+            System.IO.File.Delete(Path)
             MsgBox(e.Error.Message)
         End If
     End Sub

@@ -517,14 +517,14 @@ Partial Public Class frmImsFinal
         'Chemical Cost Summary for Pass 1 Permeate
         'Note that because the rates are based on permeate flow, the number is the same
         'regardless if there is one or two passes
-        tbChemSumPass1PermeateM3.Value = ShowInUniversalValueFormat(CostM3)
+        tbChemSumPass1PermeateM3.Value = CostM3
         ' Every per-volume rate is derived from the per-m3 cost just computed, so it must be set
         ' first.
-        tbChemSumPass1PermeateKGal.Value = ShowInUniversalValueFormat(Chems.RatePerKiloGallon(CostM3))
-        tbChemSumPass1PermeateMillionLitres.Value = ShowInUniversalValueFormat(Chems.RatePerMillionLitres(CostM3))
-        tbChemSumPass1PermeateMillionUSgal.Value = ShowInUniversalValueFormat(Chems.RatePerMillionUSGallon(CostM3))
-        tbChemSumPass1PermeateMillionM3.Value = ShowInUniversalValueFormat(Chems.RatePerMillionMeterCube(CostM3))
-        tbChemSumPass1PermeateAcreFt.Value = ShowInUniversalValueFormat(Chems.RatePerAcreFeet(CostM3))
+        tbChemSumPass1PermeateKGal.Value = Chems.RatePerKiloGallon(CostM3)
+        tbChemSumPass1PermeateMillionLitres.Value = Chems.RatePerMillionLitres(CostM3)
+        tbChemSumPass1PermeateMillionUSgal.Value = Chems.RatePerMillionUSGallon(CostM3)
+        tbChemSumPass1PermeateMillionM3.Value = Chems.RatePerMillionMeterCube(CostM3)
+        tbChemSumPass1PermeateAcreFt.Value = Chems.RatePerAcreFeet(CostM3)
 
         'Cost of Chemical for Total Product:
         If gPassCount.PassCount = 1 Then
@@ -533,12 +533,12 @@ Partial Public Class frmImsFinal
             'Calculate $/hr based on Total Product
             CostM3 = (Chems.CostPerHour + m_Design.Passes(0).PostTreatmentChemicals.CostPerHour) / CType(ROStreams(39), clsImsdPoint).Flow.ValueInUnits("m3/h")
             'Cost of Chemical for Total Product
-            tbChemSumTotalProdM3.Value = ShowInUniversalValueFormat(CostM3)
-            tbChemSumTotalProdKGal.Value = ShowInUniversalValueFormat(Chems.RatePerKiloGallon(CostM3))
-            tbChemSumTotalProdMillionLitres.Value = ShowInUniversalValueFormat(Chems.RatePerMillionLitres(CostM3))
-            tbChemSumTotalProdMillionUSgal.Value = ShowInUniversalValueFormat(Chems.RatePerMillionUSGallon(CostM3))
-            tbChemSumTotalProdMillionM3.Value = ShowInUniversalValueFormat(Chems.RatePerMillionMeterCube(CostM3))
-            tbChemSumTotalProdAcreFt.Value = ShowInUniversalValueFormat(Chems.RatePerAcreFeet(CostM3))
+            tbChemSumTotalProdM3.Value = CostM3
+            tbChemSumTotalProdKGal.Value = Chems.RatePerKiloGallon(CostM3)
+            tbChemSumTotalProdMillionLitres.Value = Chems.RatePerMillionLitres(CostM3)
+            tbChemSumTotalProdMillionUSgal.Value = Chems.RatePerMillionUSGallon(CostM3)
+            tbChemSumTotalProdMillionM3.Value = Chems.RatePerMillionMeterCube(CostM3)
+            tbChemSumTotalProdAcreFt.Value = Chems.RatePerAcreFeet(CostM3)
 
             'GUI changes
             lblChem_Sum_PermeateText.Visible = False
@@ -588,24 +588,24 @@ Partial Public Class frmImsFinal
             CostM3 = (m_Design.Passes(0).FeedChemicals.CostPerHour + Chems2.CostPerHour) / CType(ROStreams(37), clsImsdPoint).Flow.ValueInUnits("m3/h")
 
             'Pass 2 permeate costs
-            tbChemSumPass2PermeateM3.Value = ShowInUniversalValueFormat(CostM3)
-            tbChemSumPass2PermeateKGal.Value = ShowInUniversalValueFormat(Chems2.RatePerKiloGallon(CostM3))
-            tbChemSumPass2PermeateMillionLitres.Value = ShowInUniversalValueFormat(Chems2.RatePerMillionLitres(CostM3))
-            tbChemSumPass2PermeateMillionUSgal.Value = ShowInUniversalValueFormat(Chems2.RatePerMillionUSGallon(CostM3))
-            tbChemSumPass2PermeateMillionM3.Value = ShowInUniversalValueFormat(Chems2.RatePerMillionMeterCube(CostM3))
-            tbChemSumPass2PermeateAcreFt.Value = ShowInUniversalValueFormat(Chems2.RatePerAcreFeet(CostM3))
+            tbChemSumPass2PermeateM3.Value = CostM3
+            tbChemSumPass2PermeateKGal.Value = Chems2.RatePerKiloGallon(CostM3)
+            tbChemSumPass2PermeateMillionLitres.Value = Chems2.RatePerMillionLitres(CostM3)
+            tbChemSumPass2PermeateMillionUSgal.Value = Chems2.RatePerMillionUSGallon(CostM3)
+            tbChemSumPass2PermeateMillionM3.Value = Chems2.RatePerMillionMeterCube(CostM3)
+            tbChemSumPass2PermeateAcreFt.Value = Chems2.RatePerAcreFeet(CostM3)
 
             'Cost of Chemical for Total Product:
             'Includes Pass 1 and Pass 2 chem and Pass 2 post-treatment chem
             'First, calculate $/hr based on Total Product
             CostM3 = (m_Design.Passes(0).FeedChemicals.CostPerHour + Chems2.CostPerHour + m_Design.Passes(1).PostTreatmentChemicals.CostPerHour) / CType(ROStreams(35), clsImsdPoint).Flow.ValueInUnits("m3/h")
             'Now fill in the GUI for cost of chemical for Total Product
-            tbChemSumTotalProdM3.Value = ShowInUniversalValueFormat(CostM3)
-            tbChemSumTotalProdKGal.Value = ShowInUniversalValueFormat(Chems2.RatePerKiloGallon(CostM3))
-            tbChemSumTotalProdMillionLitres.Value = ShowInUniversalValueFormat(Chems2.RatePerMillionLitres(CostM3))
-            tbChemSumTotalProdMillionUSgal.Value = ShowInUniversalValueFormat(Chems2.RatePerMillionUSGallon(CostM3))
-            tbChemSumTotalProdMillionM3.Value = ShowInUniversalValueFormat(Chems2.RatePerMillionMeterCube(CostM3))
-            tbChemSumTotalProdAcreFt.Value = ShowInUniversalValueFormat(Chems2.RatePerAcreFeet(CostM3))
+            tbChemSumTotalProdM3.Value = CostM3
+            tbChemSumTotalProdKGal.Value = Chems2.RatePerKiloGallon(CostM3)
+            tbChemSumTotalProdMillionLitres.Value = Chems2.RatePerMillionLitres(CostM3)
+            tbChemSumTotalProdMillionUSgal.Value = Chems2.RatePerMillionUSGallon(CostM3)
+            tbChemSumTotalProdMillionM3.Value = Chems2.RatePerMillionMeterCube(CostM3)
+            tbChemSumTotalProdAcreFt.Value = Chems2.RatePerAcreFeet(CostM3)
             'Release objects
             Chems2 = Nothing
 

@@ -182,6 +182,20 @@ Namespace GalsaVikTests
             End Try
         End Sub
 
+        ' No acid cost; 3 mg/l SMBS (10 %, 1.10) at 0.5 a litre in 33.3 m3/h of feed: 0.4545 an hour, per 25 m3/h.
+        <Fact>
+        Public Sub TheChemicalCostPerM3ShowsItsThirdDecimal()
+            Try
+                Dim f As frmImsFinal = RunDesign()
+                Type(Box(f, "tbChemSolutionCostH2SO4Pass1"), "0")
+                Type(Box(f, "tbChemSolutionCostSMBSPass1"), "0.5")
+                Type(Box(f, "tbChemDoseSMBSPass1"), "3")
+                Assert.Equal("0.018", Box(f, "tbChemSumPass1PermeateM3").Text)
+            Finally
+                MainWindow.Close()
+            End Try
+        End Sub
+
         ' A vessel, permeate pressure or train box only visited after the run, not changed, leaves the run current.
         <Fact>
         Public Sub AVesselBoxVisitedAfterARunLeavesTheCalculationTabOpen()

@@ -185,6 +185,23 @@ Namespace GalsaVikTests
             Assert.True(previewed.PrinterSettings.IsValid)
         End Sub
 
+        ' With no network Download fails; it leaves no file behind, so a second Download tries again.
+        <Fact>
+        Public Sub AFailedHelpDownloadCanBeTriedAgain()
+            MainWindow.Open()
+            IO.File.Delete(gAppPath & "WebHelp.zip")
+            Dim said As New List(Of String)
+            Using d As New frmHelpDownloadOption()
+                d.Show()
+                For i As Integer = 1 To 2
+                    AnswerMessage("GalsaVik", "OK", said)
+                    Click(d, "btnHelpDownload")
+                    While said.Count < i : Application.DoEvents() : End While
+                Next
+            End Using
+            Assert.Equal(said(0), said(1))
+        End Sub
+
         <Fact>
         Public Sub AboutShowsTheVersion()
             Dim f As frmImsFinal = MainWindow.Open()
