@@ -496,6 +496,7 @@ Partial Public Class frmImsFinal
             CostCalculationDefaultValuesChange()
         ElseIf rbChemicalRequirement.Checked = True Then
             SetChemicalRequirementDefaultValues()
+            ChemicalOutputValueAssignment()
             ShowErrorMessage("Chemical Requirement default values set successfully.", MsgBoxStyle.Information, gLanguage.GetValue(LangSelected, "Default for Chemical Requirement"))
 
         Else

@@ -182,6 +182,22 @@ Namespace GalsaVikTests
             End Try
         End Sub
 
+        ' Default Values puts the antiscalant back at 40 %: 4 mg/l in the feed is 4/0.4 g of solution a m3.
+        <Fact>
+        Public Sub TheChemicalDefaultValuesGiveNewConsumptions()
+            Try
+                Dim f As frmImsFinal = RunDesign()
+                Click(f, "rbtCalculation")
+                Click(f, "rbChemicalRequirement")
+                Type(Box(f, "tbChemDoseAntiscalent"), "4")
+                Type(Box(f, "tbChemSolutionConcAntiscalent"), "2")
+                MessageTitle(Sub() Click(f, "rbDefaultValues"))
+                Near(m_Design.Passes(0).FeedFlow.ValueInUnits("m3/h") * 4 / 1000 / 0.4, Box(f, "tbChemConsumptionAntiscalent"))
+            Finally
+                MainWindow.Close()
+            End Try
+        End Sub
+
         ' No acid cost; 3 mg/l SMBS (10 %, 1.10) at 0.5 a litre in 33.3 m3/h of feed: 0.4545 an hour, per 25 m3/h.
         <Fact>
         Public Sub TheChemicalCostPerM3ShowsItsThirdDecimal()
