@@ -238,9 +238,12 @@ Partial Public Class frmImsFinal
 		If gFloatDiagram.Visible = True Then Call HideFloatDiagram()
 
 		' With HCO3 below 1 the user is warned that H2SO4/HCl dosing is unavailable. The screen
-		' still opens.
+		' still opens. With HCO3 again (another run, doses undone) the two can be dosed again.
 		If PostTreatmentInputs.Ion(eDesignIon.IonHCO3) < 1 Then
 			Call Message_PostTreatmentH2SO4_HCL_Disabled_WhenHC3_LessThanOne()
+		Else
+			nudH2SO4_5.Enabled = True
+			nudHCl_6.Enabled = True
 		End If
 
 	End Sub

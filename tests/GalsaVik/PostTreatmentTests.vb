@@ -86,6 +86,22 @@ Namespace GalsaVikTests
             End Try
         End Sub
 
+        ' Acid that leaves under 1 mg/l HCO3 locks the acid boxes (and is taken back); the water
+        ' has its bicarbonate again on the next visit, and the boxes take doses again.
+        <Fact>
+        Public Sub TheAcidBoxesOpenAgainOnceTheWaterHasBicarbonate()
+            Try
+                Dim f As frmImsFinal = RunDesign()
+                Dose(f.nudH2SO4_5, 20)
+                Assert.Equal("Post Treatment", MessageTitle(Sub() Click(f, "rbtPostTreatment")))
+                Assert.False(f.nudHCl_6.Enabled)
+                Click(f, "rbtPostTreatment")
+                Assert.True(f.nudH2SO4_5.Enabled And f.nudHCl_6.Enabled)
+            Finally
+                MainWindow.Close()
+            End Try
+        End Sub
+
         ' The stream chosen in the analysis save panel is what rbAS_Save writes once its dialog
         ' has a file name.
         <Fact>
