@@ -85,7 +85,8 @@ Partial Public Class frmImsFinal
         ' throws out of TextChanged. With it, as on .NET, the analysis keeps its value and the box's
         ' own checks answer. What a box shows (its designer decimals) isn't written back, as on .NET:
         ' Mono would write it back and round the typed mg/l. Typing in the box still writes.
-        For Each b As Binding In ClsBaseCationsBindingSource.CurrencyManager.Bindings.Cast(Of Binding).Concat(ClsBaseAnionsBindingSource.CurrencyManager.Bindings.Cast(Of Binding))
+        ' The post-treatment ion boxes are bound the same way.
+        For Each b As Binding In {ClsBaseCationsBindingSource, ClsBaseAnionsBindingSource, clsPostTreatmentCations, clsPostTreatmentAnions}.SelectMany(Function(s) s.CurrencyManager.Bindings.Cast(Of Binding))
             b.FormattingEnabled = True
             Dim mode As DataSourceUpdateMode = b.DataSourceUpdateMode
             AddHandler b.Format, Sub() b.DataSourceUpdateMode = DataSourceUpdateMode.Never

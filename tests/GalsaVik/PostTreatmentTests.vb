@@ -25,8 +25,9 @@ Namespace GalsaVikTests
                 Dose(f.nudNaOH_1, 10)
                 Assert.True(Box(f, "tbPTpH").Value > pH + 0.3)
                 Assert.True(Box(f, "tbPTSatuarationIndex").Value > lsi + 0.3)
-                ' The sodium box of the post-treatment cations.
+                ' The sodium box of the post-treatment cations, to its designer's two decimals.
                 Assert.Equal(permeate.Ion(2) + 5.75, Val(Box(f, "ImsTextBox41").Text), 1)
+                Assert.Matches("^\d+\.\d\d$", Box(f, "ImsTextBox41").Text)
             Finally
                 MainWindow.Close()
             End Try
