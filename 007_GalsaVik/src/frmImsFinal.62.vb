@@ -869,7 +869,9 @@ Partial Public Class frmImsFinal
         With m_PowerCalc
             .p_design = m_Design
             .pwrFeedPressureMain = m_Design.Passes(0).FeedPressure
-            .pwrPumpFeedFlowMain = m_Design.Passes(0).FeedFlow
+            ' The high-pressure pump carries stream 5: the feed with the recirculated concentrate, less
+            ' what the pressure exchanger brings to pressure.
+            .pwrPumpFeedFlowMain = ROStreams(5).Flow
             .pwrPermeateFlowMain = m_Design.Passes(0).PermeateFlow
             .pwrRecoveryRatioMain = m_Design.Passes(0).PermeateRecoveryPercentage
             .pwrPumpEfficiencyMain = CSng(tbPwrPumpEfficiencyMain.Value)

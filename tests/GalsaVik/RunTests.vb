@@ -214,6 +214,22 @@ Namespace GalsaVikTests
             End Try
         End Sub
 
+        ' The pressure exchanger pressurises the feed that replaces the concentrate, so the
+        ' high-pressure pump carries only the rest.
+        <Fact>
+        Public Sub WithAPressureExchangerTheHighPressurePumpCarriesLessThanTheFeed()
+            Try
+                Dim f As frmImsFinal = OpenWithDesign()
+                f.nudStagesPass1.Value = 1
+                Click(Box(f, "rbERD"))
+                Assert.Empty(Run(f))
+                ' 22.7 m3/h permeate and the leakage, not the 30.3 m3/h of feed.
+                Assert.InRange(f.tbPwrPumpFeedFlowMain.Value, 22.7, 23.5)
+            Finally
+                MainWindow.Close()
+            End Try
+        End Sub
+
         ' With two stages the ERD is a turbo: the run shows the boost it gives.
         <Fact>
         Public Sub ATurboShowsTheBoostItGives()
