@@ -89,7 +89,7 @@ Partial Public Class frmSummaryCalc
                                 Dim last As clsStage = pass.StagesList.Last
                                 Dim permeate As clsStream = engine._ROStreams(If(p = 1, 47, 34))
                                 values.AddRange({pass.FeedPressure.ValueInUnits(pressUnit), pass.FeedFlow.ValueInUnits(flowUnit), engine._ROStreams(If(p = 1, 7, 28)).Tds,
-                                                 SpecificEnergy(engine.c_Design, p), pass.PermeateFlow.ValueInUnits(flowUnit), permeate.Tds,
+                                                 SpecificEnergy(engine.c_Design, engine._ROStreams(5).Flow, p), pass.PermeateFlow.ValueInUnits(flowUnit), permeate.Tds,
                                                  last.RejectPressure.ValueInUnits(pressUnit), pass.RejectFlow.ValueInUnits(flowUnit), last.Concentrate.Tds,
                                                  last.Concentrate.Saturations.Langlier, last.Concentrate.Saturations.StiffDavis})
                                 values.AddRange(ions.Select(Function(ion) If(FindDynamicIon(ion) >= 0, permeate.Ion(FindDynamicIon(ion)), 0.0F)))
@@ -123,14 +123,15 @@ Partial Public Class frmSummaryCalc
     End Function
 
     ''' <summary>
-    ''' Pump specific energy of a pass, in SpecUnit, at the efficiencies on the power tab.
+    ''' Pump specific energy of a pass, in SpecUnit, at the efficiencies on the power tab; the
+    ''' high-pressure pump carries PumpFlow (stream 5), as on the power tab.
     ''' </summary>
-    Private Function SpecificEnergy(ByVal design As clsDesign, ByVal PassNo As Integer) As Single
+    Private Function SpecificEnergy(ByVal design As clsDesign, ByVal PumpFlow As clsFlow, ByVal PassNo As Integer) As Single
         Dim power As New clsPowerCalculation
         With power
             .p_design = design
             .pwrFeedPressureMain = design.Passes(0).FeedPressure
-            .pwrPumpFeedFlowMain = design.Passes(0).FeedFlow
+            .pwrPumpFeedFlowMain = PumpFlow
             .pwrPumpEfficiencyMain = CSng(tbSumPumpEffiMain.Value)
             .pwrMotorEfficiencyMain = CSng(tbSumMotorEffiMain.Value)
             .pwrVFDEfficiencyMain = CSng(tbVFDEfficiencyMain.Value)

@@ -63,6 +63,24 @@ Namespace GalsaVikTests
             Assert.True(CSng(rows(2)(p)) > CSng(rows(1)(p)) * 1.05)
         End Sub
 
+        ' With a pressure exchanger the pump carries stream 5, in the summary as on the power tab.
+        <Fact>
+        Public Sub WithAPressureExchangerTheSpecificEnergyIsThePowerTabs()
+            Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString() & ".csv")
+            f.nudStagesPass1.Value = 1
+            Click(f, "rbERD")
+            Assert.Empty(RunTests.Run(f))
+            Click(f, "rbPwrReq")
+            OnSummary(Sub(s)
+                          ChooseFile("Save As", file)
+                          Click(s, "btnSaveInCSV")
+                      End Sub)
+
+            Dim rows As List(Of String()) = IO.File.ReadAllLines(file).Select(Function(l) l.Split(","c)).ToList()
+            Dim e As Integer = Array.FindIndex(rows(0), Function(h) h.Contains("nergy (Pass1)"))
+            Assert.Equal(f.tbPwrPumpSpecEnergyMain.Value, CSng(rows(1)(e)), 1)
+        End Sub
+
         <Fact>
         Public Sub OpenedAgainTheSummaryExportsEachPermeateIonOnce()
             Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString() & ".csv")
