@@ -216,7 +216,7 @@ Public Class clsPowerCalculation
         If p_design.DesignOptions.ERD And p_design.Passes(0).StagesList.Count = 1 Then
             If p_design.DesignOptions.ERD = ErdCalculationTypes.PressureWorkExchanger Then
                 Dim tmpBooPr As Single
-                Dim p As New clsPressure
+                Dim p As clsPressure = pwrFeedPressureERDBoost
                 ' The comparison is against the exact string "psi". Any other unit string scales
                 ' the value by 14.5.
                 If p_design.ERDPressureWorkExchanger.BoostPressureUnit = "psi" Then

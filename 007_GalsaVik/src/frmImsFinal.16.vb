@@ -358,6 +358,8 @@ Partial Public Class frmImsFinal
                 Select Case lblERDType.Text
                     Case ERDTypePx
                         tbPwrPowerStgPassERDBoostKw.Value = m_PowerCalc.pwrPowerStagePassERDBoost.ValueInUnits(lblPowerStagePassUnitkw.Text)
+                        tbPwrFeedPressureERDBoost.Value = m_PowerCalc.pwrFeedPressureERDBoost.ValueInUnits(lblPwrFeedPressureUnit.Text)
+                        tbPwrPumpFeedFlowERDBoost.Value = m_PowerCalc.pwrPumpFeedFlowERDBoost.ValueInUnits(lblPwrPerFlowUnit.Text)
                     Case ERDTypeTurbo
 
                 End Select

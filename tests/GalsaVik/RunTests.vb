@@ -1,5 +1,6 @@
 Imports Xunit
 Imports GalsaVik
+Imports ImsdObjects
 Imports System.Reflection
 
 Namespace GalsaVikTests
@@ -225,6 +226,26 @@ Namespace GalsaVikTests
                 Assert.Empty(Run(f))
                 ' 22.7 m3/h permeate and the leakage, not the 30.3 m3/h of feed.
                 Assert.InRange(f.tbPwrPumpFeedFlowMain.Value, 22.7, 23.5)
+            Finally
+                MainWindow.Close()
+            End Try
+        End Sub
+
+        ' The ERD boost pump's power is the flow and pressure it shows over the efficiencies (box rounding).
+        <Fact>
+        Public Sub ThePressureExchangersBoostPumpShowsThePressureAndFlowOfItsPower()
+            Try
+                Dim f As frmImsFinal = OpenWithDesign()
+                f.nudStagesPass1.Value = 1
+                gSysdata.SetData("PRESSURE_UNITS", "bar")
+                Click(Box(f, "rbERD"))
+                Assert.Empty(Run(f))
+                Dim q As New clsFlow, p As New clsPressure
+                q.ValueInUnits(f.lblPwrPerFlowUnit.Text) = f.tbPwrPumpFeedFlowERDBoost.Value
+                p.ValueInUnits(f.lblPwrFeedPressureUnit.Text) = f.tbPwrFeedPressureERDBoost.Value
+                Dim kw As Double = q.Value(FlowUnits.GallonsPerMinute) * p(PressureUnits.PSI) * 0.7457 * 0.997044 / (1712.14 * 0.87 * 0.95 * 0.97)
+                Assert.True(kw > 0.1)
+                Assert.InRange(f.tbPwrPowerStgPassERDBoostKw.Value, kw - 0.1, kw + 0.1)
             Finally
                 MainWindow.Close()
             End Try
