@@ -334,6 +334,8 @@ Partial Public Class frmImsFinal
         wterType = tmpwatertype1
         m_Inputs.WaterType = GetWaterType(tmpwatertype1)
         CalculateAlklinityCO3HCO3(m_Inputs.Ion(clsImsdConst.ColHCO3), 0)
+        ' The TDS, conductivity and saturations follow the carbonate of the new water type.
+        Autobalance()
         ' The HCO3 boxes are editable only for pH from 4.3 to 8.3 inclusive, so 8.31 or 4.29
         ' disables both.
         If tbAnaPH.Value >= 4.3 And tbAnaPH.Value <= 8.3 Then

@@ -161,6 +161,18 @@ Namespace GalsaVikTests
             Assert.Equal("Water Type ▼", CType(GetType(frmImsFinal).GetField("_WaterTypesToolStripMenuItem", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), ToolStripItem).Text)
         End Sub
 
+        ' Sea water's carbonate (18.7 mg/l CO3, not 4.8) counts in the TDS and saturations shown.
+        <Fact>
+        Public Sub ChoosingSeaWaterShowsTheTdsOfItsCarbonate()
+            Type(f.tbNaPpm, "10770")
+            Type(f.tbClPpm, "19350")
+            Type(f.tbHCO3Ppm, "140")
+            Type(f.tbAnaPH, "8.1")
+            CType(GetType(frmImsFinal).GetField("_MFUFToolStripMenuItem1", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), ToolStripItem).PerformClick()
+            Assert.InRange(f.tbCO3Ppm.Value, 15, 25)
+            Assert.Equal(f.m_Inputs.Tds, f.tbCalculatedTDS.Value, 0)
+        End Sub
+
         <Fact>
         Public Sub APHBeyondItsLimitIsRefusedWithTheProgramsMessage()
             Dim title As String = Nothing
