@@ -436,14 +436,14 @@ Partial Public Class frmImsFinal
             If .CreatedBy <> "" Then tbCalculatedby2.Text = .CreatedBy
             lblTempUnits.Text = .TemperatureUnit
             lblOsmoPressureUnit.Text = .OsmoticPressureUnit
-            lblCationTotalUnit.Text = .CationTotalUnit
-            lblAnionTotalUnit.Text = .AnionTotalUnit
             m_AnlysisOption.CopyData(.AnalysisOptions)
             ' The file's ions stand until its own TDS/conductivity flags are set below, not the ones
             ' of a TDS typed before (Autobalance would rebuild the ions from that TDS box).
             bInputInTDSTextBox = False
             bInputInEcondTextBox = False
             SetAnalysisInputs(.Inputs)
+            ' The totals show in the file's unit: the unit label's click shows the boxes of that unit too.
+            If lblCationTotalUnit.Text <> .CationTotalUnit Then lblCationTotalUnit_Click(lblCationTotalUnit, EventArgs.Empty)
             InitializeCustomCations(cmbCation1)
             InitializeCustomCations(cmbCation2)
             InitializeCustomCations(cmbCation3)

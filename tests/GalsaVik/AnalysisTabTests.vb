@@ -72,6 +72,18 @@ Namespace GalsaVikTests
         End Sub
 
         <Fact>
+        Public Sub AnAnalysisSavedWithItsTotalsInMgPerLiterCaCO3OpensShowingThemSo()
+            TypeAnalysis()
+            Click(f, "lblCationTotalUnit")
+            f.AnaxFileName = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString() & ".anx")
+            Click(f, "rbAnalysisSave_anx")
+            Click(f, "lblCationTotalUnit")
+            f.OpenAnaxFile(f.AnaxFileName)
+            Assert.Equal("mg/l CaCO3", f.lblCationTotalUnit.Text)
+            Assert.True(f.tbTotalCationPpmCaCO3.Visible And Not f.tbTotalCations.Visible)
+        End Sub
+
+        <Fact>
         Public Sub AnAnalysisOpenedAfterATypedTdsKeepsItsIons()
             TypeAnalysis()
             f.AnaxFileName = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString() & ".anx")
