@@ -83,7 +83,8 @@ Public Class clsCost
         'Acid
         Dim AcidDosingAmount As Single
         Dim InhibaitorDosing As Single
-        Dim FlowGPD As Single = PCm3hr()
+        ' The feed flow, m3/h: the plant capacity over the first-pass recovery.
+        Dim FlowGPD As Single = PCm3hr() / (c_design.Passes(0).PermeateRecoveryPercentage / 100)
         ' A positive flow is required because the lb/hr and kg/hr doses are divided by it.
         If FlowGPD > 0 Then
             AcidDosingAmount = cstAcidDosing

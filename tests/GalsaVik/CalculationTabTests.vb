@@ -238,6 +238,19 @@ Namespace GalsaVikTests
             End Try
         End Sub
 
+        ' 2.5 kg/h of inhibitor at 2.20 a kg is 5.50 an hour, per 25 m3/h of permeate; the recovery is in the hourly dose already.
+        <Fact>
+        Public Sub AnInhibitorDoseInKgPerHourGivesItsChemicalCostPerM3OfPermeate()
+            Try
+                Dim f As frmImsFinal = RunDesign()
+                f.cmbInhibitorDosing.Text = "kg/hr"
+                Box(f, "tbInhibitorDosing").Text = "2.5"
+                Near(2.5 * 2.2 / 25, Box(f, "tbChemCost"))
+            Finally
+                MainWindow.Close()
+            End Try
+        End Sub
+
         <Fact>
         Public Sub ANegativeCostIsRefusedWithTheProgramsMessage()
             Try
