@@ -170,10 +170,10 @@ Partial Public Class frmDesignReport
                                 HardnessPT, ROStreams(PTStream).Tds, ROStreams(PTStream).PH, _
                                 HardnessD, ROStreams(DegassedStream).Tds, ROStreams(DegassedStream).PH)
                 Else
-                    ' With more than one pass, the first concentrate column, its TDS and its pH
-                    ' come from the last stage of pass 0. The stage 2 to 6 columns still come from
+                    ' With more than one pass, the first concentrate column, its hardness, TDS and
+                    ' pH come from the last stage of pass 0. The stage 2 to 6 columns still come from
                     ' the first pass.
-                    AddIonData(HardnessText, HardnessRaw, HardnessFeed, HardnessProduct, HardnessConc1, _
+                    AddIonData(HardnessText, HardnessRaw, HardnessFeed, HardnessProduct, m_Design.Passes(0).StagesList.Last.Concentrate.IonCaCO3(0) + m_Design.Passes(0).StagesList.Last.Concentrate.IonCaCO3(1), _
                                ROStreams(RawWaterStreamNo).Tds, ROStreams(FeedWaterStreamNo).Tds, ROStreams(PermeateWaterStreamNo).Tds, _
                                                                m_Design.Passes(0).StagesList.Last.Concentrate.Tds, ROStreams(RawWaterStreamNo).PH, ROStreams(FeedWaterStreamNo).PH, ROStreams(PermeateWaterStreamNo).PH, _
                                 m_Design.Passes(0).StagesList.Last.Concentrate.PH, _

@@ -97,6 +97,26 @@ Namespace GalsaVikTests
             End Try
         End Sub
 
+        ' The report of the two-pass design (pass 2: 3 vessels of six, its pH left to pass 1).
+        Private Shared Function TwoPassReport(ByVal f As frmImsFinal) As ReportViewer
+            RunTests.Click(RunTests.Box(f, "rbTwoPass"))
+            f.tbElementTypeStg1Pass2.AddElement(ImsdData.ElementList.ElementDataByName("GEN-BW8040-400").id)
+            RunTests.Type(f.tbVesselsPass2Stg1, "3") : RunTests.Type(f.tbElementpVesselsPass2Stg1, "6")
+            Assert.Empty(RunTests.Run(f))
+            Return Report(f, "rbDesignPrint")
+        End Function
+
+        ' Two passes: the first concentrate column is pass 1's last stage, its hardness row too.
+        <Fact>
+        Public Sub TheTwoPassConcentrateColumnGivesTheHardnessOfItsOwnIons()
+            Try
+                Dim hardness As DataRow = Table(TwoPassReport(RunTests.OpenWithDesign()), "IonData").Rows(0)
+                Assert.Equal(hardness("ConcentrateWaterValue2"), hardness("ConcentrateWaterValue1"))
+            Finally
+                MainWindow.Close()
+            End Try
+        End Sub
+
         <Fact>
         Public Sub TheAnalysisReportHoldsTheEnteredIons()
             Try
