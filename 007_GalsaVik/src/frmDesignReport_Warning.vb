@@ -1438,8 +1438,8 @@ Partial Public Class frmDesignReport
         ' get two identical pH messages.
         If gPassCount.PassCount = 2 Then
 
-            ' tbDesPh2 is only read when the design has two passes.
-            If refDesForm.tbDesPh2.Value < 4.3 Or refDesForm.tbDesPh2.Value > 11 Then
+            ' The pH pass 2 is fed at, also where its box is left empty (calculated).
+            If m_Design.Passes(1).pH < 4.3 Or m_Design.Passes(1).pH > 11 Then
                 ''''''''''''''WARNING   PH OUT OF RANGE FOR ALL STAGE LEVEL''''''''''''''''''''''''''''''''''
                 dtWarningData.Rows.Add()
                 dtWarningData.Rows(tmpRwCntWar).Item("fldName") = "The feed pH is outside the range of 4.3 to 11.0. This is a less accurate region of the program and you should consult Pelderix."

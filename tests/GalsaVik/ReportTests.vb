@@ -117,6 +117,17 @@ Namespace GalsaVikTests
             End Try
         End Sub
 
+        ' Pass 2 fed at pass 1's permeate pH (in range): no feed pH warning.
+        <Fact>
+        Public Sub ACalculatedPass2PHInRangeGivesNoPHWarning()
+            Try
+                Dim warnings As DataTable = Table(TwoPassReport(RunTests.OpenWithDesign()), "WarningStageData")
+                Assert.DoesNotContain(warnings.Rows.Cast(Of DataRow)(), Function(r) r("fldName").ToString().Contains("feed pH"))
+            Finally
+                MainWindow.Close()
+            End Try
+        End Sub
+
         <Fact>
         Public Sub TheAnalysisReportHoldsTheEnteredIons()
             Try
