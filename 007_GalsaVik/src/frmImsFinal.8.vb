@@ -208,6 +208,8 @@ Partial Public Class frmImsFinal
         mPass = mDesign.Passes.Item(0)
         With mPass
             tbDesPh1.Value = .PH
+            ' A feed pH of the file other than the analysis pH stays when the design tab is clicked.
+            If tbDesPh1.Value <> tbAnaPH.Value Then bAnaPHEqualToDesingPH = True
 
             tbPermeateRecoveryPass1.Value = .PermeateRecoveryPercentage
             ' bflag_permflow is True only while the permeate flow unit is being set from the file.

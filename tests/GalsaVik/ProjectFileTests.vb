@@ -43,6 +43,34 @@ Namespace GalsaVikTests
             Assert.Equal(permeateTds, g.tbCalcTotPermeateTDS.Value)
         End Sub
 
+        ''' <summary>
+        ''' Save As of the design shown, New, then Open of the file: the new window.
+        ''' </summary>
+        Private Shared Function SaveNewAndOpen(ByVal f As frmImsFinal) As frmImsFinal
+            Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString() & ".desx")
+            f.tbProjectName2.Text = "Plant A" : f.tbCalculatedby2.Text = "Ada"
+            ChooseFile("Save As", file)
+            Click(f, "rbmiSaveAs")
+            Click(f, "rbmiNew")
+            Application.DoEvents()
+            ChooseFile("Open", file)
+            Click(gMainForm, "rbmiOpen")
+            Return gMainForm
+        End Function
+
+        ' The feed pH typed on the design tab comes back from the file, and stays when the design
+        ' tab is clicked (it took the analysis pH, 7.0, and no acid).
+        <Fact>
+        Public Sub AnOpenedDesignKeepsItsFeedPhOnTheDesignTab()
+            Dim f As frmImsFinal = RunTests.OpenWithDesign()
+            RunTests.Type(f.tbDesPh1, "6.5")
+            Dim g As frmImsFinal = SaveNewAndOpen(f)
+            Click(g, "rbtDesign")
+            Assert.Equal(6.5, g.tbDesPh1.Value, 2)
+            Assert.Empty(RunTests.Run(g))
+            Assert.Equal("H2SO4", g.cmbChemType1.Text)
+        End Sub
+
         <Fact>
         Public Sub OpeningAFileThatIsNotADesignGivesTheProgramsMessage()
             Dim f As frmImsFinal = MainWindow.Open()
