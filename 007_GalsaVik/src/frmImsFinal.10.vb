@@ -29,10 +29,11 @@ Partial Public Class frmImsFinal
         Dim Obj_Pass1 As clsPass
         Dim Obj_Pass2 As clsPass
         With Obj_Design
-            ' The inter-stage pipe loss is only taken for a new project when bFlag_ISPL is not
-            ' set. Otherwise PressureDropDifference keeps the default value of clsDesign.
+            ' The inter-stage pipe loss and its unit are only taken for a new project when bFlag_ISPL
+            ' is not set. Otherwise PressureDropDifference and its unit keep the defaults of clsDesign.
             If IsNewProject And Not bFlag_ISPL Then
                 .PressureDropDifference = Me.tbInterStagePipeLossDesign.Value
+                .PressureDropDifferenceUnit = Me.lblInterStagePipeLossUnitDesign.Text
             End If
         End With
 

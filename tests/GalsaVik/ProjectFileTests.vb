@@ -71,6 +71,21 @@ Namespace GalsaVikTests
             Assert.Equal("H2SO4", g.cmbChemType1.Text)
         End Sub
 
+        ' The inter-stage pipe loss comes back from the file in the unit it was typed in (bar, not psi).
+        <Fact>
+        Public Sub AnOpenedDesignShowsItsInterStagePipeLossInItsUnit()
+            Dim f As frmImsFinal = RunTests.OpenWithDesign()
+            gSysdata.SetData("PRESSURE_UNITS", "bar")
+            WhenShown("MelriTix Options", Sub(w)
+                                              CType(w.Controls.Find("chkShowInterStagePipeLoss", True)(0), CheckBox).Checked = True
+                                              CType(w.Controls.Find("btnOptionsOK", True)(0), Button).PerformClick()
+                                          End Sub)
+            CType(GetType(frmImsFinal).GetProperty("rbIMSDOptions", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), ToolStripItem).PerformClick()
+            RunTests.Type(f.tbInterStagePipeLossDesign, "0.4")
+            Dim g As frmImsFinal = SaveNewAndOpen(f)
+            Assert.Equal({"0.400", "bar"}, {g.tbInterStagePipeLossDesign.Text, g.lblInterStagePipeLossUnitDesign.Text})
+        End Sub
+
         <Fact>
         Public Sub OpeningAFileThatIsNotADesignGivesTheProgramsMessage()
             Dim f As frmImsFinal = MainWindow.Open()
