@@ -86,6 +86,19 @@ Namespace GalsaVikTests
             Assert.Equal({"0.400", "bar"}, {g.tbInterStagePipeLossDesign.Text, g.lblInterStagePipeLossUnitDesign.Text})
         End Sub
 
+        ' The efficiencies of the stage 5 and 6 booster pumps come back from the file (they went back to 87, 95, 97 %).
+        <Fact>
+        Public Sub AnOpenedDesignKeepsItsStage5And6BoosterEfficiencies()
+            Dim f As frmImsFinal = RunTests.OpenWithDesign()
+            Assert.Empty(RunTests.Run(f))
+            Dim boxes As String() = {"tbPwrPumpEfficiencyBoosterStage5", "tbPwrMotorEfficiencyBoosterstage6", "tbPwrVFDEfficiencyBoosterStage5"}
+            For Each b As String In boxes
+                DesignRun.Type(DesignRun.Box(f, b), "92")
+            Next
+            Dim g As frmImsFinal = SaveNewAndOpen(f)
+            Assert.Equal({92.0, 92.0, 92.0}, boxes.Select(Function(b) DesignRun.Box(g, b).Value))
+        End Sub
+
         <Fact>
         Public Sub OpeningAFileThatIsNotADesignGivesTheProgramsMessage()
             Dim f As frmImsFinal = MainWindow.Open()
