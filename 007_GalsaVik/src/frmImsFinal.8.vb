@@ -762,6 +762,9 @@ Partial Public Class frmImsFinal
                 tbRecFlowPass2.Value = .RecirculationFlowpass2.ValueInUnits(cmbPermeateFlow.Text)
                 cmbChemType2.Text = .ChemicalType
                 nudChemConc2.Value = .ChemicalPercentage
+                ' A pass-2 pH given lets its chemical be chosen, as typing it does.
+                cmbChemType2.Enabled = Not tbDesPh2.IsCalculated
+                nudChemConc2.Enabled = cmbChemType2.Enabled And cmbChemType2.Text <> "None"
                 lblYearsDays.Text = gLanguage.GetValue(LangSelected, .MembraneAgeUnit)
                 SetAgeLimit(tbElementAge2)
                 tbElementAge2.Value = .MembraneAge

@@ -99,6 +99,19 @@ Namespace GalsaVikTests
             Assert.Equal({92.0, 92.0, 92.0}, boxes.Select(Function(b) DesignRun.Box(g, b).Value))
         End Sub
 
+        ' A pass 2 feed pH typed takes a chemical; opened, its chemical and strength can still be chosen (they were greyed).
+        <Fact>
+        Public Sub AnOpenedDesignLetsThePass2ChemicalBeChosen()
+            Dim f As frmImsFinal = RunTests.OpenWithDesign()
+            RunTests.Click(RunTests.Box(f, "rbTwoPass"))
+            f.tbElementTypeStg1Pass2.AddElement(f.tbEleTypeStg1Pass1.ElementsList(0).id)
+            RunTests.Type(f.tbVesselsPass2Stg1, "3") : RunTests.Type(f.tbElementpVesselsPass2Stg1, "6")
+            f.cmbChemType2.Text = "NaOH"
+            RunTests.Type(f.tbDesPh2, "8.2")
+            Dim g As frmImsFinal = SaveNewAndOpen(f)
+            Assert.Equal({"NaOH", "True", "True"}, {g.cmbChemType2.Text, CStr(g.cmbChemType2.Enabled), CStr(g.nudChemConc2.Enabled)})
+        End Sub
+
         <Fact>
         Public Sub OpeningAFileThatIsNotADesignGivesTheProgramsMessage()
             Dim f As frmImsFinal = MainWindow.Open()
