@@ -208,6 +208,8 @@ Partial Public Class frmImsFinal
         mPass = mDesign.Passes.Item(0)
         With mPass
             tbDesPh1.Value = .PH
+            ' A feed pH of the file other than the analysis pH stays when the design tab is clicked.
+            If tbDesPh1.Value <> tbAnaPH.Value Then bAnaPHEqualToDesingPH = True
 
             tbPermeateRecoveryPass1.Value = .PermeateRecoveryPercentage
             ' bflag_permflow is True only while the permeate flow unit is being set from the file.
@@ -760,6 +762,9 @@ Partial Public Class frmImsFinal
                 tbRecFlowPass2.Value = .RecirculationFlowpass2.ValueInUnits(cmbPermeateFlow.Text)
                 cmbChemType2.Text = .ChemicalType
                 nudChemConc2.Value = .ChemicalPercentage
+                ' A pass-2 pH given lets its chemical be chosen, as typing it does.
+                cmbChemType2.Enabled = Not tbDesPh2.IsCalculated
+                nudChemConc2.Enabled = cmbChemType2.Enabled And cmbChemType2.Text <> "None"
                 lblYearsDays.Text = gLanguage.GetValue(LangSelected, .MembraneAgeUnit)
                 SetAgeLimit(tbElementAge2)
                 tbElementAge2.Value = .MembraneAge
@@ -1142,18 +1147,24 @@ Partial Public Class frmImsFinal
             tbPwrPumpEfficiencyBoosterStage2.Value = .PumpEfficiencyBoosterStage2
             tbPwrPumpEfficiencyBoosterStage3.Value = .PumpEfficiencyBoosterStage3
             tbPwrPumpEfficiencyBoosterStage4.Value = .PumpEfficiencyBoosterStage4
+            tbPwrPumpEfficiencyBoosterStage5.Value = .PumpEfficiencyBoosterStage5
+            tbPwrPumpEfficiencyBoosterStage6.Value = .PumpEfficiencyBoosterStage6
             tbPwrMotorEfficiencyMain.Value = .MotorEfficiencyMain
             tbPwrMotorEfficiencyPass2.Value = .MotorEfficiencyPass2
             tbPwrMotorEfficiencyERDBoost.Value = .MotorEfficiencyERDBoost
             tbPwrMotorEfficiencyBoosterstage2.Value = .MotorEfficiencyBoosterStage2
             tbPwrMotorEfficiencyBoosterstage3.Value = .MotorEfficiencyBoosterStage3
             tbPwrMotorEfficiencyBoosterstage4.Value = .MotorEfficiencyBoosterStage4
+            tbPwrMotorEfficiencyBoosterstage5.Value = .MotorEfficiencyBoosterStage5
+            tbPwrMotorEfficiencyBoosterstage6.Value = .MotorEfficiencyBoosterStage6
             tbPwrVFDEfficiencyMain.Value = .VFDEfficiencyMain
             tbPwrVFDEfficiencyPass2.Value = .VFDEfficiencyPass2
             tbPwrVFDEfficiencyERDBoost.Value = .VFDEfficiencyERDBoost
             tbPwrVFDEfficiencyBoosterStage2.Value = .VFDEfficiencyBoosterStage2
             tbPwrVFDEfficiencyBoosterStage3.Value = .VFDEfficiencyBoosterStage3
             tbPwrVFDEfficiencyBoosterStage4.Value = .VFDEfficiencyBoosterStage4
+            tbPwrVFDEfficiencyBoosterStage5.Value = .VFDEfficiencyBoosterStage5
+            tbPwrVFDEfficiencyBoosterStage6.Value = .VFDEfficiencyBoosterStage6
             cmbPlantCapcityUnit.Text = .PlantCapacityUnit
             tbSpecificInvestment.Value = .SpecificInvestment
             tbInterestRate.Value = .InterestRate

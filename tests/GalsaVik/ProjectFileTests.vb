@@ -43,6 +43,75 @@ Namespace GalsaVikTests
             Assert.Equal(permeateTds, g.tbCalcTotPermeateTDS.Value)
         End Sub
 
+        ''' <summary>
+        ''' Save As of the design shown, New, then Open of the file: the new window.
+        ''' </summary>
+        Private Shared Function SaveNewAndOpen(ByVal f As frmImsFinal) As frmImsFinal
+            Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString() & ".desx")
+            f.tbProjectName2.Text = "Plant A" : f.tbCalculatedby2.Text = "Ada"
+            ChooseFile("Save As", file)
+            Click(f, "rbmiSaveAs")
+            Click(f, "rbmiNew")
+            Application.DoEvents()
+            ChooseFile("Open", file)
+            Click(gMainForm, "rbmiOpen")
+            Return gMainForm
+        End Function
+
+        ' The feed pH typed on the design tab comes back from the file, and stays when the design
+        ' tab is clicked (it took the analysis pH, 7.0, and no acid).
+        <Fact>
+        Public Sub AnOpenedDesignKeepsItsFeedPhOnTheDesignTab()
+            Dim f As frmImsFinal = RunTests.OpenWithDesign()
+            RunTests.Type(f.tbDesPh1, "6.5")
+            Dim g As frmImsFinal = SaveNewAndOpen(f)
+            Click(g, "rbtDesign")
+            Assert.Equal(6.5, g.tbDesPh1.Value, 2)
+            Assert.Empty(RunTests.Run(g))
+            Assert.Equal("H2SO4", g.cmbChemType1.Text)
+        End Sub
+
+        ' The inter-stage pipe loss comes back from the file in the unit it was typed in (bar, not psi).
+        <Fact>
+        Public Sub AnOpenedDesignShowsItsInterStagePipeLossInItsUnit()
+            Dim f As frmImsFinal = RunTests.OpenWithDesign()
+            gSysdata.SetData("PRESSURE_UNITS", "bar")
+            WhenShown("MelriTix Options", Sub(w)
+                                              CType(w.Controls.Find("chkShowInterStagePipeLoss", True)(0), CheckBox).Checked = True
+                                              CType(w.Controls.Find("btnOptionsOK", True)(0), Button).PerformClick()
+                                          End Sub)
+            CType(GetType(frmImsFinal).GetProperty("rbIMSDOptions", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), ToolStripItem).PerformClick()
+            RunTests.Type(f.tbInterStagePipeLossDesign, "0.4")
+            Dim g As frmImsFinal = SaveNewAndOpen(f)
+            Assert.Equal({"0.400", "bar"}, {g.tbInterStagePipeLossDesign.Text, g.lblInterStagePipeLossUnitDesign.Text})
+        End Sub
+
+        ' The efficiencies of the stage 5 and 6 booster pumps come back from the file (they went back to 87, 95, 97 %).
+        <Fact>
+        Public Sub AnOpenedDesignKeepsItsStage5And6BoosterEfficiencies()
+            Dim f As frmImsFinal = RunTests.OpenWithDesign()
+            Assert.Empty(RunTests.Run(f))
+            Dim boxes As String() = {"tbPwrPumpEfficiencyBoosterStage5", "tbPwrMotorEfficiencyBoosterstage6", "tbPwrVFDEfficiencyBoosterStage5"}
+            For Each b As String In boxes
+                DesignRun.Type(DesignRun.Box(f, b), "92")
+            Next
+            Dim g As frmImsFinal = SaveNewAndOpen(f)
+            Assert.Equal({92.0, 92.0, 92.0}, boxes.Select(Function(b) DesignRun.Box(g, b).Value))
+        End Sub
+
+        ' A pass 2 feed pH typed takes a chemical; opened, its chemical and strength can still be chosen (they were greyed).
+        <Fact>
+        Public Sub AnOpenedDesignLetsThePass2ChemicalBeChosen()
+            Dim f As frmImsFinal = RunTests.OpenWithDesign()
+            RunTests.Click(RunTests.Box(f, "rbTwoPass"))
+            f.tbElementTypeStg1Pass2.AddElement(f.tbEleTypeStg1Pass1.ElementsList(0).id)
+            RunTests.Type(f.tbVesselsPass2Stg1, "3") : RunTests.Type(f.tbElementpVesselsPass2Stg1, "6")
+            f.cmbChemType2.Text = "NaOH"
+            RunTests.Type(f.tbDesPh2, "8.2")
+            Dim g As frmImsFinal = SaveNewAndOpen(f)
+            Assert.Equal({"NaOH", "True", "True"}, {g.cmbChemType2.Text, CStr(g.cmbChemType2.Enabled), CStr(g.nudChemConc2.Enabled)})
+        End Sub
+
         <Fact>
         Public Sub OpeningAFileThatIsNotADesignGivesTheProgramsMessage()
             Dim f As frmImsFinal = MainWindow.Open()
