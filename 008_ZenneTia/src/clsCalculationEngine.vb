@@ -105,6 +105,9 @@ Public Class clsCalculationEngine
         ' The array is shared, not copied, so the streams created by InitialVal and every later
         ' result are visible to the caller.
         ROStreams = refROStream
+        ' The inter-stage pipe loss is given in its own unit; the stages take psi.
+        Dim pipeLoss As New clsPressure
+        pipeLoss.ValueInUnits(c_Design.PressureDropDifferenceUnit) = c_Design.PressureDropDifference
 
         pass = 1
 
@@ -436,7 +439,7 @@ Public Class clsCalculationEngine
                     AddHandler .CounterChangedEvent, AddressOf Me.CounterChanged
 
                     .BoostProvidedByTurbo = c_Design.ERDTurbo.BoostProvidedByTurbo.Value(PressureUnits.Psi)
-                    .PressureDropDifference = c_Design.PressureDropDifference
+                    .PressureDropDifference = pipeLoss.Value
                     .AutoCalBoost = AutoCalBoost
 
                     '(++++++++++++++++++++START CALC RO 1 INNER LOOP ++++++++++++++++++++++)
@@ -759,7 +762,7 @@ Public Class clsCalculationEngine
 
                         .SuggestBoostPressure = Me.SuggestBoostPressure
                         AddHandler .CounterChangedEvent, AddressOf Me.CounterChanged
-                        .PressureDropDifference = c_Design.PressureDropDifference
+                        .PressureDropDifference = pipeLoss.Value
 
                         .ErrorMessage = ""
 

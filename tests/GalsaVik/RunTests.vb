@@ -176,6 +176,21 @@ Namespace GalsaVikTests
             End Try
         End Sub
 
+        ' An inter-stage pipe loss given in bar takes that much off between the stages.
+        <Fact>
+        Public Sub AnInterStagePipeLossInBarIsTakenInBar()
+            Try
+                Dim f As frmImsFinal = OpenWithDesign()
+                f.lblInterStagePipeLossUnitDesign.Text = "bar"
+                f.tbInterStagePipeLossDesign.Value = 1
+                Assert.Empty(Run(f))
+                Dim feed = Rows(f, "dgvFeedPressure"), conc = Rows(f, "dgvConcPressure")
+                Assert.InRange(conc(0) - feed(1), 0.85, 1.15)
+            Finally
+                MainWindow.Close()
+            End Try
+        End Sub
+
         ' The recirculated concentrate joins the feed: more flow through every vessel.
         <Fact>
         Public Sub ConcentrateRecirculationRaisesTheFlowsThroughTheVessels()
