@@ -103,9 +103,7 @@ Namespace GalsaVikTests
         <Fact>
         Public Sub AnOpenedDesignLetsThePass2ChemicalBeChosen()
             Dim f As frmImsFinal = RunTests.OpenWithDesign()
-            RunTests.Click(RunTests.Box(f, "rbTwoPass"))
-            f.tbElementTypeStg1Pass2.AddElement(f.tbEleTypeStg1Pass1.ElementsList(0).id)
-            RunTests.Type(f.tbVesselsPass2Stg1, "3") : RunTests.Type(f.tbElementpVesselsPass2Stg1, "6")
+            RunTests.TwoPasses(f)
             f.cmbChemType2.Text = "NaOH"
             RunTests.Type(f.tbDesPh2, "8.2")
             Dim g As frmImsFinal = SaveNewAndOpen(f)

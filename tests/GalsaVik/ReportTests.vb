@@ -99,9 +99,7 @@ Namespace GalsaVikTests
 
         ' The report of the two-pass design (pass 2: 3 vessels of six, its pH left to pass 1).
         Private Shared Function TwoPassReport(ByVal f As frmImsFinal) As ReportViewer
-            RunTests.Click(RunTests.Box(f, "rbTwoPass"))
-            f.tbElementTypeStg1Pass2.AddElement(ImsdData.ElementList.ElementDataByName("GEN-BW8040-400").id)
-            RunTests.Type(f.tbVesselsPass2Stg1, "3") : RunTests.Type(f.tbElementpVesselsPass2Stg1, "6")
+            RunTests.TwoPasses(f)
             Assert.Empty(RunTests.Run(f))
             Return Report(f, "rbDesignPrint")
         End Function

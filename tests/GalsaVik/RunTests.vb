@@ -61,6 +61,15 @@ Namespace GalsaVikTests
         End Sub
 
         ''' <summary>
+        ''' Two passes, pass 2 of 3 vessels of six GEN-BW8040-400.
+        ''' </summary>
+        Friend Shared Sub TwoPasses(ByVal f As frmImsFinal)
+            Click(Box(f, "rbTwoPass"))
+            Type(f.tbVesselsPass2Stg1, "3") : Type(f.tbElementpVesselsPass2Stg1, "6")
+            f.tbElementTypeStg1Pass2.AddElement(ImsdData.ElementList.ElementDataByName("GEN-BW8040-400").id)
+        End Sub
+
+        ''' <summary>
         ''' Runs (back on the inputs first if results show); returns the texts of the message boxes
         ''' it raised.
         ''' </summary>
@@ -165,9 +174,7 @@ Namespace GalsaVikTests
         Public Sub APass1StageOfTwoPassesIsFedAboveItsConcentrate()
             Try
                 Dim f As frmImsFinal = OpenWithDesign()
-                Click(Box(f, "rbTwoPass"))
-                Type(f.tbVesselsPass2Stg1, "3") : Type(f.tbElementpVesselsPass2Stg1, "6")
-                f.tbElementTypeStg1Pass2.AddElement(ImsdData.ElementList.ElementDataByName("GEN-BW8040-400").id)
+                TwoPasses(f)
                 Assert.Empty(Run(f))
                 Dim feed = Rows(f, "dgvFeedPressure"), conc = Rows(f, "dgvConcPressure")
                 Assert.True(feed(0) > conc(0) And feed(1) > conc(1))

@@ -98,9 +98,7 @@ Namespace GalsaVikTests
         <Fact>
         Public Sub ATwoPassSummaryCsvHoldsThePass2IonsToTheLast()
             Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString() & ".csv")
-            Click(f, "rbTwoPass")
-            Type(f.tbVesselsPass2Stg1, "3") : Type(f.tbElementpVesselsPass2Stg1, "6")
-            f.tbElementTypeStg1Pass2.AddElement(ImsdData.ElementList.ElementDataByName("GEN-BW8040-400").id)
+            RunTests.TwoPasses(f)
             OnSummary(Sub(s)
                           ChooseFile("Save As", file)
                           Click(s, "btnSaveInCSV")
