@@ -83,14 +83,11 @@ Partial Public Class frmImsFinal
         tbCalculatedby2.Text = txtOperator
         ' Mono's New Binding drops formattingEnabled, and an ion box it can't parse (emptied) then
         ' throws out of TextChanged. With it, as on .NET, the analysis keeps its value and the box's
-        ' own checks answer. What a box shows (its designer decimals) isn't written back, as on .NET:
-        ' Mono would write it back and round the typed mg/l. Typing in the box still writes.
+        ' own checks answer; what a box shows isn't written back (ShowOnlyWritesTyping).
         ' The post-treatment ion boxes are bound the same way.
         For Each b As Binding In {ClsBaseCationsBindingSource, ClsBaseAnionsBindingSource, clsPostTreatmentCations, clsPostTreatmentAnions}.SelectMany(Function(s) s.CurrencyManager.Bindings.Cast(Of Binding))
             b.FormattingEnabled = True
-            Dim mode As DataSourceUpdateMode = b.DataSourceUpdateMode
-            AddHandler b.Format, Sub() b.DataSourceUpdateMode = DataSourceUpdateMode.Never
-            AddHandler b.BindingComplete, Sub() b.DataSourceUpdateMode = mode
+            ShowOnlyWritesTyping(b)
         Next
         MakeAnalysisDataBlank()
         ' The totals start in meq/l, as their underlined labels; a label click shows mg/l CaCO3 instead.
@@ -119,6 +116,25 @@ Partial Public Class frmImsFinal
         saved = False
         bChangeInAnalysis = False
         bChangeInDesign = False
+    End Sub
+
+    ''' <summary>
+    ''' What a binding shows in its box (its designer decimals) isn't written back, as on .NET:
+    ''' Mono would write it back and round the typed mg/l. Typing in the box still writes. A box's
+    ''' TextChanged can show the analysis again inside its own showing (a typed TDS rebalances):
+    ''' only the outermost showing's end lets the box write again.
+    ''' </summary>
+    Private Sub ShowOnlyWritesTyping(ByVal b As Binding)
+        Dim mode As DataSourceUpdateMode = b.DataSourceUpdateMode
+        Dim showing As Integer = 0
+        AddHandler b.Format, Sub()
+                                 showing += 1
+                                 b.DataSourceUpdateMode = DataSourceUpdateMode.Never
+                             End Sub
+        AddHandler b.BindingComplete, Sub(o As Object, done As BindingCompleteEventArgs)
+                                          If done.BindingCompleteContext = BindingCompleteContext.ControlUpdate Then showing -= 1
+                                          If showing = 0 Then b.DataSourceUpdateMode = mode
+                                      End Sub
     End Sub
 
     ''' <summary>

@@ -278,11 +278,8 @@ Partial Public Class frmImsFinal
             Dim source As BindingSource = If(bAnion, ClsBaseAnionsBindingSource, ClsBaseCationsBindingSource)
             Dim ion As String = FindCustomIon(cmb.Text, If(bAnion, "-", "+")).Trim
             boxes(0).DataBindings.Add("Text", source, ion & "Ppm", True, DataSourceUpdateMode.OnPropertyChanged, Nothing, "#0.000")
-            ' As on .NET, what the binding shows in the CaCO3 box (two decimals) isn't written back:
-            ' under Mono it would be, and round the typed mg/l. Typing in the box still writes.
-            Dim caco3 As Binding = boxes(1).DataBindings.Add("Text", source, ion & "AsCaCo3", True, DataSourceUpdateMode.OnPropertyChanged, Nothing, "#0.00")
-            AddHandler caco3.Format, Sub() caco3.DataSourceUpdateMode = DataSourceUpdateMode.Never
-            AddHandler caco3.BindingComplete, Sub() caco3.DataSourceUpdateMode = DataSourceUpdateMode.OnPropertyChanged
+            ' What the binding shows in the CaCO3 box (two decimals) isn't written back, as on .NET.
+            ShowOnlyWritesTyping(boxes(1).DataBindings.Add("Text", source, ion & "AsCaCo3", True, DataSourceUpdateMode.OnPropertyChanged, Nothing, "#0.00"))
         End If
         If m_Inputs IsNot Nothing Then EventTextChangedForIons()
     End Sub
