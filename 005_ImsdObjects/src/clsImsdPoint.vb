@@ -171,6 +171,7 @@ Public Class clsImsdPoint
 		Dim NaWt As Single
 		Dim HWt As Single
 		Array.Clear(m_Ions, 0, 50)
+		m_Ions(31) = 0.1
 		m_Ions(2) = (0.1 / m_ImsdData.IonsData(31, 5)) * m_ImsdData.IonsData(2, 5)
 		NaWt = m_Ions(2)
 		Value = Value - (m_Ions(2) + 0.1)
@@ -193,6 +194,7 @@ Public Class clsImsdPoint
 		Dim tempTDS As Single
 		Dim index As Integer
 		Array.Clear(m_Ions, 0, 50)
+		m_Ions(31) = 0.1
 		m_Ions(2) = (0.1 / m_ImsdData.IonsData(31, 5)) * m_ImsdData.IonsData(2, 5)
 		NaWt = m_Ions(2)
 		Value = Value - (m_Ions(2) + 0.1)

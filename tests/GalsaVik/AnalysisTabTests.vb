@@ -109,16 +109,17 @@ Namespace GalsaVikTests
             Assert.Equal({7, 25, 0, 0, 0.1}, {f.tbAnaPH.Value, f.tbTemp.Value, f.tbCaPpm.Value, f.tbClPpm.Value, f.tbHCO3Ppm.Value}.Select(Function(v) Math.Round(v, 2)))
         End Sub
 
-        ' A typed conductivity or TDS makes the water NaCl of it; the ions keep the values worked out.
+        ' A typed conductivity or TDS makes the water NaCl of it, with the blank analysis' 0.1 mg/l HCO3;
+        ' the ions keep the values worked out.
         <Fact>
         Public Sub ATypedConductivityOrTdsGivesItsNaClWater()
             Raise(f.tbEcond, "OnKeyDown", New KeyEventArgs(Keys.D2))
             Type(f.tbEcond, "2000")
-            Assert.Equal({381, 587}, {f.m_Inputs.Ion(ION_CONST_Na), f.m_Inputs.Ion(ION_CONST_Cl)}.Select(Function(v) Math.Round(v)))
+            Assert.Equal({381, 587, 0.1}, {f.m_Inputs.Ion(ION_CONST_Na), f.m_Inputs.Ion(ION_CONST_Cl), f.m_Inputs.Ion(ION_CONST_HCO3)}.Select(Function(v) Math.Round(v, If(v < 1, 2, 0))))
             Click(f, "rbResetAnalysis")
             Raise(f.tbCalculatedTDS, "OnKeyDown", New KeyEventArgs(Keys.D1))
             Type(f.tbCalculatedTDS, "1000")
-            Assert.InRange(f.m_Inputs.Ion(ION_CONST_Na) + f.m_Inputs.Ion(ION_CONST_Cl), 999.7, 1000.3)
+            Assert.InRange(f.m_Inputs.Ion(ION_CONST_Na) + f.m_Inputs.Ion(ION_CONST_Cl) + f.m_Inputs.Ion(ION_CONST_HCO3), 999.7, 1000.3)
             Assert.Equal(f.m_Inputs.Ion(ION_CONST_Na).ToString("0.00"), f.tbNaPpm.Text)
         End Sub
 
