@@ -61,11 +61,12 @@ Partial Public Class frmImsFinal
     End Property
 
     ''' <summary>
-    ''' Major.minor.build of the program; the status bar adds the data version.
+    ''' Major.minor of the program, as the start page and the prints give it; the status bar adds
+    ''' the data version.
     ''' </summary>
     Public ReadOnly Property RevAppProdVersionfinal As String
         Get
-            Return My.Application.Info.Version.ToString(3)
+            Return My.Application.Info.Version.ToString(2)
         End Get
     End Property
 
