@@ -59,9 +59,9 @@ Public Class clsCost
         If interest > 0 And FlowGPD > 0 And cstPlantFactor > 0 And cstPlantLife > 0 Then
             ' This is the capital recovery factor. Example: 8% over 20 years gives about 0.102.
             CRF = CSng(interest * (1 + interest) ^ cstPlantLife / ((1 + interest) ^ cstPlantLife - 1))
-            ' The divisor is plant life in hours, times m3/h, times the fraction of time the plant
-            ' runs.
-            CCPerM3 = (cstInvestment * CRF) / ((cstPlantLife * 24 * 365) * FlowGPD * cstPlantFactor / 100)
+            ' The yearly capital charge over the water of a year: hours of a year, times m3/h,
+            ' times the fraction of time the plant runs.
+            CCPerM3 = (cstInvestment * CRF) / ((24 * 365) * FlowGPD * cstPlantFactor / 100)
         Else
             If (interest = 0) And (cstPlantLife > 0) Then
                 If (cstInvestment > 0) And (FlowGPD > 0) And (cstPlantFactor > 0) Then
@@ -73,7 +73,6 @@ Public Class clsCost
             End If
         End If
 
-        CCPerM3 = CCPerM3 * 10
         cstCapitalCost = CCPerM3
         CalculateTotalWaterCost()
     End Sub

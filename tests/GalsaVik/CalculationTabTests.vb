@@ -168,6 +168,23 @@ Namespace GalsaVikTests
             End Try
         End Sub
 
+        ' 20000 a m3/h of 25 m3/h is 500000 over 15 years at 90 %: at 0 % interest a fifteenth a year,
+        ' at 4.5 % the capital recovery factor, over the 197100 m3 of a year.
+        <Fact>
+        Public Sub TheCapitalCostIsTheYearlyChargeOverTheWaterOfAYear()
+            Try
+                Dim f As frmImsFinal = RunDesign()
+                For Each i In New Dictionary(Of String, String) From {{"tbSpecificInvestment", "20000"}, {"tbPlantFactor", "90"}, {"tbPlantLife", "15"}, {"tbInterestRate", "0"}}
+                    Box(f, i.Key).Text = i.Value
+                Next
+                Near(500000 / 15 / 197100, Box(f, "tbCapitalCost"))
+                Box(f, "tbInterestRate").Text = "4.5"
+                Near(500000 * 0.045 * 1.045 ^ 15 / (1.045 ^ 15 - 1) / 197100, Box(f, "tbCapitalCost"))
+            Finally
+                MainWindow.Close()
+            End Try
+        End Sub
+
         ' The run doses H2SO4 to reach pH 6.5: the chemical page shows its boxes, not those of NaOH.
         <Fact>
         Public Sub TheChemicalPageShowsTheAcidTheRunDosed()
