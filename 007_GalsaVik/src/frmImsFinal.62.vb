@@ -209,6 +209,8 @@ Partial Public Class frmImsFinal
                 If ion >= 0 And m_Inputs IsNot Nothing Then m_Inputs.Ion(ion) = 0
                 cmb.Text = ""
             Next
+            ClsBaseCationsBindingSource.ResetBindings(False)
+            ClsBaseAnionsBindingSource.ResetBindings(False)
         End If
         rbMultipleAnalysis.Enabled = Not rbCustomIon.Checked
         Autobalance()

@@ -150,6 +150,18 @@ Namespace GalsaVikTests
             Assert.Equal(7.2, f.m_Inputs.Ion(ION_CONST_Fe), 2)
         End Sub
 
+        ' 80 mg/l Ca is 3.99 meq/l; the 2 mg/l Fe cleared with the custom ions leaves the total.
+        <Fact>
+        Public Sub CustomIonsTurnedOffLeaveTheCationTotal()
+            Type(f.tbCaPpm, "80")
+            Click(f, "rbCustomIon")
+            f.cmbCation1.SelectedItem = "Fe"
+            Type(f.tbCIon1Ppm, "2")
+            Assert.Equal("4.06", f.tbTotalCations.Text)
+            Click(f, "rbCustomIon")
+            Assert.Equal("3.99", f.tbTotalCations.Text)
+        End Sub
+
         <Fact>
         Public Sub AnEmptiedIonBoxLeavesTheProgramRunningAndCountsAsZero()
             Type(f.tbCaPpm, "80")
