@@ -726,7 +726,7 @@ Public Class frmAnalysisPrintReport
                 .Item(rowIndex)("Chemicals") = ""
                 .Item(rowIndex)("SolutionConcentration") = gLanguage.GetValue(LangSelected, "Solution conc %")
                 .Item(rowIndex)("SpecGravity") = gLanguage.GetValue(LangSelected, "Specific Gravity")
-                .Item(rowIndex)("SolutionCost") = gLanguage.GetValue(LangSelected, "Solution Cost,") & " " & SelectedCurrencyCode & "/l"
+                .Item(rowIndex)("SolutionCost") = gLanguage.GetValue(LangSelected, "Solution Cost,") & " " & m_Design.CurrencyCode & "/l"
                 .Item(rowIndex)("Dose") = gLanguage.GetValue(LangSelected, "Dose, 100% basis")
                 .Item(rowIndex)("Consumption") = gLanguage.GetValue(LangSelected, "Consumption, ") + gMainForm.lblPT_ConsumptionUnit.Text
 

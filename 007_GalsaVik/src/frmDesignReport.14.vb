@@ -38,7 +38,7 @@ Partial Public Class frmDesignReport
             .Item(Addrow)("SpecGravity") = gLanguage.GetValue(LangSelected, "Specific Gravity")
             ' The currency code is appended after the translated label, so the heading reads as
             ' the label, a space, the code, then "/l".
-            .Item(Addrow)("SolutionCost") = gLanguage.GetValue(LangSelected, "Solution Cost,") & " " & SelectedCurrencyCode & "/l"
+            .Item(Addrow)("SolutionCost") = gLanguage.GetValue(LangSelected, "Solution Cost,") & " " & m_Design.CurrencyCode & "/l"
             .Item(Addrow)("Dose") = gLanguage.GetValue(LangSelected, "Dose, 100% basis")
             ' The unit shown here comes from the same label text that each Consumption call below
             ' receives, so the heading and the values use the same unit.

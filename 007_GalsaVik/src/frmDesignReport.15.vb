@@ -573,7 +573,7 @@ Partial Public Class frmDesignReport
     Public Sub ChemicalInputData()
         PrepareTable(dtChemicalInputs, {"Chemicals", "Pass", "SolutionConcentration", "SpecGravity", "SolutionCost", "Dose", "Consumption"})
         dtChemicalInputs.Rows.Add("", gLanguage.GetValue(LangSelected, "Pass"), gLanguage.GetValue(LangSelected, "Solution conc %"), gLanguage.GetValue(LangSelected, "Specific Gravity"),
-                                  gLanguage.GetValue(LangSelected, "Solution Cost,") & " " & SelectedCurrencyCode & "/l", gLanguage.GetValue(LangSelected, "Dose, 100% basis"), gLanguage.GetValue(LangSelected, "Consumption, ") & "kg/h")
+                                  gLanguage.GetValue(LangSelected, "Solution Cost,") & " " & m_Design.CurrencyCode & "/l", gLanguage.GetValue(LangSelected, "Dose, 100% basis"), gLanguage.GetValue(LangSelected, "Consumption, ") & "kg/h")
         Dim AddChemical = Sub(Name As String, PassNo As Integer, Chem As clsChemicalProperties) _
             dtChemicalInputs.Rows.Add(Name, PassNo, ShowInUniversalValueFormat(Chem.SolutionConcentration), ShowInUniversalValueFormat(Chem.SpecificGravity),
                                       ShowInUniversalValueFormat(Chem.SolutionCost), ShowInUniversalValueFormat(Chem.Dose), ShowInUniversalValueFormat(Chem.Consumption("kg/h")))
@@ -611,7 +611,7 @@ Partial Public Class frmDesignReport
             Total = (Chems.CostPerHour + m_Design.Passes(0).PostTreatmentChemicals.CostPerHour) / ROStreams(39).Flow.ValueInUnits("m3/h")
         End If
         Dim AddRate = Sub(Unit As String, Rate As Func(Of Single, Single)) _
-            dtChemicalSummary.Rows.Add(SelectedCurrencyCode & "/" & Unit, ShowInUniversalValueFormat(Rate(Pass1)), If(gPassCount.PassCount = 2, ShowInUniversalValueFormat(Rate(Pass2)), ""), ShowInUniversalValueFormat(Rate(Total)))
+            dtChemicalSummary.Rows.Add(m_Design.CurrencyCode & "/" & Unit, ShowInUniversalValueFormat(Rate(Pass1)), If(gPassCount.PassCount = 2, ShowInUniversalValueFormat(Rate(Pass2)), ""), ShowInUniversalValueFormat(Rate(Total)))
         AddRate("m3", Function(c) c)
         AddRate("kgal", Function(c) Chems.RatePerKiloGallon(c))
         AddRate(gLanguage.GetValue(LangSelected, "million liters"), Function(c) Chems.RatePerMillionLitres(c))

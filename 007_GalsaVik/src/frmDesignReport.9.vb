@@ -270,7 +270,7 @@ Partial Public Class frmDesignReport
 
     ''' <summary>
     ''' Fills sixteen cost input rows in a fixed order; labels are translated through gLanguage, and
-    ''' units come from the form combos or from SelectedCurrencyCode.
+    ''' units come from the form combos or from the currency chosen for the calculation.
     ''' </summary>
     Sub CostInputData()
 
@@ -315,14 +315,14 @@ Partial Public Class frmDesignReport
                 .Item(1).Item("CostfldPassValue") = m_CostCalculation.cstSpecificInvestment.ToString("#,000.00")
             End If
 
-            .Item(1).Item("CostfldUnit") = SelectedCurrencyCode & "/" & refDesForm.cmbPlantCapcityUnit.Text
+            .Item(1).Item("CostfldUnit") = m_Design.CurrencyCode & "/" & refDesForm.cmbPlantCapcityUnit.Text
 
             .Add()
             .Item(2).Item("CostfldName") = gLanguage.GetValue(LangSelected, "Investment")
             ' This uses the grouped format for every value; digits and separators follow the
             ' current culture, so 1234567.891 shows as "1,234,567.89" in en-US.
             .Item(2).Item("CostfldPassValue") = m_CostCalculation.cstInvestment.ToString("#,000.00")
-            .Item(2).Item("CostfldUnit") = SelectedCurrencyCode
+            .Item(2).Item("CostfldUnit") = m_Design.CurrencyCode
 
             .Add()
             .Item(3).Item("CostfldName") = gLanguage.GetValue(LangSelected, "Plant life")
@@ -347,7 +347,7 @@ Partial Public Class frmDesignReport
 
             End If
 
-            .Item(6).Item("CostfldUnit") = SelectedCurrencyCode & "/element"
+            .Item(6).Item("CostfldUnit") = m_Design.CurrencyCode & "/element"
 
             .Add()
             .Item(7).Item("CostfldName") = gLanguage.GetValue(LangSelected, "Plant factor")
@@ -363,7 +363,7 @@ Partial Public Class frmDesignReport
             .Add()
             .Item(9).Item("CostfldName") = gLanguage.GetValue(LangSelected, "Power cost")
             .Item(9).Item("CostfldPassValue") = m_CostCalculation.cstPowerCost.ToString("#0.000")
-            .Item(9).Item("CostfldUnit") = SelectedCurrencyCode & "/kwhr"
+            .Item(9).Item("CostfldUnit") = m_Design.CurrencyCode & "/kwhr"
 
 
             .Add()

@@ -171,16 +171,20 @@ Namespace GalsaVikTests
             End Try
         End Sub
 
-        ' The calculation print of the cost screen: plant capacity as the screen shows it.
+        ' The calculation print of the cost screen: plant capacity as the screen shows it, costs in
+        ' the currency chosen for the calculation.
         <Fact>
         Public Sub TheCostPrintHoldsThePlantCapacityOfTheScreen()
             Try
                 Dim f As frmImsFinal = RunDesign()
                 Click(f, "rbtCalculation")
                 Click(f, "rbCost")
-                Dim capacity As DataRow = Table(Report(f, "rbCalculationPrint"), "CostInputData").Rows(0)
+                f.cmbCalculationSelectCurrency.SelectedItem = f.cmbCalculationSelectCurrency.Items.Cast(Of String)().First(Function(c) c.StartsWith("EUR"))
+                Dim inputs As DataTable = Table(Report(f, "rbCalculationPrint"), "CostInputData")
+                Dim capacity As DataRow = inputs.Rows(0)
                 Assert.Equal(f.tbPlantCapacity.Value, CDbl(capacity("CostfldPassValue")), 2)
                 Assert.Equal(f.cmbPlantCapcityUnit.Text, capacity("CostfldUnit"))
+                Assert.Equal({"EUR", "EUR/element", "EUR/kwhr", "EUR/kg"}, {2, 6, 9, 10}.Select(Function(i) inputs.Rows(i)("CostfldUnit")))
             Finally
                 MainWindow.Close()
             End Try
