@@ -158,7 +158,7 @@ Partial Public Class frmImsFinal
         Me.tbPTAnionTotalPpmCaCO3.BackColor = System.Drawing.Color.White
         Me.tbPTAnionTotalPpmCaCO3.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.tbPTAnionTotalPpmCaCO3.CommaAsDecimal = False
-        Me.tbPTAnionTotalPpmCaCO3.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.clsPostTreatmentAnions, "TotalsInPpmCaCO3", True))
+        Me.tbPTAnionTotalPpmCaCO3.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.clsPostTreatmentAnions, "TotalsInPpmCaCO3", True, System.Windows.Forms.DataSourceUpdateMode.OnValidation, Nothing, "#0.00"))
         Me.tbPTAnionTotalPpmCaCO3.DecimalPlaces = 2
         Me.tbPTAnionTotalPpmCaCO3.Enabled = False
         Me.tbPTAnionTotalPpmCaCO3.ErrorForeColorMax = System.Drawing.Color.Red

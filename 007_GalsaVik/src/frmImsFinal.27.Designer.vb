@@ -430,7 +430,7 @@ Partial Class frmImsFinal
         Me.tbPTAnionTotal.BackColor = System.Drawing.Color.White
         Me.tbPTAnionTotal.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.tbPTAnionTotal.CommaAsDecimal = False
-        Me.tbPTAnionTotal.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.clsPostTreatmentAnions, "Totals", True))
+        Me.tbPTAnionTotal.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.clsPostTreatmentAnions, "Totals", True, System.Windows.Forms.DataSourceUpdateMode.OnValidation, Nothing, "#0.00"))
         Me.tbPTAnionTotal.DecimalPlaces = 2
         Me.tbPTAnionTotal.Enabled = False
         Me.tbPTAnionTotal.ErrorForeColorMax = System.Drawing.Color.Red
@@ -628,7 +628,7 @@ Partial Class frmImsFinal
         Me.tbPTCationTotalPpmCaCO3.BackColor = System.Drawing.Color.White
         Me.tbPTCationTotalPpmCaCO3.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.tbPTCationTotalPpmCaCO3.CommaAsDecimal = False
-        Me.tbPTCationTotalPpmCaCO3.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.clsPostTreatmentCations, "TotalsInPpmCaCO3", True))
+        Me.tbPTCationTotalPpmCaCO3.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.clsPostTreatmentCations, "TotalsInPpmCaCO3", True, System.Windows.Forms.DataSourceUpdateMode.OnValidation, Nothing, "#0.00"))
         Me.tbPTCationTotalPpmCaCO3.DecimalPlaces = 2
         Me.tbPTCationTotalPpmCaCO3.Enabled = False
         Me.tbPTCationTotalPpmCaCO3.ErrorForeColorMax = System.Drawing.Color.Red

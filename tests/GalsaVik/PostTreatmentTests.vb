@@ -72,6 +72,20 @@ Namespace GalsaVikTests
             End Try
         End Sub
 
+        ' The ion totals of the product, in meq/l and in mg/l CaCO3, to two decimals as on the analysis tab.
+        <Fact>
+        Public Sub TheTotalsShowTwoDecimals()
+            Try
+                Dim f As frmImsFinal = RunDesign()
+                Click(f, "rbtPostTreatment")
+                For Each name As String In {"tbPTCationTotal", "tbPTAnionTotal", "tbPTCationTotalPpmCaCO3", "tbPTAnionTotalPpmCaCO3"}
+                    Assert.Matches("^\d+\.\d\d$", Box(f, name).Text)
+                Next
+            Finally
+                MainWindow.Close()
+            End Try
+        End Sub
+
         <Fact>
         Public Sub RestoreGivesBackTheUndosedWater()
             Try
