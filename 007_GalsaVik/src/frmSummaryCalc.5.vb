@@ -199,10 +199,13 @@ Partial Public Class frmSummaryCalc
             For i1 = 1 To ArrayCtr - 1
                 strLine = ""
                 For j1 = 1 To CsvColumns
+                    ' A field with a comma (the header "Feed water pH, pass 2") is quoted, so it
+                    ' stays one column.
+                    Dim field As String = If(InStr(Csv(i1, j1), ",") > 0, """" & Csv(i1, j1) & """", Csv(i1, j1))
                     If j1 = 1 Then
-                        strLine = Csv(i1, j1)
+                        strLine = field
                     Else
-                        strLine = strLine + "," + Csv(i1, j1)
+                        strLine = strLine + "," + field
                     End If
                 Next
                 tw.WriteLine(strLine)

@@ -107,6 +107,13 @@ Namespace GalsaVikTests
             Dim rows() As String = IO.File.ReadAllLines(file)
             Assert.Equal("B (Pass2)", rows(0).Split(","c).Last())
             Assert.NotEqual("", rows(1).Split(","c).Last())
+            ' The pass 2 pH header holds a comma and stays one column, over its value.
+            Using csv As New Microsoft.VisualBasic.FileIO.TextFieldParser(file)
+                csv.SetDelimiters(",")
+                Dim headers() As String = csv.ReadFields()
+                Assert.Equal("Feed water pH, pass 2 (Pass2)", headers(4))
+                Assert.Equal(headers.Length, csv.ReadFields().Length)
+            End Using
         End Sub
 
         ' Unticked permeate ions hide their own sheet columns, a cation past Ni and an anion past
