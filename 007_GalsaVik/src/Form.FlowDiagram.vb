@@ -54,11 +54,12 @@ Partial Public Class frmFlowDiagram
 
         Dim bmpCapture As Bitmap = New Bitmap(imgSource.Width, imgSource.Height)
 
-        ' Undoes the earlier call, so the bitmap shows the original stacking.
-        Me.Reverse()
+        ' Drawn while the stacking is reversed: the children are painted from index 0 on, so the
+        ' front ones (the stream numbers over their lines) come last, as in the floating diagram.
         For pass As Integer = 0 To 3
             DrawToBitmapWithChildren(modDrawObject.pnl, bmpCapture, imgDest)
         Next
+        Me.Reverse()
 
         ' ======================================================
         '   Set old properties

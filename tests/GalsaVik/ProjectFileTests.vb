@@ -233,16 +233,20 @@ Namespace GalsaVikTests
         End Sub
 
         ' Print of the flow diagram on the stand-in printer: page setup, then the print preview of
-        ' the diagram's document.
+        ' the diagram's document, whose picture shows the stage 2 permeate number (black digit)
+        ' over its riser.
         <Fact>
         Public Sub FlowDiagramPrintShowsThePageSetupAndThePreview()
             Dim f As frmImsFinal = RunTests.OpenWithDesign()
             Assert.Empty(RunTests.Run(f))
             Dim previewed As Printing.PrintDocument = Nothing
+            Dim picture As Bitmap = Nothing, number As Rectangle
             WhenShown("Flow Diagram", Sub(w)
                                           WhenShown("Page Setup", Sub(s) s.AcceptButton.PerformClick())
                                           WhenShown("", Sub(p)
                                                                          previewed = CType(p, PrintPreviewDialog).Document
+                                                                         picture = CType(w, frmFlowDiagram).imgOrg
+                                                                         number = CType(w, frmFlowDiagram).Panel1.Controls.OfType(Of Number).Single(Function(n) n.Permeate).Bounds
                                                                          p.Close()
                                                                          w.Close()
                                                                      End Sub, "PrintPreviewDialog")
@@ -250,6 +254,8 @@ Namespace GalsaVikTests
                                       End Sub)
             Click(f, "rbFlowDiagram")
             Assert.True(previewed.PrinterSettings.IsValid)
+            number.Inflate(-3, -3)
+            Assert.Contains(Enumerable.Range(number.Left, number.Width).SelectMany(Function(x) Enumerable.Range(number.Top, number.Height).Select(Function(y) picture.GetPixel(x, y))), Function(c) c.GetBrightness() < 0.3)
         End Sub
 
         ' With no network Download fails; it leaves no file behind, so a second Download tries again.
