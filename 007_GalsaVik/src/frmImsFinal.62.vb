@@ -813,7 +813,8 @@ Partial Public Class frmImsFinal
 
     ''' <summary>
     ''' The stage element boxes look elements up in ImsdData and open the element selection (left
-    ''' click) and element information (right click).
+    ''' click) and element information (right click) on their own pass and stage, which the
+    ''' designer leaves at pass 1, stage 1 for every box.
     ''' </summary>
     Public Sub InitializeElementTextBox()
         Dim fSelection As New frmElementSelection
@@ -821,6 +822,8 @@ Partial Public Class frmImsFinal
         For s As Integer = 1 To 6
             For Each box As TorroNex.imsElementsTextBox In {FindControl("tbEleTypeStg" & s & "Pass1"), FindControl("tbElementTypeStg" & s & "Pass2")}
                 box.ImsdData = ImsdData
+                box.StageNo = s
+                box.PassNo = If(box.Name.EndsWith("Pass2"), 2, 1)
                 box.frmLeft = fSelection
                 box.frmRight = fInfo
             Next

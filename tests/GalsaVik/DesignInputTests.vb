@@ -89,6 +89,32 @@ Namespace GalsaVikTests
             Assert.Empty(f.tbEleTypeStg1Pass1.ElementsList)
         End Sub
 
+        ' A right click on a stage's element box opens the element information on that stage; the
+        ' selection of a pass 2 box offers the elements for RO permeate, without nanofiltration.
+        <Fact>
+        Public Sub AnElementBoxOpensTheInformationOnItsStageAndPass2ItsOwnElements()
+            f.nudStagesPass1.Value = 2
+            f.tbEleTypeStg1Pass1.AddElement(modMain.ImsdData.ElementList.ElementDataByName("GEN-BW8040-400").id)
+            f.tbEleTypeStg2Pass1.AddElement(modMain.ImsdData.ElementList.ElementDataByName("GEN-LE8040-400").id)
+            Dim location As String = Nothing
+            WhenShown("Element Info", Sub(w)
+                                          location = CType(w, frmElementInfo).tbLocation.Text
+                                          w.Close()
+                                      End Sub)
+            DesignRun.Raise(f.tbEleTypeStg2Pass1, "OnMouseUp", New MouseEventArgs(MouseButtons.Right, 1, 5, 5, 0))
+            Assert.Equal("Pass: 1,  stage: 2", location)
+
+            DesignRun.Click(f, "rbTwoPass")
+            Dim offered As List(Of String) = Nothing
+            WhenShown("Element Selection", Sub(w)
+                                               offered = CType(w, frmElementSelection).dgv.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells("colModel").Value)).ToList()
+                                               w.Close()
+                                           End Sub)
+            Click(f.tbElementTypeStg1Pass2)
+            Assert.NotEmpty(offered)
+            Assert.DoesNotContain(offered, Function(name) name.StartsWith("GEN-NF"))
+        End Sub
+
         ' The average flux follows the inputs when the element of stage 2 is chosen last.
         <Fact>
         Public Sub AnElementChosenForStage2AddsItsAreaToTheAverageFlux()
