@@ -48,8 +48,9 @@ Public Class imsElementsTextBox
 
 #Region "Overridden Methods (.NET Component Model)"
     Public Sub New()
-        ' The right button opens frmRight, not the text box menu.
+        ' The right button opens frmRight, not the text box menu (Mono gives each TextBox one).
         ShortcutsEnabled = False
+        ContextMenu = Nothing
     End Sub
 #End Region
 

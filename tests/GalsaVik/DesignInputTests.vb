@@ -115,6 +115,16 @@ Namespace GalsaVikTests
             Assert.DoesNotContain(offered, Function(name) name.StartsWith("GEN-NF"))
         End Sub
 
+        ' A right click on an element box is its element information alone: Mono gives a text box a
+        ' menu of its own (its ContextMenu property hides it), which came up first and held the
+        ' information back until it closed.
+        <Fact>
+        Public Sub AnElementBoxHasNoTextBoxMenuOfItsOwn()
+            Dim menu As Reflection.FieldInfo = GetType(Control).GetField("context_menu", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            Assert.Null(menu.GetValue(f.tbEleTypeStg1Pass1))
+            Assert.Null(menu.GetValue(f.tbElementTypeStg6Pass2))
+        End Sub
+
         ' The average flux follows the inputs when the element of stage 2 is chosen last.
         <Fact>
         Public Sub AnElementChosenForStage2AddsItsAreaToTheAverageFlux()
