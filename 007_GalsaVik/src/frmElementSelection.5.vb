@@ -51,8 +51,9 @@ Partial Public Class frmElementSelection
 
     End Sub
 
-    Private Sub dgv_CellContentDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgv.CellContentDoubleClick
-        ' An empty current cell picks nothing, and the exit skips the reset below, so a pending
+    Private Sub dgv_CellContentDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgv.CellDoubleClick
+        ' The cell's double click, which Mono raises (it never raises the content's). An empty
+        ' current cell picks nothing, and the exit skips the reset below, so a pending
         ' header-click flag carries over to the next double-click.
         If dgv.CurrentCell.Value = "" Then
             Exit Sub

@@ -125,6 +125,22 @@ Namespace GalsaVikTests
             Assert.Null(menu.GetValue(f.tbElementTypeStg6Pass2))
         End Sub
 
+        ' A double click on an element's row chooses it, as OK does: Mono raises the double click
+        ' of the cell, never that of its content.
+        <Fact>
+        Public Sub ADoubleClickOnAnElementsRowChoosesIt()
+            Dim chosen As ImsdDatabase.clsElements = Nothing
+            WhenShown("Element Selection", Sub(w)
+                                               Dim dgv As DataGridView = CType(w, frmElementSelection).dgv
+                                               dgv.CurrentCell = dgv.Rows(1).Cells(2)
+                                               chosen = dgv.Rows(1).Tag
+                                               GetType(DataGridView).GetMethod("OnCellDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(dgv, {New DataGridViewCellEventArgs(2, 1)})
+                                               If w.Visible Then w.Close()
+                                           End Sub)
+            Click(f.tbEleTypeStg2Pass1)
+            Assert.Same(chosen, f.tbEleTypeStg2Pass1.ElementsList.Single)
+        End Sub
+
         ' The average flux follows the inputs when the element of stage 2 is chosen last.
         <Fact>
         Public Sub AnElementChosenForStage2AddsItsAreaToTheAverageFlux()
