@@ -76,8 +76,11 @@ Partial Public Class frmImsFinal
         End Get
     End Property
 
+    ''' <summary>
+    ''' The options dialog calls this once it has stored its choice, before it sets the globals.
+    ''' </summary>
     Public Sub ShowHideTooltip()
-        ToolTip1.Active = gAllowTooltipActualValue
+        ToolTip1.Active = CBool(gSysdata.GetData("TOOL_TIP_ACTUAL_VALUE", CStr(True)))
     End Sub
 #End Region
 

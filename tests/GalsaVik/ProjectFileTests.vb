@@ -58,6 +58,17 @@ Namespace GalsaVikTests
             Return gMainForm
         End Function
 
+        ''' <summary>
+        ''' Opens the options from the program icon's menu and saves them with the box Name ticked or not.
+        ''' </summary>
+        Private Shared Sub SaveOption(ByVal f As frmImsFinal, ByVal Name As String, ByVal Checked As Boolean)
+            WhenShown("MelriTix Options", Sub(w)
+                                              CType(w.Controls.Find(Name, True)(0), CheckBox).Checked = Checked
+                                              CType(w.Controls.Find("btnOptionsOK", True)(0), Button).PerformClick()
+                                          End Sub)
+            CType(GetType(frmImsFinal).GetProperty("rbIMSDOptions", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), ToolStripItem).PerformClick()
+        End Sub
+
         ' The feed pH typed on the design tab comes back from the file, and stays when the design
         ' tab is clicked (it took the analysis pH, 7.0, and no acid).
         <Fact>
@@ -76,11 +87,7 @@ Namespace GalsaVikTests
         Public Sub AnOpenedDesignShowsItsInterStagePipeLossInItsUnit()
             Dim f As frmImsFinal = RunTests.OpenWithDesign()
             gSysdata.SetData("PRESSURE_UNITS", "bar")
-            WhenShown("MelriTix Options", Sub(w)
-                                              CType(w.Controls.Find("chkShowInterStagePipeLoss", True)(0), CheckBox).Checked = True
-                                              CType(w.Controls.Find("btnOptionsOK", True)(0), Button).PerformClick()
-                                          End Sub)
-            CType(GetType(frmImsFinal).GetProperty("rbIMSDOptions", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), ToolStripItem).PerformClick()
+            SaveOption(f, "chkShowInterStagePipeLoss", True)
             RunTests.Type(f.tbInterStagePipeLossDesign, "0.4")
             Dim g As frmImsFinal = SaveNewAndOpen(f)
             Assert.Equal({"0.400", "bar"}, {g.tbInterStagePipeLossDesign.Text, g.lblInterStagePipeLossUnitDesign.Text})
@@ -144,11 +151,7 @@ Namespace GalsaVikTests
             LoadProgramData(Nothing)
             gSysdata.SetData("PRESSURE_UNITS", "psi")
             Dim f As frmImsFinal = RunTests.OpenWithDesign()
-            WhenShown("MelriTix Options", Sub(w)
-                                              CType(w.Controls.Find("chkShowInterStagePipeLoss", True)(0), CheckBox).Checked = True
-                                              CType(w.Controls.Find("btnOptionsOK", True)(0), Button).PerformClick()
-                                          End Sub)
-            CType(GetType(frmImsFinal).GetProperty("rbIMSDOptions", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), ToolStripItem).PerformClick()
+            SaveOption(f, "chkShowInterStagePipeLoss", True)
             Assert.True(f.tbInterStagePipeLossDesign.Visible)
             Assert.Equal("psi", f.lblInterStagePipeLossUnitDesign.Text)
         End Sub
@@ -159,11 +162,7 @@ Namespace GalsaVikTests
             Dim f As frmImsFinal = MainWindow.Open()
             Dim kept As Boolean = True
             Dim options As ToolStripItem = CType(GetType(frmImsFinal).GetProperty("rbIMSDOptions", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), ToolStripItem)
-            WhenShown("MelriTix Options", Sub(w)
-                                              CType(w.Controls.Find("chkTotalSystemData", True)(0), CheckBox).Checked = False
-                                              CType(w.Controls.Find("btnOptionsOK", True)(0), Button).PerformClick()
-                                          End Sub)
-            options.PerformClick()
+            SaveOption(f, "chkTotalSystemData", False)
             LoadProgramData(Nothing)
             WhenShown("MelriTix Options", Sub(w)
                                               kept = CType(w.Controls.Find("chkTotalSystemData", True)(0), CheckBox).Checked
@@ -171,6 +170,15 @@ Namespace GalsaVikTests
                                           End Sub)
             options.PerformClick()
             Assert.False(kept)
+        End Sub
+
+        ' Unticking the tooltips of actual values turns them off on Save (they stayed on until the
+        ' options were saved a second time, and ticking them again turned them off).
+        <Fact>
+        Public Sub TheActualValueTooltipsGoOffWithTheirOption()
+            Dim f As frmImsFinal = MainWindow.Open()
+            SaveOption(f, "chkTooltipForActualValue", False)
+            Assert.False(CType(GetType(frmImsFinal).GetProperty("ToolTip1", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), ToolTip).Active)
         End Sub
 
         ' The design screen's Reset puts its options back to their defaults: unequal pass 1 and
