@@ -112,7 +112,12 @@ Partial Public Class frmImsFinal
         ' OpenDesxFile reads DesxFileName (.des or .desx) before it sets it.
         If bLoadDesx Then
             DesxFileName = LoadDesxFileName
-            If Not OpenDesxFile(LoadDesxFileName) Then DesxFileName = ""
+            If OpenDesxFile(LoadDesxFileName) Then
+                tsslDesignFilename.Text = "Design : " & IO.Path.GetFileName(DesxFileName) & " | "
+                tsslDesignFilename.ToolTipText = IO.Path.GetFullPath(DesxFileName)
+            Else
+                DesxFileName = ""
+            End If
         End If
         saved = False
         bChangeInAnalysis = False

@@ -127,6 +127,8 @@ Partial Public Class frmImsFinal
         gLanaguageTranferFile = ""
         ReplaceMainWindow(sTransfer)
         gMainForm.DesxFileName = sFileName
+        gMainForm.tsslDesignFilename.Text = tsslDesignFilename.Text
+        gMainForm.tsslDesignFilename.ToolTipText = tsslDesignFilename.ToolTipText
     End Sub
 
     ''' <summary>

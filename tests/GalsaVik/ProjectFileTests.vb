@@ -117,6 +117,33 @@ Namespace GalsaVikTests
             Assert.Equal({"NaOH", "True", "True"}, {g.cmbChemType2.Text, CStr(g.cmbChemType2.Enabled), CStr(g.nudChemConc2.Enabled)})
         End Sub
 
+        ' A design opened from the start page's recent projects names its file in the status bar, as
+        ' Open does, and keeps it there when a language change of the setup reloads the design
+        ' (both showed the placeholder DesignFilename).
+        <Fact>
+        Public Sub ARecentDesignNamesItsFileInTheStatusBarThroughALanguageChange()
+            Dim f As frmImsFinal = RunTests.OpenWithDesign()
+            f.tbProjectName2.Text = "Plant A" : f.tbCalculatedby2.Text = "Ada"
+            Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString() & ".desx")
+            ChooseFile("Save As", file)
+            Click(f, "rbmiSaveAs")
+            f.Close()
+            Dim startPage As New frmBubbleStartPage
+            startPage.Show()
+            Click(startPage, "lblRecentProject1")
+            CreateMainForm(startPage.DesxFileName).Show()
+            Dim status As Func(Of String) = Function() CType(GetType(frmImsFinal).GetProperty("tsslDesignFilename", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(gMainForm), ToolStripItem).Text
+            Assert.Equal("Design : " & IO.Path.GetFileName(file) & " | ", status())
+
+            WhenShown("MelriTix", Sub(w)
+                                      Click(w, "lblSpanish")
+                                      CType(w.Controls.Find("btnContinue", True)(0), Button).PerformClick()
+                                  End Sub, "frmlangSel")
+            CType(GetType(frmImsFinal).GetProperty("rbIMSDSetup", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(gMainForm), ToolStripItem).PerformClick()
+            Assert.Equal({"Spanish", file, "Plant A"}, {LangSelected, gMainForm.DesxFileName, gMainForm.tbProjectName2.Text})
+            Assert.Equal("Design : " & IO.Path.GetFileName(file) & " | ", status())
+        End Sub
+
         <Fact>
         Public Sub OpeningAFileThatIsNotADesignGivesTheProgramsMessage()
             Dim f As frmImsFinal = MainWindow.Open()
