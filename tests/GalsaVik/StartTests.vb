@@ -71,6 +71,23 @@ Namespace GalsaVikTests
             End Try
         End Sub
 
+        ' The start page's Exit shows its white caption on a filled button (it was white on white)
+        ' and ends the start with Cancel.
+        <Fact>
+        Public Sub TheStartPagesExitReadsAndCancelsTheStart()
+            modMain.LoadProgramData(Nothing)
+            Using page As New frmBubbleStartPage
+                page.Show()
+                Dim exitButton As Button = page.btnOptionsCancel
+                Using shown As New Bitmap(exitButton.Width, exitButton.Height)
+                    exitButton.DrawToBitmap(shown, New Rectangle(Point.Empty, exitButton.Size))
+                    Assert.NotEqual(exitButton.ForeColor.ToArgb, shown.GetPixel(3, exitButton.Height \ 2).ToArgb)
+                End Using
+                exitButton.PerformClick()
+                Assert.Equal(DialogResult.Cancel, page.DialogResult)
+            End Using
+        End Sub
+
         <Fact>
         Public Sub AClosedDesignGoesOnTopOfTheRecentProjectsOnce()
             modMain.LoadProgramData(Nothing)
