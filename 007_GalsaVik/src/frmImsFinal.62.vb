@@ -811,7 +811,8 @@ Partial Public Class frmImsFinal
             designFile.PlantDataFile.PlantData = ImsPlantData
         End If
         designFile.SaveFile(fname)
-        saved = False
+        ' The copy a language change reloads from is no save of the user's design.
+        If fname <> gLanaguageTranferFile Then saved = False
     End Sub
 
     ''' <summary>

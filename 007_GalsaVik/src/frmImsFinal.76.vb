@@ -118,15 +118,17 @@ Partial Public Class frmImsFinal
 
     ''' <summary>
     ''' After a language change (here or in the options' setup) the saved design comes back in a
-    ''' new main window, under its own file name.
+    ''' new main window, under its own file name, and still changed if it was.
     ''' </summary>
     Public Sub ReloadInLanguage()
         If gLanaguageTranferFile = "" Then Exit Sub
         Dim sFileName As String = DesxFileName
+        Dim bChanged As Boolean = saved
         Dim sTransfer As String = gLanaguageTranferFile
         gLanaguageTranferFile = ""
         ReplaceMainWindow(sTransfer)
         gMainForm.DesxFileName = sFileName
+        gMainForm.saved = bChanged
         gMainForm.tsslDesignFilename.Text = tsslDesignFilename.Text
         gMainForm.tsslDesignFilename.ToolTipText = tsslDesignFilename.ToolTipText
     End Sub

@@ -75,6 +75,29 @@ Namespace GalsaVikTests
             End Try
         End Sub
 
+        ' A changed design that a language change of the setup reloads still asks to save on Exit
+        ' (the reloaded window counted as unchanged and closed without a question).
+        <Fact>
+        Public Sub AChangedDesignReloadedInAnotherLanguageStillAsksToSave()
+            Try
+                Dim f As frmImsFinal = MainWindow.Open()
+                Item(f, "ConventionalToolStripMenuItem").PerformClick()
+                WhenShown("MelriTix", Sub(w)
+                                          Click(w, "lblSpanish")
+                                          CType(w.Controls.Find("btnContinue", True)(0), Button).PerformClick()
+                                      End Sub, "frmlangSel")
+                Item(f, "rbIMSDSetup").PerformClick()
+                Assert.NotSame(f, gMainForm)
+                Dim shown As New List(Of String)
+                Using Answer(DialogResult.No, shown)
+                    Item(gMainForm, "rbIMSDExit").PerformClick()
+                End Using
+                Assert.Equal("Yes No Cancel", shown.Single())
+            Finally
+                MainWindow.Close()
+            End Try
+        End Sub
+
         <Fact>
         Public Sub AnUnchangedDesignClosesWithoutAQuestion()
             Dim shown As New List(Of String)
