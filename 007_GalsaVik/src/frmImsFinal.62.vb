@@ -76,8 +76,11 @@ Partial Public Class frmImsFinal
         End Get
     End Property
 
+    ''' <summary>
+    ''' The options dialog calls this once it has stored its choice, before it sets the globals.
+    ''' </summary>
     Public Sub ShowHideTooltip()
-        ToolTip1.Active = gAllowTooltipActualValue
+        ToolTip1.Active = CBool(gSysdata.GetData("TOOL_TIP_ACTUAL_VALUE", CStr(True)))
     End Sub
 #End Region
 
@@ -810,7 +813,8 @@ Partial Public Class frmImsFinal
             designFile.PlantDataFile.PlantData = ImsPlantData
         End If
         designFile.SaveFile(fname)
-        saved = False
+        ' The copy a language change reloads from is no save of the user's design.
+        If fname <> gLanaguageTranferFile Then saved = False
     End Sub
 
     ''' <summary>

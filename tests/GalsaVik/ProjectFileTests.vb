@@ -58,6 +58,17 @@ Namespace GalsaVikTests
             Return gMainForm
         End Function
 
+        ''' <summary>
+        ''' Opens the options from the program icon's menu and saves them with the box Name ticked or not.
+        ''' </summary>
+        Private Shared Sub SaveOption(ByVal f As frmImsFinal, ByVal Name As String, ByVal Checked As Boolean)
+            WhenShown("MelriTix Options", Sub(w)
+                                              CType(w.Controls.Find(Name, True)(0), CheckBox).Checked = Checked
+                                              CType(w.Controls.Find("btnOptionsOK", True)(0), Button).PerformClick()
+                                          End Sub)
+            CType(GetType(frmImsFinal).GetProperty("rbIMSDOptions", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), ToolStripItem).PerformClick()
+        End Sub
+
         ' The feed pH typed on the design tab comes back from the file, and stays when the design
         ' tab is clicked (it took the analysis pH, 7.0, and no acid).
         <Fact>
@@ -76,11 +87,7 @@ Namespace GalsaVikTests
         Public Sub AnOpenedDesignShowsItsInterStagePipeLossInItsUnit()
             Dim f As frmImsFinal = RunTests.OpenWithDesign()
             gSysdata.SetData("PRESSURE_UNITS", "bar")
-            WhenShown("MelriTix Options", Sub(w)
-                                              CType(w.Controls.Find("chkShowInterStagePipeLoss", True)(0), CheckBox).Checked = True
-                                              CType(w.Controls.Find("btnOptionsOK", True)(0), Button).PerformClick()
-                                          End Sub)
-            CType(GetType(frmImsFinal).GetProperty("rbIMSDOptions", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), ToolStripItem).PerformClick()
+            SaveOption(f, "chkShowInterStagePipeLoss", True)
             RunTests.Type(f.tbInterStagePipeLossDesign, "0.4")
             Dim g As frmImsFinal = SaveNewAndOpen(f)
             Assert.Equal({"0.400", "bar"}, {g.tbInterStagePipeLossDesign.Text, g.lblInterStagePipeLossUnitDesign.Text})
@@ -108,6 +115,33 @@ Namespace GalsaVikTests
             RunTests.Type(f.tbDesPh2, "8.2")
             Dim g As frmImsFinal = SaveNewAndOpen(f)
             Assert.Equal({"NaOH", "True", "True"}, {g.cmbChemType2.Text, CStr(g.cmbChemType2.Enabled), CStr(g.nudChemConc2.Enabled)})
+        End Sub
+
+        ' A design opened from the start page's recent projects names its file in the status bar, as
+        ' Open does, and keeps it there when a language change of the setup reloads the design
+        ' (both showed the placeholder DesignFilename).
+        <Fact>
+        Public Sub ARecentDesignNamesItsFileInTheStatusBarThroughALanguageChange()
+            Dim f As frmImsFinal = RunTests.OpenWithDesign()
+            f.tbProjectName2.Text = "Plant A" : f.tbCalculatedby2.Text = "Ada"
+            Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString() & ".desx")
+            ChooseFile("Save As", file)
+            Click(f, "rbmiSaveAs")
+            f.Close()
+            Dim startPage As New frmBubbleStartPage
+            startPage.Show()
+            Click(startPage, "lblRecentProject1")
+            CreateMainForm(startPage.DesxFileName).Show()
+            Dim status As Func(Of String) = Function() CType(GetType(frmImsFinal).GetProperty("tsslDesignFilename", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(gMainForm), ToolStripItem).Text
+            Assert.Equal("Design : " & IO.Path.GetFileName(file) & " | ", status())
+
+            WhenShown("MelriTix", Sub(w)
+                                      Click(w, "lblSpanish")
+                                      CType(w.Controls.Find("btnContinue", True)(0), Button).PerformClick()
+                                  End Sub, "frmlangSel")
+            CType(GetType(frmImsFinal).GetProperty("rbIMSDSetup", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(gMainForm), ToolStripItem).PerformClick()
+            Assert.Equal({"Spanish", file, "Plant A"}, {LangSelected, gMainForm.DesxFileName, gMainForm.tbProjectName2.Text})
+            Assert.Equal("Design : " & IO.Path.GetFileName(file) & " | ", status())
         End Sub
 
         <Fact>
@@ -144,11 +178,7 @@ Namespace GalsaVikTests
             LoadProgramData(Nothing)
             gSysdata.SetData("PRESSURE_UNITS", "psi")
             Dim f As frmImsFinal = RunTests.OpenWithDesign()
-            WhenShown("MelriTix Options", Sub(w)
-                                              CType(w.Controls.Find("chkShowInterStagePipeLoss", True)(0), CheckBox).Checked = True
-                                              CType(w.Controls.Find("btnOptionsOK", True)(0), Button).PerformClick()
-                                          End Sub)
-            CType(GetType(frmImsFinal).GetProperty("rbIMSDOptions", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), ToolStripItem).PerformClick()
+            SaveOption(f, "chkShowInterStagePipeLoss", True)
             Assert.True(f.tbInterStagePipeLossDesign.Visible)
             Assert.Equal("psi", f.lblInterStagePipeLossUnitDesign.Text)
         End Sub
@@ -159,11 +189,7 @@ Namespace GalsaVikTests
             Dim f As frmImsFinal = MainWindow.Open()
             Dim kept As Boolean = True
             Dim options As ToolStripItem = CType(GetType(frmImsFinal).GetProperty("rbIMSDOptions", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), ToolStripItem)
-            WhenShown("MelriTix Options", Sub(w)
-                                              CType(w.Controls.Find("chkTotalSystemData", True)(0), CheckBox).Checked = False
-                                              CType(w.Controls.Find("btnOptionsOK", True)(0), Button).PerformClick()
-                                          End Sub)
-            options.PerformClick()
+            SaveOption(f, "chkTotalSystemData", False)
             LoadProgramData(Nothing)
             WhenShown("MelriTix Options", Sub(w)
                                               kept = CType(w.Controls.Find("chkTotalSystemData", True)(0), CheckBox).Checked
@@ -171,6 +197,34 @@ Namespace GalsaVikTests
                                           End Sub)
             options.PerformClick()
             Assert.False(kept)
+        End Sub
+
+        ' Unticking the tooltips of actual values turns them off on Save (they stayed on until the
+        ' options were saved a second time, and ticking them again turned them off).
+        <Fact>
+        Public Sub TheActualValueTooltipsGoOffWithTheirOption()
+            Dim f As frmImsFinal = MainWindow.Open()
+            SaveOption(f, "chkTooltipForActualValue", False)
+            Assert.False(CType(GetType(frmImsFinal).GetProperty("ToolTip1", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), ToolTip).Active)
+        End Sub
+
+        ' The design screen's Reset puts its options back to their defaults: unequal pass 1 and
+        ' pass 2 trains stay off (Reset turned them on, and their train boxes showed).
+        <Fact>
+        Public Sub TheDesignScreenResetLeavesUnequalTrainsOff()
+            Dim f As frmImsFinal = MainWindow.Open()
+            Click(f, "rbtDesign")
+            Dim said As New List(Of String)
+            WhenShown("MelriTix Options", Sub(w)
+                                              Click(w, "lblDesignScreen")
+                                              AnswerMessage("Reset design settings", "Yes", said)
+                                              CType(w.Controls.Find("btnResetDesign", True)(0), Button).PerformClick()
+                                              CType(w.Controls.Find("btnOptionsOK", True)(0), Button).PerformClick()
+                                          End Sub)
+            CType(GetType(frmImsFinal).GetProperty("rbIMSDOptions", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), ToolStripItem).PerformClick()
+            Assert.Single(said)
+            Assert.False(f.tbTrainsCountPass1.Visible)
+            Assert.Equal("False", gSysdata.GetData("UNEQUAL_PASS1_PASS2_TRAINS", ""))
         End Sub
 
         ' The flow diagram of the calculated design: feed, high pressure pump, two stages and their
