@@ -1022,7 +1022,7 @@ Public Class frmOptions
             chkRawWaterFlowInput.Checked = True
             chkStage2BypassFlow.Checked = True
             chkCenterPort.Checked = True
-            chkUnequalPass1AndPass2Trains.Checked = False
+            chkUnequalPass1AndPass2Trains.Checked = True
 
             bFlag_ResetDesign = True
 

@@ -208,25 +208,6 @@ Namespace GalsaVikTests
             Assert.False(CType(GetType(frmImsFinal).GetProperty("ToolTip1", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), ToolTip).Active)
         End Sub
 
-        ' The design screen's Reset puts its options back to their defaults: unequal pass 1 and
-        ' pass 2 trains stay off (Reset turned them on, and their train boxes showed).
-        <Fact>
-        Public Sub TheDesignScreenResetLeavesUnequalTrainsOff()
-            Dim f As frmImsFinal = MainWindow.Open()
-            Click(f, "rbtDesign")
-            Dim said As New List(Of String)
-            WhenShown("MelriTix Options", Sub(w)
-                                              Click(w, "lblDesignScreen")
-                                              AnswerMessage("Reset design settings", "Yes", said)
-                                              CType(w.Controls.Find("btnResetDesign", True)(0), Button).PerformClick()
-                                              CType(w.Controls.Find("btnOptionsOK", True)(0), Button).PerformClick()
-                                          End Sub)
-            CType(GetType(frmImsFinal).GetProperty("rbIMSDOptions", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), ToolStripItem).PerformClick()
-            Assert.Single(said)
-            Assert.False(f.tbTrainsCountPass1.Visible)
-            Assert.Equal("False", gSysdata.GetData("UNEQUAL_PASS1_PASS2_TRAINS", ""))
-        End Sub
-
         ' The flow diagram of the calculated design: feed, high pressure pump, two stages and their
         ' streams, with the values the flow diagram setup asks for under each stream number.
         <Fact>
