@@ -81,7 +81,7 @@ Partial Public Class frmImsFinal
 
         lblDateActual.Text = Date.Today.ToShortDateString
         tbCalculatedby2.Text = txtOperator
-        tsslVersion.Text = gLanguage.GetValue(LangSelected, " Version :") & " " & RevAppProdVersionfinal & "." & ImsdData.GetVersion() & " " & indicateLevel & " |     Email : support@vendor.example |     Screen resolution : " & ScreenResolutionForScreen
+        ShowVersionInStatusBar()
         ' Mono's New Binding drops formattingEnabled, and an ion box it can't parse (emptied) then
         ' throws out of TextChanged. With it, as on .NET, the analysis keeps its value and the box's
         ' own checks answer; what a box shows isn't written back (ShowOnlyWritesTyping).
@@ -113,8 +113,7 @@ Partial Public Class frmImsFinal
         If bLoadDesx Then
             DesxFileName = LoadDesxFileName
             If OpenDesxFile(LoadDesxFileName) Then
-                tsslDesignFilename.Text = "Design : " & IO.Path.GetFileName(DesxFileName) & " | "
-                tsslDesignFilename.ToolTipText = IO.Path.GetFullPath(DesxFileName)
+                ShowDesignFileName()
             Else
                 DesxFileName = ""
             End If

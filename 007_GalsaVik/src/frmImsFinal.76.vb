@@ -40,8 +40,22 @@ Partial Public Class frmImsFinal
         End If
         setSafeDesxFileName = oDlg.FileName
         saved = False
+        ShowDesignFileName()
+    End Sub
+
+    ''' <summary>
+    ''' The status bar shows the design's file name, the tooltip the full path, as for the analysis.
+    ''' </summary>
+    Private Sub ShowDesignFileName()
         tsslDesignFilename.Text = "Design : " & Path.GetFileName(DesxFileName) & " | "
         tsslDesignFilename.ToolTipText = Path.GetFullPath(DesxFileName)
+    End Sub
+
+    ''' <summary>
+    ''' The status bar's version line, with the level marker and the screen resolution.
+    ''' </summary>
+    Public Sub ShowVersionInStatusBar()
+        tsslVersion.Text = gLanguage.GetValue(LangSelected, " Version :") & " " & RevAppProdVersionfinal & "." & ImsdData.GetVersion() & " " & indicateLevel & " |     Email : support@vendor.example |     Screen resolution : " & ScreenResolutionForScreen
     End Sub
 
     Private Sub rbmiSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbmiSave.Click

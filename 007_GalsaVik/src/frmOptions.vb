@@ -657,7 +657,7 @@ Public Class frmOptions
                 End Select
 
                 ' The status bar text is rebuilt so it shows the new level marker.
-                gMainForm.tsslVersion.Text = gLanguage.GetValue(LangSelected, " Version :") & " " & gMainForm.RevAppProdVersionfinal & "." & ImsdData.GetVersion() & " " & indicateLevel & " |     Email : support@vendor.example |     Screen resolution : " & gMainForm.ScreenResolutionForScreen
+                gMainForm.ShowVersionInStatusBar()
             End If
 
         End If
