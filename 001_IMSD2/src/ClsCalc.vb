@@ -551,7 +551,7 @@ Public Class ClsCalc
             ' Na2CO3 has one carbon per mole but two equivalents. Carbon therefore uses 106 and
             ' alkalinity 53, so 106 ppm gives 50 carbon and 100 alkalinity.
             .PTNa2CO3_CC = (.PTNa2CO3_Ppm * 50) / 106
-            .PTNaHCO3_Acidity = 0
+            .PTNa2CO3_Acidity = 0
             .PTNa2CO3_Alkalinity = (.PTNa2CO3_Ppm * 50) / 53
 
 
