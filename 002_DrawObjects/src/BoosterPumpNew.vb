@@ -150,6 +150,9 @@ Partial Public Class BoosterPumpNew
             Exit Sub
         End If
 
+        If (Not LinePen Is Nothing) Then
+            LinePen.Dispose()
+        End If
         LinePen = New Pen(Me.ForeColor, Me.Thickness)
 
         ' The ellipse is inset by Thickness on every side, so the whole pen stroke stays inside
