@@ -83,9 +83,9 @@ Public Class ConnectorControl
 
             ' Draw Horizontal single link
             If Direction = ObjectDirection.Horizontal Then
-                ' A start or end arrow moves the line to the vertical centre so the heads, which
-                ' span 0 to Height, sit around it.
-                If StartArrow Or EndArrow Then g.DrawLine(LinePen, 0, CSng(Height / 2), Length, CSng(Height / 2)) Else g.DrawLine(LinePen, 0, 0, Length, 0)
+                ' The line runs along the vertical centre so the full pen width stays inside the
+                ' control and the heads, which span 0 to Height, sit around it.
+                g.DrawLine(LinePen, 0, CSng(Height / 2), Length, CSng(Height / 2))
 
                 ' If the start arrow is indicated
                 If StartArrow Then
@@ -102,6 +102,7 @@ Public Class ConnectorControl
                     c.AddLines(PT)
                     c.CloseFigure()
                     e.Graphics.FillPath(brush, c)
+                    c.Dispose()
                 End If
 
                 ' if the end Arrow is indicated
@@ -118,6 +119,7 @@ Public Class ConnectorControl
                     c.AddLines(PT)
                     c.CloseFigure()
                     e.Graphics.FillPath(brush, c)
+                    c.Dispose()
                 End If
 
                 If MiddleArrow Then
@@ -135,10 +137,11 @@ Public Class ConnectorControl
                     c.AddLines(PT)
                     c.CloseFigure()
                     e.Graphics.FillPath(brush, c)
+                    c.Dispose()
                 End If
             Else
                 ' Draw Vertical single link
-                If StartArrow Or EndArrow Then
+                If StartArrow Or EndArrow Or MiddleArrow Then
                     g.DrawLine(LinePen, CSng(Width / 2), 0, CSng(Width / 2), Length)
                 Else
                     g.DrawLine(LinePen, 0, 0, 0, Length)
@@ -159,6 +162,7 @@ Public Class ConnectorControl
                     c.AddLines(PT)
                     c.CloseFigure()
                     e.Graphics.FillPath(brush, c)
+                    c.Dispose()
                 End If
 
                 ' if the end Arrow is indicated
@@ -174,9 +178,28 @@ Public Class ConnectorControl
                     c.AddLines(PT)
                     c.CloseFigure()
                     e.Graphics.FillPath(brush, c)
+                    c.Dispose()
+                End If
+
+                If MiddleArrow Then
+                    Dim mid As Integer = CInt(Length * 0.5)
+                    Dim c As Drawing2D.GraphicsPath
+                    Dim PT(3) As Drawing.PointF
+                    ' The middle head points the same way as the end head.
+                    PT(0) = New PointF(0, mid - 8)
+                    PT(1) = New PointF(Width, mid - 8)
+                    PT(2) = New PointF(CInt(Width / 2), mid)
+                    PT(3) = New PointF(0, mid - 8)
+                    c = New Drawing2D.GraphicsPath(FillMode.Alternate)
+                    c.AddLines(PT)
+                    c.CloseFigure()
+                    e.Graphics.FillPath(brush, c)
+                    c.Dispose()
                 End If
             End If
         End If
+        LinePen.Dispose()
+        brush.Dispose()
         AutoSize = True
     End Sub
 
@@ -200,9 +223,7 @@ Public Class ConnectorControl
             Return m_ctrl
         End Get
         Set(ByVal Value As Control)
-            If Not connectorReject Is Nothing Then
-                m_ctrl = cnReject
-            End If
+            m_ctrl = Value
         End Set
     End Property
 
