@@ -141,9 +141,7 @@ Public Class FilterControl
             Return m_ctrl
         End Get
         Set(ByVal Value As System.Windows.Forms.Control)
-            If (Not ConnectorReject Is Nothing) Then
-                m_ctrl = Me.cnReject
-            End If
+            m_ctrl = Value
         End Set
     End Property
 
@@ -397,7 +395,9 @@ Public Class FilterControl
         gr = e.Graphics
         P1Y = CInt(MyBase.Height / 2.0)
 
-        gr.DrawRectangle(New Pen(ForeColor, Me.Thickness), 0.0!, 0.0!, Me.Width - Thickness, Me.Height - Thickness)
+        Using borderPen As New Pen(ForeColor, Me.Thickness)
+            gr.DrawRectangle(borderPen, 0.0!, 0.0!, Me.Width - Thickness, Me.Height - Thickness)
+        End Using
         gr.DrawLine(Me.DiagonalLinePen, 0.0!, 0.0!, Me.Width - Thickness, Me.Height - Thickness)
         AutoSize = True
 
