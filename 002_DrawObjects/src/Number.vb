@@ -158,7 +158,7 @@ Public Class Number
             Return m_ctrl
         End Get
         Set(ByVal Value As System.Windows.Forms.Control)
-            m_ctrl = cnReject
+            m_ctrl = Value
         End Set
     End Property
     Private m_ctrl As System.Windows.Forms.Control
