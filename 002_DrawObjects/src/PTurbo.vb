@@ -308,19 +308,22 @@ Public Class PTurbo
 
         ' Hidden mode draws only a black horizontal line, one pixel below mid-height.
         If showObject = False Then
+            LinePen.Dispose()
             LinePen = New System.Drawing.Pen(System.Drawing.Brushes.Black, Thickness)
 
             g.DrawLine(LinePen, xOffsetLeft, CInt(Me.Height / 2) + 1, xOffsetLeft + Me.Width, CInt(Me.Height / 2) + 1)
 
         Else
+            LinePen.Dispose()
             LinePen = New System.Drawing.Pen(System.Drawing.Brushes.Blue, Thickness)
             ' The minus 1 keeps the right and bottom edges inside the client area, since the
             ' ellipse bounds cover one pixel more than the given width and height.
-            g.DrawEllipse(LinePen, xOffsetLeft, yOffsetBottom, Me.Width - (xOffsetLeft + xOffsetRight) - 1, Me.Height - yOffsetTop - yOffsetBottom - 1)
+            g.DrawEllipse(LinePen, xOffsetLeft, yOffsetTop, Me.Width - (xOffsetLeft + xOffsetRight) - 1, Me.Height - yOffsetTop - yOffsetBottom - 1)
 
             ' The size is fnt in pixels and does not follow PageScale.
             Dim drawFont As New System.Drawing.Font("Arial", fnt, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Pixel)
             g.DrawString("P", drawFont, System.Drawing.Brushes.Blue, CInt(Me.Width / 4), CInt(Me.Height / 4))
+            drawFont.Dispose()
         End If
 
         If Not connector Is Nothing Then
@@ -349,6 +352,8 @@ Public Class PTurbo
             
         End If
 
+        LinePen.Dispose()
+        TPen.Dispose()
     End Sub
 
     Private m_OrgXOffsetLeft As Single = 0
