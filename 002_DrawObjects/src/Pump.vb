@@ -165,6 +165,7 @@ Public Class Pump
 
         ' Inset by Thickness on every side so the stroke stays inside the control. At 40 x 40 with
         ' thickness 2, the circle is drawn at 2,2 with a size of 36 x 36.
+        If LinePen IsNot Nothing Then LinePen.Dispose()
         LinePen = New Pen(ForeColor, Thickness)
         g.DrawEllipse(LinePen, Thickness, Thickness, Width - Thickness * 2, Height - Thickness * 2)
 
@@ -174,7 +175,7 @@ Public Class Pump
 
             g.DrawLine(LinePen, CInt(Width / 2) - xOffsetLeft, yOffsetTop, CInt(Width / 2) - xOffsetLeft, Height - yOffsetBottom)
             g.DrawLine(LinePen, CInt(Width / 2) - xOffsetLeft, yOffsetTop, Width - xOffsetRight, CInt(Height / 2))
-            g.DrawLine(LinePen, CInt(Width / 2) - xOffsetLeft, Height - yOffsetBottom, Width - xOffsetLeft, CInt(Height / 2))
+            g.DrawLine(LinePen, CInt(Width / 2) - xOffsetLeft, Height - yOffsetBottom, Width - xOffsetRight, CInt(Height / 2))
         ElseIf Direction = ObjectDirection.Vertical Then
 
             ' Triangle with its flat side above center and its tip at the bottom middle.
