@@ -171,6 +171,8 @@ Public Class Px
         g.DrawLine(LinePen, CInt(Width / 2) - 5, Me.yOffsetTop, CInt(Width / 2) - 5, Me.Height - Me.yOffsetBottom)
         LinePen.EndCap = LineCap.ArrowAnchor
         LinePen.EndCap = LineCap.Flat
+        LinePen.Dispose()
+        font.Dispose()
 
     End Sub
     ''' <summary>
@@ -233,10 +235,10 @@ Public Class Px
 
         str = MyBase.GenerateCode(False)
 
-        str = str & "   " & Me.Name & ".xOffsetLeft = " & CStr(Me.xOffsetLeft) & vbCrLf
-        str = str & "   " & Me.Name & ".xOffsetRight = " & CStr(Me.xOffsetRight) & vbCrLf
-        str = str & "   " & Me.Name & ".yOffsetTop = " & CStr(Me.yOffsetTop) & vbCrLf
-        str = str & "   " & Me.Name & ".yOffsetBottom = " & CStr(Me.yOffsetBottom) & vbCrLf
+        str = str & "   " & Me.Name & ".xOffsetLeft = " & Me.xOffsetLeft.ToString(System.Globalization.CultureInfo.InvariantCulture) & vbCrLf
+        str = str & "   " & Me.Name & ".xOffsetRight = " & Me.xOffsetRight.ToString(System.Globalization.CultureInfo.InvariantCulture) & vbCrLf
+        str = str & "   " & Me.Name & ".yOffsetTop = " & Me.yOffsetTop.ToString(System.Globalization.CultureInfo.InvariantCulture) & vbCrLf
+        str = str & "   " & Me.Name & ".yOffsetBottom = " & Me.yOffsetBottom.ToString(System.Globalization.CultureInfo.InvariantCulture) & vbCrLf
 
         ' The generated line refers to a variable named pnl, which must exist wherever this text
         ' is run.
