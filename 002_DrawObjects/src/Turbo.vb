@@ -139,6 +139,8 @@ Public Class Turbo
         g.DrawLine(LinePen, 0, CInt(Height / 2), CInt(Width / 4), CInt(Height / 2))
         g.DrawLine(LinePen, 0, CInt(Height / 2), 0, Me.Height)
         g.DrawLine(LinePen, CInt(Width / 4) + CInt(Width / 2), CInt(Height / 2), Me.Width, CInt(Height / 2))
+        LinePen.Dispose()
+        TPen.Dispose()
 
 
     End Sub
