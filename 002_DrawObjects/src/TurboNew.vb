@@ -99,12 +99,14 @@ Public Class TurboNew
         ' At 53x62: CInt(13.25)=13, CInt(17.67)=18, CInt(20.67)=21, giving an ellipse at (13,0) of
         ' size 18x21.
         g.DrawEllipse(LinePen, CInt(Width / 4), 0, CInt(Width / 3), CInt(Height / 3))
+        LinePen.Dispose()
         LinePen = New Pen(Brushes.Black, 3)
         ' Shaft at x 13+9=22 from y 16+5=21 to 31+5=36, drawn with a 3-pixel black pen regardless
         ' of Thickness.
         g.DrawLine(LinePen, CInt(Width / 4) + CInt(Width / 6), CInt(Height / 4) + CInt(Height / 12), CInt(Width / 4) + CInt(Width / 6), CInt(Height / 2) + CInt(Height / 12))
 
 
+        LinePen.Dispose()
         LinePen = New Pen(Brushes.Black, Thickness)
 
         ' Any value other than 1 takes the second layout.
@@ -124,6 +126,7 @@ Public Class TurboNew
             g.DrawLine(LinePen, 0, CInt(Height / 2) + CInt(Height / 4), 0, Height - 1)
             g.DrawString("P", font, Brushes.Black, CInt(Width / 4) + CInt(Width / 12), CInt(Height / 12))
         End If
+        LinePen.Dispose()
 
     End Sub
 
