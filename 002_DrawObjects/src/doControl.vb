@@ -234,9 +234,9 @@ Public Class doControl
         s1 &= Thickness & ", "
         s1 &= Length & ", "
         ' Known, named and system colours go through ToKnownColor. Other values map a few ARGB
-        ' codes to Color names and fall back to the raw ARGB integer.
+        ' codes to Color names and fall back to Color.FromArgb with the ARGB integer.
         If ForeColor.IsKnownColor Or ForeColor.IsNamedColor Or ForeColor.IsSystemColor Then
-            s1 &= ForeColor.ToKnownColor() & ", "
+            s1 &= "Color.FromKnownColor(KnownColor." & ForeColor.ToKnownColor().ToString() & "), "
         Else
             Select Case ForeColor.ToArgb()
                 Case -16751616
@@ -252,14 +252,14 @@ Public Class doControl
                 Case -16711936
                     s1 &= "Color.Lime, "
                 Case Else
-                    s1 &= ForeColor.ToArgb().ToString() & ", "
+                    s1 &= "Color.FromArgb(" & ForeColor.ToArgb().ToString() & "), "
             End Select
 
         End If
         ' Generated code always passes Color.White as the back colour, whatever BackColor holds.
         s1 &= "Color.White, "
         s1 &= "ObjectDirection." & Direction.ToString() & ", "
-        s1 &= """" & Text & """"
+        s1 &= """" & Text.Replace("""", """""").Replace(vbCr, """ & vbCr & """).Replace(vbLf, """ & vbLf & """) & """"
         s1 &= ")" & vbCrLf
         ' Subclasses pass False and append the container call themselves after their own lines.
         If bTerminate Then s1 &= "   " & String.Format("AddControlInContainer({0}, pnl, False)", Name) & vbCrLf & vbCrLf
