@@ -97,6 +97,7 @@ Public Class frmExplorer
         Dim ex As Exception
         Dim aLI As ListViewItem
         Dim liSub As Object
+        Dim sErr As String = ""
 
         'Test for Excel Installed first
         Try
@@ -135,7 +136,7 @@ Public Class frmExplorer
                 o.Selection.Font.Bold = True
             Next j
         Catch ex
-
+            sErr = ex.Message
         End Try
 
         Try
@@ -152,16 +153,20 @@ Public Class frmExplorer
                         j += 1
                     Next liSub
                 Catch ex
-
+                    sErr = ex.Message
                 End Try
             Next aLI
             o.range("A2").select()
         Catch ex
-
+            sErr = ex.Message
         End Try
 
         Me.Cursor = Cursors.Default
-        MsgBox("Exporting over...", MsgBoxStyle.Information, "Export Messages")
+        If sErr <> "" Then
+            MsgBox("Error: " + sErr, MsgBoxStyle.Critical, "Export Messages")
+        Else
+            MsgBox("Exporting over...", MsgBoxStyle.Information, "Export Messages")
+        End If
         ' Excel is made visible only after the confirmation box is closed.
         o.visible = True
         objwb = Nothing
@@ -482,7 +487,7 @@ nxt:
         x.Entry_Mode = EntryModes.Add
         x.DataSource = r
 
-        BeforeDisplaySettings(x)
+        BeforeDisplayTVSettings(x)
 
         If x.ShowDialog() = Windows.Forms.DialogResult.Cancel Then
             x.Close()
@@ -532,7 +537,7 @@ nxt:
         x.Entry_Mode = EntryModes.Edit
         x.DataSource = r
 
-        BeforeDisplaySettings(x)
+        BeforeDisplayTVSettings(x)
 
         If x.ShowDialog() = Windows.Forms.DialogResult.Cancel Then
             x.Close()
