@@ -57,6 +57,7 @@ Public Class frmPopupList
         Dim oApp As Object, oSheet As Object
         Dim i As Integer, k As Integer, j As Integer
         Dim row As Integer
+        Dim bFailed As Boolean = False
 
         ' An empty list exports nothing and never starts Excel.
         If lv.Items.Count <= 0 Then
@@ -102,17 +103,17 @@ Public Class frmPopupList
                 For Each lItem As ListViewItem In lv.Items
                     row += 1
                     i = 0
-                    ' A failed cell write ends only that row. The export carries on and still
-                    ' reports completion.
-                    Try
-                        For Each tSub In lItem.SubItems
+                    ' A failed cell write skips only that cell. The export carries on and
+                    ' reports that some cells were not written.
+                    For Each tSub In lItem.SubItems
+                        Try
                             oApp.Range(Chr(i + 65) & row.ToString).Select()
                             oApp.ActiveCell.Value = tSub.Text
-                            i += 1
-                        Next
-                    Catch ex As System.Exception
-
-                    End Try
+                        Catch ex As System.Exception
+                            bFailed = True
+                        End Try
+                        i += 1
+                    Next
                 Next
 
                 oApp.range("A2").select()
@@ -122,7 +123,11 @@ Public Class frmPopupList
         End With
 
         Me.Cursor = Cursors.Default
-        MsgBox("Exporting over...", MsgBoxStyle.Information, "Export Messages")
+        If bFailed Then
+            MsgBox("Exporting over, but some cells could not be written.", MsgBoxStyle.Exclamation, "Export Messages")
+        Else
+            MsgBox("Exporting over...", MsgBoxStyle.Information, "Export Messages")
+        End If
         oApp.visible = True
 
         ' Initialize to mermory
