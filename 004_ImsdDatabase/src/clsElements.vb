@@ -102,8 +102,8 @@ Public Class clsElements
 
     ''' <summary>
     ''' Overwrites this record's properties with the values from src, one property at a time. Every
-    ''' property except elem_link is assigned, so elem_link keeps whatever value this object already
-    ''' held. Any new property has to be added to this list, or copies will silently keep their old
+    ''' property is assigned, including elem_link.
+    ''' Any new property has to be added to this list, or copies will silently keep their old
     ''' value for it. If src is Nothing, the first member read throws NullReferenceException. In
     ''' that case no property has been changed yet.
     ''' </summary>
@@ -204,6 +204,7 @@ Public Class clsElements
             Me.cus_identifier = .cus_identifier
             Me.oe_id = .oe_id
             Me.c_db_ver = .c_db_ver
+            Me.elem_link = .elem_link
         End With
     End Sub
 
