@@ -52,11 +52,17 @@ Public Class clsElementsFileList
         FILE_LENGTH = fs.Length
         maxid = 0
         maxrec = 0
-        m_DataVersion = r.ReadInt32()
-        ' Only version 7 and later files store a record count after the version.
-        If (m_DataVersion >= 7) Then
-            maxrec = r.ReadInt32()
-        End If
+        Try
+            m_DataVersion = r.ReadInt32()
+            ' Only version 7 and later files store a record count after the version.
+            If (m_DataVersion >= 7) Then
+                maxrec = r.ReadInt32()
+            End If
+        Catch
+            r.Close()
+            fs.Close()
+            Throw
+        End Try
         maxid = 0
         ' The count is compared with the whole list, including any records already held before
         ' this call.
@@ -195,7 +201,7 @@ Public Class clsElementsFileList
                 .c_db_ver = r.ReadString()
             End With
         Catch ex As Exception
-
+            Return False
         End Try
         Return True
     End Function
@@ -215,7 +221,7 @@ Public Class clsElementsFileList
         If System.IO.File.Exists(FILE_NAME) = False Then
             fs = New System.IO.FileStream(FILE_NAME, IO.FileMode.Create, System.IO.FileAccess.ReadWrite, System.IO.FileShare.ReadWrite)
         Else
-            fs = New System.IO.FileStream(FILE_NAME, System.IO.FileMode.Open, System.IO.FileAccess.ReadWrite, System.IO.FileShare.ReadWrite)
+            fs = New System.IO.FileStream(FILE_NAME, System.IO.FileMode.Truncate, System.IO.FileAccess.ReadWrite, System.IO.FileShare.ReadWrite)
         End If
         w = New IO.BinaryWriter(fs)
         count = 0
@@ -226,7 +232,11 @@ Public Class clsElementsFileList
         w.Write(m_CurrentDataVersion)
         maxcount = SeedNo
         For Each rec As clsElements In m_Records
-            WriteRecord(w, rec)
+            If Not WriteRecord(w, rec) Then
+                w.Close()
+                fs.Close()
+                Return False
+            End If
         Next
         w.Close()
         fs.Close()
@@ -340,6 +350,7 @@ Public Class clsElementsFileList
 
             End With
         Catch ex As Exception
+            Return False
         End Try
         Return True
     End Function
