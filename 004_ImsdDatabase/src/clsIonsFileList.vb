@@ -140,10 +140,17 @@ Public Class clsIonsFileList
 
         ' The version is read at the current stream position, so a reused reader must be
         ' positioned at a header.
-        m_DataVersion = r.ReadInt32()
-        If (m_DataVersion >= 6) Then
-            maxrec = r.ReadInt32()
-        End If
+        Try
+            m_DataVersion = r.ReadInt32()
+            If (m_DataVersion >= 6) Then
+                maxrec = r.ReadInt32()
+            End If
+        Catch
+            r.Close()
+            fs.Close()
+            r = Nothing
+            Throw
+        End Try
 
         maxid = 0
         If m_DataVersion >= 6 And maxrec > 0 Then
@@ -170,6 +177,7 @@ Public Class clsIonsFileList
         If bDontClose = False Then
             r.Close()
             fs.Close()
+            r = Nothing
         End If
         m_MaxRecords = maxid
         Return True
@@ -202,6 +210,7 @@ Public Class clsIonsFileList
 
             End With
         Catch ex As Exception
+            Return False
         End Try
         Return True
     End Function
@@ -229,6 +238,8 @@ Public Class clsIonsFileList
         For Each rec As clsIons In m_Records
             WriteRecord(w, rec)
         Next
+        w.Flush()
+        fs.SetLength(fs.Position)
         w.Close()
         fs.Close()
         Return True
@@ -246,7 +257,7 @@ Public Class clsIonsFileList
                 If PrimaryKey <> "" Then
                 End If
                 w.Write(.col1)
-                w.Write(.col2)
+                w.Write(If(.col2, ""))
                 w.Write(.col3)
                 w.Write(.col4)
                 w.Write(.col5)
@@ -266,6 +277,7 @@ Public Class clsIonsFileList
 
             End With
         Catch ex As Exception
+            Return False
         End Try
         Return True
     End Function
