@@ -114,11 +114,11 @@ Public Class clsROElements
         If Records Is Nothing Then
             Return Nothing
         End If
-        ' A water type matches when the water_type_app text contains the number followed by a
-        ' comma. For example, WaterType 3 matches "1,3,5,". The same text rule is used by every
-        ' water-type filter in this class.
+        ' A water type matches when the water_type_app text, with a comma put in front, contains
+        ' the number between commas. For example, WaterType 3 matches "1,3,5,". The same text rule
+        ' is used by every water-type filter in this class.
         Dim currentRecordList As List(Of clsElements) = (From rec In Records _
-           Where rec.water_type_app.ToString.Contains(WaterType.ToString & ",") _
+           Where ("," & rec.water_type_app.ToString).Contains("," & WaterType.ToString & ",") _
                  And rec.cus_identifier = "0").ToList
         Return currentRecordList
     End Function
@@ -132,7 +132,7 @@ Public Class clsROElements
             Return Nothing
         End If
         Dim currentRecordList As List(Of clsElements) = (From rec In Records _
-           Where rec.water_type_app.ToString.Contains(WaterType.ToString & ",") _
+           Where ("," & rec.water_type_app.ToString).Contains("," & WaterType.ToString & ",") _
                  And rec.cus_identifier = "0" _
                  And rec.Family <> 8 _
                  And rec.Family <> 9).ToList
@@ -193,7 +193,7 @@ Public Class clsROElements
                          And FlowReqInGPM < rec.permeate_max _
                          And TdsReq >= rec.min_tds _
                          And TdsReq < rec.max_tds _
-                         And rec.water_type_app.ToString.Contains(WaterType.ToString & ",") _
+                         And ("," & rec.water_type_app.ToString).Contains("," & WaterType.ToString & ",") _
                          And rec.cus_identifier = "0" _
                          And rec.common_elem_pass1 = 0).ToList
                 Return currentRecordList
@@ -205,7 +205,7 @@ Public Class clsROElements
                          And FlowReqInGPM < rec.permeate_max _
                          And TdsReq >= rec.min_tds _
                          And TdsReq < rec.max_tds _
-                         And rec.water_type_app.ToString.Contains(WaterType.ToString & ",") _
+                         And ("," & rec.water_type_app.ToString).Contains("," & WaterType.ToString & ",") _
                          And rec.cus_identifier = "0" _
                          And rec.common_elem_pass1 = 1).ToList
                 Return currentRecordList
@@ -230,7 +230,7 @@ Public Class clsROElements
         ' No temperature is used here. The pass-1 flag is fixed at 1, and families 8 and 9 are
         ' both excluded.
         Dim currentRecordList As List(Of clsElements) = (From rec In Records _
-           Where rec.water_type_app.ToString.Contains(WaterType.ToString & ",") _
+           Where ("," & rec.water_type_app.ToString).Contains("," & WaterType.ToString & ",") _
                  And TdsReq >= rec.min_tds _
                  And TdsReq < rec.max_tds _
                  And FlowReqInGPM >= rec.permeate_min _
@@ -268,7 +268,7 @@ Public Class clsROElements
                    Where rec.Family = 9 _
                          And FlowReqInGPM >= rec.permeate_min _
                          And FlowReqInGPM < rec.permeate_max _
-                         And rec.water_type_app.ToString.Contains(WaterType.ToString & ",") _
+                         And ("," & rec.water_type_app.ToString).Contains("," & WaterType.ToString & ",") _
                          And rec.cus_identifier = "0" _
                          And rec.common_elem_pass2 = 0).ToList
                 Return currentRecordList
@@ -279,7 +279,7 @@ Public Class clsROElements
                    Where rec.Family = 9 _
                          And FlowReqInGPM >= rec.permeate_min _
                          And FlowReqInGPM < rec.permeate_max _
-                         And rec.water_type_app.ToString.Contains(WaterType.ToString & ",") _
+                         And ("," & rec.water_type_app.ToString).Contains("," & WaterType.ToString & ",") _
                          And rec.cus_identifier = "0" _
                          And rec.common_elem_pass2 = 1).ToList
                 Return currentRecordList
@@ -291,7 +291,7 @@ Public Class clsROElements
                    Where rec.Family <> 9 _
                          And FlowReqInGPM >= rec.permeate_min _
                          And FlowReqInGPM < rec.permeate_max _
-                         And rec.water_type_app.ToString.Contains(WaterType.ToString & ",") _
+                         And ("," & rec.water_type_app.ToString).Contains("," & WaterType.ToString & ",") _
                          And rec.cus_identifier = "0" _
                          And rec.common_elem_pass2 = 0).ToList
                 Return currentRecordList
@@ -301,7 +301,7 @@ Public Class clsROElements
                    Where rec.Family <> 9 _
                          And FlowReqInGPM >= rec.permeate_min _
                          And FlowReqInGPM < rec.permeate_max _
-                         And rec.water_type_app.ToString.Contains(WaterType.ToString & ",") _
+                         And ("," & rec.water_type_app.ToString).Contains("," & WaterType.ToString & ",") _
                          And rec.cus_identifier = "0" _
                          And rec.common_elem_pass2 = 1).ToList
                 Return currentRecordList
@@ -325,7 +325,7 @@ Public Class clsROElements
         ' The pass-2 flag is fixed at 1 and families 8 and 9 are excluded, whatever the
         ' temperature.
         Dim currentRecordList As List(Of clsElements) = (From rec In Records _
-           Where rec.water_type_app.ToString.Contains(WaterType.ToString & ",") _
+           Where ("," & rec.water_type_app.ToString).Contains("," & WaterType.ToString & ",") _
                  And FlowReqInGPM >= rec.permeate_min _
                  And FlowReqInGPM < rec.permeate_max _
                  And rec.cus_identifier = "0" _
@@ -347,7 +347,7 @@ Public Class clsROElements
         ' Uses the same number-then-comma text match as water type. There is no cus_identifier
         ' filter, so custom-identified records are included.
         Dim currentRecordList As List(Of clsElements) = (From rec In Records _
-           Where rec.lang_in.ToString.Contains(LanguageNumber.ToString & ",")).ToList
+           Where ("," & rec.lang_in.ToString).Contains("," & LanguageNumber.ToString & ",")).ToList
         Return currentRecordList
     End Function
 End Class
