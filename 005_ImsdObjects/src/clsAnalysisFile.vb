@@ -61,6 +61,7 @@ Public Class clsAnalysis
         CreatedBy = src.CreatedBy
         CreatedOn = src.CreatedOn
         WaterType = src.WaterType
+        WaterTypeIndex = src.WaterTypeIndex
         CustomCation1 = src.CustomCation1
         CustomCation2 = src.CustomCation2
         CustomCation3 = src.CustomCation3
@@ -233,9 +234,12 @@ Public Class clsAnalysisFile
     Public Function LoadFile(ByVal Filename As String) As Boolean
         ' Exceptions from opening or reading reach the caller; True is returned only after the
         ' whole read completes.
-        fs = New FileStream(Filename, FileMode.Open, FileAccess.ReadWrite, FileShare.ReadWrite)
-        ReadAnalysis(fs)
-        fs.Close()
+        fs = New FileStream(Filename, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
+        Try
+            ReadAnalysis(fs)
+        Finally
+            fs.Close()
+        End Try
         Return True
     End Function
 
