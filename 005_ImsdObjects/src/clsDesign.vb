@@ -357,7 +357,7 @@ Public Class clsDesign
             n7 = Me.Passes(0).StagesList.Last.BoosterTurboPressure(PressureUnits.PSI)
         End If
         Dim lngtotal As Single = n7 - ERDTurbo.BoostProvidedByTurbo(PressureUnits.PSI)
-        ERDTurbo.BoostProvidedByPump(PressureUnits.PSI) = 0
+        ERDTurbo.BoostProvidedByPump(PressureUnits.PSI) = lngtotal
         If ERDTurbo.BoostProvidedByPump(PressureUnits.PSI) <= 0 Then
             ERDTurbo.BoostProvidedByPump(PressureUnits.PSI) = 0
         End If
