@@ -66,8 +66,11 @@ Public Class clsDesignFile
     ''' <remarks></remarks>
     Public Function SaveFile(ByVal Filename As String) As Boolean
         fs = New FileStream(Filename, FileMode.Create, FileAccess.ReadWrite, FileShare.ReadWrite)
-        WriteDesign()
-        fs.Close()
+        Try
+            WriteDesign()
+        Finally
+            fs.Close()
+        End Try
         Return True
 
     End Function
@@ -678,7 +681,7 @@ Public Class clsDesignFile
                         anf.ReadAnalysis(fs)
                         Me.AnalysisFileList.Add(anf)
                     Catch ex As Exception
-
+                        Throw
                     End Try
 
                 Next
@@ -702,7 +705,7 @@ Public Class clsDesignFile
                         anf.ReadAnalysis(fs)
                         Me.AnalysisFileList.Add(anf)
                     Catch ex As Exception
-
+                        Throw
                     End Try
 
                 Next
@@ -1182,6 +1185,7 @@ Public Class clsDesignFile
 
                     .ChemicalType = StrList(64)
                     .ChemicalPercentage = ConvertComma(StrList(65))
+                    .ChemicalPercentageUnit = GetDosingUnits(StrList(63))
                     .ChemicalConcentrationPercentage.ValueInUnits(.ChemicalPercentageUnit) = ConvertComma(StrList(62))
 
                     .FluxDeclinePercentage = ConvertComma(StrList(77))
@@ -1311,15 +1315,17 @@ Public Class clsDesignFile
     ''' <param name="Filename">File Name</param>
     ''' <remarks></remarks>
     Public Function LoadFile(ByVal Filename As String) As Boolean
-        If Filename.ToLower.EndsWith(".desx") Then
-            fs = New FileStream(Filename, FileMode.Open, FileAccess.ReadWrite, FileShare.ReadWrite)
-            LoadFile = ReadDesign()
-        ElseIf Filename.ToLower.EndsWith(".des") Then
-            fs = New FileStream(Filename, FileMode.Open, FileAccess.ReadWrite, FileShare.ReadWrite)
-            LoadFile = ReadDesignOldFormat()
-        End If
-
-        fs.Close()
+        Try
+            If Filename.ToLower.EndsWith(".desx") Then
+                fs = New FileStream(Filename, FileMode.Open, FileAccess.ReadWrite, FileShare.ReadWrite)
+                LoadFile = ReadDesign()
+            ElseIf Filename.ToLower.EndsWith(".des") Then
+                fs = New FileStream(Filename, FileMode.Open, FileAccess.ReadWrite, FileShare.ReadWrite)
+                LoadFile = ReadDesignOldFormat()
+            End If
+        Finally
+            If fs IsNot Nothing Then fs.Close()
+        End Try
     End Function
 
 #Region "Constructor"
