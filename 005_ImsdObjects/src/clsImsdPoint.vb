@@ -170,7 +170,7 @@ Public Class clsImsdPoint
 		'Find Hydrogen for charge balance 
 		Dim NaWt As Single
 		Dim HWt As Single
-		Array.Clear(m_Ions, 0, 50)
+		Array.Clear(m_Ions, 0, 51)
 		m_Ions(31) = 0.1
 		m_Ions(2) = (0.1 / m_ImsdData.IonsData(31, 5)) * m_ImsdData.IonsData(2, 5)
 		NaWt = m_Ions(2)
@@ -193,7 +193,7 @@ Public Class clsImsdPoint
 		Dim Accuracy, HWt, NaWt As Single
 		Dim tempTDS As Single
 		Dim index As Integer
-		Array.Clear(m_Ions, 0, 50)
+		Array.Clear(m_Ions, 0, 51)
 		m_Ions(31) = 0.1
 		m_Ions(2) = (0.1 / m_ImsdData.IonsData(31, 5)) * m_ImsdData.IonsData(2, 5)
 		NaWt = m_Ions(2)
@@ -289,6 +289,7 @@ Public Class clsImsdPoint
 				Else
 					m_Ions(2) = m_Ions(2) + (((Anions - Cations) * m_ImsdData.IonsData(2, 5)) / 50)
 				End If
+				m_SatCalFlag = False
 			End If
 			Y = Tds
 			For index = 0 To 50
@@ -563,6 +564,7 @@ Public Class clsImsdPoint
             Else
                 m_Ions(2) = m_Ions(2) + (((Anions - Cations) * m_ImsdData.IonsData(2, 5)) / 50)
             End If
+            m_SatCalFlag = False
         End If
     End Sub
 End Class
