@@ -52,6 +52,7 @@ Public Class clsLimitsFileList
         FileSize = fs.Length
         nRecords = 0
 
+        Try
         m_DataVersion = br.ReadInt32
 
         v = 0
@@ -64,8 +65,10 @@ Public Class clsLimitsFileList
             CurrentSize = fs.Position
         End While
 
+        Finally
         br.Close()
         fs.Close()
+        End Try
 
         m_MaxRecords = nRecords
         Return True
@@ -73,8 +76,7 @@ Public Class clsLimitsFileList
 
     ''' <summary>
     ''' Strings are length-prefixed as BinaryReader writes them. Any read error is swallowed and
-    ''' True is still returned, so a record cut off at end of file is added with only the fields
-    ''' read before the failure.
+    ''' False is returned, so a record cut off at end of file is not added.
     ''' </summary>
     Public Function ReadRecord(ByRef r As BinaryReader) As Boolean
         Try
@@ -89,6 +91,7 @@ Public Class clsLimitsFileList
             End With
 
         Catch ex As Exception
+            Return False
         End Try
         Return True
 
@@ -113,7 +116,7 @@ Public Class clsLimitsFileList
             Return False
         End If
 
-        fs = New FileStream(FILE_NAME, FileMode.Open, FileAccess.ReadWrite, FileShare.ReadWrite)
+        fs = New FileStream(FILE_NAME, FileMode.Truncate, FileAccess.ReadWrite, FileShare.ReadWrite)
         bw = New BinaryWriter(fs)
 
         CurrentSize = 0
@@ -123,6 +126,7 @@ Public Class clsLimitsFileList
         bw.Write(m_CurrentDataVersion)
 
         nRecords = SeedNo
+        bw.Write(nRecords)
 
         For Each item As clsLimits In m_Records
             WriteRecord(bw, item)
@@ -146,10 +150,10 @@ Public Class clsLimitsFileList
             With tmpRec
 
                 w.Write(.id)
-                w.Write(.fldName)
+                w.Write(If(.fldName, ""))
                 w.Write(.WaterType)
                 w.Write(.Level)
-                w.Write(.fldUnit)
+                w.Write(If(.fldUnit, ""))
                 w.Write(.fldValue)
 
             End With
