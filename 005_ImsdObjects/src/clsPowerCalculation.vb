@@ -115,9 +115,9 @@ Public Class clsPowerCalculation
         Dim PressConv As Single = Pressure(PressureUnits.PSI)
         Dim flo As Single = inFlow.Value(FlowUnits.GallonsPerMinute)
         Dim Answer As Single
-        ' A pump or motor efficiency of zero or less returns 0 kW, so a pump left unconfigured
+        ' A pump, motor or VFD efficiency of zero or less returns 0 kW, so a pump left unconfigured
         ' adds nothing to the totals.
-        If mEff > 0 And pEff > 0 Then
+        If mEff > 0 And pEff > 0 And vEFF > 0 Then
             Answer = CType((flo * PressConv * 0.7457 * 0.997044) / (1712.14 * mEff * pEff * vEFF / 1000000), Single)
             Return Answer
         Else
