@@ -507,9 +507,9 @@ Public Class PrintPreviewDocument
                     Exit For
                 End If
                 ' Val reads the leading number of the cell text and gives 0 for text that does not
-                ' start with a number. The main page prints the result without the "#0.00" format
+                ' start with a number. The main page prints the result with the same "#0.00" format
                 ' the later pages use.
-                txtRowVal.Text = Val(f.dgvCalculationResult.Rows(rowcnt).Cells("dgvROStream" & Colcount).Value)
+                txtRowVal.Text = Val(f.dgvCalculationResult.Rows(rowcnt).Cells("dgvROStream" & Colcount).Value).ToString("#0.00")
                 WriteLabel(txtRowVal, myGraphics, MyBounds, True)
                 myStartX = CInt(myStartX + myGridSpacingCentre)
                 MyBounds.X = myStartX
@@ -1806,6 +1806,7 @@ Public Class PrintPreviewDocument
             MyBounds.X = MyBounds.X + 165
             MyBounds.Y += 480
             Dim k3 As Integer = 1
+            Dim bandStart As Integer = curColumn
             For newVarArrPassedCnt = curColumn To f.dgvCalculationResult.ColumnCount - 1
                 If k3 > k Then Exit For
 
@@ -1824,10 +1825,10 @@ Public Class PrintPreviewDocument
                 lblRowNo.Text = f.dgvCalculationResult.Rows(rowcnt).Cells("dgvArray").Value
                 WriteLabel(lblRowNo, myGraphics, MyBounds, True)
                 MyBounds.X = 255
-                ' Values in this band are read from grid column 31 onward, whatever curColumn
-                ' holds.
-                For Col_count As Integer = 31 To f.dgvCalculationResult.ColumnCount - 1
-                    If Col_count > k Then
+                ' Values in this band are read from the same start column as its headers, at
+                ' most k of them.
+                For Col_count As Integer = bandStart To f.dgvCalculationResult.ColumnCount - 1
+                    If Col_count - bandStart >= k Then
                         curColumn = Col_count
                         Exit For
                     End If
