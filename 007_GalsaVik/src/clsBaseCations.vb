@@ -84,6 +84,10 @@ Public Class clsBaseCations
     ''' </summary>
     Private Sub NotifyPropertyChanged(ByVal info As String)
         RaiseEvent PropertyChanged(Me, New System.ComponentModel.PropertyChangedEventArgs(info))
+        If info = "Totals" Then
+            RaiseEvent PropertyChanged(Me, New System.ComponentModel.PropertyChangedEventArgs("TotalsInMeqLitre"))
+            RaiseEvent PropertyChanged(Me, New System.ComponentModel.PropertyChangedEventArgs("TotalsInPpmCaCO3"))
+        End If
     End Sub
 
 
@@ -98,8 +102,8 @@ Public Class clsBaseCations
         Set(ByVal value As Single)
             Me.Segment.Ion(0) = value
             Me.NotifyPropertyChanged("CaPpm")
-            ' Ion setters raise only "Totals". Bindings to TotalsInMeqLitre or TotalsInPpmCaCO3
-            ' get no change notice from them.
+            ' Ion setters raise "Totals", and NotifyPropertyChanged raises TotalsInMeqLitre and
+            ' TotalsInPpmCaCO3 along with it.
             Me.NotifyPropertyChanged("Totals")
             ' Only the calcium ppm setter also raises "CaSO4", which is not a property of this
             ' class.
