@@ -183,7 +183,7 @@ Public Class clsLanguageFileList
 
             End With
         Catch ex As Exception
-
+            Return False
         End Try
         Return True
 
@@ -198,7 +198,7 @@ Public Class clsLanguageFileList
         ' Save only writes into a file that already exists and returns False when it is absent.
         If Not System.IO.File.Exists(FILE_NAME) Then Return False
 
-        Dim fs As New FileStream(FILE_NAME, FileMode.Open, FileAccess.ReadWrite, FileShare.ReadWrite)
+        Dim fs As New FileStream(FILE_NAME, FileMode.Truncate, FileAccess.ReadWrite, FileShare.ReadWrite)
         Dim w As New BinaryWriter(fs)
 
         Dim spot As Integer = 0
@@ -206,6 +206,11 @@ Public Class clsLanguageFileList
         Dim cnt As Integer = 0 ' is the record count just so we can keep count
 
         w.Write(m_CurrentDataVersion)
+        Dim highID As Integer = 0
+        For Each rec As clsLanguage In m_Records
+            If rec.LanguageID > highID Then highID = rec.LanguageID
+        Next
+        w.Write(highID) ' the highest primary key
         cnt = SeedNo
 
         For Each rec As clsLanguage In m_Records
@@ -234,18 +239,18 @@ Public Class clsLanguageFileList
             With tmpRec
 
                 w.Write(.LanguageID)
-                w.Write(.EnglishLanguage)
-                w.Write(.SpanishLanguage)
-                w.Write(.PotugeseLanguage)
-                w.Write(.ArabicLanguage)
-                w.Write(.FrenchLanguage)
-                w.Write(.JapneseLanguage)
-                w.Write(.ChineseLanguage)
+                w.Write(If(.EnglishLanguage, ""))
+                w.Write(If(.SpanishLanguage, ""))
+                w.Write(If(.PotugeseLanguage, ""))
+                w.Write(If(.ArabicLanguage, ""))
+                w.Write(If(.FrenchLanguage, ""))
+                w.Write(If(.JapneseLanguage, ""))
+                w.Write(If(.ChineseLanguage, ""))
 
 
             End With
         Catch ex As Exception
-
+            Return False
         End Try
         Return True
 
