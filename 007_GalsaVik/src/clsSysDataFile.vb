@@ -23,21 +23,24 @@ Public Class clsSysDataFile
         Dim fs As New FileStream(FILE_NAME, FileMode.Open, FileAccess.ReadWrite, FileShare.ReadWrite)
         Dim r As New BinaryReader(fs)
 
-        Dim spot As Integer = 0
-        Dim FileLength As Long = fs.Length
-        Dim cnt As Integer = 0 ' is the record count just so we can keep count
+        Try
+            Dim spot As Integer = 0
+            Dim FileLength As Long = fs.Length
+            Dim cnt As Integer = 0 ' is the record count just so we can keep count
 
-        cnt = 0
-        While spot < FileLength
-            If ReadRecord(r) Then
-                ' Collection keys compare without regard to case, and Add throws on a repeated
-                ' key. Names in the file must therefore be unique, ignoring case.
-                colRecords.Add(SysDataRecord, SysDataRecord.fldName)
-            End If
-            spot = fs.Position
-        End While
-        r.Close()
-        fs.Close()
+            cnt = 0
+            While spot < FileLength
+                If ReadRecord(r) Then
+                    ' Collection keys compare without regard to case, and Add throws on a repeated
+                    ' key. Names in the file must therefore be unique, ignoring case.
+                    colRecords.Add(SysDataRecord, SysDataRecord.fldName)
+                End If
+                spot = fs.Position
+            End While
+        Finally
+            r.Close()
+            fs.Close()
+        End Try
 
         Return True
 
@@ -111,6 +114,7 @@ Public Class clsSysDataFile
 
                 colRecords.Add(NewRecord, NewRecord.fldName)
             End If
+            Return True
         Catch ex As Exception
             Return False
         End Try
@@ -128,6 +132,7 @@ Public Class clsSysDataFile
 
                 colRecords.Add(New clsSysDataRecord(FieldName, FieldValue), FieldName)
             End If
+            Return True
         Catch ex As Exception
             Return False
         End Try
@@ -146,12 +151,14 @@ Public Class clsSysDataFile
             Dim fs As New FileStream(FILE_NAME, FileMode.Create, FileAccess.ReadWrite, FileShare.ReadWrite)
             Dim w As New BinaryWriter(fs)
 
-            For Each SysDataRecord In colRecords
-                WriteRecord(w)
-            Next
-
-            w.Close()
-            fs.Close()
+            Try
+                For Each SysDataRecord In colRecords
+                    WriteRecord(w)
+                Next
+            Finally
+                w.Close()
+                fs.Close()
+            End Try
 
             Return True
         Catch ex As Exception
