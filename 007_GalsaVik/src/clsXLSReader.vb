@@ -38,6 +38,11 @@ Public Class clsXLSReader
             Else
                 m_ErrorMessage = ex.Message
                 m_ErrorNo = 2
+                Try
+                    xls.Quit()
+                Catch e As Exception
+                End Try
+                xls = Nothing
                 Return (False)
             End If
         End Try
@@ -47,13 +52,22 @@ Public Class clsXLSReader
     End Function
 
     Function CloseFile() As Boolean
+        Dim bOk As Boolean = True
         Try
             wrk.close()
+        Catch ex As Exception
+            m_ErrorMessage = ex.Message
+            bOk = False
+        End Try
+
+        Try
+            xls.Quit()
         Catch ex As Exception
         End Try
 
         wrk = Nothing
         xls = Nothing
+        Return bOk
     End Function
 
     ''' <summary>
@@ -108,7 +122,7 @@ Public Class clsXLSReader
 
     ReadOnly Property ActiveSheet() As Integer
         Get
-            Return xls.ActiveSheet()
+            Return xls.ActiveSheet.Index
         End Get
     End Property
 
