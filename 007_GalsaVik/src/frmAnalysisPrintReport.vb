@@ -114,7 +114,7 @@ Public Class frmAnalysisPrintReport
         End With
 
         ' AddCationData appends, so after this loop the table holds exactly seven rows, 0 to 6.
-        ' The optional rows below use fixed indices 7, 8 and 9 that rely on this count.
+        ' The first optional row uses fixed index 7, which relies on this count.
         For i = 0 To 6
             AddCationData(m_imsddata.IonsDataName(i), m_inputs.Ion(i), m_inputs.IonCaCO3(i))
         Next
@@ -128,15 +128,15 @@ Public Class frmAnalysisPrintReport
             End If
             If gMainForm.cmbCation2.Text <> "" Then
                 .Add()
-                .Item(8)("IonName") = gMainForm.cmbCation2.Text
-                .Item(8)("ppmValue") = Val(gMainForm.tbCIon2Ppm.Value)
-                .Item(8)("ppmCaCO3Value") = Val(gMainForm.tbCIon2PpmCaCO3.Value)
+                .Item(.Count - 1)("IonName") = gMainForm.cmbCation2.Text
+                .Item(.Count - 1)("ppmValue") = Val(gMainForm.tbCIon2Ppm.Value)
+                .Item(.Count - 1)("ppmCaCO3Value") = Val(gMainForm.tbCIon2PpmCaCO3.Value)
             End If
             If gMainForm.cmbCation3.Text <> "" Then
                 .Add()
-                .Item(9)("IonName") = gMainForm.cmbCation3.Text
-                .Item(9)("ppmValue") = Val(gMainForm.tbCIon3Ppm.Value)
-                .Item(9)("ppmCaCO3Value") = Val(gMainForm.tbCIon3PpmCaCO3.Value)
+                .Item(.Count - 1)("IonName") = gMainForm.cmbCation3.Text
+                .Item(.Count - 1)("ppmValue") = Val(gMainForm.tbCIon3Ppm.Value)
+                .Item(.Count - 1)("ppmCaCO3Value") = Val(gMainForm.tbCIon3PpmCaCO3.Value)
             End If
             ' The total is written on row 0 only; the other rows leave CationsTotal and
             ' CationsTotalUnit empty. The unit label's text decides which main-form total is used,
@@ -451,15 +451,15 @@ Public Class frmAnalysisPrintReport
             End If
             If gMainForm.cmbCation2.Text <> "" Then
                 .Add()
-                .Item(8)("IonName") = gMainForm.lblPTCation2.Text
-                .Item(8)("ppmValue") = Val(gMainForm.tbPTCIon2Ppm.Value).ToString("#0.000")
-                .Item(8)("ppmCaCO3Value") = gMainForm.tbPTCIon2PpmCaCO3.Value
+                .Item(.Count - 1)("IonName") = gMainForm.lblPTCation2.Text
+                .Item(.Count - 1)("ppmValue") = Val(gMainForm.tbPTCIon2Ppm.Value).ToString("#0.000")
+                .Item(.Count - 1)("ppmCaCO3Value") = gMainForm.tbPTCIon2PpmCaCO3.Value
             End If
             If gMainForm.cmbCation3.Text <> "" Then
                 .Add()
-                .Item(9)("IonName") = gMainForm.lblPTCation3.Text
-                .Item(9)("ppmValue") = Val(gMainForm.tbPTCIon3Ppm.Value).ToString("#0.000")
-                .Item(9)("ppmCaCO3Value") = gMainForm.tbPTCIon3PpmCaCO3.Value
+                .Item(.Count - 1)("IonName") = gMainForm.lblPTCation3.Text
+                .Item(.Count - 1)("ppmValue") = Val(gMainForm.tbPTCIon3Ppm.Value).ToString("#0.000")
+                .Item(.Count - 1)("ppmCaCO3Value") = gMainForm.tbPTCIon3PpmCaCO3.Value
             End If
             If gMainForm.lblPTCationTotalUnit.Text = "mg/l CaCO3" Then
                 .Item(0)("CationsTotal") = gMainForm.tbPTCationTotalPpmCaCO3.Value
@@ -948,15 +948,15 @@ Public Class frmAnalysisPrintReport
             End If
             If gMainForm.cmbCation2.Text <> "" Then
                 .Add()
-                .Item(8)("IonName") = gMainForm.cmbCation2.Text
-                .Item(8)("ppmValue") = Val(gMainForm.tbCIon2Ppm.Value)
-                .Item(8)("ppmCaCO3Value") = Val(gMainForm.tbCIon2PpmCaCO3.Value)
+                .Item(.Count - 1)("IonName") = gMainForm.cmbCation2.Text
+                .Item(.Count - 1)("ppmValue") = Val(gMainForm.tbCIon2Ppm.Value)
+                .Item(.Count - 1)("ppmCaCO3Value") = Val(gMainForm.tbCIon2PpmCaCO3.Value)
             End If
             If gMainForm.cmbCation3.Text <> "" Then
                 .Add()
-                .Item(9)("IonName") = gMainForm.cmbCation3.Text
-                .Item(9)("ppmValue") = Val(gMainForm.tbCIon3Ppm.Value)
-                .Item(9)("ppmCaCO3Value") = Val(gMainForm.tbCIon3PpmCaCO3.Value)
+                .Item(.Count - 1)("IonName") = gMainForm.cmbCation3.Text
+                .Item(.Count - 1)("ppmValue") = Val(gMainForm.tbCIon3Ppm.Value)
+                .Item(.Count - 1)("ppmCaCO3Value") = Val(gMainForm.tbCIon3PpmCaCO3.Value)
 
             End If
             ' The save report recomputes the cation total from the segment, summing IonCaCO3 over
@@ -1523,9 +1523,9 @@ Public Class frmAnalysisPrintReport
                 ' The bitmap is sized to the panel's bounds. A zero width or height makes the
                 ' Bitmap constructor throw, which the Catch below reports.
                 Dim myBitmap As New Bitmap(newRect.Width, newRect.Height)
-                tmpRepCtrl.DrawToBitmap(myBitmap, newRect)
+                tmpRepCtrl.DrawToBitmap(myBitmap, New Rectangle(0, 0, newRect.Width, newRect.Height))
                 My.Computer.Clipboard.SetImage(myBitmap)
-                Dim msgform As New frmClipboard
+                Using msgform As New frmClipboard
                 msgform.lblMessage.Text = "Page copied to Clipboard"
                 ' When bAllowClipboardMessage is True the confirmation dialog is skipped;
                 ' cancelling the dialog closes it and returns.
@@ -1535,6 +1535,7 @@ Public Class frmAnalysisPrintReport
                         Exit Sub
                     End If
                 End If
+                End Using
 
             Catch ex As Exception
                 MsgBox("Unable to copy to Clipboard" & Chr(13) + Chr(10) + "Error: " & ex.Message, MsgBoxStyle.Critical, "Report")
