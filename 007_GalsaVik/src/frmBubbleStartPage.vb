@@ -789,6 +789,7 @@ Public Class frmBubbleStartPage
         SafeFileName = RecentProject(2, 5)
         If Not IO.File.Exists(DesxFileName) Then
             MsgBox("File does not exist" & Chr(13) & Chr(10) & DesxFileName, vbCritical, "Open")
+            DesxFileName = ""
             Exit Sub
         End If
         OpenFile = True
@@ -801,6 +802,7 @@ Public Class frmBubbleStartPage
         SafeFileName = RecentProject(3, 5)
         If Not IO.File.Exists(DesxFileName) Then
             MsgBox("File does not exist" & Chr(13) & Chr(10) & DesxFileName, vbCritical, "Open")
+            DesxFileName = ""
             Exit Sub
         End If
         OpenFile = True
@@ -814,6 +816,7 @@ Public Class frmBubbleStartPage
         SafeFileName = RecentProject(4, 5)
         If Not IO.File.Exists(DesxFileName) Then
             MsgBox("File does not exist" & Chr(13) & Chr(10) & DesxFileName, vbCritical, "Open")
+            DesxFileName = ""
             Exit Sub
         End If
         OpenFile = True
@@ -827,6 +830,7 @@ Public Class frmBubbleStartPage
         SafeFileName = RecentProject(5, 5)
         If Not IO.File.Exists(DesxFileName) Then
             MsgBox("File does not exist" & Chr(13) & Chr(10) & DesxFileName, vbCritical, "Open")
+            DesxFileName = ""
             Exit Sub
         End If
         OpenFile = True
@@ -840,6 +844,7 @@ Public Class frmBubbleStartPage
         SafeFileName = RecentProject(6, 5)
         If Not IO.File.Exists(DesxFileName) Then
             MsgBox("File does not exist" & Chr(13) & Chr(10) & DesxFileName, vbCritical, "Open")
+            DesxFileName = ""
             Exit Sub
         End If
         OpenFile = True
@@ -989,11 +994,10 @@ Public Class frmBubbleStartPage
 
     Private Sub frmBubbleStartPage_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseDown
         If e.Button = Windows.Forms.MouseButtons.Left Then
-            ' The offset is the negative client grab point less the frame border and caption
-            ' sizes. Example: a press at (100, 50) with a 4 px border and 23 px caption gives
-            ' (-104, -77).
-            Dim x As Integer = -e.X - Windows.Forms.SystemInformation.FrameBorderSize.Width
-            Dim y As Integer = -e.Y - Windows.Forms.SystemInformation.CaptionHeight - Windows.Forms.SystemInformation.FrameBorderSize.Height
+            ' The offset is the negative client grab point. Example: a press at (100, 50) gives
+            ' (-100, -50).
+            Dim x As Integer = -e.X
+            Dim y As Integer = -e.Y
 
             mouseOffset = New Point(x, y)
             isMouseDown = True
