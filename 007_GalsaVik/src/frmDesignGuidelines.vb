@@ -27,10 +27,9 @@ Public Class frmDesignGuidelines
             Dim xOffset As Integer
             Dim yOffset As Integer
 
-            ' The offset is the negated click point, further reduced by the system frame border
-            ' and caption height. For a click at (100, 20), X becomes -100 minus the border width.
-            xOffset = -e.X - SystemInformation.FrameBorderSize.Width
-            yOffset = -e.Y - SystemInformation.CaptionHeight - SystemInformation.FrameBorderSize.Height
+            ' The offset is the negated click point. For a click at (100, 20), X becomes -100.
+            xOffset = -e.X
+            yOffset = -e.Y
             mouseOffset = New Point(xOffset, yOffset)
             isMouseDown = True
         End If
@@ -481,6 +480,7 @@ Public Class frmDesignGuidelines
         ' The print form is shown modally, so this form stays open and unchanged until printing
         ' finishes.
         frmDesignGuidelinesPrintReport.ShowDialog()
+        frmDesignGuidelinesPrintReport.Dispose()
     End Sub
 
 End Class
