@@ -134,7 +134,7 @@ Partial Public Class frmDesignReport
         Dim BoosterStage4 As New ReportParameter
         BoosterStage4.Name = "BoosterStage4"
         If refDesForm.rbManual.Checked Then
-            If refDesForm.nudStagesPass1.Value = 4 Then
+            If refDesForm.nudStagesPass1.Value >= 4 Then
                 If refDesForm.tbBoosterPrePass1stage4.Value > 0 Then
                     BoosterStage4.Values.Add("false")
                 Else
@@ -222,19 +222,24 @@ Partial Public Class frmDesignReport
         ' this definition.
         Me.ReportViewer1.LocalReport.LoadReportDefinition(rdef)
 
+        RemoveHandler Me.ReportViewer1.LocalReport.SubreportProcessing, AddressOf SubreportProcessForFirstPage
         AddHandler Me.ReportViewer1.LocalReport.SubreportProcessing, AddressOf SubreportProcessForFirstPage
         Dim powerpr As New StreamReader(asm.GetManifestResourceStream("GalsaVik.PowerCalculation.rdlc"))
         ' Each name given to LoadSubreportDefinition has to match the subreport name used inside
         ' ERDOnePassReport.rdlc.
         Me.ReportViewer1.LocalReport.LoadSubreportDefinition("PowerSubreport", powerpr)
+        RemoveHandler Me.ReportViewer1.LocalReport.SubreportProcessing, AddressOf SubreportProcessForFirstPage
         AddHandler Me.ReportViewer1.LocalReport.SubreportProcessing, AddressOf SubreportProcessForFirstPage
         Dim costpr As New StreamReader(asm.GetManifestResourceStream("GalsaVik.CostCalculation.rdlc"))
         Me.ReportViewer1.LocalReport.LoadSubreportDefinition("CostSubreport", costpr)
+        RemoveHandler Me.ReportViewer1.LocalReport.SubreportProcessing, AddressOf SubreportProcessForFirstPage
         AddHandler Me.ReportViewer1.LocalReport.SubreportProcessing, AddressOf SubreportProcessForFirstPage
         Dim chemprt As New StreamReader(asm.GetManifestResourceStream("GalsaVik.ChemicalRequirement.rdlc"))
         Me.ReportViewer1.LocalReport.LoadSubreportDefinition("ChemicalReqSubreport", chemprt)
+        RemoveHandler Me.ReportViewer1.LocalReport.SubreportProcessing, AddressOf SubreportProcessForFirstPage
         AddHandler Me.ReportViewer1.LocalReport.SubreportProcessing, AddressOf SubreportProcessForFirstPage
         Dim posttreat As New StreamReader(asm.GetManifestResourceStream("GalsaVik.PostTreatmentReport.rdlc"))
+        RemoveHandler Me.ReportViewer1.LocalReport.SubreportProcessing, AddressOf SubreportProcessForFirstPage
         AddHandler Me.ReportViewer1.LocalReport.SubreportProcessing, AddressOf SubreportProcessForFirstPage
         Me.ReportViewer1.LocalReport.LoadSubreportDefinition("PostTreatmentSubreport", posttreat)
 
