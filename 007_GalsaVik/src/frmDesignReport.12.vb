@@ -185,9 +185,11 @@ Partial Public Class frmDesignReport
         ' only ASCII characters; any other character becomes '?'.
         Dim stream As System.IO.StreamReader = New System.IO.StreamReader(assembly.GetManifestResourceStream("GalsaVik.SplitPartialTwoPassReport.rdlc"))
         Dim ms As System.IO.MemoryStream = New System.IO.MemoryStream(System.Text.Encoding.ASCII.GetBytes(stream.ReadToEnd))
+        stream.Dispose()
         ' The definition must be loaded before any SetParameters call, because LocalReport rejects
         ' a parameter that the loaded definition does not declare.
         Me.ReportViewer1.LocalReport.LoadReportDefinition(ms)
+        ms.Dispose()
         ' SubreportProcessForFirstPage supplies data whenever the viewer processes a subreport. It
         ' is attached again each time this procedure runs.
         AddHandler ReportViewer1.LocalReport.SubreportProcessing, AddressOf SubreportProcessForFirstPage
@@ -195,8 +197,10 @@ Partial Public Class frmDesignReport
         ' "PowerSubreport" and "PostTreatmentSubreport" must match the subreport names used inside
         ' the main definition, or the viewer cannot find these definitions.
         Me.ReportViewer1.LocalReport.LoadSubreportDefinition("PowerSubreport", PowerstreamSub)
+        PowerstreamSub.Dispose()
         Dim PoststreamSub As System.IO.StreamReader = New System.IO.StreamReader(assembly.GetManifestResourceStream("GalsaVik.PostTreatmentReport.rdlc"))
         Me.ReportViewer1.LocalReport.LoadSubreportDefinition("PostTreatmentSubreport", PoststreamSub)
+        PoststreamSub.Dispose()
         Dim pSplitPartialERDTwoPassReportTitle As New ReportParameter
         pSplitPartialERDTwoPassReportTitle.Name = "SplitPartialERDTwoPassReportTitle"
         pSplitPartialERDTwoPassReportTitle.Values.Add(refDesForm.TwoPassTitle)
