@@ -285,7 +285,7 @@ Partial Public Class frmDesignReport
         Dim AvgFluxRangeLimit As Single = CSng(gLimits.GetValue("system_avg_flux", waterObj.WaterType, gLevel, "gfd"))
         If Not CType(refDesForm.lblAvgFluxUnit, Label).Text = "gfd" Then
             Dim tempFlux As New clsFlux
-            tempFlux.ValueInUnits("gfd") = gLimits.GetValue("system_avg_flux", waterObj.WaterType, 1, "gfd")
+            tempFlux.ValueInUnits("gfd") = gLimits.GetValue("system_avg_flux", waterObj.WaterType, gLevel, "gfd")
             AvgFluxRangeLimit = CSng(tempFlux.ValueInUnits(CType(refDesForm.lblAvgFluxUnit, Label).Text))
         End If
 
@@ -415,7 +415,7 @@ Partial Public Class frmDesignReport
                                     RecFlow1 += 1
                                     .Add()
                                     .Item(RecFlow1).Item("fldName") = CStr(gLanguage.GetValue(LangSelected, "Boost pressure"))
-                                    .Item(RecFlow1).Item("fldPass2Value") = CStr(m_Design.ERDPressureWorkExchanger.BoostPressure.Value(PressureUnits.psi).ToString("0.00"))
+                                    .Item(RecFlow1).Item("fldPass2Value") = CStr(m_Design.ERDPressureWorkExchanger.BoostPressure.ValueInUnits(CType(refDesForm.lblERDHpDiffUnit, Label).Text).ToString("0.00"))
                                     .Item(RecFlow1).Item("fldUnit") = CType(refDesForm.lblERDHpDiffUnit, Label).Text
                                     .Item(RecFlow1).Item("LimitFlag") = False
                                     RecFlow1 += 1
@@ -482,7 +482,7 @@ Partial Public Class frmDesignReport
                     AvgFluxRangeLimit = CSng(gLimits.GetValue("system_avg_flux", waterObj.WaterType, gLevel, "gfd"))
                     If Not CType(refDesForm.lblAvgFluxUnit, Label).Text = "gfd" Then
                         Dim tempFlux As New clsFlux
-                        tempFlux.ValueInUnits("gfd") = gLimits.GetValue("system_avg_flux", waterObj.WaterType, 1, "gfd")
+                        tempFlux.ValueInUnits("gfd") = gLimits.GetValue("system_avg_flux", waterObj.WaterType, gLevel, "gfd")
                         AvgFluxRangeLimit = CSng(tempFlux.ValueInUnits(CType(refDesForm.lblAvgFluxUnit, Label).Text))
                     End If
 
@@ -609,7 +609,7 @@ Partial Public Class frmDesignReport
                     AvgFluxRangeLimit = CSng(gLimits.GetValue("system_avg_flux", waterObj.WaterType, gLevel, "gfd"))
                     If Not CType(refDesForm.lblAvgFluxUnit, Label).Text = "gfd" Then
                         Dim tempFlux As New clsFlux
-                        tempFlux.ValueInUnits("gfd") = gLimits.GetValue("system_avg_flux", waterObj.WaterType, 1, "gfd")
+                        tempFlux.ValueInUnits("gfd") = gLimits.GetValue("system_avg_flux", waterObj.WaterType, gLevel, "gfd")
                         AvgFluxRangeLimit = CSng(tempFlux.ValueInUnits(CType(refDesForm.lblAvgFluxUnit, Label).Text))
                     End If
 
