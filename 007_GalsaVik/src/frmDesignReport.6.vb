@@ -54,7 +54,7 @@ Partial Public Class frmDesignReport
 
         If refDesForm.lblAvgFluxUnit.Text <> "gfd" Then
             fluxtemp = New ImsdObjects.clsFlux
-            fluxtemp.ValueInUnits("gfd") = gLimits.GetValue("system_avg_flux", englishsystemtemp.WaterType, 1, "gfd")
+            fluxtemp.ValueInUnits("gfd") = gLimits.GetValue("system_avg_flux", englishsystemtemp.WaterType, gLevel, "gfd")
             ' The gfd limit goes into a clsFlux and is read back in the label's unit, for example
             ' 14 gfd shown as about 23.8 lmh.
             strSystemAvgFlux = fluxtemp.ValueInUnits(refDesForm.lblAvgFluxUnit.Text)
@@ -163,7 +163,7 @@ Partial Public Class frmDesignReport
                             j = j + 1
                             .Add()
                             .Item(j).Item("TfldName") = gLanguage.GetValue(LangSelected, "Boost pressure")
-                            .Item(j).Item("TfldPass2Value") = m_Design.ERDPressureWorkExchanger.BoostPressure.Value(PressureUnits.BARS).ToString("0.00")
+                            .Item(j).Item("TfldPass2Value") = m_Design.ERDPressureWorkExchanger.BoostPressure.ValueInUnits(refDesForm.lblERDHpDiffUnit.Text).ToString("0.00")
                             .Item(j).Item("TfldUnit") = refDesForm.lblERDHpDiffUnit.Text
                             .Item(j).Item("LimitFlag") = False
                             j = j + 1
@@ -177,7 +177,7 @@ Partial Public Class frmDesignReport
                             .Add()
                             .Item(j).Item("TfldName") = gLanguage.GetValue(LangSelected, "Turbo boost pressure")
                             .Item(j).Item("TfldPass2Value") = m_Design.ERDTurbo.BoostProvidedByTurbo.ValueInUnits(refDesForm.lblERDBoostProByTurboUnit.Text).ToString("0.00")
-                            .Item(j).Item("TfldUnit") = refDesForm.lblERDTurbineExaustPreUnit.Text
+                            .Item(j).Item("TfldUnit") = refDesForm.lblERDBoostProByTurboUnit.Text
                             .Item(j).Item("LimitFlag") = False
                             j = j + 1
                     End Select
@@ -191,7 +191,7 @@ Partial Public Class frmDesignReport
                     .Add()
                     .Item(j).Item("TfldName") = gLanguage.GetValue(LangSelected, "Turbo boost pressure")
                     .Item(j).Item("TfldPass2Value") = m_Design.ERDTurbo.BoostProvidedByTurbo.ValueInUnits(refDesForm.lblERDBoostProByTurboUnit.Text).ToString("0.00")
-                    .Item(j).Item("TfldUnit") = refDesForm.lblERDTurbineExaustPreUnit.Text
+                    .Item(j).Item("TfldUnit") = refDesForm.lblERDBoostProByTurboUnit.Text
                     .Item(j).Item("LimitFlag") = False
 
                     j = j + 1
