@@ -194,7 +194,7 @@ Partial Public Class frmDesignReport
 
         If refDesForm.lblAvgFluxUnit.Text <> "gfd" Then
             Dim tmpAvgFlux As New clsFlux
-            tmpAvgFlux.ValueInUnits("gfd") = gLimits.GetValue("system_avg_flux", tmpwatertyp.WaterType, 1, "gfd")
+            tmpAvgFlux.ValueInUnits("gfd") = gLimits.GetValue("system_avg_flux", tmpwatertyp.WaterType, gLevel, "gfd")
 
             ValAvgFlux = tmpAvgFlux.ValueInUnits(refDesForm.lblAvgFluxUnit.Text)
         End If
@@ -314,7 +314,7 @@ Partial Public Class frmDesignReport
 
                         .Rows.Add()
                         .Rows(sTmpStr)("FfldName") = gLanguage.GetValue(LangSelected, "Boost pressure")
-                        .Rows(sTmpStr)("FfldPass2Value") = m_Design.ERDPressureWorkExchanger.BoostPressure.Value(PressureUnits.psi).ToString("0.00")
+                        .Rows(sTmpStr)("FfldPass2Value") = m_Design.ERDPressureWorkExchanger.BoostPressure.ValueInUnits(refDesForm.lblERDHpDiffUnit.Text).ToString("0.00")
                         .Rows(sTmpStr)("FfldUnit") = refDesForm.lblERDHpDiffUnit.Text
                         .Rows(sTmpStr)("LimitFlag") = False
                         sTmpStr += 1
