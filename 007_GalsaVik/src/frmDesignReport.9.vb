@@ -36,9 +36,9 @@ Partial Public Class frmDesignReport
             ' before any GetValue call.
             m_WaterType1.SetWaterTypeValue(refDesForm.tmpwatertype1)
 
-            ' The diameter is stored as an Integer, so limit keys get a whole-number suffix; for
+            ' The diameter is kept as given, so limit keys get its number as suffix; for
             ' example, 8 gives "Calc_Feed_Flow_Conservative_8".
-            Dim eleDiam2_1 As Integer = refDesForm.tbEleTypeStg1Pass1.ElementsList(0).diam
+            Dim eleDiam2_1 As Double = refDesForm.tbEleTypeStg1Pass1.ElementsList(0).diam
 
             ' Rows are filled by position, so each Add must come just before its Item index.
             ' Clearing the table first makes the new row index 0.
