@@ -261,7 +261,7 @@ Partial Public Class frmDesignReport
         Dim LimitAvgflux As Single = gLimits.GetValue("system_avg_flux", watertypePasslimt.WaterType, gLevel, "gfd")
         If refDesForm.lblAvgFluxUnit.Text <> "gfd" Then
             Dim ft As New clsFlux
-            ft.ValueInUnits("gfd") = gLimits.GetValue("system_avg_flux", watertypePasslimt.WaterType, 1, "gfd")
+            ft.ValueInUnits("gfd") = gLimits.GetValue("system_avg_flux", watertypePasslimt.WaterType, gLevel, "gfd")
             LimitAvgflux = ft.ValueinUnits(refDesForm.lblAvgFluxUnit.Text)
         End If
 
@@ -376,7 +376,7 @@ Partial Public Class frmDesignReport
 
                                     .Add()
                                     .Item(i)("fldName") = gLanguage.GetValue(LangSelected, "Boost pressure")
-                                    .Item(i)("fldPass2Value") = m_Design.ERDPressureWorkExchanger.BoostPressure.Value(PressureUnits.psi).ToString("0.00")
+                                    .Item(i)("fldPass2Value") = (m_Design.ERDPressureWorkExchanger.BoostPressure.ValueInUnits((CType(refDesForm.lblERDHpDiffUnit, Label).Text))).ToString("0.00")
                                     .Item(i)("fldUnit") = (CType(refDesForm.lblERDHpDiffUnit, Label).Text)
                                     .Item(i)("LimitFlag") = False
                                     i += 1
