@@ -1298,6 +1298,7 @@ Partial Public Class frmDesignReport
         End If
 
         Dim tmpSaturations As Boolean = False
+        tmpwater.SetWaterTypeValue(refDesForm.tmpwatertype1)
         ' The threshold comes from tmpOsmoticPressureDiff and is printed with the unit on the
         ' results pressure label. Only "psi" and, for anything else, "bar" are worded.
         If refDesForm.tbCalcOsmoticPressure.backcolor = Color.Red Then
@@ -1327,8 +1328,8 @@ Partial Public Class frmDesignReport
         ' same holds for the other "= Color.Red = True" lines below.
         If refDesForm.tbCalcCaSO4.backcolor = Color.Red = True Then
             dtWarningData.Rows.Add()
-            ' Every saturation message reads from ROStreams(11) and looks up limits under whatever
-            ' water type tmpwater was last set to above.
+            ' Every saturation message reads from ROStreams(11) and looks up limits under the
+            ' design feed water type.
             dtWarningData.Rows(tmpRwCntWar).Item("fldName") = gLanguage.GetValue(LangSelected, "Concentrate saturation of CaSO4") & " (" & ROStreams(11).Saturations.CaSO4.ToString("#0.00") & " %) " & gLanguage.GetValue(LangSelected, "is higher than limit") & " " & gLimits.GetValue("Calculated_CaSO4", tmpwater.WaterType, gLevel, "") & " %."
             tmpRwCntWar = tmpRwCntWar + 1
             tmpSaturations = True
