@@ -536,7 +536,9 @@ Partial Public Class frmElementSelection
 
             End If
         Catch ex As Exception
-
+            dgv.Rows(e.RowIndex).Cells(10).Value = ""
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "Error")
+            dgv.Rows(e.RowIndex).Cells(e.ColumnIndex).Value = False
         End Try
         ' Keeps the result columns 10 and 11 bold on every row.
         For kk1 As Integer = 0 To dgv.RowCount - 1
