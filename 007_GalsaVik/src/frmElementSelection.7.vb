@@ -130,6 +130,7 @@ Abc:
 
         ' lblchng picks the hovered look (underlined, white, hand cursor) or the normal look. The
         ' font argument is the point size.
+        Dim oldFont As Font = lbl.Font
         If lblchng Then
             '' next line creates a Font object, usable for MessageBoxes,Labels,etc. '
             Dim myMsgBoxFont As Font = New Font("Verdana", font, FontStyle.Underline Or FontStyle.Bold) ' this is good one bold and underline
@@ -141,11 +142,14 @@ Abc:
             lbl.Font = myMsgBoxFont
             lbl.ForeColor = Color.FromArgb(2, 70, 110)
         End If
+        If oldFont IsNot Nothing AndAlso oldFont IsNot lbl.Font AndAlso (lbl.Parent Is Nothing OrElse oldFont IsNot lbl.Parent.Font) Then
+            oldFont.Dispose()
+        End If
 
     End Sub
 
     Private Sub lblEleSpecification_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblEleSpecification.Click
-        Dim prs As New Process()
+        Using prs As New Process()
         Try
             With prs
                 ' The address is opened with the shell's default handler. Any failure is shown in
@@ -156,6 +160,7 @@ Abc:
         Catch err As Exception
             MsgBox("Error :" & err.Message, MsgBoxStyle.Critical, "Site")
         End Try
+        End Using
 
     End Sub
 
