@@ -87,13 +87,13 @@ Partial Public Class frmFloatingDiagram
         ' gap is renumbered to previous + 1, so 1, 2, 2, 5 becomes 1, 2, 3, 4.
         For Each item As DrawObjects.Number In itemNew
             strSecond = item.Text
-            differentBetween = CDbl(strSecond) - CDbl(strFirst)
+            differentBetween = Val(strSecond) - Val(strFirst)
             If differentBetween = 1 Then
             ElseIf differentBetween = 0 Then
-                strFirst = CDbl(strFirst) + 1
+                strFirst = Val(strFirst) + 1
                 item.Text = strFirst
             Else
-                strFirst = CDbl(strFirst) + 1
+                strFirst = Val(strFirst) + 1
                 item.Text = strFirst
             End If
             strFirst = item.Text
@@ -153,7 +153,9 @@ Partial Public Class frmFloatingDiagram
         imgOrg = Me.GetFormImage(True)
         ' Every call overwrites the same file.
         imgOrg.Save(Application.CommonAppDataPath & "\abc.bmp")
+        Dim oldImage As Image = Me.PictureBox1.Image
         Me.PictureBox1.Image = imgOrg
+        If oldImage IsNot Nothing AndAlso oldImage IsNot imgOrg Then oldImage.Dispose()
 
     End Sub
 
