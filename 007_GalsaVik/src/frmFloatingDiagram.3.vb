@@ -171,8 +171,8 @@ Partial Public Class frmFloatingDiagram
         Dim POSPROD3 As Integer = 0
         Dim filterconnectorline As Integer = 0
 
-        ' This is the width of the permeate header leaving stage 1. It is also added back in when
-        ' the collector start is recomputed for stages 3 to 6.
+        ' This is the width of the permeate header leaving stage 1. The collector start for
+        ' stages 3 to 6 is taken from a cursor that is already past it.
         Dim initialInterPassConnLine As Integer = 40
         Dim initialconpoint As Integer
         Dim permconpointS2 As Integer
@@ -702,7 +702,7 @@ Partial Public Class frmFloatingDiagram
             ' The collector line's start is recomputed from initialconpoint for each added stage,
             ' and doConnecting_S3_RCV is set again so its length reaches the newest stage's
             ' permeate riser. The last stage block to run decides its final extent.
-            FinalPermeatePoint = initialconpoint + doFilter2Conn.Width + doPerm3_S3.Width
+            FinalPermeatePoint = initialconpoint + doPerm3_S3.Width
             Dim POST2_S2_Perm As Integer = 0
             POST2_S2_Perm = doFilterStg2Conn1RP2.Left + doFilterStg2Conn1RP2.Width - FinalPermeatePoint + 40
             doConnecting_S3_RCV.SetProperties(FinalPermeatePoint, 95, POST2_S2_Perm, 8, 8, POST2_S2_Perm, Color.Aqua, Color.White, DrawObjects.ObjectDirection.Horizontal, "")
@@ -833,7 +833,7 @@ Partial Public Class frmFloatingDiagram
             doFilterStg2Conn1RP3.StartArrow = True
             AddControlInContainer(doFilterStg2Conn1RP3, pnlDia, False)
 
-            FinalPermeatePoint = initialconpoint + doFilter2Conn.Width + doPerm3_S3.Width
+            FinalPermeatePoint = initialconpoint + doPerm3_S3.Width
 
             Dim POST2_S3_Perm As Integer = 0
             POST2_S3_Perm = doFilterStg2Conn1RP3.Left + doFilterStg2Conn1RP3.Width - FinalPermeatePoint + 40
@@ -956,7 +956,7 @@ Partial Public Class frmFloatingDiagram
             doFilterStg2Conn1RP3.StartArrow = True
             AddControlInContainer(doFilterStg2Conn1RP3, pnlDia, False)
 
-            FinalPermeatePoint = initialconpoint + doFilter2Conn.Width + doPerm3_S3.Width
+            FinalPermeatePoint = initialconpoint + doPerm3_S3.Width
 
 
             Dim POST2_S4_Perm As Integer = 0
@@ -1079,7 +1079,7 @@ Partial Public Class frmFloatingDiagram
             doFilterStg2Conn1RP3.StartArrow = True
             AddControlInContainer(doFilterStg2Conn1RP3, pnlDia, False)
 
-            FinalPermeatePoint = initialconpoint + doFilter2Conn.Width + doPerm3_S3.Width
+            FinalPermeatePoint = initialconpoint + doPerm3_S3.Width
 
             Dim POST2_S5_Perm As Integer = 0
             POST2_S5_Perm = doFilterStg2Conn1RP3.Left + doFilterStg2Conn1RP3.Width - FinalPermeatePoint + 40
@@ -1614,7 +1614,7 @@ Partial Public Class frmFloatingDiagram
                 FinalPermeatePoint = doReject2_panel4.Left + doReject2_panel4.Width
 
                 Dim reject2 As Integer = 0
-                doReject_R2S3.SetProperties(FinalPermeatePoint, 0, 22, 19, 1, 0, Color.Black, Color.White, DrawObjects.ObjectDirection.Horizontal, "55")
+                doReject_R2S3.SetProperties(FinalPermeatePoint, 0, 22, 19, 1, 0, Color.Black, Color.White, DrawObjects.ObjectDirection.Horizontal, "56")
                 reject2 = currTop - doReject_R2S3.Height / 2 + 2
                 POS2REJ = reject2
                 doReject_R2S3.Top = reject2
@@ -1623,7 +1623,7 @@ Partial Public Class frmFloatingDiagram
                 AddControlInContainer(doReject_R2S3, pnlDia, False)
                 FinalPermeatePoint = FinalPermeatePoint + doReject_R2S3.Width
                 doReject2_panel5.SetProperties(FinalPermeatePoint, currTop, firstelbowX, 8, 8, firstelbowX, Color.Lime, Color.White, DrawObjects.ObjectDirection.Horizontal, "")
-                AddControlInContainer(doReject2_panel5, pnl, False)
+                AddControlInContainer(doReject2_panel5, pnlDia, False)
                 FinalPermeatePoint = FinalPermeatePoint + doReject2_panel5.Width
                 Dim codelay As Single = 0
                 codelay = doConnecting_S1_SS_Rej.Left + doConnecting_S1_SS_Rej.Width / 2 - 1.5
