@@ -12,7 +12,9 @@ Partial Public Class frmFlowDiagram
 
             Else
 
-                pnl.Controls.Remove(pnl.Controls(m))
+                Dim ctlRemoved As Control = pnl.Controls(m)
+                pnl.Controls.Remove(ctlRemoved)
+                ctlRemoved.Dispose()
 
 
             End If
