@@ -840,7 +840,7 @@ Partial Public Class frmFlowDiagram
             AddControlInContainer(cc_InterstageFeedLine4_Pass2, pnl, False)
             ' For three or more stages, the header start is rebuilt from Start_Filter_Pass2
             ' rather than from the stage-1 number used for two stages.
-            FinalPermeateLine_Pass2 = Start_Filter_Pass2 + cc_PermeateLine5_Pass2.Width + n_PermeateStage1_Pass2.Width
+            FinalPermeateLine_Pass2 = Start_Filter_Pass2 + n_PermeateStage1_Pass2.Width
 
             Dim PermeateIsoValve_Width3 As Integer = 0
 
@@ -994,7 +994,7 @@ Partial Public Class frmFlowDiagram
             cc_InterstageFeedLine5_Pass2.SetProperties(cc_Line11ToPermeatePoint4_Pass2.Left, 100, 11, 21, 4, 21, Color.Aqua, Color.White, 1, "")
             cc_InterstageFeedLine5_Pass2.StartArrow = True
             AddControlInContainer(cc_InterstageFeedLine5_Pass2, pnl, False)
-            FinalPermeateLine_Pass2 = Start_Filter_Pass2 + cc_PermeateLine5_Pass2.Width + n_PermeateStage1_Pass2.Width
+            FinalPermeateLine_Pass2 = Start_Filter_Pass2 + n_PermeateStage1_Pass2.Width
 
             Dim PermeateIsoValve_Width4 As Integer = 0
 
@@ -1150,7 +1150,7 @@ Partial Public Class frmFlowDiagram
             cc_InterstageFeedLine5_Pass2.SetProperties(cc_Line11ToPermeatePoint4_Pass2.Left, 100, 11, 21, 4, 21, Color.Aqua, Color.White, 1, "")
             cc_InterstageFeedLine5_Pass2.StartArrow = True
             AddControlInContainer(cc_InterstageFeedLine5_Pass2, pnl, False)
-            FinalPermeateLine_Pass2 = Start_Filter_Pass2 + cc_PermeateLine5_Pass2.Width + n_PermeateStage1_Pass2.Width
+            FinalPermeateLine_Pass2 = Start_Filter_Pass2 + n_PermeateStage1_Pass2.Width
 
             Dim PermeateIsoValve_Width5 As Integer = 0
 
@@ -1302,7 +1302,7 @@ Partial Public Class frmFlowDiagram
             cc_InterstageFeedLine5_Pass2.SetProperties(cc_Line11ToPermeatePoint4_Pass2.Left, 100, 11, 21, 4, 21, Color.Aqua, Color.White, 1, "")
             cc_InterstageFeedLine5_Pass2.StartArrow = True
             AddControlInContainer(cc_InterstageFeedLine5_Pass2, pnl, False)
-            FinalPermeateLine_Pass2 = Start_Filter_Pass2 + cc_PermeateLine5_Pass2.Width + n_PermeateStage1_Pass2.Width
+            FinalPermeateLine_Pass2 = Start_Filter_Pass2 + n_PermeateStage1_Pass2.Width
 
             Dim PermeateIsoValve_Width6 As Integer = 0
 
