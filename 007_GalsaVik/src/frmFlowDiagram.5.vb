@@ -656,9 +656,14 @@ Partial Public Class frmFlowDiagram
                             ToolTip1.SetToolTip(nmbr, "            " & nmbr.Text + ChrW(13) + ChrW(10) + FirstRowtxt + " : " & ShowInUniversalValueFormat(m_Design.Passes(nmbr.PassNo - 1).StagesList(nmbr.StageNo - 1).FeedFlow.ValueInUnits(f_FlowUnit) * m_Design.Passes(nmbr.PassNo - 1).StagesList(nmbr.StageNo - 1).TubesList.Count) + ChrW(13) + ChrW(10) + SecondRowtxt + " : " + erdCondenserPressure.ToString + ChrW(13) + ChrW(10) + ThirdRowtxt + " : " & ShowInUniversalValueFormat(m_Design.Passes(nmbr.PassNo - 1).StagesList(nmbr.StageNo - 1).Feed.Tds) _
                                            + ChrW(13) + ChrW(10) + FourthRowtxt + " : " & dgvCalculationResult.Rows(3).Cells("dgvROStream" & ViewIndex).Value)
                         ElseIf nmbr.Permeate Then
-                            ' The permeate flow here is the stage PermeateFlow as it stands, with
-                            ' no split deduction.
-                            ToolTip1.SetToolTip(nmbr, "            " & nmbr.Text + ChrW(13) + ChrW(10) + FirstRowtxt + " : " & ShowInUniversalValueFormat(m_Design.Passes(nmbr.PassNo - 1).StagesList(nmbr.StageNo - 1).PermeateFlow.ValueInUnits(f_FlowUnit)) + ChrW(13) + ChrW(10) + SecondRowtxt + " : " & ShowInUniversalValueFormat(m_Design.Passes(nmbr.PassNo - 1).StagesList(nmbr.StageNo - 1).PermeatePressure.ValueInUnits(f_PressureUnit)) + ChrW(13) + ChrW(10) + ThirdRowtxt + " : " & ShowInUniversalValueFormat(m_Design.Passes(nmbr.PassNo - 1).StagesList(nmbr.StageNo - 1).Permeate.Tds) + ChrW(13) + ChrW(10) + FourthRowtxt + " : " & dgvCalculationResult.Rows(3).Cells("dgvROStream" & ViewIndex).Value)
+                            ' Same split deduction as above: pass 1 stage 1 permeate minus the
+                            ' split divided by the number of pass 1 trains.
+                            If m_Design.SplitPartialPass1Flow.Value(FlowUnits.flowm3_h) > 0 And nmbr.PassNo = 1 And nmbr.StageNo = 1 Then
+                                PermPassFlow = m_Design.Passes(nmbr.PassNo - 1).StagesList(nmbr.StageNo - 1).PermeateFlow.ValueInUnits(f_FlowUnit) - m_Design.SplitPartialPass1Flow.ValueInUnits(f_FlowUnit) / m_Design.NoTrainsPass1
+                            Else
+                                PermPassFlow = m_Design.Passes(nmbr.PassNo - 1).StagesList(nmbr.StageNo - 1).PermeateFlow.ValueInUnits(f_FlowUnit)
+                            End If
+                            ToolTip1.SetToolTip(nmbr, "            " & nmbr.Text + ChrW(13) + ChrW(10) + FirstRowtxt + " : " & ShowInUniversalValueFormat(PermPassFlow) + ChrW(13) + ChrW(10) + SecondRowtxt + " : " & ShowInUniversalValueFormat(m_Design.Passes(nmbr.PassNo - 1).StagesList(nmbr.StageNo - 1).PermeatePressure.ValueInUnits(f_PressureUnit)) + ChrW(13) + ChrW(10) + ThirdRowtxt + " : " & ShowInUniversalValueFormat(m_Design.Passes(nmbr.PassNo - 1).StagesList(nmbr.StageNo - 1).Permeate.Tds) + ChrW(13) + ChrW(10) + FourthRowtxt + " : " & dgvCalculationResult.Rows(3).Cells("dgvROStream" & ViewIndex).Value)
                         ElseIf nmbr.StageToBypassFlow Then
                             ToolTip1.SetToolTip(nmbr, "            " & nmbr.Text + ChrW(13) + ChrW(10) + FirstRowtxt + " : " & ShowInUniversalValueFormat(m_Design.Stage2BypassFlow.ValueInUnits(f_FlowUnit)) + ChrW(13) + ChrW(10) + SecondRowtxt + " : " & ShowInUniversalValueFormat(m_Design.Passes(nmbr.PassNo - 1).StagesList(nmbr.StageNo - 1).PermeatePressure.ValueInUnits(f_PressureUnit)) + ChrW(13) + ChrW(10) + ThirdRowtxt + " : " & ShowInUniversalValueFormat(m_Design.Passes(nmbr.PassNo - 1).StagesList(nmbr.StageNo - 1).Permeate.Tds) + ChrW(13) + ChrW(10) + FourthRowtxt + " : " & dgvCalculationResult.Rows(3).Cells("dgvROStream" & ViewIndex).Value)
                         ElseIf nmbr.Reject Then
@@ -738,9 +743,14 @@ Partial Public Class frmFlowDiagram
 
                             ToolTip1.SetToolTip(nmbr, "            " & nmbr.Text + ChrW(13) + ChrW(10) + FirstRowtxt + " : " & ShowInUniversalValueFormat(m_Design.Passes(nmbr.PassNo - 1).StagesList(nmbr.StageNo - 1).FeedFlow.ValueInUnits(f_FlowUnit) * m_Design.Passes(nmbr.PassNo - 1).StagesList(nmbr.StageNo - 1).TubesList.Count) + ChrW(13) + ChrW(10) + SecondRowtxt + " : " + erdCondenserPressure.ToString + ChrW(13) + ChrW(10) + ThirdRowtxt + " : " & ShowInUniversalValueFormat(m_Design.Passes(nmbr.PassNo - 1).StagesList(nmbr.StageNo - 1).Feed.Tds))
                         ElseIf nmbr.Permeate Then
-                            ' The permeate flow here is the stage PermeateFlow as it stands, with
-                            ' no split deduction.
-                            ToolTip1.SetToolTip(nmbr, "            " & nmbr.Text + ChrW(13) + ChrW(10) + FirstRowtxt + " : " & ShowInUniversalValueFormat(m_Design.Passes(nmbr.PassNo - 1).StagesList(nmbr.StageNo - 1).PermeateFlow.ValueInUnits(f_FlowUnit)) + ChrW(13) + ChrW(10) + SecondRowtxt + " : " & ShowInUniversalValueFormat(m_Design.Passes(nmbr.PassNo - 1).StagesList(nmbr.StageNo - 1).PermeatePressure.ValueInUnits(f_PressureUnit)) + ChrW(13) + ChrW(10) + ThirdRowtxt + " : " & ShowInUniversalValueFormat(m_Design.Passes(nmbr.PassNo - 1).StagesList(nmbr.StageNo - 1).Permeate.Tds))
+                            ' Same split deduction as above: pass 1 stage 1 permeate minus the
+                            ' split divided by the number of pass 1 trains.
+                            If m_Design.SplitPartialPass1Flow.Value(FlowUnits.flowm3_h) > 0 And nmbr.PassNo = 1 And nmbr.StageNo = 1 Then
+                                PermPassFlow = m_Design.Passes(nmbr.PassNo - 1).StagesList(nmbr.StageNo - 1).PermeateFlow.ValueInUnits(f_FlowUnit) - m_Design.SplitPartialPass1Flow.ValueInUnits(f_FlowUnit) / m_Design.NoTrainsPass1
+                            Else
+                                PermPassFlow = m_Design.Passes(nmbr.PassNo - 1).StagesList(nmbr.StageNo - 1).PermeateFlow.ValueInUnits(f_FlowUnit)
+                            End If
+                            ToolTip1.SetToolTip(nmbr, "            " & nmbr.Text + ChrW(13) + ChrW(10) + FirstRowtxt + " : " & ShowInUniversalValueFormat(PermPassFlow) + ChrW(13) + ChrW(10) + SecondRowtxt + " : " & ShowInUniversalValueFormat(m_Design.Passes(nmbr.PassNo - 1).StagesList(nmbr.StageNo - 1).PermeatePressure.ValueInUnits(f_PressureUnit)) + ChrW(13) + ChrW(10) + ThirdRowtxt + " : " & ShowInUniversalValueFormat(m_Design.Passes(nmbr.PassNo - 1).StagesList(nmbr.StageNo - 1).Permeate.Tds))
                         ElseIf nmbr.StageToBypassFlow Then
                             ToolTip1.SetToolTip(nmbr, "            " & nmbr.Text + ChrW(13) + ChrW(10) + FirstRowtxt + " : " & ShowInUniversalValueFormat(m_Design.Stage2BypassFlow.ValueInUnits(f_FlowUnit)) + ChrW(13) + ChrW(10) + SecondRowtxt + " : " & ShowInUniversalValueFormat(m_Design.Passes(nmbr.PassNo - 1).StagesList(nmbr.StageNo - 1).PermeatePressure.ValueInUnits(f_PressureUnit)) + ChrW(13) + ChrW(10) + ThirdRowtxt + " : " & ShowInUniversalValueFormat(m_Design.Passes(nmbr.PassNo - 1).StagesList(nmbr.StageNo - 1).Permeate.Tds))
                         ElseIf nmbr.Reject Then
