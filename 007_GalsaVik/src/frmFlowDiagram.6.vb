@@ -42,6 +42,8 @@ Partial Public Class frmFlowDiagram
             ' be used while its HDC is held.
             gSrc.ReleaseHdc(hDestDC)
             .ReleaseHdc(hDC)
+            .Dispose()
+            gSrc.Dispose()
             Return bmp
         End With
 
@@ -80,12 +82,7 @@ Partial Public Class frmFlowDiagram
 
             Debug.WriteLine("Margin", Me.PrintDocument1.DefaultPageSettings.Margins.ToString)
 
-            ' For example, a margin of 100 thousandths of an inch becomes 254 hundredths of a
-            ' millimetre.
-            psd.PageSettings.Margins = PrinterUnitConvert.Convert(value:= _
-            psd.PageSettings.Margins, fromunit:=PrinterUnit.ThousandthsOfAnInch, _
-            tounit:=PrinterUnit.HundredthsOfAMillimeter)
-
+            pp.PrintDocument1.DefaultPageSettings = psd.PageSettings
             ppd.Document = pp.PrintDocument1
 
             ppd.WindowState = FormWindowState.Maximized
@@ -107,6 +104,10 @@ Partial Public Class frmFlowDiagram
             End With
 
         End If
+
+        ppd.Dispose()
+        psd.Dispose()
+        pdgPrintDiagram.Dispose()
 
     End Sub
 
@@ -143,6 +144,7 @@ Partial Public Class frmFlowDiagram
         Else
 
         End If
+        frm.Dispose()
 
     End Sub
 
