@@ -256,10 +256,12 @@ Partial Public Class frmImsFinal : Inherits frmBaseForms
                 tbBlendingFlow.Visible = False
                 cmbBlendingFlowUnit.Visible = False
             Else
-                ' This appends to Title instead of setting it. Title goes back to empty only in
-                ' the unchecked branch below, so every call in the one-pass checked state adds the
-                ' caption again.
-                Me.Title &= " " & rbPerBlend.Text
+                ' This appends to Title instead of setting it, once. Title goes back to empty only
+                ' in the unchecked branch below, so later calls in the one-pass checked state leave
+                ' the caption as it is.
+                If Not (Me.Title & "").EndsWith(" " & rbPerBlend.Text, StringComparison.Ordinal) Then
+                    Me.Title &= " " & rbPerBlend.Text
+                End If
                 lblBlendingFlow.Visible = True
                 tbBlendingFlow.Visible = True
                 cmbBlendingFlowUnit.Visible = True
