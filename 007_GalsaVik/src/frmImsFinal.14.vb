@@ -148,9 +148,8 @@ Partial Public Class frmImsFinal
             bFlag_SPIncrease2 = False
         End If
 
-        ' Focus always moves to element type of stage 1 pass 1, even if this box no longer had
-        ' focus.
-        tbEleTypeStg1Pass1.Focus()
+        ' Focus moves to element type of stage 1 pass 1 only if this box still has focus.
+        If tbSPincrease2.Focused Then tbEleTypeStg1Pass1.Focus()
 
     End Sub
 
