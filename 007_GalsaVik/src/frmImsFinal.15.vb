@@ -275,13 +275,13 @@ Partial Public Class frmImsFinal
     End Sub
     ''' <summary>
     ''' Second-pass motor efficiency uses the 40-98 range, and the value put back on a rejected
-    ''' entry here is 87.
+    ''' entry here is 95.
     ''' </summary>
     Private Sub tbPwrMotorEfficiencyPass2_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles tbPwrMotorEfficiencyPass2.Validating
         If bInputMEPass2 Then
             If tbPwrMotorEfficiencyPass2.Value < 40 Or tbPwrMotorEfficiencyPass2.Value > 98 Then 'CQv10.01
                 ShowErrorMessage("Motor efficiency must be in the range 40-98 %.", MsgBoxStyle.Information, "Motor Efficiency")
-                tbPwrMotorEfficiencyPass2.Value = 87.0#
+                tbPwrMotorEfficiencyPass2.Value = 95.0#
                 tbPwrMotorEfficiencyPass2.Focus()
                 Me.PowerCalculationDefaultsChange()
                 Exit Sub
