@@ -295,6 +295,7 @@ Partial Public Class frmImsFinal
             objDesignReport.m_PowerCalculation = Me.m_PowerCalc
 
             objDesignReport.ShowDialog()
+            objDesignReport.Dispose()
         Else
             Dim dsgnreportFromDb As New frmDesignReport()
 
@@ -307,6 +308,7 @@ Partial Public Class frmImsFinal
             dsgnreportFromDb.m_CostCalculation = calcost
             dsgnreportFromDb.m_PowerCalculation = Me.m_PowerCalc
             dsgnreportFromDb.ShowDialog()
+            dsgnreportFromDb.Dispose()
 
         End If
 
