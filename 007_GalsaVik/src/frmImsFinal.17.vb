@@ -73,6 +73,7 @@ Partial Public Class frmImsFinal
             m_PrintForm.PermeateQuality = permeateQuality
             m_PrintForm.Focus()
             m_PrintForm.ShowDialog()
+            m_DesignTitleForm.Dispose()
         End If
 
 
@@ -95,6 +96,7 @@ Partial Public Class frmImsFinal
         Autobalance()
 
         frmAnaReportPrint.ShowDialog()
+        frmAnaReportPrint.Dispose()
         ' Reset once the modal dialog has closed.
         rbAnaPrint.Checked = False
     End Sub
@@ -237,7 +239,11 @@ Partial Public Class frmImsFinal
         End If
 
         If rbPerThrott.Checked = True Then
-            TwoPassTitle = TwoPassTitle & twin & tv
+            If cnt >= 1 Then
+                TwoPassTitle = TwoPassTitle & ", " & tv
+            Else
+                TwoPassTitle = TwoPassTitle & twin & tv
+            End If
             cnt += 1
         End If
 
