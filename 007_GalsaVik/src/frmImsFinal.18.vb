@@ -147,7 +147,11 @@ Partial Public Class frmImsFinal
         tbPermeateFlowPass1.Value = RawWaterFlow.ValueInUnits(sInputFlowPass1Unit)
         ' Feed is permeate over recovery, so it equals raw water per train. Example: 375 at 75%
         ' gives 500, and the reject is 125.
-        tbFeedFlow1.Value = (tbPermeateFlowPass1.Value / tbPermeateRecoveryPass1.Value) * 100
+        If tbPermeateRecoveryPass1.Value = 0 Then
+            tbFeedFlow1.Value = 0
+        Else
+            tbFeedFlow1.Value = (tbPermeateFlowPass1.Value / tbPermeateRecoveryPass1.Value) * 100
+        End If
         tbRejectFlow1.Value = tbFeedFlow1.Value - tbPermeateFlowPass1.Value
 
         ' Reset because the same object is reused below to hold the total product.
@@ -189,7 +193,7 @@ Partial Public Class frmImsFinal
         tmpFrontSplitPartialFlowPass1.ValueInUnits(sInputFlowPass1Unit) = 0
         tmpBackSplitPartialFlowPass1.ValueInUnits(sInputFlowPass1Unit) = 0
 
-        If iSplitPartial Then
+        If iSplitPartial AndAlso m_Design IsNot Nothing Then
             ' The split flow is a plant total, so it is divided per train. Example: permeate 375,
             ' split 100, 2 trains gives front 50 and back 325.
             tmpFrontSplitPartialFlowPass1.ValueInUnits(sInputFlowPass1Unit) = m_Design.SplitPartialPass1Flow.ValueInUnits(sInputFlowPass1Unit) / tbTrainsCountPass1.Value
