@@ -409,23 +409,40 @@ Partial Public Class frmImsFinal
 
     Private Sub lblAnionTotalUnit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblAnionTotalUnit.Click
 
-        ' This handler keys on the anion label and switches only the main cation and anion labels
-        ' and boxes. The PT labels, the PT boxes and all box values are left as they are.
+        ' This handler keys on the anion label and switches the main and PT cation and anion labels
+        ' and boxes, then reloads the main totals.
         If lblAnionTotalUnit.Text = "meq/l" Then
             lblCationTotalUnit.Text = "mg/l CaCO3"
             lblAnionTotalUnit.Text = "mg/l CaCO3"
+            lblPTCationTotalUnit.Text = "mg/l CaCO3"
+            lblPTAnionTotalUnit.Text = "mg/l CaCO3"
             tbTotalCationPpmCaCO3.Visible = True
             tbTotalCations.Visible = False
             tbTotalsAnionsPpmCaCO3.Visible = True
             tbTotalAnions.Visible = False
+            tbPTCationTotalPpmCaCO3.Visible = True
+            tbPTCationTotal.Visible = False
+            tbPTAnionTotalPpmCaCO3.Visible = True
+            tbPTAnionTotal.Visible = False
         ElseIf lblAnionTotalUnit.Text = "mg/l CaCO3" Then
             lblCationTotalUnit.Text = "meq/l"
             lblAnionTotalUnit.Text = "meq/l"
+            lblPTCationTotalUnit.Text = "meq/l"
+            lblPTAnionTotalUnit.Text = "meq/l"
             tbTotalCationPpmCaCO3.Visible = False
             tbTotalCations.Visible = True
             tbTotalsAnionsPpmCaCO3.Visible = False
             tbTotalAnions.Visible = True
+            tbPTCationTotalPpmCaCO3.Visible = False
+            tbPTCationTotal.Visible = True
+            tbPTAnionTotalPpmCaCO3.Visible = False
+            tbPTAnionTotal.Visible = True
         End If
+
+        tbTotalCations.Value = ValCations.Totals
+        tbTotalAnions.Value = ValAnions.Totals
+        tbTotalCationPpmCaCO3.Value = ValCations.TotalsInPpmCaCO3
+        tbTotalsAnionsPpmCaCO3.Value = ValAnions.TotalsInPpmCaCO3
 
     End Sub
 
@@ -479,11 +496,11 @@ Partial Public Class frmImsFinal
 
         'If Enabler is OFF, the Linear Flux Decline function should be disabled.
 
-        If gAllowLinearFluxDecline = False And lblFluxDeclineUnit.Text = FluxDeclineText Then
-            ' Feature off while the label shows FluxDeclineText: the label stays clickable, and
-            ' the fouling factors are recomputed for the current text.
-            lblFluxDeclineUnit.Font = docfont
-            lblFluxDeclineUnit.Cursor = Cursors.Hand
+        If gAllowLinearFluxDecline = False And lblFluxDeclineUnit.Text <> FluxDeclineText Then
+            ' Feature off while the label does not show FluxDeclineText: the label loses its click
+            ' behaviour, and the fouling factors are recomputed for the current text.
+            lblFluxDeclineUnit.Font = docfont1
+            lblFluxDeclineUnit.Cursor = Cursors.Default
             tbFoulingFactor1.Value = GetFluxLoss(tbFluxDecline1.Value, tbElementAge1.Value, 1, False)
             If gPassCount.PassCount = 2 Then
                 tbFoulingFactor2.Value = GetFluxLoss(tbFluxDecline2.Value, tbElementAge2.Value, 2, False)
@@ -494,7 +511,7 @@ Partial Public Class frmImsFinal
             lblFluxDeclineUnit.Font = docfont
             lblFluxDeclineUnit.Cursor = Cursors.Hand
         Else
-            ' Feature off and the label not showing FluxDeclineText: the label loses its click
+            ' Feature off and the label showing FluxDeclineText: the label loses its click
             ' behaviour and is forced to "first year", so flux decline can no longer be switched
             ' from the label.
             lblFluxDeclineUnit.Font = docfont1
@@ -542,7 +559,6 @@ Partial Public Class frmImsFinal
     ''' </summary>
     Private Sub cmbBlendingFlowUnit_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles cmbBlendingFlowUnit.Validating
         bBlendingUnitChanged = True
-        tbBlendingFlow.Focus()
         bChangeInDesign = True
     End Sub
 
