@@ -266,7 +266,7 @@ Partial Class frmImsFinal
         Me.tbSpecificInvestment.BackColor = System.Drawing.Color.White
         Me.tbSpecificInvestment.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.tbSpecificInvestment.CommaAsDecimal = False
-        Me.tbSpecificInvestment.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.clsCostBindingSource, "cstInvestment", True))
+        Me.tbSpecificInvestment.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.clsCostBindingSource, "cstSpecificInvestment", True))
         Me.tbSpecificInvestment.DecimalPlaces = 2
         Me.tbSpecificInvestment.ErrorForeColorMax = System.Drawing.Color.Red
         Me.tbSpecificInvestment.ErrorForeColorMin = System.Drawing.Color.Blue
