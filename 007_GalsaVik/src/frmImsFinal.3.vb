@@ -545,6 +545,7 @@ Partial Public Class frmImsFinal
                     frmTools.Close()
                 End If
             End With
+            frmTools.Dispose()
             DesignScreenTabSelection()
         Else
             bFlag_setPh_focus = False
