@@ -21,8 +21,9 @@ Partial Public Class frmImsFinal
 
     ''' <summary>
     ''' Fills the whole design form from the file at fna and returns True when done. It returns
-    ''' False when the file cannot be loaded, or when a two-pass design is opened at gLevel 5. In
-    ''' both of those cases no form field has yet been changed.
+    ''' False when the file cannot be loaded, when a two-pass design is opened at gLevel 5, or
+    ''' when filling the pass-1 stages fails. In the first two cases no form field has yet been
+    ''' changed.
     ''' </summary>
     Function OpenDesxFile(ByVal fna As String)
         Dim mDesign As New ImsdObjects.clsDesign
@@ -85,8 +86,9 @@ Partial Public Class frmImsFinal
         End If
 
 
-        ' OpenFile stays True while the form is filled and is reset only on the success path at
-        ' the end. Both early returns happen before it is set.
+        ' OpenFile stays True while the form is filled and is reset on the success path at the
+        ' end and when filling pass-1 stages fails. The first two early returns happen before it
+        ' is set.
         OpenFile = True
         gElementListShowAll = False
 
@@ -281,7 +283,7 @@ Partial Public Class frmImsFinal
             End If
             cmbChemicalDoseRateUnit.Text = .ChemicalPercentageUnit
             lblYearsDays.Text = gLanguage.GetValue(LangSelected, .MembraneAgeUnit)
-            If Not lblYearsDays.Text = "years" Or Not lblYearsDays.Text = "days" Then
+            If Not lblYearsDays.Text = "years" And Not lblYearsDays.Text = "days" Then
                 lblYearsDays.Text = "years"
             End If
             SetAgeLimit(tbElementAge1)
@@ -426,8 +428,8 @@ Partial Public Class frmImsFinal
         OldStageValuePass1 = mPass.StagesList.Count
         nudStagesPass1.Value = mPass.StagesList.Count
 
-        ' Any exception while filling pass-1 stages is swallowed. The stages after the failing one
-        ' stay as they were, and loading continues with the array flag below.
+        ' Any exception while filling pass-1 stages is reported and the open returns False. The
+        ' stages after the failing one stay as they were.
         Try
             ' Each stage reads only its first tube and that tube's first membrane. Vessel count
             ' comes from the tube count, and elements per vessel from the first tube. Every tube
@@ -458,7 +460,7 @@ Partial Public Class frmImsFinal
                             Dim mem1 As ImsdObjects.clsMembrane = mPass.StagesList(0).TubesList(0).MembraneList.Item(0)
                             Dim Id As Integer = mem1.ElementId
                             Dim ele As ImsdDatabase.clsElements = ImsdData.ElementList.ElementDataByID(Id)
-                            tbEleTypeStg1Pass1.Text = ele.Ename
+                            If ele IsNot Nothing Then tbEleTypeStg1Pass1.Text = ele.Ename
                             ' Ids above 100000 are added by Custom_Identifier, and the rest by
                             ' ElementId. The missing-element message uses 10000 to choose the
                             ' "Custom Element" wording.
@@ -517,7 +519,7 @@ Partial Public Class frmImsFinal
                         Dim mem1 As ImsdObjects.clsMembrane = mPass.StagesList(1).TubesList(0).MembraneList.Item(0)
                         Dim Id As Integer = mem1.ElementId
                         Dim ele As ImsdDatabase.clsElements = ImsdData.ElementList.ElementDataByID(Id)
-                        tbEleTypeStg2Pass1.Text = ele.Ename
+                        If ele IsNot Nothing Then tbEleTypeStg2Pass1.Text = ele.Ename
 
                         If mPass.StagesList(1).TubesList(0).MembraneList.Item(0).ElementId > 100000 Then
                             tbEleTypeStg2Pass1.AddElementByCustomId(mPass.StagesList(1).TubesList(0).MembraneList.First.Custom_Identifier)
@@ -561,7 +563,7 @@ Partial Public Class frmImsFinal
                         Dim mem1 As ImsdObjects.clsMembrane = mPass.StagesList(2).TubesList(0).MembraneList.Item(0)
                         Dim Id As Integer = mem1.ElementId
                         Dim ele As ImsdDatabase.clsElements = ImsdData.ElementList.ElementDataByID(Id)
-                        tbEleTypeStg3Pass1.Text = ele.Ename
+                        If ele IsNot Nothing Then tbEleTypeStg3Pass1.Text = ele.Ename
                         If mPass.StagesList(2).TubesList(0).MembraneList.Item(0).ElementId > 100000 Then
                             tbEleTypeStg3Pass1.AddElementByCustomId(mPass.StagesList(2).TubesList(0).MembraneList.First.Custom_Identifier)
                         Else
@@ -603,7 +605,7 @@ Partial Public Class frmImsFinal
                         Dim mem1 As ImsdObjects.clsMembrane = mPass.StagesList(3).TubesList(0).MembraneList.Item(0)
                         Dim Id As Integer = mem1.ElementId
                         Dim ele As ImsdDatabase.clsElements = ImsdData.ElementList.ElementDataByID(Id)
-                        tbEleTypeStg4Pass1.Text = ele.Ename
+                        If ele IsNot Nothing Then tbEleTypeStg4Pass1.Text = ele.Ename
                         If mPass.StagesList(3).TubesList(0).MembraneList.Item(0).ElementId > 100000 Then
                             tbEleTypeStg4Pass1.AddElementByCustomId(mPass.StagesList(3).TubesList(0).MembraneList.First.Custom_Identifier)
                         Else
@@ -646,7 +648,7 @@ Partial Public Class frmImsFinal
                         Dim mem1 As ImsdObjects.clsMembrane = mPass.StagesList(4).TubesList(0).MembraneList.Item(0)
                         Dim Id As Integer = mem1.ElementId
                         Dim ele As ImsdDatabase.clsElements = ImsdData.ElementList.ElementDataByID(Id)
-                        tbEleTypeStg5Pass1.Text = ele.Ename
+                        If ele IsNot Nothing Then tbEleTypeStg5Pass1.Text = ele.Ename
                         If mPass.StagesList(4).TubesList(0).MembraneList.Item(0).ElementId > 100000 Then
                             tbEleTypeStg5Pass1.AddElementByCustomId(mPass.StagesList(4).TubesList(0).MembraneList.First.Custom_Identifier)
                         Else
@@ -688,7 +690,7 @@ Partial Public Class frmImsFinal
                         Dim mem1 As ImsdObjects.clsMembrane = mPass.StagesList(5).TubesList(0).MembraneList.Item(0)
                         Dim Id As Integer = mem1.ElementId
                         Dim ele As ImsdDatabase.clsElements = ImsdData.ElementList.ElementDataByID(Id)
-                        tbEleTypeStg6Pass1.Text = ele.Ename
+                        If ele IsNot Nothing Then tbEleTypeStg6Pass1.Text = ele.Ename
                         If mPass.StagesList(5).TubesList(0).MembraneList.Item(0).ElementId > 100000 Then
                             tbEleTypeStg6Pass1.AddElementByCustomId(mPass.StagesList(5).TubesList(0).MembraneList.First.Custom_Identifier)
                         Else
@@ -716,7 +718,9 @@ Partial Public Class frmImsFinal
             End If
 
         Catch ex As Exception
-
+            ShowErrorMessage("Error: " & ex.Message, MsgBoxStyle.Critical, "Open Design")
+            OpenFile = False
+            Return False
         End Try
 
         ' The pass-1 array is marked for first-time recalculation only when stage 1 has vessels or
@@ -1260,7 +1264,7 @@ Partial Public Class frmImsFinal
 
         End Try
 
-        ' OpenFile is cleared only on this path.
+        ' OpenFile is cleared on this path and when filling pass-1 stages fails.
         OpenFile = False
         Return True
 
