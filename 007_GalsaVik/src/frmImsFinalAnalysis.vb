@@ -26,8 +26,8 @@ Partial Public Class frmImsFinal
     Private Sub MakeRBDissable()
         RegularFontWhenAutobalance()
         Dim difference As Single
-        difference = ValAnions.Totals - ValCations.Totals
-        ' A negative difference, where cations exceed anions, is also below 0.1 and hides the
+        difference = Math.Abs(ValAnions.Totals - ValCations.Totals)
+        ' The difference is taken as a size, so an excess of either cations or anions keeps the
         ' warning. The panel is never shown from here.
         If difference < 0.1 Then
             pnlAnalysisWarningMessageBox.Visible = False
@@ -81,7 +81,7 @@ Partial Public Class frmImsFinal
             ' 5.00 add 0.2 × 50 = 10 to CaAsCaCo3. Nothing changes unless anions exceed cations.
             ValCations.CaAsCaCo3 = CSng(Val((ValAnions.Totals - ValCations.Totals) * 50 + ValCations.CaAsCaCo3).ToString("0.00"))
         End If
-        CalculateAlklinityCO3HCO3(tbNaPpm, 0)
+        CalculateAlklinityCO3HCO3(tbCaPpm, 0)
         ForLabelClickAutobalance()
         ResultFalseOnAutobalancing(True)
     End Sub
