@@ -128,9 +128,9 @@ Public Class frmOptions
     End Sub
 
     Public Sub PreventYellowBackColorForTextBox()
-        ' Pass 1 is reset when its value is below Max or above Min. Pass 2 and total product are
+        ' Pass 1 is reset when its value is below Max and above Min. Pass 2 and total product are
         ' reset only when above Min.
-        If gMainForm.tbPermeateFlowPass1.Value < gMainForm.tbPermeateFlowPass1.Max Or gMainForm.tbPermeateFlowPass1.Value > gMainForm.tbPermeateFlowPass1.Min Then
+        If gMainForm.tbPermeateFlowPass1.Value < gMainForm.tbPermeateFlowPass1.Max And gMainForm.tbPermeateFlowPass1.Value > gMainForm.tbPermeateFlowPass1.Min Then
             gMainForm.tbPermeateFlowPass1.BackColor = Color.White
             gMainForm.tbPermeateFlowPass1.ForeColor = Color.Black
         End If
@@ -837,6 +837,7 @@ Public Class frmOptions
             frmPrintSetup.Close()
 
         End If
+        frmPrintSetup.Dispose()
 
     End Sub
     '--- Use to register IMSD
