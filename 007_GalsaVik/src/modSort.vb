@@ -48,11 +48,20 @@ Module modSort
                 Dim date2 As Date
                 Try
 
-                    ' Date.Parse follows the current culture. If either text fails to parse, the
-                    ' Catch compares this pair as text.
-                    date1 = Date.Parse(CType(x, ListViewItem).SubItems(col).Text)
-                    date2 = Date.Parse(CType(y, ListViewItem).SubItems(col).Text)
-                    returnVal = Date.Compare(date1, date2)
+                    ' Date.TryParse follows the current culture. Dates sort before text, and a pair
+                    ' where neither parses is compared as text.
+                    Dim isDate1 As Boolean = Date.TryParse(CType(x, ListViewItem).SubItems(col).Text, date1)
+                    Dim isDate2 As Boolean = Date.TryParse(CType(y, ListViewItem).SubItems(col).Text, date2)
+                    If isDate1 AndAlso isDate2 Then
+                        returnVal = Date.Compare(date1, date2)
+                    ElseIf isDate1 Then
+                        returnVal = -1
+                    ElseIf isDate2 Then
+                        returnVal = 1
+                    Else
+                        returnVal = [String].Compare(CType(x, ListViewItem).SubItems(col).Text, _
+                        CType(y, ListViewItem).SubItems(col).Text)
+                    End If
                 Catch
                     returnVal = [String].Compare(CType(x, ListViewItem).SubItems(col).Text, _
                     CType(y, ListViewItem).SubItems(col).Text)
