@@ -17,6 +17,7 @@ Public Class clsXLSReader
     Public Function OpenFile(ByVal FileName As String, Optional ByVal Password As String = "", Optional ByVal WriteResPassword As String = "", Optional ByVal bCreate As Boolean = True) As Boolean
         m_ErrorMessage = ""
         m_ErrorNo = 0
+        If xls IsNot Nothing Then CloseFile()
         Try
             ' Each OpenFile call starts its own application instance; error 1 means it could not
             ' be started.
@@ -44,6 +45,12 @@ Public Class clsXLSReader
             Else
                 m_ErrorMessage = e.Message
                 m_ErrorNo = 2
+                Try
+                    xls.Quit()
+                Catch ex As Exception
+
+                End Try
+                xls = Nothing
                 Return False
             End If
         End Try
@@ -51,14 +58,21 @@ Public Class clsXLSReader
         Return True
     End Function
     Public Function CloseFile() As Boolean
+        Dim bOk As Boolean = True
         Try
             wrk.close()
         Catch e As Exception
-
+            bOk = False
         End Try
         ' Close errors are swallowed, so the references are released even when the close fails.
         wrk = Nothing
+        Try
+            xls.Quit()
+        Catch e As Exception
+
+        End Try
         xls = Nothing
+        Return bOk
     End Function
     Public Function SaveFile(Optional ByVal FileName As String = "") As Boolean
         ' Only a new workbook falls back to the OpenFile name; an opened workbook with no name
@@ -71,14 +85,21 @@ Public Class clsXLSReader
                 wrk.save()
             Catch e As Exception
                 MsgBox("Error: " & e.Message, MsgBoxStyle.Critical, "Save Data")
+                m_ErrorMessage = e.Message
+                m_ErrorNo = 7
+                Return False
             End Try
         Else
             Try
                 wrk.saveas(FileName)
             Catch e As Exception
                 MsgBox("Error: " & e.Message, MsgBoxStyle.Critical, "Save Data")
+                m_ErrorMessage = e.Message
+                m_ErrorNo = 7
+                Return False
             End Try
         End If
+        Return True
     End Function
     Public Function ActivateSheet(ByVal SheetNo As Integer) As Boolean
         Try
@@ -104,7 +125,7 @@ Public Class clsXLSReader
     End Function
     Public ReadOnly Property ActiveSheet() As Integer
         Get
-            Return xls.ActiveSheet
+            Return xls.ActiveSheet.Index
         End Get
     End Property
 
@@ -150,9 +171,9 @@ Public Class clsXLSReader
                     ' 3 with row "7" gives "C7".
                     cn = Chr(ColNo + 64) & RowNo
                 Else
-                    ' Numbers above 26 get an "A" prefix and the letter count restarts, so column
+                    ' Numbers above 26 use two or more letters, so column
                     ' 28 with row "5" gives "AB5".
-                    cn = "A" & Chr(ColNo - 26 + 64) & RowNo
+                    cn = ColumnLetters(ColNo) & RowNo
                 End If
                 xls.Range(cn).Select()
                 If xls.ActiveCell.Value IsNot Nothing Then v = xls.ActiveCell.Value
@@ -170,7 +191,7 @@ Public Class clsXLSReader
                 If ColNo >= 1 And ColNo <= 26 Then
                     cn = Chr(ColNo + 64) & RowNo
                 Else
-                    cn = "A" & Chr(ColNo - 26 + 64) & RowNo
+                    cn = ColumnLetters(ColNo) & RowNo
                 End If
                 xls.Range(cn).Select()
                 xls.ActiveCell.Value = value
@@ -234,6 +255,15 @@ Public Class clsXLSReader
     Public Function Show() As Boolean
         xls.visible = True
         Return True
+    End Function
+
+    Private Function ColumnLetters(ByVal ColNo As Integer) As String
+        Dim s As String = ""
+        Do While ColNo > 0
+            s = Chr((ColNo - 1) Mod 26 + 65) & s
+            ColNo = (ColNo - 1) \ 26
+        Loop
+        Return s
     End Function
 
 End Class
