@@ -204,7 +204,7 @@ Public Class clsZenneTia
 
         For ii = 0 To MaxIonNos
 
-            If ii <> 24 Or ii <> 45 Then
+            If ii <> 24 And ii <> 45 Then
                 lTds = lTds + conc(ii)
                 OSM = OSM + conc(ii) / c_ImsdData.IonsData(ii, 4) * c_ImsdData.IonsData(ii, 6)
             End If
@@ -818,6 +818,7 @@ Public Class clsZenneTia
             tubeCount = c_Pass.StagesList(ssim).Count
 
             stagewiseFF(ssim) = 0
+            numberbondframes = 0
             For smem = 1 To c_Pass.StagesList(ssim).TubesList(0).MembraneList.Count
                 elementNo = c_Pass.StagesList(ssim).TubesList.First.MembraneList(smem - 1).ElementId
                 numberbondframes += c_ImsdData.ElementList.ElementDataByID(elementNo).pnetn
@@ -891,6 +892,7 @@ Public Class clsZenneTia
         ' run at the next check.
         tmrCancel.Enabled = True
         Dim di As Integer = 0
+        Try
         For di = 1 To 10000
 
             ' Reaching 10000 outer iterations ends the run with an error and without writing
@@ -1343,7 +1345,7 @@ ElementConverged:
                                     End If
                                 End If
                                 If ion = 50 Then
-                                    If elementFamily <> 5 Or elementFamily <> 15 Then
+                                    If elementFamily <> 5 And elementFamily <> 15 Then
                                         saltPassage = saltPassage / CorrFactors("Ph_Corr_Upto_47")
                                     End If
                                     ' This call recomputes the shared temperature factors for the
@@ -1375,7 +1377,7 @@ ElementConverged:
                                 End If
                                 If ion = 50 Then
                                     piout_ion(50) = piout1_2(50) * (1 - sieve_real_1_power ^ saltPassage) / (pcx10_sup * elementRecovery)
-                                    If elementFamily = 5 Or elementFamily = 15 And c_Input.Inputs.Temperature.Celsius > 25 Then
+                                    If (elementFamily = 5 Or elementFamily = 15) And c_Input.Inputs.Temperature.Celsius > 25 Then
                                         ' The ratio equals exp(850 × (1/298 − 1/(273 + T))). It is
                                         ' 1 at 25 °C and about 1.097 at 35 °C.
                                         CorrFactors("SP_TempFactor_Boron_Ratio") = Exp(2700 * (1 / (273.0 + c_Input.Inputs.Temperature.Celsius) - 1 / 298)) / Exp(3550 * (1 / (273.0 + c_Input.Inputs.Temperature.Celsius) - 1 / 298))
@@ -1447,7 +1449,7 @@ CheckElementDone:
                             For i = 0 To 50
                                 ' Running permeate mix of the pass so far. Its osmotic pressure is
                                 ' the permeate-side term in the next element's NDP.
-                                permMix(i) = permMix(i) + piout_ion(i) * STROF1 * c_Pass.StagesList(NBP - 1).TubesList.Count / passPermeateFlow
+                                permMix(i) = (permMix(i) * (passPermeateFlow - STROF1 * c_Pass.StagesList(NBP - 1).TubesList.Count) + piout_ion(i) * STROF1 * c_Pass.StagesList(NBP - 1).TubesList.Count) / passPermeateFlow
                             Next
                             CalTDSosmpr(permMix, permMixTds, permMixOsmo, False)
                             permOsmoPressure = permMixOsmo
@@ -1637,8 +1639,6 @@ CheckElementDone:
                         Con_Bal(piout1_2, concBal, permBal, passPermeateFlow, stageFeedFlow, TotalFeedRate)
                     End If
 
-                    Con_Bal(piout1_2, concBal, permBal, passPermeateFlow, stageFeedFlow, TotalFeedRate)
-
                     For i = 0 To 50
                         rejConc(i) = concBal(i)
                         permIonLoad(i) = permBal(i)
@@ -1726,8 +1726,9 @@ CheckElementDone:
             End If
 
         Next 'di
-
-        tmrCancel.Enabled = False
+        Finally
+            tmrCancel.Enabled = False
+        End Try
 
         ' Recovery diluted by recirculation, kept for later calls. Example: recirculation 20 and
         ' feed PF / REC = 100 give 20/120 = 0.1667, so REC 0.75 becomes (1 − 0.1667) × 0.75 × 100
@@ -2231,7 +2232,7 @@ CheckElementDone:
             Next
             If dex1 > wrze1 Then
                 For ackx = 0 To 50
-                    PFrtarev(ackx) = (PCA(frontcount3, frontcount2, ackx) * cxf1 * (QTF(frontcount3, frontcount2) * cxf1) + REJCONCSSS(ackx)) / wrze1
+                    PFrtarev(ackx) = (PCA(frontcount3, frontcount2, ackx) * (QTF(frontcount3, frontcount2) * cxf1) + REJCONCSSS(ackx)) / wrze1
                     ' The back stream follows from the mass balance: pass permeate load less front
                     ' load, divided by sjds2.
                     PORWARDFEED(ackx) = (RCONST(ackx) * c_Design.Passes(0).PermeateFlow.Value(ImsdObjects.FlowUnits.gpm) - PFrtarev(ackx) * wrze1) / sjds2
