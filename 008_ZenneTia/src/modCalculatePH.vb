@@ -256,7 +256,7 @@ Module modCalculatePH
         inStream.SetpHCalcDataObj(FeedOut)
 
         Dim OurCalcData As New IMSD2.ClsModuleData
-        OurCalcData.pH = c_Design.Passes(0).PH
+        OurCalcData.pH = c_Design.Passes(1).PH
         OurCalcData.Temp = c_Input.Inputs.Temperature.Celsius
         OurCalcData.TDS = c_Input.Inputs.Tds
         OurCalcData.Boron = c_Input.Inputs.Ion(ImsdObjects.ionIndices.B)
@@ -308,8 +308,8 @@ Module modCalculatePH
         permData.TDS = permStream.Tds
         permData.Boron = permStream.Ion(ImsdObjects.ionIndices.B)
         permData.HCO3 = permStream.Ion(ImsdObjects.ionIndices.HCO3)
-        permData.Recovery = c_Design.Passes(0).PermeateRecoveryPercentage
-        permData.flow = c_Design.Passes(0).PermeateFlow.value(ImsdObjects.FlowUnits.GallonsPerMinute)
+        permData.Recovery = c_Design.Passes(1).PermeateRecoveryPercentage
+        permData.flow = c_Design.Passes(1).PermeateFlow.value(ImsdObjects.FlowUnits.GallonsPerMinute)
         permData.IonicStrength = permStream.IonicStrength
 
         Dim feedData As New IMSD2.ClsModuleData
