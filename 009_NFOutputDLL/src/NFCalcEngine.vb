@@ -579,7 +579,7 @@ Public Class NFCalcEngine
                     End If
                     ' Keeps the recovery positive for b below; at 0.01% recovery b is about
                     ' 1.00005 instead of 0/0.
-                    If RECx < 0.0F Then
+                    If RECx <= 0.0F Then
                         RECx = CSng(0.01)
                     End If
                     RFx = FFx - PFx
@@ -624,6 +624,7 @@ Public Class NFCalcEngine
                     ' They are added on each of the three passes, not only the last.
                     For ionIndex As Integer = 0 To 50
                         scpk(ionIndex) = scpk(ionIndex) + PCx(ionIndex) * PFx
+                        scpk_elem(ionIndex) = scpk_elem(ionIndex) + PCx(ionIndex) * PFx
 
                     Next
 
@@ -683,7 +684,7 @@ Public Class NFCalcEngine
 
                 For IonNo = 0 To 50
                     pcpf_elem(s, x, IonNo) = pcpf_elem(s, x, IonNo) + PFA(s, x) * PCA(s, x, IonNo)
-                    pcpf_cum_elem(s, x, IonNo) = pcpf_cum_elem(s, 2, IonNo) + pcpf_elem(s, x, IonNo)
+                    pcpf_cum_elem(s, x, IonNo) = pcpf_cum_elem(s, x - 1, IonNo) + pcpf_elem(s, x, IonNo)
                 Next
 
                 PF_Elem(s, x) = PF_Elem(s, x) + PFA(s, x)
@@ -730,6 +731,7 @@ Public Class NFCalcEngine
                     rc_elementIStrength = rc_elementIStrength + rc_elem(s, x, IonNo) _
                         / imsddata.IonsData(IonNo, 4) / 1000 * imsddata.IonsData(IonNo, 3) * imsddata.IonsData(IonNo, 3)
                 Next
+                rc_elementIStrength = rc_elementIStrength / 2
 
                 For i = 0 To 50
                     scp_stg(s) = scp_stg(s) + scpk_elem(i)
@@ -746,6 +748,7 @@ Public Class NFCalcEngine
                 PFtube(s) = PFtube(s) + PFA(s, elemNo)
             Next
             PFStotal(s) = PFtube(s) * input.StagesList(s - 1).TubesList.Count
+            LMHS(s) = PFStotal(s) * 1000.0F / input.StagesList(stageno).TubesList.Count / n / AperL
             PFtotal = PFtotal + PFStotal(s)
 
             ' True is returned on every path; the value carries no status.
@@ -947,7 +950,7 @@ Public Class NFCalcEngine
 
             For IonNo = 0 To 50
                 pcpf_elem(s, x, IonNo) = pcpf_elem(s, x, IonNo) + PFA(s, x) * PCA(s, x, IonNo)
-                pcpf_cum_elem(s, x, IonNo) = pcpf_cum_elem(s, 2, IonNo) + pcpf_elem(s, x, IonNo)
+                pcpf_cum_elem(s, x, IonNo) = pcpf_cum_elem(s, x - 1, IonNo) + pcpf_elem(s, x, IonNo)
             Next
             PF_Elem(s, x) = PF_Elem(s, x) + PFA(s, x)
             If PF_Elem(s, x) > 0.0# And PF_Elem(s, x - 1) <= 0.0# And x > 1 Then 'If Q_out_GPM is greater than 0 and Q_in_GPM of previous sections is less than zero then; otherwise Eq(1) typically results in Q_out_g=0
@@ -995,6 +998,7 @@ Public Class NFCalcEngine
         Next
         PFStotal(s) = PFtube(s) * input.StagesList(s - 1).TubesList.Count
         PFtotal = PFtotal + PFStotal(s)
+        LMHS(s) = PFStotal(s) * 1000.0F / input.StagesList(stageno).TubesList.Count / n / AperL
         Return True
     End Function
 
@@ -1056,7 +1060,7 @@ Public Class NFCalcEngine
         End If
         lTds = 0.0F
         For IonNo = 0 To 50
-            If Not IonNo = 24 Or Not IonNo = 45 Or Not IonNo = 30 Then
+            If Not IonNo = 24 And Not IonNo = 45 And Not IonNo = 30 Then
                 lTds = lTds + conc(IonNo)
                 sum = sum + conc(IonNo) / c_ImsdData.IonsData(IonNo, 4) * c_ImsdData.IonsData(IonNo, 6)
             End If
