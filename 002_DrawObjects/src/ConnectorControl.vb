@@ -141,11 +141,7 @@ Public Class ConnectorControl
                 End If
             Else
                 ' Draw Vertical single link
-                If StartArrow Or EndArrow Or MiddleArrow Then
-                    g.DrawLine(LinePen, CSng(Width / 2), 0, CSng(Width / 2), Length)
-                Else
-                    g.DrawLine(LinePen, 0, 0, 0, Length)
-                End If
+                g.DrawLine(LinePen, CSng(Width / 2), 0, CSng(Width / 2), Length)
 
 
                 ' If the start arrow is indicated
