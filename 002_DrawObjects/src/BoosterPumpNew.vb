@@ -414,14 +414,14 @@ Partial Public Class BoosterPumpNew
         ' False is passed so the base output stays open and the lines below are appended to it.
         ' Name serves as the identifier in the generated code.
         strRet = MyBase.GenerateCode(False)
-        strRet = strRet + "   " + String.Format("{0}.xOffsetLeft = {1}", Name, xOffsetLeft) + vbCrLf
-        strRet = strRet + "   " + String.Format("{0}.PermeateYOffset = {1}", Name, PermeateYOffset) + vbCrLf
-        strRet = strRet + "   " + String.Format("{0}.RejectXOffset = {1}", Name, RejectXOffset) + vbCrLf
+        strRet = strRet + "   " + String.Format(System.Globalization.CultureInfo.InvariantCulture, "{0}.xOffsetLeft = {1}", Name, xOffsetLeft) + vbCrLf
+        strRet = strRet + "   " + String.Format(System.Globalization.CultureInfo.InvariantCulture, "{0}.PermeateYOffset = {1}", Name, PermeateYOffset) + vbCrLf
+        strRet = strRet + "   " + String.Format(System.Globalization.CultureInfo.InvariantCulture, "{0}.RejectXOffset = {1}", Name, RejectXOffset) + vbCrLf
         strRet = strRet + "   " + String.Format("{0}.PermeateCenter = {1}", Name, PermeateCenter) + vbCrLf
         strRet = strRet + "   " + String.Format("{0}.RejectCenter = {1}", Name, RejectCenter) + vbCrLf
-        strRet = strRet + "   " + String.Format("{0}.xOffsetRight = {1}", Name, xOffsetRight) + vbCrLf
-        strRet = strRet + "   " + String.Format("{0}.yOffsetTop = {1}", Name, yOffsetTop) + vbCrLf
-        strRet = strRet + "   " + String.Format("{0}.yOffsetBottom = {1}", Name, yOffsetBottom) + vbCrLf
+        strRet = strRet + "   " + String.Format(System.Globalization.CultureInfo.InvariantCulture, "{0}.xOffsetRight = {1}", Name, xOffsetRight) + vbCrLf
+        strRet = strRet + "   " + String.Format(System.Globalization.CultureInfo.InvariantCulture, "{0}.yOffsetTop = {1}", Name, yOffsetTop) + vbCrLf
+        strRet = strRet + "   " + String.Format(System.Globalization.CultureInfo.InvariantCulture, "{0}.yOffsetBottom = {1}", Name, yOffsetBottom) + vbCrLf
         strRet = strRet + "   " + String.Format("{0}.FeedLineYOffset = {1}", Name, FeedLineYOffset) + vbCrLf
         strRet = strRet + "   " + String.Format("{0}.FeedLineCenter = {1}", Name, FeedLineCenter) + vbCrLf
         ' The generated code must have a container variable named pnl in scope.

@@ -388,14 +388,14 @@ Public Class Pump
         str = MyBase.GenerateCode(False)
         ' Scaled values are emitted, and the generated setters divide them by the new control's
         ' PageScale when run. Name becomes a variable in the generated code, for example Pump3.
-        str &= "   " & Name & ".xOffsetLeft = " & xOffsetLeft & vbCrLf
-        str &= "   " & Name & ".PermeateYOffset = " & PermeateYOffset & vbCrLf
-        str &= "   " & Name & ".RejectXOffset = " & RejectXOffset & vbCrLf
+        str &= "   " & Name & ".xOffsetLeft = " & xOffsetLeft.ToString(System.Globalization.CultureInfo.InvariantCulture) & vbCrLf
+        str &= "   " & Name & ".PermeateYOffset = " & PermeateYOffset.ToString(System.Globalization.CultureInfo.InvariantCulture) & vbCrLf
+        str &= "   " & Name & ".RejectXOffset = " & RejectXOffset.ToString(System.Globalization.CultureInfo.InvariantCulture) & vbCrLf
         str &= "   " & Name & ".PermeateCenter = " & PermeateCenter & vbCrLf
         str &= "   " & Name & ".RejectCenter = " & RejectCenter & vbCrLf
-        str &= "   " & Name & ".xOffsetRight = " & xOffsetRight & vbCrLf
-        str &= "   " & Name & ".yOffsetTop = " & yOffsetTop & vbCrLf
-        str &= "   " & Name & ".yOffsetBottom = " & yOffsetBottom & vbCrLf
+        str &= "   " & Name & ".xOffsetRight = " & xOffsetRight.ToString(System.Globalization.CultureInfo.InvariantCulture) & vbCrLf
+        str &= "   " & Name & ".yOffsetTop = " & yOffsetTop.ToString(System.Globalization.CultureInfo.InvariantCulture) & vbCrLf
+        str &= "   " & Name & ".yOffsetBottom = " & yOffsetBottom.ToString(System.Globalization.CultureInfo.InvariantCulture) & vbCrLf
         str &= "   " & Name & ".FeedLineYOffset = " & FeedLineYOffset & vbCrLf
         str &= "   " & Name & ".FeedLineCenter = " & FeedLineCenter & vbCrLf
         ' The generated code expects a container variable named pnl to be in scope.

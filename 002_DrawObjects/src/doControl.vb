@@ -231,7 +231,7 @@ Public Class doControl
         s1 &= Top & ", "
         s1 &= Width & ", "
         s1 &= Height & ", "
-        s1 &= Thickness & ", "
+        s1 &= Thickness.ToString(System.Globalization.CultureInfo.InvariantCulture) & ", "
         s1 &= Length & ", "
         ' Known, named and system colours go through ToKnownColor. Other values map a few ARGB
         ' codes to Color names and fall back to Color.FromArgb with the ARGB integer.
