@@ -61,6 +61,7 @@ Partial Public Class frmFloatingDiagram
             If ctlItem.[GetType]().Name = "Panel" Then
             Else
                 Me.pnlDia.Controls.Remove(ctlItem)
+                ctlItem.Dispose()
             End If
         Next
 
