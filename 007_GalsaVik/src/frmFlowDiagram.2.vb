@@ -46,15 +46,15 @@ Partial Public Class frmFlowDiagram
         For Each obj As DrawObjects.Number In objList
 
             intSecondValue = obj.Text
-            diff = intSecondValue - intFirstValue
+            diff = Val(intSecondValue) - Val(intFirstValue)
 
             If diff = 1 Then
 
             ElseIf diff = 0 Then
-                intFirstValue = intFirstValue + 1
+                intFirstValue = Val(intFirstValue) + 1
                 obj.Text = intFirstValue
             Else
-                intFirstValue = intFirstValue + 1
+                intFirstValue = Val(intFirstValue) + 1
                 obj.Text = intFirstValue
             End If
 
