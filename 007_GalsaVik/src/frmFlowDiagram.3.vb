@@ -1846,7 +1846,7 @@ Partial Public Class frmFlowDiagram
 
                 Dim FinalPermeateLine3_Pass1 As Integer = 0
 
-                n_FinalReject2_Pass2.SetProperties(FinalPermeateLine_Pass2, 0, 22, 19, 1, 0, Color.Black, Color.White, 0, "55")
+                n_FinalReject2_Pass2.SetProperties(FinalPermeateLine_Pass2, 0, 22, 19, 1, 0, Color.Black, Color.White, 0, "56")
                 FinalPermeateLine3_Pass1 = FinalConcentrateLine1_Pass2 - n_FinalReject2_Pass2.Height / 2 + 2
                 FinalPermeateLine1_Pass2 = FinalPermeateLine3_Pass1
 
