@@ -43,6 +43,15 @@ Namespace CoreTests
             Assert.InRange(mix.pH, 6.1, 7.9)
         End Sub
 
+        ' 84 ppm NaHCO3 is 50 mg/l as CaCO3 of alkalinity, and so takes 50 off the acidity.
+        <Fact>
+        Public Sub PostTreatmentBicarbonateCountsInTheTotalAcidity()
+            Dim dose As New ClsModuleData
+            dose.PTChemical.PTNaHCO3_Ppm = 84
+            Dim treated As ClsModuleData = New ClsCalc().Calculate(OperationType.PT, WaterType.Type1, Water(7.5, 200), dose)
+            Assert.Equal(-50, treated.PTChemical.PTTotal_Acidity, 6)
+        End Sub
+
     End Class
 
 End Namespace
