@@ -257,13 +257,13 @@ Public Class frmDataEntry
 
                     End If
                 Catch ex As Exception
-
+                    Throw
                 End Try
 
             Next
 
         Catch ex As Exception
-
+            Throw
         End Try
     End Sub
 
