@@ -104,6 +104,7 @@ Public Class frmBaseLists
         If lv.Items.Count <= 0 Then Exit Sub
         If lv.CheckedItems.Count <= 0 Then Exit Sub
         Dim xlBegin As Object
+        Dim sErr As String = ""
         Try
             ' Late-bound automation, so Excel must be installed. If it cannot be created, the
             ' error is shown and nothing is exported.
@@ -140,7 +141,7 @@ Public Class frmBaseLists
                 End If
             Next
         Catch ex As Exception
-
+            sErr = ex.Message
         End Try
         Try
             For Each it As ListViewItem In lv.Items
@@ -163,16 +164,20 @@ Public Class frmBaseLists
                             coloum = coloum + 1
                         Next
                     Catch ex As Exception
-
+                        sErr = ex.Message
                     End Try
                 End If
             Next
             xlBegin.range("A2").select()
         Catch ex As Exception
-
+            sErr = ex.Message
         End Try
         Me.Cursor = Cursors.Default
-        MsgBox("Exporting over...", MsgBoxStyle.Information, "Export Messages")
+        If sErr <> "" Then
+            MsgBox("Error: " & sErr, MsgBoxStyle.Critical, "Export Messages")
+        Else
+            MsgBox("Exporting over...", MsgBoxStyle.Information, "Export Messages")
+        End If
         ' No file is written. The workbook is left open and visible for the user to save.
         xlBegin.visible = True
         xlBegin = Nothing

@@ -96,7 +96,7 @@ Public Class frmPopupList
                     oApp.Selection.Font.Bold = True
                 Next
             Catch ex As System.Exception
-
+                bFailed = True
             End Try
 
             Try
