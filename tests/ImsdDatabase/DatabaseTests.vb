@@ -59,6 +59,27 @@ Namespace ImsdDatabaseTests
         End Sub
 
         <Fact>
+        Public Sub ElementsSavedOverALongerFileReloadOnlyTheSavedOnes()
+            Dim file As String = IO.Path.Combine(m_Folder, clsDatabase.ELEMENTS_FILE)
+            Dim list As New clsElementsFileList
+            list.Load(file, False)
+            list.Records.RemoveRange(1, list.Records.Count - 1)
+            Assert.True(list.Save(file))
+
+            Dim reloaded As New clsElementsFileList
+            reloaded.Load(file, False)
+            Assert.Equal({101}, reloaded.Records.Select(Function(e) e.id))
+        End Sub
+
+        <Fact>
+        Public Sub WaterTypeOneLeavesOutAnElementMadeOnlyForWaterTypeEleven()
+            Dim list As New clsROElements
+            list.AddRecord(New clsElements With {.id = 1, .water_type_app = "1,2,3,4,", .cus_identifier = "0"})
+            list.AddRecord(New clsElements With {.id = 2, .water_type_app = "11,", .cus_identifier = "0"})
+            Assert.Equal({1}, list.ElementDataByWaterType(1).Select(Function(e) e.id))
+        End Sub
+
+        <Fact>
         Public Sub LevelFiveSeesTheElementsOfLevelFour()
             Dim data As New clsDatabase(m_Folder)
             data.FilterElementsOnLanguagAndProgramLevel(5, 1, 0)
