@@ -134,7 +134,6 @@ Public Class clsDatabase
         For Each e As clsElements In m_AllElements.Records.Where(Function(x) x.cus_identifier <> "0")
             customList.AddRecord(e)
         Next
-        ' Save writes over an existing file without shortening it, so the old file goes first.
         Dim customFile As String = Path.Combine(m_DataFolder, CUSTOM_ELEMENTS_FILE)
         If File.Exists(customFile) Then File.Delete(customFile)
         Return customList.Save(customFile)
