@@ -1317,10 +1317,10 @@ Public Class clsDesignFile
     Public Function LoadFile(ByVal Filename As String) As Boolean
         Try
             If Filename.ToLower.EndsWith(".desx") Then
-                fs = New FileStream(Filename, FileMode.Open, FileAccess.ReadWrite, FileShare.ReadWrite)
+                fs = New FileStream(Filename, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
                 LoadFile = ReadDesign()
             ElseIf Filename.ToLower.EndsWith(".des") Then
-                fs = New FileStream(Filename, FileMode.Open, FileAccess.ReadWrite, FileShare.ReadWrite)
+                fs = New FileStream(Filename, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
                 LoadFile = ReadDesignOldFormat()
             End If
         Finally
