@@ -20,7 +20,7 @@ Public Class clsSysDataFile
         ' A reload discards earlier records rather than merging with them.
         colRecords = New Collection
 
-        Dim fs As New FileStream(FILE_NAME, FileMode.Open, FileAccess.ReadWrite, FileShare.ReadWrite)
+        Dim fs As New FileStream(FILE_NAME, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
         Dim r As New BinaryReader(fs)
 
         Try
