@@ -98,8 +98,11 @@ Public Class clsAnalysisFile
     Public Function SaveFile(ByVal Filename As String) As Boolean
         ' FileMode.Create truncates an existing file of the same name.
         fs = New FileStream(Filename, FileMode.Create, FileAccess.ReadWrite, FileShare.ReadWrite)
-        WriteAnalysis(fs)
-        fs.Close()
+        Try
+            WriteAnalysis(fs)
+        Finally
+            fs.Close()
+        End Try
 
         Return True
     End Function
