@@ -53,22 +53,25 @@ Public Class clsLanguageFileList
         Dim spot As Integer = 0
         Dim FileLength As Long = fs.Length
         Dim cnt As Integer = 0 ' is the record count just so we can keep count
-        'read the version number first
-        m_DataVersion = r.ReadInt32
-        Dim highID As Integer = 0 ' reset this to always start again at 0
-        ' Read even though it is not kept, so that the stream sits at the first record.
-        highID = r.ReadInt32 ' the highest primary key
-        cnt = 0
-        ' Each record read moves the stream on, and the loop stops once the position reaches the
-        ' length taken at open.
-        While spot < FileLength
-            If Me.ReadRecordInArray(r, LangNumber) Then
-                Me.m_Records.Add(tmpRecord)
-            End If
-            spot = fs.Position
-        End While
-        r.Close()
-        fs.Close()
+        Try
+            'read the version number first
+            m_DataVersion = r.ReadInt32
+            Dim highID As Integer = 0 ' reset this to always start again at 0
+            ' Read even though it is not kept, so that the stream sits at the first record.
+            highID = r.ReadInt32 ' the highest primary key
+            cnt = 0
+            ' Each record read moves the stream on, and the loop stops once the position reaches the
+            ' length taken at open.
+            While spot < FileLength
+                If Me.ReadRecordInArray(r, LangNumber) Then
+                    Me.m_Records.Add(tmpRecord)
+                End If
+                spot = fs.Position
+            End While
+        Finally
+            r.Close()
+            fs.Close()
+        End Try
         m_MaxRecords = cnt
 
 
@@ -145,19 +148,22 @@ Public Class clsLanguageFileList
         Dim spot As Integer = 0
         Dim FileLength As Long = fs.Length
         Dim cnt As Integer = 0 ' is the record count just so we can keep count
-        'read the version number first
-        m_DataVersion = r.ReadInt32
-        Dim highID As Integer = 0 ' reset this to always start again at 0
-        highID = r.ReadInt32 ' the highest primary key
-        cnt = 0
-        While spot < FileLength
-            If Me.ReadRecord(r) Then
-                Me.m_Records.Add(tmpRecord)
-            End If
-            spot = fs.Position
-        End While
-        r.Close()
-        fs.Close()
+        Try
+            'read the version number first
+            m_DataVersion = r.ReadInt32
+            Dim highID As Integer = 0 ' reset this to always start again at 0
+            highID = r.ReadInt32 ' the highest primary key
+            cnt = 0
+            While spot < FileLength
+                If Me.ReadRecord(r) Then
+                    Me.m_Records.Add(tmpRecord)
+                End If
+                spot = fs.Position
+            End While
+        Finally
+            r.Close()
+            fs.Close()
+        End Try
         m_MaxRecords = cnt
 
 
