@@ -124,7 +124,7 @@ Public Class clsLanguageFileList
 
             End With
         Catch ex As Exception
-
+            Return False
         End Try
         Return True
 
