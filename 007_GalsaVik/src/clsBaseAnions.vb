@@ -50,6 +50,7 @@ Public Class clsBaseAnions
     ''' </summary>
     Private Sub NotifyPropertyChanged(info As String)
         RaiseEvent PropertyChanged(Me, New PropertyChangedEventArgs(info))
+        If info = "Totals" Then RaiseEvent PropertyChanged(Me, New PropertyChangedEventArgs("TotalsInPpmCaCO3"))
     End Sub
 
     Public Property CO3Ppm() As Single
