@@ -127,7 +127,7 @@ Partial Public Class frmDesignReport
             Try
                 Dim newRect As Rectangle = tmpRepCtrl.Bounds
                 Dim myBitmap As New Bitmap(newRect.Width, newRect.Height)
-                tmpRepCtrl.DrawToBitmap(myBitmap, newRect)
+                tmpRepCtrl.DrawToBitmap(myBitmap, New Rectangle(0, 0, newRect.Width, newRect.Height))
                 My.Computer.Clipboard.SetImage(myBitmap)
                 Dim msgform As New frmClipboard
                 msgform.lblMessage.Text = "Page copied to Clipboard"
