@@ -134,6 +134,7 @@ Partial Public Class frmDesignReport
                 If Not bAllowClipboardMessage Then
                     If msgform.ShowDialog() = Windows.Forms.DialogResult.Cancel Then msgform.Close()
                 End If
+                msgform.Dispose()
             Catch ex As Exception
                 MsgBox("Unable to copy to Clipboard" & Chr(13) + Chr(10) + "Error: " & ex.Message, MsgBoxStyle.Critical, "Report")
             End Try
