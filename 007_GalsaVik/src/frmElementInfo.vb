@@ -23,11 +23,10 @@ Public Class frmElementInfo
 
     Private Sub frmElementInfo_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseDown
         If e.Button = Windows.Forms.MouseButtons.Left Then
-            ' Stores the negated click point, also shifted by the border width and caption height.
-            ' Example: a click at (50, 10) with border 4 and caption 23 gives an offset of (-54,
-            ' -37). Adding it to the screen mouse position moves the form's top-left corner.
-            Dim x As Integer = (0 - e.X) - SystemInformation.FrameBorderSize.Width
-            Dim y As Integer = ((0 - e.Y) - SystemInformation.CaptionHeight) - SystemInformation.FrameBorderSize.Height
+            ' Stores the negated click point. Example: a click at (50, 10) gives an offset of (-50,
+            ' -10). Adding it to the screen mouse position moves the form's top-left corner.
+            Dim x As Integer = 0 - e.X
+            Dim y As Integer = 0 - e.Y
             mouseOffset = New Point(x, y)
             isMouseDown = True
         End If

@@ -69,12 +69,10 @@ Partial Public Class frmElementSelection
 
     Private Sub frmElementSelection_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseDown
         If e.Button = MouseButtons.Left Then
-            ' The offset is the negative distance from the form's outer corner to the cursor:
-            ' client point plus frame border, plus caption height for Y. Example: client click
-            ' (10,5), border 4, caption 20 gives (-14,-29).
-            Dim x_offset As Integer = -e.X - SystemInformation.FrameBorderSize.Width
-            Dim y_offset As Integer = -e.Y - SystemInformation.CaptionHeight _
-                    - SystemInformation.FrameBorderSize.Height
+            ' The offset is the negative distance from the form's corner to the cursor, the
+            ' client point. Example: client click (10,5) gives (-10,-5).
+            Dim x_offset As Integer = -e.X
+            Dim y_offset As Integer = -e.Y
             mouseOffset = New Point(x_offset, y_offset)
             isMouseDown = True
         End If
@@ -83,7 +81,7 @@ Partial Public Class frmElementSelection
     Private Sub frmElementSelection_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseMove
         If isMouseDown Then
             ' MousePosition is in screen coordinates, unlike e.X/e.Y. With the offset above, a
-            ' cursor at (300,200) puts the form at (286,171), so the grabbed point stays under the
+            ' cursor at (300,200) puts the form at (290,195), so the grabbed point stays under the
             ' cursor.
             Dim mousePos As Point = Control.MousePosition
 

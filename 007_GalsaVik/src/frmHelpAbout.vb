@@ -16,10 +16,10 @@ Public Class frmHelpAbout
 
         If e.Button = MouseButtons.Left Then
             ' Offset is the negated click point within the form, so the window keeps the same grip
-            ' point while dragging. Clicking at (100,50) with border width 4 and caption height 23
-            ' gives (-104,-77); the cursor at screen (600,400) then places the form at (496,323).
-            Dim x = -e.X - SystemInformation.FrameBorderSize.Width
-            Dim y = -e.Y - SystemInformation.CaptionHeight - SystemInformation.FrameBorderSize.Height
+            ' point while dragging. Clicking at (100,50) gives (-100,-50); the cursor at screen
+            ' (600,400) then places the form at (500,350).
+            Dim x = -e.X
+            Dim y = -e.Y
             mouseOffset = New Point(x, y)
             isMouseDown = True
         End If

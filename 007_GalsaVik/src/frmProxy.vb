@@ -6,9 +6,7 @@ Public Class frmProxy
     Private Sub frmProxy_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseDown
         If e.Button = Windows.Forms.MouseButtons.Left Then
             Dim offsetX As Integer = 0 - e.X
-            offsetX -= SystemInformation.FrameBorderSize.Width
             Dim offsetY As Integer = 0 - e.Y
-            offsetY -= (SystemInformation.CaptionHeight + SystemInformation.FrameBorderSize.Height)
             mouseOffset = New Point(offsetX, offsetY)
             isMouseDown = True
         End If

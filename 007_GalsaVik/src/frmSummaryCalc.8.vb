@@ -59,7 +59,7 @@ Partial Public Class frmSummaryCalc
 #Region "Moving the form"
     Private Sub frmSummaryCalc_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseDown
         If e.Button = Windows.Forms.MouseButtons.Left Then
-            mouseOffset = New Point(-e.X - SystemInformation.FrameBorderSize.Width, -e.Y - SystemInformation.CaptionHeight - SystemInformation.FrameBorderSize.Height)
+            mouseOffset = New Point(-e.X, -e.Y)
             isMouseDown = True
         End If
     End Sub

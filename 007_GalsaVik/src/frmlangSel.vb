@@ -368,11 +368,11 @@ Public Class frmlangSel
     End Sub
     Private Sub frmlangSel_MouseDown(sender As Object, e As MouseEventArgs) Handles Me.MouseDown
         If (e.Button = Windows.Forms.MouseButtons.Left) Then
-            ' The offset is the negated click point less the system frame width and caption
-            ' height. MouseMove adds it to the screen cursor position to place the form. Only
-            ' presses on the form's own surface start a drag, not presses on its child controls.
-            Dim x = -e.X - SystemInformation.FrameBorderSize.Width
-            Dim y = -e.Y - SystemInformation.CaptionHeight - SystemInformation.FrameBorderSize.Height
+            ' The offset is the negated click point. MouseMove adds it to the screen cursor
+            ' position to place the form. Only presses on the form's own surface start a drag, not
+            ' presses on its child controls.
+            Dim x = -e.X
+            Dim y = -e.Y
             mouseOffset = New Point(x, y)
             isMouseDown = True
         End If
