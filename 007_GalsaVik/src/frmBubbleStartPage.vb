@@ -19,6 +19,7 @@ Public Class frmBubbleStartPage
     ''' leave both rebuild the font at 8 pt, not the designer's 8.25 pt.
     ''' </summary>
     Public Sub linkonlabel(ByVal lbl As Label, ByVal font As Integer)
+        Dim oldFont As Font = lbl.Font
         If lblchng Then
             ' Each call makes a new Font in the hover style: underlined, white text and a hand
             ' cursor.
@@ -33,6 +34,9 @@ Public Class frmBubbleStartPage
             Dim ft As New Font("Verdana", font, System.Drawing.FontStyle.Regular)
             lbl.Font = ft
             lbl.ForeColor = Color.FromArgb(2, 70, 110)
+        End If
+        If oldFont IsNot Nothing AndAlso oldFont IsNot lbl.Font AndAlso (lbl.Parent Is Nothing OrElse oldFont IsNot lbl.Parent.Font) Then
+            oldFont.Dispose()
         End If
     End Sub
 
