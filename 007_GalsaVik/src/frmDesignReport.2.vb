@@ -431,7 +431,7 @@ Partial Public Class frmDesignReport
                                     .Add()
                                     .Item(RecFlow1).Item("fldName") = CStr(gLanguage.GetValue(LangSelected, "Turbo boost pressure"))
                                     .Item(RecFlow1).Item("fldPass2Value") = CStr(m_Design.ERDTurbo.BoostProvidedByTurbo.ValueInUnits(CType(refDesForm.lblERDBoostProByTurboUnit, Label).Text).ToString("0.00"))
-                                    .Item(RecFlow1).Item("fldUnit") = CType(refDesForm.lblERDTurbineExaustPreUnit, Label).Text
+                                    .Item(RecFlow1).Item("fldUnit") = CType(refDesForm.lblERDBoostProByTurboUnit, Label).Text
                                     .Item(RecFlow1).Item("LimitFlag") = False
 
                                     RecFlow1 += 1
@@ -451,7 +451,7 @@ Partial Public Class frmDesignReport
                             .Add()
                             .Item(RecFlow1).Item("fldName") = CStr(gLanguage.GetValue(LangSelected, "Turbo boost pressure"))
                             .Item(RecFlow1).Item("fldPass2Value") = CStr(m_Design.ERDTurbo.BoostProvidedByTurbo.ValueInUnits(CType(refDesForm.lblERDBoostProByTurboUnit, Label).Text).ToString("0.00"))
-                            .Item(RecFlow1).Item("fldUnit") = CType(refDesForm.lblERDTurbineExaustPreUnit, Label).Text
+                            .Item(RecFlow1).Item("fldUnit") = CType(refDesForm.lblERDBoostProByTurboUnit, Label).Text
                             .Item(RecFlow1).Item("LimitFlag") = False
                             RecFlow1 += 1
 

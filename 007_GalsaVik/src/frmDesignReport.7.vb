@@ -333,7 +333,7 @@ Partial Public Class frmDesignReport
                         .Rows.Add()
                         .Rows(sTmpStr)("FfldName") = gLanguage.GetValue(LangSelected, "Turbo boost pressure")
                         .Rows(sTmpStr)("FfldPass2Value") = m_Design.ERDTurbo.BoostProvidedByTurbo.ValueInUnits(refDesForm.lblERDBoostProByTurboUnit.Text).ToString("0.00")
-                        .Rows(sTmpStr)("FfldUnit") = refDesForm.lblERDTurbineExaustPreUnit.Text
+                        .Rows(sTmpStr)("FfldUnit") = refDesForm.lblERDBoostProByTurboUnit.Text
                         .Rows(sTmpStr)("LimitFlag") = False
                         sTmpStr += 1
                     End If
@@ -350,7 +350,7 @@ Partial Public Class frmDesignReport
                     .Rows.Add()
                     .Rows(sTmpStr)("FfldName") = gLanguage.GetValue(LangSelected, "Turbo boost pressure")
                     .Rows(sTmpStr)("FfldPass2Value") = m_Design.ERDTurbo.BoostProvidedByTurbo.ValueInUnits(refDesForm.lblERDBoostProByTurboUnit.Text).ToString("0.00")
-                    .Rows(sTmpStr)("FfldUnit") = refDesForm.lblERDTurbineExaustPreUnit.Text
+                    .Rows(sTmpStr)("FfldUnit") = refDesForm.lblERDBoostProByTurboUnit.Text
                     .Rows(sTmpStr)("LimitFlag") = False
                     sTmpStr += 1
 

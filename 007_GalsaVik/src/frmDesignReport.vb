@@ -391,7 +391,7 @@ Partial Public Class frmDesignReport
                                     .Add()
                                     .Item(i)("fldName") = gLanguage.GetValue(LangSelected, "Turbo boost pressure")
                                     .Item(i)("fldPass2Value") = (m_Design.ERDTurbo.BoostProvidedByTurbo.ValueInUnits((CType(refDesForm.lblERDBoostProByTurboUnit, Label).Text))).ToString("0.00")
-                                    .Item(i)("fldUnit") = (CType(refDesForm.lblERDTurbineExaustPreUnit, Label).Text)
+                                    .Item(i)("fldUnit") = (CType(refDesForm.lblERDBoostProByTurboUnit, Label).Text)
                                     .Item(i)("LimitFlag") = False
                                     i += 1
                             End Select
@@ -406,7 +406,7 @@ Partial Public Class frmDesignReport
                             .Add()
                             .Item(i)("fldName") = gLanguage.GetValue(LangSelected, "Turbo boost pressure")
                             .Item(i)("fldPass2Value") = (m_Design.ERDTurbo.BoostProvidedByTurbo.ValueInUnits((CType(refDesForm.lblERDBoostProByTurboUnit, Label).Text))).ToString("0.00")
-                            .Item(i)("fldUnit") = (CType(refDesForm.lblERDTurbineExaustPreUnit, Label).Text)
+                            .Item(i)("fldUnit") = (CType(refDesForm.lblERDBoostProByTurboUnit, Label).Text)
                             .Item(i)("LimitFlag") = False
                             i += 1
 
