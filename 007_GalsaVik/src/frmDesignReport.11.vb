@@ -151,7 +151,7 @@ Partial Public Class frmDesignReport
         Dim BoosterStage5 As New ReportParameter
         BoosterStage5.Name = "BoosterStage5"
         If refDesForm.rbManual.Checked Then
-            If refDesForm.nudStagesPass1.Value = 5 Then
+            If refDesForm.nudStagesPass1.Value >= 5 Then
                 If refDesForm.tbBoosterPrePass1stage5.Value > 0 Then
                     BoosterStage5.Values.Add("false")
                 Else
@@ -617,7 +617,7 @@ Partial Public Class frmDesignReport
         Dim BoosterStage4 As New ReportParameter
         BoosterStage4.Name = "BoosterStage4"
         If refDesForm.rbManual.Checked Then
-            If refDesForm.nudStagesPass1.Value = 4 Then
+            If refDesForm.nudStagesPass1.Value >= 4 Then
                 If refDesForm.tbBoosterPrePass1stage4.Value > 0 Then
                     BoosterStage4.Values.Add("false")
                 Else
@@ -633,7 +633,7 @@ Partial Public Class frmDesignReport
         Dim BoosterStage5 As New ReportParameter
         BoosterStage5.Name = "BoosterStage5"
         If refDesForm.rbManual.Checked Then
-            If refDesForm.nudStagesPass1.Value = 5 Then
+            If refDesForm.nudStagesPass1.Value >= 5 Then
                 If refDesForm.tbBoosterPrePass1stage5.Value > 0 Then
                     BoosterStage5.Values.Add("false")
                 Else
