@@ -145,6 +145,22 @@ Namespace GalsaVikTests
             End Try
         End Sub
 
+        ' A custom ion in the second cation picker, the first left empty: the report holds it.
+        <Fact>
+        Public Sub TheAnalysisReportHoldsASecondCustomCationWithTheFirstEmpty()
+            Try
+                Dim f As frmImsFinal = RunTests.OpenWithDesign()
+                RunTests.Click(RunTests.Box(f, "rbtAnalysis"))
+                RunTests.Click(RunTests.Box(f, "rbCustomIon"))
+                f.cmbCation2.SelectedItem = "Cu"
+                RunTests.Type(f.tbCIon2Ppm, "2.5")
+                Dim viewer As ReportViewer = Report(f, "rbAnaPrint")
+                Assert.Equal(2.5, CDbl(Row(Table(viewer, "Header2"), "IonName", "Cu")("ppmValue")), 2)
+            Finally
+                MainWindow.Close()
+            End Try
+        End Sub
+
         ' Export, PDF, then a file name in the save dialog: the report is written there.
         <Fact>
         Public Sub ExportWritesTheReportToTheChosenFile()
