@@ -88,6 +88,23 @@ Namespace GalsaVikTests
             End Using
         End Sub
 
+        ' The borderless start page dragged by its surface keeps the grab point under the cursor.
+        <Fact>
+        Public Sub TheStartPageDraggedByItsSurfaceStaysUnderTheCursor()
+            modMain.LoadProgramData(Nothing)
+            Using page As New frmBubbleStartPage
+                page.Show()
+                Application.DoEvents()
+                Dim start As Point = page.Location
+                Cursor.Position = page.PointToScreen(New Point(100, 50))
+                Application.DoEvents()
+                DesignRun.Raise(page, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 100, 50, 0))
+                DesignRun.Raise(page, "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 0, 100, 50, 0))
+                DesignRun.Raise(page, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 100, 50, 0))
+                Assert.Equal(start, page.Location)
+            End Using
+        End Sub
+
         <Fact>
         Public Sub AClosedDesignGoesOnTopOfTheRecentProjectsOnce()
             modMain.LoadProgramData(Nothing)
