@@ -986,6 +986,7 @@ Public Class NFCalcEngine
                 rc_elementIStrength = rc_elementIStrength + rc_elem(s, x, IonNo) _
                     / imsddata.IonsData(IonNo, 4) / 1000 * imsddata.IonsData(IonNo, 3) * imsddata.IonsData(IonNo, 3)
             Next
+            rc_elementIStrength = rc_elementIStrength / 2
             For i = 0 To 50
                 scp_stg(s) = scp_stg(s) + scpk_elem(i)
                 scpk_elem(i) = 0.0
