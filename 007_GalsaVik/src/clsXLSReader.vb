@@ -12,6 +12,7 @@ Public Class clsXLSReader
     ''' could not start, and error 2 means the file failed to open with bCreate off.
     ''' </summary>
     Function OpenFile(ByVal FileName As String, Optional ByVal Password As String = "", Optional ByVal WriteResPassword As String = "", Optional ByVal bCreate As Boolean = True) As Boolean
+        If xls IsNot Nothing Then CloseFile()
         m_ErrorMessage = ""
         m_ErrorNo = 0
         Try
