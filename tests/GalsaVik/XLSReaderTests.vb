@@ -33,6 +33,13 @@ Namespace GalsaVikTests
             Assert.Equal(2, xls.ErrorNo)
         End Sub
 
+        <Fact>
+        Public Sub ClosingAnOpenedWorkbookReportsSuccess()
+            Dim xls As New clsXLSReader
+            Assert.True(xls.OpenFile(IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString() & ".xls"), "", "", True))
+            Assert.True(xls.CloseFile())
+        End Sub
+
     End Class
 
 End Namespace
