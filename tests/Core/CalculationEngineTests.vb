@@ -23,7 +23,7 @@ Namespace CoreTests
             Return mgl
         End Function
 
-        Private Shared Function Run(ByVal element As String, ByVal water As WaterTypes, ByVal mgl As Single(), ByVal recovery As Single, ByVal vessels As Integer, Optional ByVal nano As Boolean = False) As ZenneTia.clsCalculationEngine
+        Private Shared Function Run(ByVal element As String, ByVal water As WaterTypes, ByVal mgl As Single(), ByVal recovery As Single, ByVal vessels As Integer, Optional ByVal nano As Boolean = False, Optional ByVal splitFront As Single = 0) As ZenneTia.clsCalculationEngine
             Dim engine As New ZenneTia.clsCalculationEngine(Data)
             With engine.c_Input.Inputs
                 For i As Integer = 0 To 50
@@ -38,12 +38,27 @@ Namespace CoreTests
             End With
             Dim design As New clsDesign
             design.PassCount = 1 : design.Is_RO = Not nano : design.Is_nano = nano
+            design.Passes.Add(NewPass(element, recovery, 100, vessels))
+            If splitFront > 0 Then
+                ' Split partial: the first splitFront gpm of pass 1 permeate go to the product, the
+                ' rest feeds a second pass at 80% recovery.
+                design.PassCount = 2
+                design.Passes.Add(NewPass(element, 80, (100 - splitFront) * 0.8F, 2))
+                design.SplitPartialPass1Flow.ValueInUnits("gpm") = splitFront
+                design.DesignOptions.SplitPartial = True
+            End If
+            engine.c_Design = design
+            engine.Calculate(New clsStream(100) {})
+            Return engine
+        End Function
+
+        Private Shared Function NewPass(ByVal element As String, ByVal recovery As Single, ByVal permeate As Single, ByVal vessels As Integer) As clsPass
             Dim pass1 As New clsPass
             pass1.PH = 7.5 : pass1.ChemicalType = "None" : pass1.FoulingFactor = 1
             pass1.PermeateRecoveryPercentage = recovery
-            pass1.PermeateFlow.ValueInUnits("gpm") = 100
-            pass1.FeedFlow.ValueInUnits("gpm") = 100 * 100 / recovery
-            pass1.RejectFlow.ValueInUnits("gpm") = 100 * 100 / recovery - 100
+            pass1.PermeateFlow.ValueInUnits("gpm") = permeate
+            pass1.FeedFlow.ValueInUnits("gpm") = permeate * 100 / recovery
+            pass1.RejectFlow.ValueInUnits("gpm") = permeate * 100 / recovery - permeate
             Dim stage As New clsStage(Data)
             For v As Integer = 1 To vessels
                 Dim tube As New clsTube
@@ -55,10 +70,7 @@ Namespace CoreTests
                 stage.TubesList.Add(tube)
             Next
             pass1.StagesList.Add(stage)
-            design.Passes.Add(pass1)
-            engine.c_Design = design
-            engine.Calculate(New clsStream(100) {})
-            Return engine
+            Return pass1
         End Function
 
         <Fact>
@@ -87,6 +99,16 @@ Namespace CoreTests
             Dim feed = engine.ROStreams(7), permeate = engine.ROStreams(47)
             Assert.True(permeate.Ion(32) < feed.Ion(32) / 10)
             Assert.True(permeate.Ion(2) > feed.Ion(2) / 4)
+        End Sub
+
+        ' The split front is drawn from the pass 1 elements in order. 10 of the 100 gpm lie within the
+        ' first element, so the front permeate is that element's permeate.
+        <Fact>
+        Public Sub ASplitFrontWithinTheFirstElementCarriesThatElementsPermeate()
+            Dim engine = Run("GEN-BW8040-400", WaterTypes.Brackish_Well_NonFouling, Brackish, 75, 4, splitFront:=10)
+            Dim first = engine.c_Design.Passes(0).StagesList(0).TubesList(0).MembraneList(0)
+            Assert.True(first.Permeate.Flow.ValueInUnits("gpm") * 4 > 10)
+            Assert.InRange(engine.ROStreams(20).Ion(33), 0.99 * first.PermeateElement.Ion(33), 1.01 * first.PermeateElement.Ion(33))
         End Sub
 
         <Fact>
