@@ -226,6 +226,33 @@ Namespace GalsaVikTests
             Assert.Equal("m3/h", f.lblFeedFlowUnit.Text)
         End Sub
 
+        ' An element age in days comes back from the design file in days (it came back as years).
+        <Fact>
+        Public Sub AnElementAgeInDaysComesBackFromTheFileInDays()
+            Dim d As frmImsFinal = RunTests.OpenWithDesign()
+            DesignRun.Click(d, "lblYearsDays")
+            RunTests.Type(d.tbElementAge1, "200")
+            d.tbProjectName2.Text = "Plant A" : d.tbCalculatedby2.Text = "Ada"
+            Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString() & ".desx")
+            ChooseFile("Save As", file)
+            DesignRun.Click(d, "rbmiSaveAs")
+            DesignRun.Click(d, "rbmiNew")
+            Application.DoEvents()
+            ChooseFile("Open", file)
+            DesignRun.Click(gMainForm, "rbmiOpen")
+            Assert.Equal({"days", "200"}, {gMainForm.lblYearsDays.Text, CStr(gMainForm.tbElementAge1.Value)})
+        End Sub
+
+        ' A raw water flow typed while the pass 1 recovery is 0 gives no feed or reject flow (both were NaN).
+        <Fact>
+        Public Sub ARawWaterFlowTypedAtNoPass1RecoveryGivesNoFeedFlow()
+            RunTests.Click(RunTests.Box(f, "rbTwoPass"))
+            CType(GetType(frmImsFinal).GetField("_chkInputRawWaterFlow", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f), ToolStripMenuItem).PerformClick()
+            f.tbPermeateRecoveryPass1.Value = 0
+            RunTests.Type(f.tbTotalRawWaterFlow, "100")
+            Assert.Equal({0.0, 0.0}, {f.tbFeedFlow1.Value, f.tbRejectFlow1.Value})
+        End Sub
+
     End Class
 
 End Namespace
