@@ -243,6 +243,29 @@ Namespace GalsaVikTests
             Assert.Equal({"days", "200"}, {gMainForm.lblYearsDays.Text, CStr(gMainForm.tbElementAge1.Value)})
         End Sub
 
+        ' A design whose stage 1 element is not in the element list opens with the program's message
+        ' and its later stages (stage 2 kept the element of the design shown before).
+        <Fact>
+        Public Sub ADesignWithAMissingStage1ElementOpensWithItsOtherStages()
+            Dim d As frmImsFinal = RunTests.OpenWithDesign()
+            Dim gone As ImsdDatabase.clsElements = modMain.ImsdData.ElementList.Records.First(Function(e) e.Ename <> "GEN-BW8040-400")
+            d.tbEleTypeStg1Pass1.AddElement(gone.id)
+            d.tbProjectName2.Text = "Plant A" : d.tbCalculatedby2.Text = "Ada"
+            Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString() & ".desx")
+            ChooseFile("Save As", file)
+            DesignRun.Click(d, "rbmiSaveAs")
+            DesignRun.Click(d, "rbmiNew")
+            Application.DoEvents()
+            gMainForm.tbEleTypeStg2Pass1.AddElement(gone.id)
+            modMain.ImsdData.ElementList.Records.Remove(gone)
+            Dim said As New List(Of String)
+            AnswerMessage("Open", "OK", said)
+            ChooseFile("Open", file)
+            DesignRun.Click(gMainForm, "rbmiOpen")
+            Assert.Equal({"Element : " & gone.Ename & " not present"}, said)
+            Assert.Equal({file, "", "GEN-BW8040-400"}, {gMainForm.DesxFileName, gMainForm.tbEleTypeStg1Pass1.ElementName, gMainForm.tbEleTypeStg2Pass1.ElementName})
+        End Sub
+
         ' A raw water flow typed while the pass 1 recovery is 0 gives no feed or reject flow (both were NaN).
         <Fact>
         Public Sub ARawWaterFlowTypedAtNoPass1RecoveryGivesNoFeedFlow()
