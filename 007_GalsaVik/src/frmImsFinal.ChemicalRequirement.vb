@@ -40,19 +40,16 @@ Partial Public Class frmImsFinal
             Org_foulingFactorValue2 = tbFoulingFactor2.Value
 
             If tbFluxDecline2.Max > tbFluxDecline2.Value Then
-                'Issue # 2978
                 If gAllowTooltipActualValue Then
                     Me.ToolTip1.SetToolTip(Me.tbFluxDecline2, "Flux Decline value less than limit." & Chr(13) & Chr(10) & _
                         "Limit : " & tbFluxDecline2.Max)
                 End If
             ElseIf tbFluxDecline2.Max > tbFluxDecline2.Value Then
-                'Issue # 2978
                 If gAllowTooltipActualValue Then
                     Me.ToolTip1.SetToolTip(Me.tbFluxDecline2, "Flux decline value less than minimum." & Chr(13) & Chr(10) & _
                         "Limit : " & tbFluxDecline2.Max)
                 End If
             ElseIf tbFluxDecline2.Max2 > tbFluxDecline2.Value Then
-                'Issue # 2978
                 If gAllowTooltipActualValue Then Me.ToolTip1.SetToolTip(Me.tbFluxDecline2, "Flux decline value less than ." & Chr(13) & Chr(10) & "Limit : " & tbFluxDecline2.Max2)
 
             End If
@@ -80,11 +77,9 @@ Partial Public Class frmImsFinal
             tbSPincrease1.Max2 = CDbl(gLimits.GetValue("Salt_Passage_Increase", CInt(objWater.WaterType), CInt(enmValidation.eCustom), ""))
 
             If tbSPincrease1.Max > tbSPincrease1.Value Then
-                'Issue # 2978
                 If gAllowTooltipActualValue Then Me.ToolTip1.SetToolTip(Me.tbSPincrease1, "SP Increase value less than minimum." & Chr(13) & Chr(10) & _
                     "Limit : " & tbSPincrease1.Max)
             ElseIf tbSPincrease1.Max2 > tbSPincrease1.Value Then
-                'Issue # 2978
                 If gAllowTooltipActualValue Then Me.ToolTip1.SetToolTip(Me.tbSPincrease1, "SP Increase value less than ." & Chr(13) & Chr(10) & _
                     "Limit : " & tbSPincrease1.Max2)
             Else
@@ -128,13 +123,11 @@ Partial Public Class frmImsFinal
             tbSPincrease2.Max2 = CDbl(gLimits.GetValue("Salt_Passage_Increase", CInt(objWater.WaterType), CInt(enmValidation.eCustom), ""))
 
             If tbSPincrease2.Max > tbSPincrease2.Value Then
-                'Issue # 2978
 
                 If gAllowTooltipActualValue Then Me.ToolTip1.SetToolTip(Me.tbSPincrease2, "SP Increase value less than minimum." & Chr(13) & Chr(10) & _
                    "Limit : " & tbSPincrease2.Max)
 
             ElseIf tbSPincrease2.Max2 > tbSPincrease2.Value Then
-                'Issue # 2978
                 If gAllowTooltipActualValue Then
                     Me.ToolTip1.SetToolTip(Me.tbSPincrease2, "SP Increase value less than ." & Chr(13) &
                         Chr(10) & "Limit : " & tbSPincrease2.Max2)
@@ -174,13 +167,12 @@ Partial Public Class frmImsFinal
         Dim temp17 As Double
         Dim temp18 As Double
 
-        'IMSD_Issues_61_62_63_64_p2
         temp1 = Math.Round(tbChemSolutionConcSMBSPass1.Value, 0)
         temp2 = Math.Round(tbChemSpecificGravitySMBSPass1.Value, 1)
         'Set antiscalant default values according to Spec - 29 Aug 2011
         temp3 = Math.Round(tbChemSolutionConcAntiscalent.Value, 0)
 
-        temp4 = Math.Round(tbChemSpecificGravityAntiscalent.Value, 0) 'IMSD_Issues_61_62_63_64_p2
+        temp4 = Math.Round(tbChemSpecificGravityAntiscalent.Value, 0)
         temp5 = Math.Round(tbChemSolutionConcNaOCl.Value, 0)
         temp6 = Math.Round(tbChemSpecificGravityNaOCl.Value, 1)
 
@@ -218,10 +210,9 @@ Partial Public Class frmImsFinal
     'Added in ver 2.1 - 2010/11/06
     Sub SetChemicalRequirementDefaultValues()
 
-        'IMSD_Issues_61_62_63_64_p2
         tbChemSolutionConcSMBSPass1.Value = 10
         tbChemSpecificGravitySMBSPass1.Value = 1.1
-        tbChemSolutionConcAntiscalent.Value = 40 'IMSD_Issues_61_62_63_64_p2
+        tbChemSolutionConcAntiscalent.Value = 40
         tbChemSpecificGravityAntiscalent.Value = 1
         tbChemSolutionConcNaOCl.Value = 10
         tbChemSpecificGravityNaOCl.Value = 1.3
@@ -257,7 +248,6 @@ Partial Public Class frmImsFinal
 
 
     'Added in ver 2.1 - 2010/10/23
-    'Issue 3091
 
     Sub ChemicalInputValueAssignment()
 
@@ -481,7 +471,6 @@ Partial Public Class frmImsFinal
     End Sub
 
     'Added in ver 2.1 - 2010/10/23
-    'Issue 3091
     'The following subroutine writes chemical data for pass 1 and pass 2 to the GUI 
     Sub ChemicalOutputValueAssignment()
 

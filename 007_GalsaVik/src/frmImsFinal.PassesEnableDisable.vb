@@ -10,7 +10,7 @@ Imports lsBaseForms
 Partial Public Class frmImsFinal
     Inherits frmBaseForms
 
-    Public setSafeDesxFileName As String 'Issue Report #3385
+    Public setSafeDesxFileName As String
 
     Dim SetPrevValRecFlowPass2 As Single
 
@@ -545,7 +545,7 @@ Partial Public Class frmImsFinal
                 If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
                     DesxFileName = SaveFileDialog1.FileName
                     ''If above file name goes to AX then extension is not set. So for safe side remove extension and assign it to setsafedesxfilename variable or this variable will be process for to make AX file
-                    setSafeDesxFileName = DesxFileName.Replace(".desx", "") 'added on 06 Sep 2012 for Issue Report #3385
+                    setSafeDesxFileName = DesxFileName.Replace(".desx", "")
                     SaveDesxFile(DesxFileName)
                     Dim tempDesxFileNamewithPath = System.IO.Path.GetFullPath(DesxFileName)
                     Dim tempDesxFileName = System.IO.Path.GetFileName(DesxFileName)
@@ -576,7 +576,6 @@ Partial Public Class frmImsFinal
                 Else
                     If DesxFileName.EndsWith(".des") = True Then
                         SaveFileDialog1.Filter = "Design File|*.desx"
-                        'added on 06 Sep 2012 for Issue Report #3385
                         ''setSafeDesxFileName cantains dx file path + filename. so remove ".des" from that as well
                         setSafeDesxFileName = setSafeDesxFileName.Replace(".des", "")
                         SaveFileDialog1.FileName = setSafeDesxFileName
