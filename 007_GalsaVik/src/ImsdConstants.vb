@@ -15,7 +15,7 @@ End Enum
 
 ''' <summary>
 ''' Limit levels of clsListLimits.GetValue. The custom (second) maximum of a box is the level-4
-''' limit, the same one FrmImsFinal.13 reads with a literal 4.
+''' limit, the same one the pass 2 defaults (PassesEnableDisable) read with a literal 4.
 ''' </summary>
 Public Enum enmValidation
     eCustom = 4
@@ -30,7 +30,7 @@ End Enum
 
 ''' <summary>
 ''' clsPass.FForFluxLoss: 0 when the design box holds a flux loss in %, 1 for a fouling factor
-''' (frmImsFinal.10 sets it from the label).
+''' (GetDesignObject sets it from the label).
 ''' </summary>
 Public Enum FoulingFactorType
     FluxLoss = 0
