@@ -246,22 +246,22 @@ Public Class ConnectorControl
 
     Property connLeft() As Integer Implements ControlInterface.connLeft
         Get
-            Return CType(m_left, Integer)
+            Return m_left
         End Get
         Set(ByVal Value As Integer)
             ' Stores the value and moves the control to it.
             m_left = Value
-            Left = CType(m_left, Integer)
+            Left = m_left
         End Set
     End Property
 
     Property connTop() As Integer Implements ControlInterface.connTop
         Get
-            Return CType(m_top, Integer)
+            Return m_top
         End Get
         Set(ByVal Value As Integer)
             m_top = Value
-            Top = CType(m_top, Integer)
+            Top = m_top
         End Set
     End Property
 

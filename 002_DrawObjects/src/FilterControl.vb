@@ -99,7 +99,7 @@ Public Class FilterControl
         End Get
         Set(ByVal Value As Integer)
             m_left = Value
-            Left = CInt(m_left)
+            Left = m_left
         End Set
     End Property
 
@@ -109,7 +109,7 @@ Public Class FilterControl
         End Get
         Set(ByVal Value As Integer)
             m_top = Value
-            Top = CInt(m_top)
+            Top = m_top
         End Set
     End Property
     Private m_PageScale As Single = 1

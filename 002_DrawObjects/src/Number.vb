@@ -48,7 +48,7 @@ Public Class Number
 #Region "Declarations of Properties to be implemented according to interface definition"
     Property connectorRightup() As ControlInterface
         Get
-            Return CType(_connectorRightup, ControlInterface)
+            Return _connectorRightup
         End Get
         Set(ByVal Value As ControlInterface)
             _connectorRightup = Value
@@ -58,7 +58,7 @@ Public Class Number
 
     Property connector() As ControlInterface
         Get
-            Return CType(_connector, ControlInterface)
+            Return _connector
         End Get
         Set(ByVal Value As ControlInterface)
             _connector = Value
@@ -68,7 +68,7 @@ Public Class Number
 
     Property connectorDown() As ControlInterface
         Get
-            Return CType(_connectorDown, ControlInterface)
+            Return _connectorDown
         End Get
         Set(ByVal Value As ControlInterface)
             _connectorDown = Value
@@ -79,7 +79,7 @@ Public Class Number
 
     Property connectorRightdown() As ControlInterface
         Get
-            Return CType(_connectorRightdown, ControlInterface)
+            Return _connectorRightdown
         End Get
         Set(ByVal Value As ControlInterface)
             _connectorRightdown = Value
@@ -90,7 +90,7 @@ Public Class Number
     ' connectorMiddle line on right
     Property connectorMiddle() As ControlInterface
         Get
-            Return CType(_connectorMiddle, ControlInterface)
+            Return _connectorMiddle
         End Get
         Set(ByVal Value As ControlInterface)
             _connectorMiddle = Value
@@ -101,7 +101,7 @@ Public Class Number
     ' ControlInterface that the line connects to on left
     Property connectorMiddleLeft() As ControlInterface
         Get
-            Return CType(_connectorMiddleLeft, ControlInterface)
+            Return _connectorMiddleLeft
         End Get
         Set(ByVal Value As ControlInterface)
             _connectorMiddleLeft = Value
@@ -112,7 +112,7 @@ Public Class Number
     ' ControlInterface that the line connects to on up
     Property connectorMiddleUp() As ControlInterface
         Get
-            Return CType(_connectorMiddleUp, ControlInterface)
+            Return _connectorMiddleUp
         End Get
         Set(ByVal Value As ControlInterface)
             _connectorMiddleUp = Value
@@ -123,7 +123,7 @@ Public Class Number
     ' ControlInterface that the line connects to on right
     Property connectorBottomRight() As ControlInterface
         Get
-            Return CType(_connectorBottomRight, ControlInterface)
+            Return _connectorBottomRight
         End Get
         Set(ByVal Value As ControlInterface)
             _connectorBottomRight = Value
@@ -134,7 +134,7 @@ Public Class Number
 
     Property connect() As System.Windows.Forms.Control Implements ControlInterface.connect
         Get
-            Return CType(_connect, Windows.Forms.Control)
+            Return _connect
         End Get
         Set(ByVal Value As Windows.Forms.Control)
             _connect = Value
@@ -144,7 +144,7 @@ Public Class Number
 
     Property connectUp() As System.Windows.Forms.Control Implements ControlInterface.connectUp
         Get
-            Return CType(_connectUp, Windows.Forms.Control)
+            Return _connectUp
         End Get
         Set(ByVal Value As Windows.Forms.Control)
             _connectUp = Value
@@ -308,7 +308,7 @@ Public Class Number
         End Get
         Set(ByVal Value As Integer)
             m_left = Value
-            Me.Left = CInt(m_left)
+            Me.Left = m_left
         End Set
     End Property
     Private m_left As Integer = 10
@@ -318,7 +318,7 @@ Public Class Number
         End Get
         Set(ByVal Value As Integer)
             m_top = Value
-            Me.Top = CInt(m_top)
+            Me.Top = m_top
         End Set
     End Property
     Private m_top As Integer = 10

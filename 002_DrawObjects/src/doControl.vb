@@ -213,7 +213,7 @@ Public Class doControl
         Top = r.ReadInt32()
         Width = r.ReadInt32()
         Height = r.ReadInt32()
-        Thickness = CType(r.ReadSingle(), Single)
+        Thickness = r.ReadSingle()
         ' Length is read after the size so the saved value survives any size-change handling.
         Length = r.ReadInt32()
         ForeColor = Color.FromArgb(r.ReadInt32())
