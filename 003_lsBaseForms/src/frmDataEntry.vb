@@ -219,7 +219,7 @@ Public Class frmDataEntry
                             If TX.FieldName.Trim <> "" Then
                                 ' The value is trimmed before it is stored, so a whitespace-only
                                 ' entry is written as an empty string, not as DBNull.
-                                m_RowData(TX.FieldName) = CType(TX, TextBox).Text.Trim()
+                                m_RowData(TX.FieldName) = TX.Text.Trim()
                             End If
 
                         End If
@@ -249,7 +249,7 @@ Public Class frmDataEntry
                         If TypeOf CT Is lsBaseControls.lsTextBox Then
                             Dim TX As lsBaseControls.lsTextBox = CType(CT, lsBaseControls.lsTextBox)
                             If TX.FieldName.Trim <> "" Then
-                                m_RowData(TX.FieldName) = CType(TX, TextBox).Text.Trim()
+                                m_RowData(TX.FieldName) = TX.Text.Trim()
                             End If
 
 
