@@ -1088,17 +1088,13 @@ Public Class ClsCalc
     ''' Ionic-strength correction to pK1, 0.5√I/(1 + 1.4√I): I = 0.01 gives 0.0439.
     ''' </summary>
     Private Function K1Factor(ByVal ionicStrength As Double) As Double
-        Dim DRH As Double = 0
-        DRH = 0.5 * (ionicStrength ^ 0.5) / (1 + 1.4 * (ionicStrength ^ 0.5))
-        K1Factor = DRH
+        K1Factor = 0.5 * (ionicStrength ^ 0.5) / (1 + 1.4 * (ionicStrength ^ 0.5))
     End Function
 
     ''' <summary>
     ''' Same form with factor 2, for pK2: I = 0.01 gives 0.1754.
     ''' </summary>
     Private Function K2Factor(ByVal ionicStrength As Double) As Double
-        Dim DRH As Double = 0
-        DRH = (2 * (ionicStrength ^ 0.5)) / (1 + (1.4 * (ionicStrength ^ 0.5)))
-        K2Factor = DRH
+        K2Factor = (2 * (ionicStrength ^ 0.5)) / (1 + (1.4 * (ionicStrength ^ 0.5)))
     End Function
 End Class
