@@ -76,7 +76,7 @@ Public Class ClsCalc
     ''' rewrites on every evaluation, so after an ERROR data holds the last guess tried.
     ''' </summary>
     Private Function GoalSeek(ByRef calc As Object, ByRef waterType As WaterType, ByRef oChangeCell As Object, ByRef oResultCell As Object, ByRef dTargetVaue As Object, ByRef data As ClsModuleData, Optional ByRef dataex As ClsModuleData = Nothing, Optional ByRef calcC1 As Double = 0, Optional ByRef dFirstGuess As Object = Nothing, Optional ByRef dAccuracy As Object = Nothing, Optional ByRef fPositive As Object = Nothing)
-        Dim dMiddleGuess, dNewGuess, dResult As Double
+        Dim dPrevResult, dNewGuess, dResult As Double
         Dim dbgtxt As String = ""
         Dim iItt As Short
         ' From here on any runtime error continues at the next statement, so a failing evaluation
@@ -87,8 +87,8 @@ Public Class ClsCalc
         If (fPositive = Nothing) Then fPositive = False
 
         Dim oChangeCellValue As Double = oChangeCell
-        dMiddleGuess = CalcGoalSeek(calc, waterType, oChangeCell, oChangeCellValue, oResultCell, data, dataex, calcC1)
-        dResult = dMiddleGuess
+        dPrevResult = CalcGoalSeek(calc, waterType, oChangeCell, oChangeCellValue, oResultCell, data, dataex, calcC1)
+        dResult = dPrevResult
         If (Math.Abs(dResult - dTargetVaue) < dAccuracy) Then
             GoalSeek = New Object() {"OK", "Finished successfully"}
             Return GoalSeek
@@ -121,7 +121,7 @@ Public Class ClsCalc
 
             ' Two successive results closer than the accuracy end the search. This test also keeps
             ' the divisor of the secant step below from being zero or nearly zero.
-            If (Math.Abs(dResult - dMiddleGuess) < dAccuracy) Then
+            If (Math.Abs(dResult - dPrevResult) < dAccuracy) Then
                 dbgtxt = "The target value is not changing. Result = " & (Convert.ToInt32(dNewGuess / dAccuracy) * dAccuracy)
                 GoalSeek = New Object() {"ERROR", dbgtxt}
                 Return GoalSeek
@@ -129,8 +129,8 @@ Public Class ClsCalc
 
             ' Checked only from the second pass on. A result on the same side of the target as the
             ' previous one, and farther from it, ends the search with ERROR.
-            If (Math.Sign(dResult - dTargetVaue) = Math.Sign(dMiddleGuess - dTargetVaue) And Math.Abs(dResult - dTargetVaue) > Math.Abs(dMiddleGuess - dTargetVaue)) And (iItt > 2) Then
-                dbgtxt = "Discontinuity encountered Result = " & (Convert.ToInt32(dNewGuess / dAccuracy) * dAccuracy) & " " & "Target = " & (Convert.ToInt32(dMiddleGuess / dAccuracy) * dAccuracy)
+            If (Math.Sign(dResult - dTargetVaue) = Math.Sign(dPrevResult - dTargetVaue) And Math.Abs(dResult - dTargetVaue) > Math.Abs(dPrevResult - dTargetVaue)) And (iItt > 2) Then
+                dbgtxt = "Discontinuity encountered Result = " & (Convert.ToInt32(dNewGuess / dAccuracy) * dAccuracy) & " " & "Target = " & (Convert.ToInt32(dPrevResult / dAccuracy) * dAccuracy)
                 GoalSeek = New Object() {"ERROR", dbgtxt}
                 Return GoalSeek
             End If
@@ -140,7 +140,7 @@ Public Class ClsCalc
             ' Secant step through the two latest points, (previous value, previous result) and
             ' (current guess, current result), solved for the target. Example: results 4 at x = 1
             ' and 6 at x = 2 with target 5 give x = 1.5.
-            dNextGuess = ((dTargetVaue * (dNewGuess - oChangeCellValue)) + (oChangeCellValue * dResult) - (dNewGuess * dMiddleGuess)) / (dResult - dMiddleGuess)
+            dNextGuess = ((dTargetVaue * (dNewGuess - oChangeCellValue)) + (oChangeCellValue * dResult) - (dNewGuess * dPrevResult)) / (dResult - dPrevResult)
 
             ' With fPositive set, a step into negative values is replaced by half the current
             ' guess.
@@ -150,7 +150,7 @@ Public Class ClsCalc
 
             ''' Update all the values.
             oChangeCellValue = dNewGuess
-            dMiddleGuess = dResult
+            dPrevResult = dResult
             dNewGuess = dNextGuess
 
         Loop
