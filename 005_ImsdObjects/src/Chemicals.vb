@@ -77,17 +77,17 @@ Public Class clsChemicals
     Public ReadOnly Property RatePerMillionLitres(ByVal M3Value As Single) As Single
         Get
             ' A million litres is 1000 m3.
-            Return CSng(M3Value * 1000)
+            Return M3Value * 1000
         End Get
     End Property
     Public ReadOnly Property RatePerMillionUSGallon(ByVal M3Value As Single) As Single
         Get
-            Return CSng(RatePerKiloGallon(M3Value) * 1000)
+            Return RatePerKiloGallon(M3Value) * 1000
         End Get
     End Property
     Public ReadOnly Property RatePerMillionMeterCube(ByVal M3Value As Single) As Single
         Get
-            Return CSng(RatePerMillionLitres(M3Value) * 1000)
+            Return RatePerMillionLitres(M3Value) * 1000
         End Get
     End Property
     Public ReadOnly Property RatePerAcreFeet(ByVal M3Value As Single) As Single

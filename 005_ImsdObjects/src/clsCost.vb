@@ -65,7 +65,7 @@ Public Class clsCost
         Else
             If (interest = 0) And (cstPlantLife > 0) Then
                 If (cstInvestment > 0) And (FlowGPD > 0) And (cstPlantFactor > 0) Then
-                    CCPerM3 = CSng(cstInvestment / ((cstPlantLife * 24 * 365) * FlowGPD * cstPlantFactor / 100))
+                    CCPerM3 = cstInvestment / ((cstPlantLife * 24 * 365) * FlowGPD * cstPlantFactor / 100)
                 End If
             Else
                 CRF = 0.0
@@ -146,7 +146,7 @@ Public Class clsCost
             CmAnnual = cstMaintainance * 0.01 * cstInvestment
             ' There are 8760 hours in a year. Example: 2% of 1,000,000 is 20,000 a year. At 100
             ' m3/h and a 90% plant factor this gives about 0.025 per m3.
-            MAcostPerM3 = CSng((CmAnnual) / (8760 * FlowGPD * (cstPlantFactor / 100)))
+            MAcostPerM3 = (CmAnnual) / (8760 * FlowGPD * (cstPlantFactor / 100))
         Else
             MAcostPerM3 = 0.0
         End If
@@ -161,7 +161,7 @@ Public Class clsCost
             MRmembraneAmount = cstMembraneCost * cstNumberOfElement
             ' The full membrane set cost is spread over the water produced during the membrane
             ' life.
-            MRcostPerM3 = CSng((MRmembraneAmount) / ((cstMembraneLife * 24 * 365) * FlowGPD * (cstPlantFactor / 100)))
+            MRcostPerM3 = (MRmembraneAmount) / ((cstMembraneLife * 24 * 365) * FlowGPD * (cstPlantFactor / 100))
         Else
             MRcostPerM3 = 0.0
         End If

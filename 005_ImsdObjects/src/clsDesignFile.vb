@@ -212,8 +212,8 @@ Public Class clsDesignFile
                                                 flWriter.Write(.Custom_Identifier)
                                                 If (.Custom_Identifier <> "" And .Custom_Identifier <> "0") Then
                                                     CustomIDContained = True
-                                                    If MembraneSet.Contains("_" & .Custom_Identifier.ToString) = False Then
-                                                        MembraneSet.Add("_" & .Custom_Identifier.ToString, "_" & .Custom_Identifier.ToString)
+                                                    If MembraneSet.Contains("_" & .Custom_Identifier) = False Then
+                                                        MembraneSet.Add("_" & .Custom_Identifier, "_" & .Custom_Identifier)
                                                     End If
                                                 End If
                                             End With
@@ -841,7 +841,7 @@ Public Class clsDesignFile
                         If Not myElt Is Nothing Then
                             myElt.CopyData(elt1)
                         Else
-                            CType(m_ImsdData.ElementList, ImsdDatabase.clsElementsFileList).AddRecord(elt1)
+                            m_ImsdData.ElementList.AddRecord(elt1)
                         End If
                     Next
                 End If
@@ -910,7 +910,7 @@ Public Class clsDesignFile
             Dim AveragePass As New clsPass
             With Pass
 
-                .PH = ConvertComma(StrList(57).ToString)
+                .PH = ConvertComma(StrList(57))
                 .PermeateRecoveryPercentage = ConvertComma(StrList(72))
 
                 .PermeateFlowUnit = GetFlowUnitOldDes(StrList(66))
