@@ -54,18 +54,18 @@ Public Class clsCost
         ' The rate is entered as a percent, so 8 becomes 0.08.
         Dim interest As Single = CSng(Val(cstInterestRate) / 100)
         ' This holds m3/h from PCm3hr, not gallons per day.
-        Dim FlowGPD As Single = PCm3hr()
+        Dim FlowM3h As Single = PCm3hr()
 
-        If interest > 0 And FlowGPD > 0 And cstPlantFactor > 0 And cstPlantLife > 0 Then
+        If interest > 0 And FlowM3h > 0 And cstPlantFactor > 0 And cstPlantLife > 0 Then
             ' This is the capital recovery factor. Example: 8% over 20 years gives about 0.102.
             CRF = CSng(interest * (1 + interest) ^ cstPlantLife / ((1 + interest) ^ cstPlantLife - 1))
             ' The yearly capital charge over the water of a year: hours of a year, times m3/h,
             ' times the fraction of time the plant runs.
-            CCPerM3 = (cstInvestment * CRF) / ((24 * 365) * FlowGPD * cstPlantFactor / 100)
+            CCPerM3 = (cstInvestment * CRF) / ((24 * 365) * FlowM3h * cstPlantFactor / 100)
         Else
             If (interest = 0) And (cstPlantLife > 0) Then
-                If (cstInvestment > 0) And (FlowGPD > 0) And (cstPlantFactor > 0) Then
-                    CCPerM3 = cstInvestment / ((cstPlantLife * 24 * 365) * FlowGPD * cstPlantFactor / 100)
+                If (cstInvestment > 0) And (FlowM3h > 0) And (cstPlantFactor > 0) Then
+                    CCPerM3 = cstInvestment / ((cstPlantLife * 24 * 365) * FlowM3h * cstPlantFactor / 100)
                 End If
             Else
                 CRF = 0.0
@@ -83,9 +83,9 @@ Public Class clsCost
         Dim AcidDosingAmount As Single
         Dim InhibaitorDosing As Single
         ' The feed flow, m3/h: the plant capacity over the first-pass recovery.
-        Dim FlowGPD As Single = PCm3hr() / (c_design.Passes(0).PermeateRecoveryPercentage / 100)
+        Dim FlowM3h As Single = PCm3hr() / (c_design.Passes(0).PermeateRecoveryPercentage / 100)
         ' A positive flow is required because the lb/hr and kg/hr doses are divided by it.
-        If FlowGPD > 0 Then
+        If FlowM3h > 0 Then
             AcidDosingAmount = cstAcidDosing
 
             ' Every branch brings the dose to kg per m3 of feed. An unrecognised unit string
@@ -94,9 +94,9 @@ Public Class clsCost
                 Case "mg/l"
                     AcidDosingAmount = AcidDosingAmount / 1000
                 Case "lb/hr"
-                    AcidDosingAmount = (AcidDosingAmount / FlowGPD) * 0.45359
+                    AcidDosingAmount = (AcidDosingAmount / FlowM3h) * 0.45359
                 Case "kg/hr"
-                    AcidDosingAmount = AcidDosingAmount / FlowGPD
+                    AcidDosingAmount = AcidDosingAmount / FlowM3h
             End Select
             Dim AcidCostAmount As Single
             AcidCostAmount = cstAcidCost(CostUnits.DollerPerLb)
@@ -113,9 +113,9 @@ Public Class clsCost
                 Case "mg/l"
                     InhibaitorDosing = InhibaitorDosing / 1000
                 Case "lb/hr"
-                    InhibaitorDosing = (InhibaitorDosing / FlowGPD) * 0.45359
+                    InhibaitorDosing = (InhibaitorDosing / FlowM3h) * 0.45359
                 Case "kg/hr"
-                    InhibaitorDosing = InhibaitorDosing / FlowGPD
+                    InhibaitorDosing = InhibaitorDosing / FlowM3h
 
             End Select
 
@@ -141,12 +141,12 @@ Public Class clsCost
 
     Public Sub CalculateMaintenance()
         Dim CmAnnual As Single
-        Dim FlowGPD As Single = PCm3hr()
-        If FlowGPD > 0 And cstPlantFactor > 0 Then
+        Dim FlowM3h As Single = PCm3hr()
+        If FlowM3h > 0 And cstPlantFactor > 0 Then
             CmAnnual = cstMaintainance * 0.01 * cstInvestment
             ' There are 8760 hours in a year. Example: 2% of 1,000,000 is 20,000 a year. At 100
             ' m3/h and a 90% plant factor this gives about 0.025 per m3.
-            MAcostPerM3 = (CmAnnual) / (8760 * FlowGPD * (cstPlantFactor / 100))
+            MAcostPerM3 = (CmAnnual) / (8760 * FlowM3h * (cstPlantFactor / 100))
         Else
             MAcostPerM3 = 0.0
         End If
@@ -156,12 +156,12 @@ Public Class clsCost
 
     Public Sub CalculateMembraneReplacement()
         Dim MRmembraneAmount As Single
-        Dim FlowGPD As Single = PCm3hr()
-        If FlowGPD > 0 And cstMembraneLife > 0 And cstNumberOfElement > 0 And cstPlantFactor > 0 Then
+        Dim FlowM3h As Single = PCm3hr()
+        If FlowM3h > 0 And cstMembraneLife > 0 And cstNumberOfElement > 0 And cstPlantFactor > 0 Then
             MRmembraneAmount = cstMembraneCost * cstNumberOfElement
             ' The full membrane set cost is spread over the water produced during the membrane
             ' life.
-            MRcostPerM3 = (MRmembraneAmount) / ((cstMembraneLife * 24 * 365) * FlowGPD * (cstPlantFactor / 100))
+            MRcostPerM3 = (MRmembraneAmount) / ((cstMembraneLife * 24 * 365) * FlowM3h * (cstPlantFactor / 100))
         Else
             MRcostPerM3 = 0.0
         End If
