@@ -269,36 +269,36 @@ Public Class clsDesign
         ERDPressureWorkExchanger.BoostPressure(PressureUnits.PSI) = BoostPressureRequired
     End Sub
     Public Sub CalculateERDBoostProvidedByTurbo()
-        Dim Datan19 = ERDTurbo.TurbineExaustPressure(PressureUnits.PSI) 'p2
-        Dim Datan9 = Me.Passes(0).StagesList.Last.RejectPressure(PressureUnits.PSI)
+        Dim ExhaustPressurePsi = ERDTurbo.TurbineExaustPressure(PressureUnits.PSI) 'p2
+        Dim RejectPressurePsi = Me.Passes(0).StagesList.Last.RejectPressure(PressureUnits.PSI)
         ' Total feed to the last stage of pass 1, in gpm, is the per-tube flow times the tube
         ' count. A zero flow makes Math.Log return negative infinity, and no exception is raised.
-        Dim Datan18 = Me.Passes(0).StagesList.Last.FeedFlow.ValueInUnits("gpm") * Me.Passes(0).StagesList.Last.TubesList.Count 'flow
-        Dim turboeff1 As Single = 0.075 * Math.Log(Datan18) + 0.155
-        Dim turboeff2 As Single = (0.071 * Math.Log(Datan18) + 0.18555) * 1.042 - Datan18 / 640 / 255 - 0.02
-        Dim turboeff3 As Single = (0.075 * Math.Log(Datan18) + 0.18555) * 1.042 - Datan18 / 350 / 60
-        Dim turboeff4 As Single = (0.071 * Math.Log(Datan18) + 0.18555) * 1.042 - Datan18 / 640 / 255
+        Dim FeedFlowGpm = Me.Passes(0).StagesList.Last.FeedFlow.ValueInUnits("gpm") * Me.Passes(0).StagesList.Last.TubesList.Count 'flow
+        Dim turboeff1 As Single = 0.075 * Math.Log(FeedFlowGpm) + 0.155
+        Dim turboeff2 As Single = (0.071 * Math.Log(FeedFlowGpm) + 0.18555) * 1.042 - FeedFlowGpm / 640 / 255 - 0.02
+        Dim turboeff3 As Single = (0.075 * Math.Log(FeedFlowGpm) + 0.18555) * 1.042 - FeedFlowGpm / 350 / 60
+        Dim turboeff4 As Single = (0.071 * Math.Log(FeedFlowGpm) + 0.18555) * 1.042 - FeedFlowGpm / 640 / 255
         Dim eta As Single
         ' Reject pressure at or below 600 psi selects the first curve at any flow. Above that, the
         ' total feed flow in gpm picks the curve at 130 and 1050. At 100 gpm the first curve gives
         ' 0.075 * ln(100) + 0.155 ≈ 0.50.
-        If Datan9 <= 600 Then
+        If RejectPressurePsi <= 600 Then
             eta = turboeff1
-        ElseIf Datan18 <= 130 Then
+        ElseIf FeedFlowGpm <= 130 Then
             eta = turboeff2
-        ElseIf Datan18 <= 1050 Then
+        ElseIf FeedFlowGpm <= 1050 Then
             eta = turboeff3
         Else
             eta = turboeff4
         End If
-        Dim Datan15 = Me.Passes(0).StagesList.Last.ConcentrateFlow.ValueInUnits("gpm") * Me.Passes(0).StagesList.Last.TubesList.Count 'flow
+        Dim ConcentrateFlowGpm = Me.Passes(0).StagesList.Last.ConcentrateFlow.ValueInUnits("gpm") * Me.Passes(0).StagesList.Last.TubesList.Count 'flow
 
         'DP algorithm
         Dim lngDp As Single
         'Determine turbine characteristics
         ERDTurbo.TurboEfficiency = eta * 100
         Dim tmplngDp As Single
-        tmplngDp = Datan9 - Datan19
+        tmplngDp = RejectPressurePsi - ExhaustPressurePsi
         ' A zero or negative drop sets the message and forces zero boost, instead of a negative
         ' value.
         If tmplngDp <= 0 Then
@@ -309,33 +309,33 @@ Public Class clsDesign
             ' Boost equals eta times concentrate/feed flow ratio times the pressure drop across
             ' the turbine. For eta 0.8, 60 gpm concentrate, 100 gpm feed and 900 psi drop, this
             ' gives 432 psi.
-            lngDp = eta * Datan15 * tmplngDp / Datan18
+            lngDp = eta * ConcentrateFlowGpm * tmplngDp / FeedFlowGpm
             ERDTurbo.BoostProvidedByTurbo(PressureUnits.PSI) = lngDp
         End If
 
     End Sub
     Public Sub CalculateTurboEfficiency()
-        Dim Datan19 = ERDTurbo.TurbineExaustPressure(PressureUnits.PSI) 'p2
-        Dim Datan9 = Me.Passes(0).StagesList.Last.RejectPressure(PressureUnits.PSI)
-        Dim Datan18 = Me.Passes(0).StagesList.Last.FeedFlow.ValueInUnits("gpm") * Me.Passes(0).StagesList.Last.TubesList.Count 'flow
-        Dim turboeff1 As Single = 0.075 * Math.Log(Datan18) + 0.155
-        Dim turboeff2 As Single = (0.071 * Math.Log(Datan18) + 0.18555) * 1.042 - Datan18 / 640 / 255 - 0.02
-        Dim turboeff3 As Single = (0.075 * Math.Log(Datan18) + 0.18555) * 1.042 - Datan18 / 350 / 60
-        Dim turboeff4 As Single = (0.071 * Math.Log(Datan18) + 0.18555) * 1.042 - Datan18 / 640 / 255
+        Dim ExhaustPressurePsi = ERDTurbo.TurbineExaustPressure(PressureUnits.PSI) 'p2
+        Dim RejectPressurePsi = Me.Passes(0).StagesList.Last.RejectPressure(PressureUnits.PSI)
+        Dim FeedFlowGpm = Me.Passes(0).StagesList.Last.FeedFlow.ValueInUnits("gpm") * Me.Passes(0).StagesList.Last.TubesList.Count 'flow
+        Dim turboeff1 As Single = 0.075 * Math.Log(FeedFlowGpm) + 0.155
+        Dim turboeff2 As Single = (0.071 * Math.Log(FeedFlowGpm) + 0.18555) * 1.042 - FeedFlowGpm / 640 / 255 - 0.02
+        Dim turboeff3 As Single = (0.075 * Math.Log(FeedFlowGpm) + 0.18555) * 1.042 - FeedFlowGpm / 350 / 60
+        Dim turboeff4 As Single = (0.071 * Math.Log(FeedFlowGpm) + 0.18555) * 1.042 - FeedFlowGpm / 640 / 255
         Dim eta As Single
-        If Datan9 <= 600 Then
+        If RejectPressurePsi <= 600 Then
             eta = turboeff1
-        ElseIf Datan18 <= 130 Then
+        ElseIf FeedFlowGpm <= 130 Then
             eta = turboeff2
-        ElseIf Datan18 <= 1050 Then
+        ElseIf FeedFlowGpm <= 1050 Then
             eta = turboeff3
         Else
             eta = turboeff4
         End If
-        Dim Datan15 = Me.Passes(0).StagesList.Last.ConcentrateFlow.ValueInUnits("gpm") * Me.Passes(0).StagesList.Last.TubesList.Count 'flow
+        Dim ConcentrateFlowGpm = Me.Passes(0).StagesList.Last.ConcentrateFlow.ValueInUnits("gpm") * Me.Passes(0).StagesList.Last.TubesList.Count 'flow
         Dim lngDp22 As Single = ERDTurbo.BoostProvidedByTurbo(PressureUnits.PSI)
         Dim tmplngDp As Single
-        tmplngDp = Datan9 - Datan19
+        tmplngDp = RejectPressurePsi - ExhaustPressurePsi
         If tmplngDp <= 0 Then 'error turbine
             ' The efficiency and the exhaust message keep whatever values they held before this
             ' call.
@@ -345,7 +345,7 @@ Public Class clsDesign
 
             ' This inverts the boost formula, so 432 psi with 100 and 60 gpm and a 900 psi drop
             ' gives eta 0.8, stored as 80.
-            eta = lngDp22 * Datan18 / Datan15 / tmplngDp
+            eta = lngDp22 * FeedFlowGpm / ConcentrateFlowGpm / tmplngDp
             ERDTurbo.TurboEfficiency = eta * 100
         End If
     End Sub
