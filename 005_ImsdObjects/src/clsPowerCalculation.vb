@@ -130,13 +130,13 @@ Public Class clsPowerCalculation
     ''' hold at least one pass, because Passes(0) is read on every call.
     ''' </summary>
     Sub CalcPower(tmpPressure As clsPressure)
-        Dim p3passPower As Single
+        Dim pBoosterStage2Power As Single
         Dim p2passPower As Single
         Dim p1passPower As Single
         Dim pBoosterStage1Power As Single
-        Dim p4passPower As Single
-        Dim p5passPower As Single
-        Dim p6passPower As Single
+        Dim pBoosterStage3Power As Single
+        Dim pBoosterStage4Power As Single
+        Dim pBoosterStage5Power As Single
         Dim p7passPower As Single
 
         'specific energy
@@ -177,8 +177,8 @@ Public Class clsPowerCalculation
 
             If p_design.Passes(0).StagesList.Count > 2 Then
                 pwrBoosterPressStage3(PressureUnits.PSI) = p_design.Passes(0).StagesList(2).BoosterTurboPressure(PressureUnits.PSI) 'useed for pRESSURE after staging pump
-                p3passPower = PumpPower(pwrBoosterPressStage3, pwrPumpFeedFlowBoosterStage2, pwrPumpEfficiencyBoosterStage2, pwrMotorEfficiencyBoosterStage2, pwrVFDEfficiencyBoosterStage2)
-                pwrPowerStagePassBoosterStage2(PowerUnits.kw) = p3passPower
+                pBoosterStage2Power = PumpPower(pwrBoosterPressStage3, pwrPumpFeedFlowBoosterStage2, pwrPumpEfficiencyBoosterStage2, pwrMotorEfficiencyBoosterStage2, pwrVFDEfficiencyBoosterStage2)
+                pwrPowerStagePassBoosterStage2(PowerUnits.kw) = pBoosterStage2Power
                 ' The round trip through ToString("#0.0") and Val rounds the total to 0.1 kW. For
                 ' example, 471.23 + 12.31 = 483.54 becomes 483.5.
                 pwrPumpingPowerMain(PowerUnits.kw) = CSng(Val(pwrPumpingPowerMain(PowerUnits.kw) + pwrPowerStagePassBoosterStage2(PowerUnits.kw)).ToString("#0.0"))
@@ -187,8 +187,8 @@ Public Class clsPowerCalculation
             If p_design.Passes(0).StagesList.Count > 3 Then
                 pwrBoosterPressStage4(PressureUnits.PSI) = p_design.Passes(0).StagesList(3).BoosterTurboPressure(PressureUnits.PSI) 'useed for pRESSURE after staging pump
 
-                p4passPower = PumpPower(pwrBoosterPressStage4, pwrPumpFeedFlowBoosterStage3, pwrPumpEfficiencyBoosterStage3, pwrMotorEfficiencyBoosterStage3, pwrVFDEfficiencyBoosterStage3)
-                pwrPowerStagePassBoosterStage3(PowerUnits.kw) = p4passPower
+                pBoosterStage3Power = PumpPower(pwrBoosterPressStage4, pwrPumpFeedFlowBoosterStage3, pwrPumpEfficiencyBoosterStage3, pwrMotorEfficiencyBoosterStage3, pwrVFDEfficiencyBoosterStage3)
+                pwrPowerStagePassBoosterStage3(PowerUnits.kw) = pBoosterStage3Power
                 pwrPumpingPowerMain(PowerUnits.kw) = CSng(Val(pwrPumpingPowerMain(PowerUnits.kw) + pwrPowerStagePassBoosterStage3(PowerUnits.kw)).ToString("#0.0"))
             End If
 
@@ -196,16 +196,16 @@ Public Class clsPowerCalculation
             If p_design.Passes(0).StagesList.Count > 4 Then
                 pwrBoosterPressStage5(PressureUnits.PSI) = p_design.Passes(0).StagesList(4).BoosterTurboPressure(PressureUnits.PSI) 'useed for pRESSURE after staging pump
 
-                p5passPower = PumpPower(pwrBoosterPressStage5, pwrPumpFeedFlowBoosterStage4, pwrPumpEfficiencyBoosterStage4, pwrMotorEfficiencyBoosterStage4, pwrVFDEfficiencyBoosterStage4)
-                pwrPowerStagePassBoosterStage4(PowerUnits.kw) = p5passPower
+                pBoosterStage4Power = PumpPower(pwrBoosterPressStage5, pwrPumpFeedFlowBoosterStage4, pwrPumpEfficiencyBoosterStage4, pwrMotorEfficiencyBoosterStage4, pwrVFDEfficiencyBoosterStage4)
+                pwrPowerStagePassBoosterStage4(PowerUnits.kw) = pBoosterStage4Power
                 pwrPumpingPowerMain(PowerUnits.kw) = CSng(Val(pwrPumpingPowerMain(PowerUnits.kw) + pwrPowerStagePassBoosterStage4(PowerUnits.kw)).ToString("#0.0"))
             End If
 
             If p_design.Passes(0).StagesList.Count > 5 Then
                 pwrBoosterPressStage6(PressureUnits.PSI) = p_design.Passes(0).StagesList(5).BoosterTurboPressure(PressureUnits.PSI) 'useed for pRESSURE after staging pump
 
-                p6passPower = PumpPower(pwrBoosterPressStage6, pwrPumpFeedFlowBoosterStage5, pwrPumpEfficiencyBoosterStage5, pwrMotorEfficiencyBoosterStage5, pwrVFDEfficiencyBoosterStage5)
-                pwrPowerStagePassBoosterStage5(PowerUnits.kw) = p6passPower
+                pBoosterStage5Power = PumpPower(pwrBoosterPressStage6, pwrPumpFeedFlowBoosterStage5, pwrPumpEfficiencyBoosterStage5, pwrMotorEfficiencyBoosterStage5, pwrVFDEfficiencyBoosterStage5)
+                pwrPowerStagePassBoosterStage5(PowerUnits.kw) = pBoosterStage5Power
                 pwrPumpingPowerMain(PowerUnits.kw) = CSng(Val(pwrPumpingPowerMain(PowerUnits.kw) + pwrPowerStagePassBoosterStage5(PowerUnits.kw)).ToString("#0.0"))
             End If
 
@@ -265,8 +265,8 @@ Public Class clsPowerCalculation
             ' A zero permeate flow raises no exception. Single division gives Infinity or NaN, and
             ' that result is stored.
             pwrSpecificEnergyMain = pwrPowerStagePassMain(PowerUnits.kw) / p_design.Passes(0).PermeateFlow.Value(FlowUnits.MeterCubicPerHour)
-            Dim tmp2 As Single = _TotalPlantProductFlow.Value(FlowUnits.MeterCubicPerHour) / p_design.NoTrainsPass1
-            pwrSpecificEnergyPass2 = pwrPumpingPowerMain(PowerUnits.kw) / tmp2
+            Dim ProductFlowPerTrain As Single = _TotalPlantProductFlow.Value(FlowUnits.MeterCubicPerHour) / p_design.NoTrainsPass1
+            pwrSpecificEnergyPass2 = pwrPumpingPowerMain(PowerUnits.kw) / ProductFlowPerTrain
         Else
             ' With one pass, the total power is divided by the pass-1 permeate flow. For example,
             ' 483.5 kW / 100 m3/h = 4.835 kWh/m3.
