@@ -195,14 +195,12 @@ Public Class clsCost
     ''' </summary>
     Public Function PCm3hr()
 
-        Dim PCm3__1 As Single
         Dim FlowConversion_PC As New clsFlow
 
         ' The stored gallons-per-day number is read as if it were in the unit named by
         ' cmbPlantCapacityUnit, then converted to m3/h.
         FlowConversion_PC.ValueInUnits(cmbPlantCapacityUnit) = cstPlantCapacity.Value(FlowUnits.GallonsPerDay)
-        PCm3__1 = FlowConversion_PC.ValueInUnits("m3/h")
-        Return PCm3__1
+        Return FlowConversion_PC.ValueInUnits("m3/h")
     End Function
 
 #End Region

@@ -189,15 +189,13 @@ Public Class clsDesign
     ''' </summary>
     Public Function FindMaxPermeatePressure(ByVal PassNo As Integer, ByRef PermeatePressure() As Single)
         Try
-            Dim MaxPermeatePressure As Single
             ' Slot 0 stays zero, so the maximum returned is never below zero.
             Array.Clear(PermeatePressure, 0, PermeatePressure.Length)
             Dim iStageCount As Integer = Me.Passes(PassNo - 1).StagesList.Count
             For i As Integer = 1 To iStageCount
                 PermeatePressure(i) = Me.Passes(PassNo - 1).StagesList(i - 1).PermeatePressure(PressureUnits.PSI)
             Next
-            MaxPermeatePressure = PermeatePressure.Max
-            FindMaxPermeatePressure = MaxPermeatePressure
+            FindMaxPermeatePressure = PermeatePressure.Max
         Catch
             ' Returns the maximum of whatever was filled before the failure.
             FindMaxPermeatePressure = PermeatePressure.Max

@@ -139,10 +139,6 @@ Public Class clsPowerCalculation
         Dim pBoosterStage5Power As Single
         Dim p7passPower As Single
 
-        'specific energy
-        Dim p_specificEnergy As New clsEnergyUnits
-        Dim tmpSpecificEnergy As New clsEnergyUnits
-
         'calculate power
         p1passPower = PumpPower(pwrFeedPressureMain, pwrPumpFeedFlowMain, pwrPumpEfficiencyMain, pwrMotorEfficiencyMain, pwrVFDEfficiencyMain)
         pwrPowerStagePassMain(PowerUnits.kw) = p1passPower
@@ -272,11 +268,9 @@ Public Class clsPowerCalculation
             ' 483.5 kW / 100 m3/h = 4.835 kWh/m3.
             pwrSpecificEnergyMain = pwrPumpingPowerMain(PowerUnits.kw) / p_design.Passes(0).PermeateFlow.Value(FlowUnits.MeterCubicPerHour)
         End If
-        p_specificEnergy(EnergyUnits.kwhrPerm3) = pwrSpecificEnergyMain
-        pwrPumpingSpecificEnergy(EnergyUnits.kwhrPerm3) = p_specificEnergy(EnergyUnits.kwhrPerm3)
+        pwrPumpingSpecificEnergy(EnergyUnits.kwhrPerm3) = pwrSpecificEnergyMain
         ' With one pass, pwrSpecificEnergyPass2 is never assigned, so 0 is stored.
-        tmpSpecificEnergy(EnergyUnits.kwhrPerm3) = pwrSpecificEnergyPass2
-        pwrPumpingSpecificEnergyForPass2(EnergyUnits.kwhrPerm3) = tmpSpecificEnergy(EnergyUnits.kwhrPerm3)
+        pwrPumpingSpecificEnergyForPass2(EnergyUnits.kwhrPerm3) = pwrSpecificEnergyPass2
     End Sub
 
 
