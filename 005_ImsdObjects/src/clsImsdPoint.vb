@@ -38,7 +38,7 @@ Public Class clsImsdPoint
     Public ReadOnly Property NH3 As Single
         Get
             Dim meqOfInfluentAmmoniaAsNH4 As Single
-            meqOfInfluentAmmoniaAsNH4 = (m_Ions(4) * 14 / 18)
+            meqOfInfluentAmmoniaAsNH4 = (m_Ions(IonNames.NH4) * 14 / 18)
             Dim molarFractionOfNnAsNH3 As Single
             molarFractionOfNnAsNH3 = 10 ^ PH / (Math.Exp(6344 / (273.15 + Temperature.Celsius)) + 10 ^ PH)
             Dim nh4Fraction As Single
@@ -216,8 +216,8 @@ Public Class clsImsdPoint
 				' / 1.0986 + 100 = 1920.5.
 				tempTDS = tempTDS / System.Math.Log(System.Math.Log10(0.5 * tempTDS)) + (0.05 * tempTDS)
 			End If
-			tempTDS = tempTDS + (349.0# * Ion(24))
-			tempTDS = tempTDS + (198.0# * Ion(45))
+			tempTDS = tempTDS + (349.0# * Ion(IonNames.H))
+			tempTDS = tempTDS + (198.0# * Ion(IonNames.OH))
 			If tempTDS >= Value Then
 				Exit Do
 			Else
@@ -318,8 +318,8 @@ Public Class clsImsdPoint
 			If Y > 1000 Then
 				Y = Y / System.Math.Log(System.Math.Log10(0.5 * Y)) + (0.05 * Y)
 			End If
-			Y = Y + (349.0# * Ion(24))
-			Y = Y + (198.0# * Ion(45))
+			Y = Y + (349.0# * Ion(IonNames.H))
+			Y = Y + (198.0# * Ion(IonNames.OH))
 			'NH4+ conductivity contribution  as conductivity contribution for NH4+ = 7.4*SQR(mg.ion.NH3)
 			Y = Y + (7.4 * (NH3 ^ 0.5))
 			EConductivity = CSng(Y.ToString("0.0"))
