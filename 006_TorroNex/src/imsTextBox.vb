@@ -418,7 +418,7 @@ Public Class imsTextBox
         If Me.CommaAsDecimal = True Then
             ' Val only understands "." as a decimal point and stops at the first other character.
             ' Val("1,5") would give 1, hence the swap.
-            m_Value = Microsoft.VisualBasic.Conversion.Val(Me.Text.ToString.Replace(",", "."))
+            m_Value = Microsoft.VisualBasic.Conversion.Val(Me.Text.Replace(",", "."))
         Else
             m_Value = Microsoft.VisualBasic.Conversion.Val(Me.Text)
         End If
