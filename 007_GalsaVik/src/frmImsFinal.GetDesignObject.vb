@@ -47,39 +47,39 @@ Partial Public Class frmImsFinal
                     ' The pressure exchanger or turbo choice is made by comparing the label text
                     ' with ERDTypePx and ERDTypeTurbo. If the text matches neither, the ERD option
                     ' is not set here at all.
-                    Select Case CType(Me.lblERDType, Label).Text
+                    Select Case Me.lblERDType.Text
                         Case ERDTypePx
                             .DesignOptions.ERD = ErdCalculationTypes.Pressure_Vessel
                             .ERDPressureWorkExchanger.Leakage = Me.tbERDLeak.Value
                             .ERDPressureWorkExchanger.VolumetricMixing = Me.tbERDvolMix.Value
-                            .ERDPressureWorkExchanger.BoostPressureUnit = CType(Me.lblERDBoostPressureUnit, Label).Text
+                            .ERDPressureWorkExchanger.BoostPressureUnit = Me.lblERDBoostPressureUnit.Text
                             ' The unit is stored first, and the value is then written in that same
                             ' label unit.
-                            .ERDPressureWorkExchanger.BoostPressure.ValueInUnits(CType(Me.lblERDBoostPressureUnit, Label).Text) = Me.tbERDboostPressure.Value
-                            .ERDPressureWorkExchanger.HPDifferentialUnit = CType(Me.lblERDHpDiffUnit, Label).Text
-                            .ERDPressureWorkExchanger.HPDifferential.ValueInUnits(CType(Me.lblERDHpDiffUnit, Label).Text) = Me.tbERDhpDiff.Value
+                            .ERDPressureWorkExchanger.BoostPressure.ValueInUnits(Me.lblERDBoostPressureUnit.Text) = Me.tbERDboostPressure.Value
+                            .ERDPressureWorkExchanger.HPDifferentialUnit = Me.lblERDHpDiffUnit.Text
+                            .ERDPressureWorkExchanger.HPDifferential.ValueInUnits(Me.lblERDHpDiffUnit.Text) = Me.tbERDhpDiff.Value
                         Case ERDTypeTurbo
                             .DesignOptions.ERD = ErdCalculationTypes.Turbo
-                            .ERDTurbo.TurbineExaustPressureUnit = CType(Me.lblERDTurbineExaustPreUnit, Label).Text
-                            .ERDTurbo.TurbineExaustPressure.ValueInUnits(CType(Me.lblERDTurbineExaustPreUnit, Label).Text) = Me.tbERDTurboExauPressure.Value
+                            .ERDTurbo.TurbineExaustPressureUnit = Me.lblERDTurbineExaustPreUnit.Text
+                            .ERDTurbo.TurbineExaustPressure.ValueInUnits(Me.lblERDTurbineExaustPreUnit.Text) = Me.tbERDTurboExauPressure.Value
 
-                            .ERDTurbo.BoostProvidedByPumpUnit = CType(Me.lblERDBoostProByPumpUnit, Label).Text
-                            .ERDTurbo.BoostProvidedByPump.ValueInUnits(CType(Me.lblERDBoostProByPumpUnit, Label).Text) = Me.tbERDBoostPump.Value
+                            .ERDTurbo.BoostProvidedByPumpUnit = Me.lblERDBoostProByPumpUnit.Text
+                            .ERDTurbo.BoostProvidedByPump.ValueInUnits(Me.lblERDBoostProByPumpUnit.Text) = Me.tbERDBoostPump.Value
 
-                            .ERDTurbo.BoostProvidedByTurboUnit = CType(Me.lblERDBoostProByTurboUnit, Label).Text
-                            .ERDTurbo.BoostProvidedByTurbo.ValueInUnits(CType(Me.lblERDBoostProByTurboUnit, Label).Text) = Me.tbERDboostProTurbo.Value
+                            .ERDTurbo.BoostProvidedByTurboUnit = Me.lblERDBoostProByTurboUnit.Text
+                            .ERDTurbo.BoostProvidedByTurbo.ValueInUnits(Me.lblERDBoostProByTurboUnit.Text) = Me.tbERDboostProTurbo.Value
 
                     End Select
 
 
                 Else
                     .DesignOptions.ERD = ErdCalculationTypes.Turbo
-                    .ERDTurbo.TurbineExaustPressureUnit = CType(Me.lblERDTurbineExaustPreUnit, Label).Text
-                    .ERDTurbo.TurbineExaustPressure.ValueInUnits(CType(Me.lblERDTurbineExaustPreUnit, Label).Text) = Me.tbERDTurboExauPressure.Value
-                    .ERDTurbo.BoostProvidedByPumpUnit = CType(Me.lblERDBoostProByPumpUnit, Label).Text
-                    .ERDTurbo.BoostProvidedByPump.ValueInUnits(CType(Me.lblERDBoostProByPumpUnit, Label).Text) = Me.tbERDBoostPump.Value
-                    .ERDTurbo.BoostProvidedByTurboUnit = CType(Me.lblERDBoostProByTurboUnit, Label).Text
-                    .ERDTurbo.BoostProvidedByTurbo.ValueInUnits(CType(Me.lblERDBoostProByTurboUnit, Label).Text) = Me.tbERDboostProTurbo.Value
+                    .ERDTurbo.TurbineExaustPressureUnit = Me.lblERDTurbineExaustPreUnit.Text
+                    .ERDTurbo.TurbineExaustPressure.ValueInUnits(Me.lblERDTurbineExaustPreUnit.Text) = Me.tbERDTurboExauPressure.Value
+                    .ERDTurbo.BoostProvidedByPumpUnit = Me.lblERDBoostProByPumpUnit.Text
+                    .ERDTurbo.BoostProvidedByPump.ValueInUnits(Me.lblERDBoostProByPumpUnit.Text) = Me.tbERDBoostPump.Value
+                    .ERDTurbo.BoostProvidedByTurboUnit = Me.lblERDBoostProByTurboUnit.Text
+                    .ERDTurbo.BoostProvidedByTurbo.ValueInUnits(Me.lblERDBoostProByTurboUnit.Text) = Me.tbERDboostProTurbo.Value
                 End If
 
             Else
@@ -129,9 +129,9 @@ Partial Public Class frmImsFinal
             .InputRawWaterFlow = chkInputRawWaterFlow.Checked
             .PermeateToService = chkPermeateToService.Checked
 
-            .Stage2BypassFlow.ValueInUnits(CType(Me.lblStage2BypassFlowUnit, Label).Text) = Me.tbStage2BypassFlow.Value
+            .Stage2BypassFlow.ValueInUnits(Me.lblStage2BypassFlowUnit.Text) = Me.tbStage2BypassFlow.Value
             ' Elements of the families the engine solves as nanofiltration (10, 11, 20) make an NF design.
-            .Is_nano = CType(Me.tbEleTypeStg1Pass1, TorroNex.imsElementsTextBox).ElementsList.Exists(Function(e) e IsNot Nothing AndAlso {10, 11, 20}.Contains(e.Family))
+            .Is_nano = Me.tbEleTypeStg1Pass1.ElementsList.Exists(Function(e) e IsNot Nothing AndAlso {10, 11, 20}.Contains(e.Family))
             .Is_RO = Not .Is_nano
 
         End With
@@ -155,24 +155,24 @@ Partial Public Class frmImsFinal
             If .PassCount = 1 Then
                 .NoTrainsPass1 = Me.tbTrainsCountPass1.Value
                 .NoTrainsPass2 = 0
-                .SplitPartialPass1Flow.ValueInUnits(CType(Me.lblTotProUnit, Label).Text) = 0
-                .Pass2ByPassFlow.ValueInUnits(CType(Me.lblTotProUnit, Label).Text) = 0
-                .PartialPass2Flow.ValueInUnits(CType(Me.lblTotProUnit, Label).Text) = 0
+                .SplitPartialPass1Flow.ValueInUnits(Me.lblTotProUnit.Text) = 0
+                .Pass2ByPassFlow.ValueInUnits(Me.lblTotProUnit.Text) = 0
+                .PartialPass2Flow.ValueInUnits(Me.lblTotProUnit.Text) = 0
             Else
                 ' The total plant product flow is only written for two-pass designs.
-                .TotalPlantProductFlow.ValueInUnits(CType(Me.lblTotProUnit, Label).Text) = Me.tbTotalProduct.Value
+                .TotalPlantProductFlow.ValueInUnits(Me.lblTotProUnit.Text) = Me.tbTotalProduct.Value
 
                 ' Both partial flows are reset first, and then at most one is filled from the
                 ' shared tbPartialPass2 box. Which one depends on the selected option.
-                .SplitPartialPass1Flow.ValueInUnits(CType(Me.lblTotProUnit, Label).Text) = 0
-                .PartialPass2Flow.ValueInUnits(CType(Me.lblTotProUnit, Label).Text) = 0
+                .SplitPartialPass1Flow.ValueInUnits(Me.lblTotProUnit.Text) = 0
+                .PartialPass2Flow.ValueInUnits(Me.lblTotProUnit.Text) = 0
                 If Me.rbSplitPartial.Checked = True Then
-                    .SplitPartialPass1Flow.ValueInUnits(CType(Me.lblTotProUnit, Label).Text) = Me.tbPartialPass2.Value
+                    .SplitPartialPass1Flow.ValueInUnits(Me.lblTotProUnit.Text) = Me.tbPartialPass2.Value
                 ElseIf Me.rbPartialPass2.Checked = True Then
-                    .PartialPass2Flow.ValueInUnits(CType(Me.lblTotProUnit, Label).Text) = Me.tbPartialPass2.Value
+                    .PartialPass2Flow.ValueInUnits(Me.lblTotProUnit.Text) = Me.tbPartialPass2.Value
                 End If
-                .Pass1PermeateToServiceFlow.ValueInUnits(CType(Me.lblTotProUnit, Label).Text) = Me.tbPass1PermeateToService.Value
-                .TotalRawWaterFlow.ValueInUnits(CType(Me.lblTotRawWaterFlowUnit, Label).Text) = Me.tbTotalRawWaterFlow.Value
+                .Pass1PermeateToServiceFlow.ValueInUnits(Me.lblTotProUnit.Text) = Me.tbPass1PermeateToService.Value
+                .TotalRawWaterFlow.ValueInUnits(Me.lblTotRawWaterFlowUnit.Text) = Me.tbTotalRawWaterFlow.Value
                 .SplitPartialAndPartialPass2Percentage = Me.nudPartialPass2.Value
                 .NoTrainsPass1 = tbTrainsCountPass1.Value
                 .NoTrainsPass2 = tbTrainsCountPass2.Value
@@ -190,33 +190,33 @@ Partial Public Class frmImsFinal
                 .PermeateFlowUnit = cmbPermeateFlow.Text
                 ' The permeate flow unit set here is also used for the recirculation flow below.
                 .PermeateFlow.ValueInUnits(.PermeateFlowUnit) = Me.tbPermeateFlowPass1.Value
-                .FeedFlow.ValueInUnits(CType(Me.lblFeedFlowUnit, Label).Text) = Me.tbFeedFlow1.Value
-                .RejectFlow.ValueInUnits(CType(Me.lblRejectFlowUnit, Label).Text) = Me.tbRejectFlow1.Value
-                .AverageFluxUnit = CType(Me.lblAvgFluxUnit, Label).Text
+                .FeedFlow.ValueInUnits(Me.lblFeedFlowUnit.Text) = Me.tbFeedFlow1.Value
+                .RejectFlow.ValueInUnits(Me.lblRejectFlowUnit.Text) = Me.tbRejectFlow1.Value
+                .AverageFluxUnit = Me.lblAvgFluxUnit.Text
                 .AverageFlux.ValueInUnits(.AverageFluxUnit) = Me.tbAverageFluxRate1.Value
                 .RecirculationFlow.ValueInUnits(.PermeateFlowUnit) = Me.tbRecFlow1.Value
                 ' Pass 1 never has a pass 2 recirculation flow, so it is always 0.
                 .RecirculationFlowpass2.Value(FlowUnits.gpm) = 0
-                .BlendingFlowUnit = CType(Me.cmbBlendingFlowUnit, ComboBox).Text
+                .BlendingFlowUnit = Me.cmbBlendingFlowUnit.Text
                 .BlendingFlow.ValueInUnits(.BlendingFlowUnit) = Me.tbBlendingFlow.Value
                 .ChemicalType = Me.cmbChemType1.Text
                 .ChemicalPercentage = Me.nudChemConc1.Value
-                .ChemicalPercentageUnit = CType(Me.cmbChemicalDoseRateUnit, ComboBox).Text
+                .ChemicalPercentageUnit = Me.cmbChemicalDoseRateUnit.Text
                 .ChemicalConcentrationPercentage.ValueInUnits(.ChemicalPercentageUnit) = Me.tbChemDose1.Value
                 ' The unit is stored as a flag that is 1 only when the label text matches
                 ' FluxDeclineText exactly.
-                If CType(Me.lblFluxDeclineUnit, Label).Text = FluxDeclineText Then
+                If Me.lblFluxDeclineUnit.Text = FluxDeclineText Then
                     .FluxDeclineUnit = 1
                 Else
                     .FluxDeclineUnit = 0
                 End If
                 .FluxDeclinePercentage = Me.tbFluxDecline1.Value
                 .SPIncrease = Me.tbSPincrease1.Value
-                .MembraneAgeUnit = CType(Me.lblYearsDays, Label).Text
+                .MembraneAgeUnit = Me.lblYearsDays.Text
                 .MembraneAge = Me.tbElementAge1.Value
                 ' The flag is reversed against FluxDeclineUnit: it is 0 when the label shows
                 ' FluxLossText and 1 for any other text.
-                If CType(Me.lblFoulingFactor, Label).Text = FluxLossText Then
+                If Me.lblFoulingFactor.Text = FluxLossText Then
                     .FForFluxLoss = 0
                 Else
                     .FForFluxLoss = 1
@@ -224,7 +224,7 @@ Partial Public Class frmImsFinal
                 ' The fouling factor comes from the stored original value, not from a control on
                 ' the form.
                 .FoulingFactor = Org_foulingFactorValue1
-                .PermeatePressureUnit = CType(Me.lblPermeatePressUnitPass1, Label).Text
+                .PermeatePressureUnit = Me.lblPermeatePressUnitPass1.Text
                 ' Stages 1 to 6 are built below. A stage number above 6 matches no branch and adds
                 ' a stage with no tubes and no pressures. Convert.ToInt32 rounds a fractional
                 ' decimal to the nearest integer, ties to even.
@@ -235,14 +235,14 @@ Partial Public Class frmImsFinal
                         If D1 = 1 Then
                             ' Stage 1 has no booster pressure, so it is cleared here.
                             .BoosterTurboPressure.Value(PressureUnits.PSI) = Nothing
-                            .PermeatePressureUnit = CType(Me.lblPermeatePressUnitPass1, Label).Text
-                            .PermeatePressure.ValueInUnits(CType(Me.lblPermeatePressUnitPass1, Label).Text) = Me.tbPermeatePressPass1Stg1.Value
+                            .PermeatePressureUnit = Me.lblPermeatePressUnitPass1.Text
+                            .PermeatePressure.ValueInUnits(Me.lblPermeatePressUnitPass1.Text) = Me.tbPermeatePressPass1Stg1.Value
 
-                            .IsHybrid = CType(Me.tbEleTypeStg1Pass1, TorroNex.imsElementsTextBox).IsHybrid
+                            .IsHybrid = Me.tbEleTypeStg1Pass1.IsHybrid
                             ' Val reads the vessel count from the text box and returns 0 for empty
                             ' or non-numeric text, so the stage then gets no tubes. With center
                             ' port on, 4 vessels become 8 tubes.
-                            Dim vCount As Integer = Val(CType(Me.tbVesselsPass1Stg1, TextBox).Text) * VesselMultiplier
+                            Dim vCount As Integer = Val(Me.tbVesselsPass1Stg1.Text) * VesselMultiplier
                             For D2 = 1 To vCount 'Number vesels
                                 Dim objT As New clsTube
                                 Dim ePerSection As Integer
@@ -250,10 +250,10 @@ Partial Public Class frmImsFinal
                                 ' length is the number of entries in the element list. A
                                 ' non-hybrid stage reads its count from the elements-per-vessel
                                 ' text box.
-                                If CType(Me.tbEleTypeStg1Pass1, TorroNex.imsElementsTextBox).IsHybrid = True Then
-                                    ePerSection = CType(Me.tbEleTypeStg1Pass1, TorroNex.imsElementsTextBox).ElementsList.Count()
+                                If Me.tbEleTypeStg1Pass1.IsHybrid = True Then
+                                    ePerSection = Me.tbEleTypeStg1Pass1.ElementsList.Count()
                                 Else
-                                    ePerSection = Val(CType(Me.tbElementpVesselsPass1Stg1, TextBox).Text)
+                                    ePerSection = Val(Me.tbElementpVesselsPass1Stg1.Text)
                                 End If
                                 ' With center port on, each shown vessel becomes two tubes holding
                                 ' half its elements. The division yields a Double that is rounded
@@ -267,12 +267,12 @@ Partial Public Class frmImsFinal
                                     Dim objM As New clsMembrane(ImsdData, 1)
                                     With objM
 
-                                        If CType(Me.tbEleTypeStg1Pass1, TorroNex.imsElementsTextBox).IsHybrid = True Then
+                                        If Me.tbEleTypeStg1Pass1.IsHybrid = True Then
                                             ' ElementsList is indexed from 0, so position D3 in
                                             ' the vessel uses entry D3 - 1.
-                                            .ElementId = CType(Me.tbEleTypeStg1Pass1, TorroNex.imsElementsTextBox).ElementsList(D3 - 1).id
-                                            .ElementName = CType(Me.tbEleTypeStg1Pass1, TorroNex.imsElementsTextBox).ElementsList(D3 - 1).Ename
-                                            .Custom_Identifier = CType(Me.tbEleTypeStg1Pass1, TorroNex.imsElementsTextBox).ElementsList(D3 - 1).cus_identifier
+                                            .ElementId = Me.tbEleTypeStg1Pass1.ElementsList(D3 - 1).id
+                                            .ElementName = Me.tbEleTypeStg1Pass1.ElementsList(D3 - 1).Ename
+                                            .Custom_Identifier = Me.tbEleTypeStg1Pass1.ElementsList(D3 - 1).cus_identifier
                                         Else
                                             ' A non-hybrid first stage always takes its element
                                             ' from the first entry of the list. An empty list
@@ -280,9 +280,9 @@ Partial Public Class frmImsFinal
                                             ' element selected. Stages 2 to 6 check Count first
                                             ' and leave the membrane without an element when the
                                             ' list is empty.
-                                            .ElementId = CType(Me.tbEleTypeStg1Pass1, TorroNex.imsElementsTextBox).ElementsList.First.id
-                                            .ElementName = CType(Me.tbEleTypeStg1Pass1, TorroNex.imsElementsTextBox).ElementsList.First.Ename
-                                            .Custom_Identifier = CType(Me.tbEleTypeStg1Pass1, TorroNex.imsElementsTextBox).ElementsList.First.cus_identifier
+                                            .ElementId = Me.tbEleTypeStg1Pass1.ElementsList.First.id
+                                            .ElementName = Me.tbEleTypeStg1Pass1.ElementsList.First.Ename
+                                            .Custom_Identifier = Me.tbEleTypeStg1Pass1.ElementsList.First.cus_identifier
                                         End If
 
                                     End With
@@ -293,30 +293,30 @@ Partial Public Class frmImsFinal
 
                             Next
                         ElseIf D1 = 2 Then
-                            .PermeatePressureUnit = CType(Me.lblPermeatePressUnitPass1, Label).Text
+                            .PermeatePressureUnit = Me.lblPermeatePressUnitPass1.Text
 
-                            .BoosterPressurePumpUnit = CType(Me.lblBoosterPreUnit1, Label).Text
+                            .BoosterPressurePumpUnit = Me.lblBoosterPreUnit1.Text
                             ' A per-stage booster pressure is stored only in manual pump mode.
                             ' Otherwise it is cleared so that the value is left to be worked out
                             ' elsewhere.
                             If Me.rbManual.Checked = True Then
-                                .BoosterTurboPressure.ValueInUnits(CType(Me.lblBoosterPreUnit1, Label).Text) = Me.tbBoosterPrePass1stage2.Value
+                                .BoosterTurboPressure.ValueInUnits(Me.lblBoosterPreUnit1.Text) = Me.tbBoosterPrePass1stage2.Value
                             Else
-                                .BoosterTurboPressure.ValueInUnits(CType(Me.lblBoosterPreUnit1, Label).Text) = Nothing
+                                .BoosterTurboPressure.ValueInUnits(Me.lblBoosterPreUnit1.Text) = Nothing
                             End If
-                            .PermeatePressure.ValueInUnits(CType(Me.lblPermeatePressUnitPass1, Label).Text) = Me.tbPermeatePressPass1Stg2.Value
-                            Dim vCount As Integer = Val(CType(Me.tbVesselsPass1Stg2, TextBox).Text) * VesselMultiplier
+                            .PermeatePressure.ValueInUnits(Me.lblPermeatePressUnitPass1.Text) = Me.tbPermeatePressPass1Stg2.Value
+                            Dim vCount As Integer = Val(Me.tbVesselsPass1Stg2.Text) * VesselMultiplier
                             For D2 = 1 To vCount
                                 Dim objT As New clsTube
 
-                                Dim ePerBank As Integer = Val(CType(Me.tbElementpVesselsPass1Stg2, TextBox).Text) / VesselMultiplier
+                                Dim ePerBank As Integer = Val(Me.tbElementpVesselsPass1Stg2.Text) / VesselMultiplier
                                 For D3 As Integer = 1 To ePerBank
                                     Dim objM As New clsMembrane(ImsdData, 1)
                                     With objM
-                                        If CType(Me.tbEleTypeStg2Pass1, TorroNex.imsElementsTextBox).ElementsList.Count > 0 Then
-                                            .ElementId = CType(Me.tbEleTypeStg2Pass1, TorroNex.imsElementsTextBox).ElementsList.First.id
-                                            .ElementName = CType(Me.tbEleTypeStg2Pass1, TorroNex.imsElementsTextBox).ElementsList.First.Ename
-                                            .Custom_Identifier = CType(Me.tbEleTypeStg2Pass1, TorroNex.imsElementsTextBox).ElementsList.First.cus_identifier
+                                        If Me.tbEleTypeStg2Pass1.ElementsList.Count > 0 Then
+                                            .ElementId = Me.tbEleTypeStg2Pass1.ElementsList.First.id
+                                            .ElementName = Me.tbEleTypeStg2Pass1.ElementsList.First.Ename
+                                            .Custom_Identifier = Me.tbEleTypeStg2Pass1.ElementsList.First.cus_identifier
                                         End If
                                     End With
                                     objT.MembraneList.Add(objM)
@@ -325,27 +325,27 @@ Partial Public Class frmImsFinal
 
                             Next
                         ElseIf D1 = 3 Then
-                            .PermeatePressureUnit = CType(Me.lblPermeatePressUnitPass1, Label).Text
+                            .PermeatePressureUnit = Me.lblPermeatePressUnitPass1.Text
 
-                            .BoosterPressurePumpUnit = CType(Me.lblBoosterPreUnit1, Label).Text
+                            .BoosterPressurePumpUnit = Me.lblBoosterPreUnit1.Text
                             If Me.rbManual.Checked = True Then
-                                .BoosterTurboPressure.ValueInUnits(CType(Me.lblBoosterPreUnit1, Label).Text) = Me.tbBoosterPrePass1stage3.Value
+                                .BoosterTurboPressure.ValueInUnits(Me.lblBoosterPreUnit1.Text) = Me.tbBoosterPrePass1stage3.Value
                             Else
-                                .BoosterTurboPressure.ValueInUnits(CType(Me.lblBoosterPreUnit1, Label).Text) = Nothing
+                                .BoosterTurboPressure.ValueInUnits(Me.lblBoosterPreUnit1.Text) = Nothing
                             End If
-                            .PermeatePressure.ValueInUnits(CType(Me.lblPermeatePressUnitPass1, Label).Text) = Me.tbPermeatePressPass1Stg3.Value
-                            Dim vCount As Integer = Val(CType(Me.tbVesselsPass1Stg3, TextBox).Text) * VesselMultiplier
+                            .PermeatePressure.ValueInUnits(Me.lblPermeatePressUnitPass1.Text) = Me.tbPermeatePressPass1Stg3.Value
+                            Dim vCount As Integer = Val(Me.tbVesselsPass1Stg3.Text) * VesselMultiplier
 
                             For D2 = 1 To vCount
                                 Dim objT As New clsTube
-                                Dim ePerBank As Integer = Val(CType(Me.tbElementpVesselsPass1Stg3, TextBox).Text) / VesselMultiplier
+                                Dim ePerBank As Integer = Val(Me.tbElementpVesselsPass1Stg3.Text) / VesselMultiplier
                                 For D3 As Integer = 1 To ePerBank
                                     Dim objM As New clsMembrane(ImsdData, 1)
                                     With objM
-                                        If CType(Me.tbEleTypeStg3Pass1, TorroNex.imsElementsTextBox).ElementsList.Count > 0 Then
-                                            .ElementId = CType(Me.tbEleTypeStg3Pass1, TorroNex.imsElementsTextBox).ElementsList.First.id
-                                            .ElementName = CType(Me.tbEleTypeStg3Pass1, TorroNex.imsElementsTextBox).ElementsList.First.Ename
-                                            .Custom_Identifier = CType(Me.tbEleTypeStg3Pass1, TorroNex.imsElementsTextBox).ElementsList.First.cus_identifier
+                                        If Me.tbEleTypeStg3Pass1.ElementsList.Count > 0 Then
+                                            .ElementId = Me.tbEleTypeStg3Pass1.ElementsList.First.id
+                                            .ElementName = Me.tbEleTypeStg3Pass1.ElementsList.First.Ename
+                                            .Custom_Identifier = Me.tbEleTypeStg3Pass1.ElementsList.First.cus_identifier
                                         End If
                                     End With
                                     objT.MembraneList.Add(objM)
@@ -354,28 +354,28 @@ Partial Public Class frmImsFinal
 
                             Next
                         ElseIf D1 = 4 Then
-                            .PermeatePressureUnit = CType(Me.lblPermeatePressUnitPass1, Label).Text
+                            .PermeatePressureUnit = Me.lblPermeatePressUnitPass1.Text
 
-                            .BoosterPressurePumpUnit = CType(Me.lblBoosterPreUnit1, Label).Text
+                            .BoosterPressurePumpUnit = Me.lblBoosterPreUnit1.Text
                             If Me.rbManual.Checked = True Then
-                                .BoosterTurboPressure.ValueInUnits(CType(Me.lblBoosterPreUnit1, Label).Text) = Me.tbBoosterPrePass1stage4.Value
+                                .BoosterTurboPressure.ValueInUnits(Me.lblBoosterPreUnit1.Text) = Me.tbBoosterPrePass1stage4.Value
                             Else
-                                .BoosterTurboPressure.ValueInUnits(CType(Me.lblBoosterPreUnit1, Label).Text) = Nothing
+                                .BoosterTurboPressure.ValueInUnits(Me.lblBoosterPreUnit1.Text) = Nothing
                             End If
-                            .PermeatePressure.ValueInUnits(CType(Me.lblPermeatePressUnitPass1, Label).Text) = Me.tbPermeatePressPass1Stg4.Value
+                            .PermeatePressure.ValueInUnits(Me.lblPermeatePressUnitPass1.Text) = Me.tbPermeatePressPass1Stg4.Value
 
-                            Dim vCount As Integer = Val(CType(Me.tbVesselsPass1Stg4, TextBox).Text) * VesselMultiplier
+                            Dim vCount As Integer = Val(Me.tbVesselsPass1Stg4.Text) * VesselMultiplier
 
                             For D2 = 1 To vCount
                                 Dim objT As New clsTube
-                                Dim ePerBank As Integer = Val(CType(Me.tbElementpVesselsPass1Stg4, TextBox).Text) / VesselMultiplier
+                                Dim ePerBank As Integer = Val(Me.tbElementpVesselsPass1Stg4.Text) / VesselMultiplier
                                 For D3 As Integer = 1 To ePerBank
                                     Dim objM As New clsMembrane(ImsdData, 1)
                                     With objM
                                         If Me.tbEleTypeStg4Pass1.ElementsList.Count > 0 Then
-                                            .ElementId = CType(Me.tbEleTypeStg4Pass1, TorroNex.imsElementsTextBox).ElementsList.First.id
-                                            .ElementName = CType(Me.tbEleTypeStg4Pass1, TorroNex.imsElementsTextBox).ElementsList.First.Ename
-                                            .Custom_Identifier = CType(Me.tbEleTypeStg4Pass1, TorroNex.imsElementsTextBox).ElementsList.First.cus_identifier
+                                            .ElementId = Me.tbEleTypeStg4Pass1.ElementsList.First.id
+                                            .ElementName = Me.tbEleTypeStg4Pass1.ElementsList.First.Ename
+                                            .Custom_Identifier = Me.tbEleTypeStg4Pass1.ElementsList.First.cus_identifier
                                         End If
                                     End With
                                     objT.MembraneList.Add(objM)
@@ -384,30 +384,30 @@ Partial Public Class frmImsFinal
 
                             Next
                         ElseIf D1 = 5 Then
-                            .PermeatePressureUnit = CType(Me.lblPermeatePressUnitPass1, Label).Text
+                            .PermeatePressureUnit = Me.lblPermeatePressUnitPass1.Text
 
-                            .BoosterPressurePumpUnit = CType(Me.lblBoosterPreUnit1, Label).Text
+                            .BoosterPressurePumpUnit = Me.lblBoosterPreUnit1.Text
                             If Me.rbManual.Checked = True Then
-                                .BoosterTurboPressure.ValueInUnits(CType(Me.lblBoosterPreUnit1, Label).Text) = Me.tbBoosterPrePass1stage5.Value
+                                .BoosterTurboPressure.ValueInUnits(Me.lblBoosterPreUnit1.Text) = Me.tbBoosterPrePass1stage5.Value
                             Else
-                                .BoosterTurboPressure.ValueInUnits(CType(Me.lblBoosterPreUnit1, Label).Text) = Nothing
+                                .BoosterTurboPressure.ValueInUnits(Me.lblBoosterPreUnit1.Text) = Nothing
                             End If
-                            .PermeatePressure.ValueInUnits(CType(Me.lblPermeatePressUnitPass1, Label).Text) = Me.tbPermeatePressPass1Stg5.Value
+                            .PermeatePressure.ValueInUnits(Me.lblPermeatePressUnitPass1.Text) = Me.tbPermeatePressPass1Stg5.Value
 
-                            Dim vCount As Integer = Val(CType(Me.tbVesselsPass1Stg5, TextBox).Text) * VesselMultiplier
+                            Dim vCount As Integer = Val(Me.tbVesselsPass1Stg5.Text) * VesselMultiplier
 
                             For D2 = 1 To vCount
                                 Dim objT As New clsTube
 
-                                Dim ePerBank As Integer = Val(CType(Me.tbElementpVesselsPass1Stg5, TextBox).Text) / VesselMultiplier
+                                Dim ePerBank As Integer = Val(Me.tbElementpVesselsPass1Stg5.Text) / VesselMultiplier
 
                                 For D3 As Integer = 1 To ePerBank
                                     Dim objM As New clsMembrane(ImsdData, 1)
                                     With objM
-                                        If CType(Me.tbEleTypeStg5Pass1, TorroNex.imsElementsTextBox).ElementsList.Count > 0 Then
-                                            .ElementId = CType(Me.tbEleTypeStg5Pass1, TorroNex.imsElementsTextBox).ElementsList.First.id
-                                            .ElementName = CType(Me.tbEleTypeStg5Pass1, TorroNex.imsElementsTextBox).ElementsList.First.Ename
-                                            .Custom_Identifier = CType(Me.tbEleTypeStg5Pass1, TorroNex.imsElementsTextBox).ElementsList.First.cus_identifier
+                                        If Me.tbEleTypeStg5Pass1.ElementsList.Count > 0 Then
+                                            .ElementId = Me.tbEleTypeStg5Pass1.ElementsList.First.id
+                                            .ElementName = Me.tbEleTypeStg5Pass1.ElementsList.First.Ename
+                                            .Custom_Identifier = Me.tbEleTypeStg5Pass1.ElementsList.First.cus_identifier
                                         End If
                                     End With
                                     objT.MembraneList.Add(objM)
@@ -416,32 +416,32 @@ Partial Public Class frmImsFinal
 
                             Next
                         ElseIf D1 = 6 Then
-                            .PermeatePressureUnit = CType(Me.lblPermeatePressUnitPass1, Label).Text
+                            .PermeatePressureUnit = Me.lblPermeatePressUnitPass1.Text
 
-                            .BoosterPressurePumpUnit = CType(Me.lblBoosterPreUnit1, Label).Text
+                            .BoosterPressurePumpUnit = Me.lblBoosterPreUnit1.Text
                             If Me.rbManual.Checked = True Then
-                                .BoosterTurboPressure.ValueInUnits(CType(Me.lblBoosterPreUnit1, Label).Text) = Me.tbBoosterPrePass1stage6.Value
+                                .BoosterTurboPressure.ValueInUnits(Me.lblBoosterPreUnit1.Text) = Me.tbBoosterPrePass1stage6.Value
                             Else
-                                .BoosterTurboPressure.ValueInUnits(CType(Me.lblBoosterPreUnit1, Label).Text) = Nothing
+                                .BoosterTurboPressure.ValueInUnits(Me.lblBoosterPreUnit1.Text) = Nothing
                             End If
 
-                            .PermeatePressure.ValueInUnits(CType(Me.lblPermeatePressUnitPass1, Label).Text) = Me.tbPermeatePressPass1Stg6.Value
+                            .PermeatePressure.ValueInUnits(Me.lblPermeatePressUnitPass1.Text) = Me.tbPermeatePressPass1Stg6.Value
 
 
-                            Dim vCount As Integer = Val(CType(Me.tbVesselsPass1Stg6, TextBox).Text) * VesselMultiplier
+                            Dim vCount As Integer = Val(Me.tbVesselsPass1Stg6.Text) * VesselMultiplier
 
                             For D2 = 1 To vCount
                                 Dim objT As New clsTube
 
-                                Dim ePerBank As Integer = Val(CType(Me.tbElementpVesselsPass1Stg6, TextBox).Text) / VesselMultiplier
+                                Dim ePerBank As Integer = Val(Me.tbElementpVesselsPass1Stg6.Text) / VesselMultiplier
                                 For D3 As Integer = 1 To ePerBank
 
                                     Dim objM As New clsMembrane(ImsdData, 1)
                                     With objM
-                                        If CType(Me.tbEleTypeStg6Pass1, TorroNex.imsElementsTextBox).ElementsList.Count > 0 Then
-                                            .ElementId = CType(Me.tbEleTypeStg6Pass1, TorroNex.imsElementsTextBox).ElementsList.First.id
-                                            .ElementName = CType(Me.tbEleTypeStg6Pass1, TorroNex.imsElementsTextBox).ElementsList.First.Ename
-                                            .Custom_Identifier = CType(Me.tbEleTypeStg6Pass1, TorroNex.imsElementsTextBox).ElementsList.First.cus_identifier
+                                        If Me.tbEleTypeStg6Pass1.ElementsList.Count > 0 Then
+                                            .ElementId = Me.tbEleTypeStg6Pass1.ElementsList.First.id
+                                            .ElementName = Me.tbEleTypeStg6Pass1.ElementsList.First.Ename
+                                            .Custom_Identifier = Me.tbEleTypeStg6Pass1.ElementsList.First.cus_identifier
                                         End If
                                     End With
                                     objT.MembraneList.Add(objM)
@@ -473,39 +473,39 @@ Partial Public Class frmImsFinal
                     ' The recovery is rounded to two decimals before it is stored, so 85.456
                     ' becomes 85.46.
                     .PermeateRecoveryPercentage = System.Math.Round(Me.tbPermeateRecoveryPass2.Value, 2)
-                    .PermeateFlowUnit = CType(Me.cmbPermeateFlow, ComboBox).Text
-                    .PermeateFlow.ValueInUnits(CType(Me.cmbPermeateFlow, ComboBox).Text) = Me.tbPermeateFlowPass2.Value
+                    .PermeateFlowUnit = Me.cmbPermeateFlow.Text
+                    .PermeateFlow.ValueInUnits(Me.cmbPermeateFlow.Text) = Me.tbPermeateFlowPass2.Value
                     ' Pass 2 feed flow is read in the permeate flow unit, not in the unit of the
                     ' feed flow label that pass 1 uses.
-                    .FeedFlow.ValueInUnits(CType(Me.cmbPermeateFlow, ComboBox).Text) = Me.tbFeedFlow2.Value
-                    .RejectFlow.ValueInUnits(CType(Me.lblRejectFlowUnit, Label).Text) = Me.tbRejectFlow2.Value
-                    .AverageFluxUnit = CType(Me.lblAvgFluxUnit, Label).Text
+                    .FeedFlow.ValueInUnits(Me.cmbPermeateFlow.Text) = Me.tbFeedFlow2.Value
+                    .RejectFlow.ValueInUnits(Me.lblRejectFlowUnit.Text) = Me.tbRejectFlow2.Value
+                    .AverageFluxUnit = Me.lblAvgFluxUnit.Text
                     .AverageFlux.ValueInUnits(.AverageFluxUnit) = Me.tbAverageFluxRate2.Value
-                    .RecirculationFlow.ValueInUnits(CType(Me.cmbPermeateFlow, ComboBox).Text) = Me.tbRecFlow2.Value
-                    .RecirculationFlowpass2.ValueInUnits(CType(Me.cmbPermeateFlow, ComboBox).Text) = Me.tbRecFlowPass2.Value
-                    .BlendingFlowUnit = CType(Me.cmbBlendingFlowUnit, ComboBox).Text
+                    .RecirculationFlow.ValueInUnits(Me.cmbPermeateFlow.Text) = Me.tbRecFlow2.Value
+                    .RecirculationFlowpass2.ValueInUnits(Me.cmbPermeateFlow.Text) = Me.tbRecFlowPass2.Value
+                    .BlendingFlowUnit = Me.cmbBlendingFlowUnit.Text
                     ' Both passes store the same blending flow and unit from one shared text box.
                     .BlendingFlow.ValueInUnits(.BlendingFlowUnit) = Me.tbBlendingFlow.Value
                     .ChemicalType = Me.cmbChemType2.Text
                     .ChemicalPercentage = Me.nudChemConc2.Value
-                    .ChemicalPercentageUnit = CType(Me.cmbChemicalDoseRateUnit, ComboBox).Text
+                    .ChemicalPercentageUnit = Me.cmbChemicalDoseRateUnit.Text
                     .ChemicalConcentrationPercentage.ValueInUnits(.ChemicalPercentageUnit) = Me.tbChemDose2.Value
-                    If CType(Me.lblFluxDeclineUnit, Label).Text = FluxDeclineText Then
+                    If Me.lblFluxDeclineUnit.Text = FluxDeclineText Then
                         .FluxDeclineUnit = 1
                     Else
                         .FluxDeclineUnit = 0
                     End If
                     .FluxDeclinePercentage = Me.tbFluxDecline2.Value
                     .SPIncrease = Me.tbSPincrease2.Value
-                    .MembraneAgeUnit = CType(Me.lblYearsDays, Label).Text
+                    .MembraneAgeUnit = Me.lblYearsDays.Text
                     .MembraneAge = Me.tbElementAge2.Value
-                    If CType(Me.lblFoulingFactor, Label).Text = FluxLossText Then
+                    If Me.lblFoulingFactor.Text = FluxLossText Then
                         .FForFluxLoss = 0
                     Else
                         .FForFluxLoss = 1
                     End If
                     .FoulingFactor = Org_foulingFactorValue2
-                    .PermeatePressureUnit = CType(Me.lblPermeatePressUnitPass1, Label).Text
+                    .PermeatePressureUnit = Me.lblPermeatePressUnitPass1.Text
                     Dim Coun As Integer = Convert.ToInt32(Me.nudStagesPass2.Value)
                     For D1 = 1 To Coun
                         Dim Obj_Stage As New clsStage(ImsdData)
@@ -514,21 +514,21 @@ Partial Public Class frmImsFinal
                                 ' Pass 2 sets no booster pressure on any stage, and only stage 1
                                 ' clears it explicitly.
                                 .BoosterTurboPressure.Value(PressureUnits.PSI) = Nothing
-                                .PermeatePressureUnit = CType(Me.lblPermeatePressUnitPass2, Label).Text
-                                .PermeatePressure.ValueInUnits(CType(Me.lblPermeatePressUnitPass2, Label).Text) = Me.tbPermeatePressPass2Stg1.Value
-                                Dim vCount As Integer = Val(CType(Me.tbVesselsPass2Stg1, TextBox).Text) * VesselMultiplier
+                                .PermeatePressureUnit = Me.lblPermeatePressUnitPass2.Text
+                                .PermeatePressure.ValueInUnits(Me.lblPermeatePressUnitPass2.Text) = Me.tbPermeatePressPass2Stg1.Value
+                                Dim vCount As Integer = Val(Me.tbVesselsPass2Stg1.Text) * VesselMultiplier
                                 For D2 = 1 To vCount
                                     Dim objT As New clsTube
-                                    Dim ePerBank As Integer = Val(CType(Me.tbElementpVesselsPass2Stg1, TextBox).Text) / VesselMultiplier
+                                    Dim ePerBank As Integer = Val(Me.tbElementpVesselsPass2Stg1.Text) / VesselMultiplier
                                     For D3 As Integer = 1 To ePerBank
                                         Dim objM As New clsMembrane(ImsdData, 1)
                                         With objM
                                             ' This stage has no Count check, so an empty element
                                             ' list for pass 2 stage 1 makes First throw while the
                                             ' design is being built.
-                                            .ElementId = CType(Me.tbElementTypeStg1Pass2, TorroNex.imsElementsTextBox).ElementsList.First.id
-                                            .ElementName = CType(Me.tbElementTypeStg1Pass2, TorroNex.imsElementsTextBox).ElementsList.First.Ename
-                                            .Custom_Identifier = CType(Me.tbElementTypeStg1Pass2, TorroNex.imsElementsTextBox).ElementsList.First.cus_identifier
+                                            .ElementId = Me.tbElementTypeStg1Pass2.ElementsList.First.id
+                                            .ElementName = Me.tbElementTypeStg1Pass2.ElementsList.First.Ename
+                                            .Custom_Identifier = Me.tbElementTypeStg1Pass2.ElementsList.First.cus_identifier
 
 
                                         End With
@@ -537,20 +537,20 @@ Partial Public Class frmImsFinal
                                     .TubesList.Add(objT)
                                 Next
                             ElseIf D1 = 2 Then
-                                .PermeatePressureUnit = CType(Me.lblPermeatePressUnitPass2, Label).Text
+                                .PermeatePressureUnit = Me.lblPermeatePressUnitPass2.Text
 
-                                .PermeatePressure.ValueInUnits(CType(Me.lblPermeatePressUnitPass2, Label).Text) = Me.tbPermeatePressPass2Stg2.Value
-                                Dim vCount As Integer = Val(CType(Me.tbVesselsPass2Stg2, TextBox).Text) * VesselMultiplier
+                                .PermeatePressure.ValueInUnits(Me.lblPermeatePressUnitPass2.Text) = Me.tbPermeatePressPass2Stg2.Value
+                                Dim vCount As Integer = Val(Me.tbVesselsPass2Stg2.Text) * VesselMultiplier
                                 For D2 = 1 To vCount
                                     Dim objT As New clsTube
-                                    Dim ePerBank As Integer = Val(CType(Me.tbElementpVesselsPass2Stg2, TextBox).Text) / VesselMultiplier
+                                    Dim ePerBank As Integer = Val(Me.tbElementpVesselsPass2Stg2.Text) / VesselMultiplier
                                     For D3 As Integer = 1 To ePerBank
                                         Dim objM As New clsMembrane(ImsdData, 1)
                                         With objM
-                                            If CType(Me.tbElementTypeStg2Pass2, TorroNex.imsElementsTextBox).ElementsList.Count > 0 Then
-                                                .ElementId = CType(Me.tbElementTypeStg2Pass2, TorroNex.imsElementsTextBox).ElementsList.First.id
-                                                .ElementName = CType(Me.tbElementTypeStg2Pass2, TorroNex.imsElementsTextBox).ElementsList.First.Ename
-                                                .Custom_Identifier = CType(Me.tbElementTypeStg2Pass2, TorroNex.imsElementsTextBox).ElementsList.First.cus_identifier
+                                            If Me.tbElementTypeStg2Pass2.ElementsList.Count > 0 Then
+                                                .ElementId = Me.tbElementTypeStg2Pass2.ElementsList.First.id
+                                                .ElementName = Me.tbElementTypeStg2Pass2.ElementsList.First.Ename
+                                                .Custom_Identifier = Me.tbElementTypeStg2Pass2.ElementsList.First.cus_identifier
                                             End If
                                         End With
                                         objT.MembraneList.Add(objM)
@@ -558,20 +558,20 @@ Partial Public Class frmImsFinal
                                     .TubesList.Add(objT)
                                 Next
                             ElseIf D1 = 3 Then
-                                .PermeatePressureUnit = CType(Me.lblPermeatePressUnitPass2, Label).Text
+                                .PermeatePressureUnit = Me.lblPermeatePressUnitPass2.Text
 
-                                .PermeatePressure.ValueInUnits(CType(Me.lblPermeatePressUnitPass2, Label).Text) = Me.tbPermeatePressPass2Stg3.Value
-                                Dim vCount As Integer = Val(CType(Me.tbVesselsPass2Stg3, TextBox).Text) * VesselMultiplier
+                                .PermeatePressure.ValueInUnits(Me.lblPermeatePressUnitPass2.Text) = Me.tbPermeatePressPass2Stg3.Value
+                                Dim vCount As Integer = Val(Me.tbVesselsPass2Stg3.Text) * VesselMultiplier
                                 For D2 = 1 To vCount
                                     Dim objT As New clsTube
-                                    Dim ePerBank As Integer = Val(CType(Me.tbElementpVesselsPass2Stg3, TextBox).Text) / VesselMultiplier
+                                    Dim ePerBank As Integer = Val(Me.tbElementpVesselsPass2Stg3.Text) / VesselMultiplier
                                     For D3 As Integer = 1 To ePerBank
                                         Dim objM As New clsMembrane(ImsdData, 1)
                                         With objM
-                                            If CType(Me.tbElementTypeStg3Pass2, TorroNex.imsElementsTextBox).ElementsList.Count > 0 Then
-                                                .ElementId = CType(Me.tbElementTypeStg3Pass2, TorroNex.imsElementsTextBox).ElementsList.First.id
-                                                .ElementName = CType(Me.tbElementTypeStg3Pass2, TorroNex.imsElementsTextBox).ElementsList.First.Ename
-                                                .Custom_Identifier = CType(Me.tbElementTypeStg3Pass2, TorroNex.imsElementsTextBox).ElementsList.First.cus_identifier
+                                            If Me.tbElementTypeStg3Pass2.ElementsList.Count > 0 Then
+                                                .ElementId = Me.tbElementTypeStg3Pass2.ElementsList.First.id
+                                                .ElementName = Me.tbElementTypeStg3Pass2.ElementsList.First.Ename
+                                                .Custom_Identifier = Me.tbElementTypeStg3Pass2.ElementsList.First.cus_identifier
                                             End If
 
                                         End With
@@ -580,20 +580,20 @@ Partial Public Class frmImsFinal
                                     .TubesList.Add(objT)
                                 Next
                             ElseIf D1 = 4 Then
-                                .PermeatePressureUnit = CType(Me.lblPermeatePressUnitPass2, Label).Text
+                                .PermeatePressureUnit = Me.lblPermeatePressUnitPass2.Text
 
-                                .PermeatePressure.ValueInUnits(CType(Me.lblPermeatePressUnitPass2, Label).Text) = Me.tbPermeatePressPass2Stg4.Value
-                                Dim vCount As Integer = Val(CType(Me.tbVesselsPass2Stg4, TextBox).Text) * VesselMultiplier
+                                .PermeatePressure.ValueInUnits(Me.lblPermeatePressUnitPass2.Text) = Me.tbPermeatePressPass2Stg4.Value
+                                Dim vCount As Integer = Val(Me.tbVesselsPass2Stg4.Text) * VesselMultiplier
                                 For D2 = 1 To vCount
                                     Dim objT As New clsTube
-                                    Dim ePerBank As Integer = Val(CType(Me.tbElementpVesselsPass2Stg4, TextBox).Text) / VesselMultiplier
+                                    Dim ePerBank As Integer = Val(Me.tbElementpVesselsPass2Stg4.Text) / VesselMultiplier
                                     For D3 As Integer = 1 To ePerBank
                                         Dim objM As New clsMembrane(ImsdData, 1)
                                         With objM
-                                            If CType(Me.tbElementTypeStg4Pass2, TorroNex.imsElementsTextBox).ElementsList.Count > 0 Then
-                                                .ElementId = CType(Me.tbElementTypeStg4Pass2, TorroNex.imsElementsTextBox).ElementsList.First.id
-                                                .ElementName = CType(Me.tbElementTypeStg4Pass2, TorroNex.imsElementsTextBox).ElementsList.First.Ename
-                                                .Custom_Identifier = CType(Me.tbElementTypeStg4Pass2, TorroNex.imsElementsTextBox).ElementsList.First.cus_identifier
+                                            If Me.tbElementTypeStg4Pass2.ElementsList.Count > 0 Then
+                                                .ElementId = Me.tbElementTypeStg4Pass2.ElementsList.First.id
+                                                .ElementName = Me.tbElementTypeStg4Pass2.ElementsList.First.Ename
+                                                .Custom_Identifier = Me.tbElementTypeStg4Pass2.ElementsList.First.cus_identifier
                                             End If
 
                                         End With
@@ -602,20 +602,20 @@ Partial Public Class frmImsFinal
                                     .TubesList.Add(objT)
                                 Next
                             ElseIf D1 = 5 Then
-                                .PermeatePressureUnit = CType(Me.lblPermeatePressUnitPass2, Label).Text
+                                .PermeatePressureUnit = Me.lblPermeatePressUnitPass2.Text
 
-                                .PermeatePressure.ValueInUnits(CType(Me.lblPermeatePressUnitPass2, Label).Text) = Me.tbPermeatePressPass2Stg5.Value
-                                Dim vCount As Integer = Val(CType(Me.tbVesselsPass2Stg5, TextBox).Text) * VesselMultiplier
+                                .PermeatePressure.ValueInUnits(Me.lblPermeatePressUnitPass2.Text) = Me.tbPermeatePressPass2Stg5.Value
+                                Dim vCount As Integer = Val(Me.tbVesselsPass2Stg5.Text) * VesselMultiplier
                                 For D2 = 1 To vCount
                                     Dim objT As New clsTube
-                                    Dim ePerBank As Integer = Val(CType(Me.tbElementpVesselsPass2Stg5, TextBox).Text) / VesselMultiplier
+                                    Dim ePerBank As Integer = Val(Me.tbElementpVesselsPass2Stg5.Text) / VesselMultiplier
                                     For D3 As Integer = 1 To ePerBank
                                         Dim objM As New clsMembrane(ImsdData, 1)
                                         With objM
-                                            If CType(Me.tbElementTypeStg5Pass2, TorroNex.imsElementsTextBox).ElementsList.Count > 0 Then
-                                                .ElementId = CType(Me.tbElementTypeStg5Pass2, TorroNex.imsElementsTextBox).ElementsList.First.id
-                                                .ElementName = CType(Me.tbElementTypeStg5Pass2, TorroNex.imsElementsTextBox).ElementsList.First.Ename
-                                                .Custom_Identifier = CType(Me.tbElementTypeStg5Pass2, TorroNex.imsElementsTextBox).ElementsList.First.cus_identifier
+                                            If Me.tbElementTypeStg5Pass2.ElementsList.Count > 0 Then
+                                                .ElementId = Me.tbElementTypeStg5Pass2.ElementsList.First.id
+                                                .ElementName = Me.tbElementTypeStg5Pass2.ElementsList.First.Ename
+                                                .Custom_Identifier = Me.tbElementTypeStg5Pass2.ElementsList.First.cus_identifier
                                             End If
 
                                         End With
@@ -624,20 +624,20 @@ Partial Public Class frmImsFinal
                                     .TubesList.Add(objT)
                                 Next
                             ElseIf D1 = 6 Then
-                                .PermeatePressureUnit = CType(Me.lblPermeatePressUnitPass2, Label).Text
+                                .PermeatePressureUnit = Me.lblPermeatePressUnitPass2.Text
 
-                                .PermeatePressure.ValueInUnits(CType(Me.lblPermeatePressUnitPass2, Label).Text) = Me.tbPermeatePressPass2Stg6.Value
-                                Dim vCount As Integer = Val(CType(Me.tbVesselsPass2Stg6, TextBox).Text) * VesselMultiplier
+                                .PermeatePressure.ValueInUnits(Me.lblPermeatePressUnitPass2.Text) = Me.tbPermeatePressPass2Stg6.Value
+                                Dim vCount As Integer = Val(Me.tbVesselsPass2Stg6.Text) * VesselMultiplier
                                 For D2 = 1 To vCount
                                     Dim objT As New clsTube
-                                    Dim ePerBank As Integer = Val(CType(Me.tbElementpVesselsPass2Stg6, TextBox).Text) / VesselMultiplier
+                                    Dim ePerBank As Integer = Val(Me.tbElementpVesselsPass2Stg6.Text) / VesselMultiplier
                                     For D3 As Integer = 1 To ePerBank
                                         Dim objM As New clsMembrane(ImsdData, 1)
                                         With objM
-                                            If CType(Me.tbElementTypeStg6Pass2, TorroNex.imsElementsTextBox).ElementsList.Count > 0 Then
-                                                .ElementId = CType(Me.tbElementTypeStg6Pass2, TorroNex.imsElementsTextBox).ElementsList.First.id
-                                                .ElementName = CType(Me.tbElementTypeStg6Pass2, TorroNex.imsElementsTextBox).ElementsList.First.Ename
-                                                .Custom_Identifier = CType(Me.tbElementTypeStg6Pass2, TorroNex.imsElementsTextBox).ElementsList.First.cus_identifier
+                                            If Me.tbElementTypeStg6Pass2.ElementsList.Count > 0 Then
+                                                .ElementId = Me.tbElementTypeStg6Pass2.ElementsList.First.id
+                                                .ElementName = Me.tbElementTypeStg6Pass2.ElementsList.First.Ename
+                                                .Custom_Identifier = Me.tbElementTypeStg6Pass2.ElementsList.First.cus_identifier
                                             End If
 
                                         End With
@@ -670,19 +670,19 @@ Partial Public Class frmImsFinal
         ' This must run before the cost block reads cmbPwrConsumption.Text.
         If (Me.cmbPlantCapcityUnit.Text) = "gpd" Or Me.cmbPlantCapcityUnit.Text = "gpm" Or Me.cmbPlantCapcityUnit.Text = "migd" Or Me.cmbPlantCapcityUnit.Text = "mgd" Then
             Me.cmbPwrConsumption.Text = "kwhr/kgal"
-            CType(Me.cmbCapitalCostUnit, Label).Text = SelectedCurrencyCode + "/kgal"
+            Me.cmbCapitalCostUnit.Text = SelectedCurrencyCode + "/kgal"
         Else
             Me.cmbPwrConsumption.Text = "kwhr/m3"
-            CType(Me.cmbCapitalCostUnit, Label).Text = SelectedCurrencyCode + "/m3"
+            Me.cmbCapitalCostUnit.Text = SelectedCurrencyCode + "/m3"
         End If
 
         ' These labels mirror the capital cost unit, so they always show the same
         ' currency-per-volume text.
-        CType(Me.Label11, Label).Text = CType(Me.cmbCapitalCostUnit, Label).Text
-        CType(Me.Label17, Label).Text = CType(Me.cmbCapitalCostUnit, Label).Text
-        CType(Me.Label18, Label).Text = CType(Me.cmbCapitalCostUnit, Label).Text
-        CType(Me.Label19, Label).Text = CType(Me.cmbCapitalCostUnit, Label).Text
-        CType(Me.Label20, Label).Text = CType(Me.cmbCapitalCostUnit, Label).Text
+        Me.Label11.Text = Me.cmbCapitalCostUnit.Text
+        Me.Label17.Text = Me.cmbCapitalCostUnit.Text
+        Me.Label18.Text = Me.cmbCapitalCostUnit.Text
+        Me.Label19.Text = Me.cmbCapitalCostUnit.Text
+        Me.Label20.Text = Me.cmbCapitalCostUnit.Text
 
         With Obj_Design
             .PumpEfficiencyMain = Me.tbPwrPumpEfficiencyMain.Value
