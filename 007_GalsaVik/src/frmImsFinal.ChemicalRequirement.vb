@@ -500,7 +500,7 @@ Partial Public Class frmImsFinal
 
         'Cost of Chemical for Pass 1 permeate:
         'First, calculate $/hr based on permeate
-        CostM3 = Chems.CostPerHour / CType(ROStreams(36), clsImsdPoint).Flow.ValueInUnits("m3/h")
+        CostM3 = Chems.CostPerHour / ROStreams(36).Flow.ValueInUnits("m3/h")
 
         'Chemical Cost Summary for Pass 1 Permeate
         'Note that because the rates are based on permeate flow, the number is the same
@@ -519,7 +519,7 @@ Partial Public Class frmImsFinal
             'For one pass system, Total Product = Pass 1 Permeate
             'Fill in the table
             'Calculate $/hr based on Total Product
-            CostM3 = (Chems.CostPerHour + m_Design.Passes(0).PostTreatmentChemicals.CostPerHour) / CType(ROStreams(39), clsImsdPoint).Flow.ValueInUnits("m3/h")
+            CostM3 = (Chems.CostPerHour + m_Design.Passes(0).PostTreatmentChemicals.CostPerHour) / ROStreams(39).Flow.ValueInUnits("m3/h")
             'Cost of Chemical for Total Product
             tbChemSumTotalProdM3.Value = CostM3
             tbChemSumTotalProdKGal.Value = Chems.RatePerKiloGallon(CostM3)
@@ -573,7 +573,7 @@ Partial Public Class frmImsFinal
 
             'Cost of Chemical for Pass 2 permeate (Do not forget the Pass 1 chemical feed):
             'First, calculate $/hr based on permeate
-            CostM3 = (m_Design.Passes(0).FeedChemicals.CostPerHour + Chems2.CostPerHour) / CType(ROStreams(37), clsImsdPoint).Flow.ValueInUnits("m3/h")
+            CostM3 = (m_Design.Passes(0).FeedChemicals.CostPerHour + Chems2.CostPerHour) / ROStreams(37).Flow.ValueInUnits("m3/h")
 
             'Pass 2 permeate costs
             tbChemSumPass2PermeateM3.Value = CostM3
@@ -586,7 +586,7 @@ Partial Public Class frmImsFinal
             'Cost of Chemical for Total Product:
             'Includes Pass 1 and Pass 2 chem and Pass 2 post-treatment chem
             'First, calculate $/hr based on Total Product
-            CostM3 = (m_Design.Passes(0).FeedChemicals.CostPerHour + Chems2.CostPerHour + m_Design.Passes(1).PostTreatmentChemicals.CostPerHour) / CType(ROStreams(35), clsImsdPoint).Flow.ValueInUnits("m3/h")
+            CostM3 = (m_Design.Passes(0).FeedChemicals.CostPerHour + Chems2.CostPerHour + m_Design.Passes(1).PostTreatmentChemicals.CostPerHour) / ROStreams(35).Flow.ValueInUnits("m3/h")
             'Now fill in the GUI for cost of chemical for Total Product
             tbChemSumTotalProdM3.Value = CostM3
             tbChemSumTotalProdKGal.Value = Chems2.RatePerKiloGallon(CostM3)

@@ -323,7 +323,7 @@ Partial Public Class frmImsFinal
     ''' </summary>
     Sub CalculatePowerRequirement()
         PowerCalculationFields()
-        m_PowerCalc.CalcPower(CType(ROStreams(29), clsImsdPoint).Pressure)
+        m_PowerCalc.CalcPower(ROStreams(29).Pressure)
         tbPwrPowerStgPassMainKw.Value = m_PowerCalc.pwrPowerStagePassMain.ValueInUnits(lblPowerStagePassUnitkw.Text)
         tbPwrTotalPumpPowerMainKw.Value = m_PowerCalc.pwrPumpingPowerMain.ValueInUnits(lblPowerStagePassUnitkw.Text)
 

@@ -326,7 +326,7 @@ Partial Public Class frmImsFinal
         ' The margin is the reject pressure of the last stage of the first pass minus the osmotic
         ' pressure of stream 11, both taken in psi.
         dRejCrossPressure = m_Design.Passes(0).StagesList.Last.RejectPressure.Value(PressureUnits.psi)
-        dCalOsmo = CType(ROStreams(11), clsImsdPoint).OsmoticPressure(False).Value(PressureUnits.psi)
+        dCalOsmo = ROStreams(11).OsmoticPressure(False).Value(PressureUnits.psi)
         DiffRejPressOsmoPress = dRejCrossPressure - dCalOsmo
         Dim wt As New ImsdObjects.clsWaterTypes
         wt.SetWaterTypeValue(tmpwatertype1)
