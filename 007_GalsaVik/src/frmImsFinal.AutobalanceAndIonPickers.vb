@@ -22,7 +22,7 @@ Partial Public Class frmImsFinal
         ' The entered pH is shown with two decimals, so 9.5 appears as "9.50". This text is only
         ' assigned to the label in the branches that show it.
         Dim sPHInputMessage As String = "• If inputted pH (" & _
-                                         CStr(Val(tbAnaPH.Value).ToString("#0.00")) & ") is beyond the limits <= 4.3 and >= 8.3, you cannot " & vbCrLf & _
+                                         Val(tbAnaPH.Value).ToString("#0.00") & ") is beyond the limits <= 4.3 and >= 8.3, you cannot " & vbCrLf & _
                                          "change the HCO3 level input again until you input a pH level within limit."
 
         ' The missing-project warning needs two things: the project name or the calculated-by box

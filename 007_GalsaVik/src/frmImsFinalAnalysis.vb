@@ -228,11 +228,11 @@ Partial Public Class frmImsFinal
                 ' Each toggle converts the rounded text, not the model, so repeated toggles can
                 ' drift. For example, 100 psi becomes 6.9 bar, and that comes back as about 100.1
                 ' psi.
-                dgvCalculationResult.Rows(i).Cells("dgvFeedPressure").Value = CStr(dFeedPressure.ValueInUnits("bar").ToString("#0.0"))
-                dgvCalculationResult.Rows(i).Cells("dgvConcPressure").Value = CStr(dConcPressure.ValueInUnits("bar").ToString("#0.0"))
+                dgvCalculationResult.Rows(i).Cells("dgvFeedPressure").Value = dFeedPressure.ValueInUnits("bar").ToString("#0.0")
+                dgvCalculationResult.Rows(i).Cells("dgvConcPressure").Value = dConcPressure.ValueInUnits("bar").ToString("#0.0")
             ElseIf lblCalcResultPressureUnit.Text = "bar" Then
-                dgvCalculationResult.Rows(i).Cells("dgvFeedPressure").Value = CStr(dFeedPressure.ValueInUnits("psi").ToString("#0.0"))
-                dgvCalculationResult.Rows(i).Cells("dgvConcPressure").Value = CStr(dConcPressure.ValueInUnits("psi").ToString("#0.0"))
+                dgvCalculationResult.Rows(i).Cells("dgvFeedPressure").Value = dFeedPressure.ValueInUnits("psi").ToString("#0.0")
+                dgvCalculationResult.Rows(i).Cells("dgvConcPressure").Value = dConcPressure.ValueInUnits("psi").ToString("#0.0")
             End If
         Next
 
@@ -256,9 +256,9 @@ Partial Public Class frmImsFinal
             ' Values are converted from the rounded grid text, so repeated toggles can drift just
             ' like pressure.
             If lblCalcResultFluxUnit.Text = "lmh" Then
-                dgvCalculationResult.Rows(i).Cells("dgvFlux").Value = CStr(dFlux.Value(ImsdObjects.FluxUnits.gfd).ToString("#0.0"))
+                dgvCalculationResult.Rows(i).Cells("dgvFlux").Value = dFlux.Value(ImsdObjects.FluxUnits.gfd).ToString("#0.0")
             Else
-                dgvCalculationResult.Rows(i).Cells("dgvFlux").Value = CStr(dFlux.Value(ImsdObjects.FluxUnits.lmh).ToString("#0.0"))
+                dgvCalculationResult.Rows(i).Cells("dgvFlux").Value = dFlux.Value(ImsdObjects.FluxUnits.lmh).ToString("#0.0")
             End If
         Next
         If lblCalcResultFluxUnit.Text = "lmh" Then
@@ -284,26 +284,26 @@ Partial Public Class frmImsFinal
                                 ' switching units never builds up rounding. Decimals follow the
                                 ' size of the unit: one for gpd and m3/d, two for gpm and m3/h,
                                 ' three for migd, mgd and mld.
-                                dgvCalculationResult.Rows(dRowNo).Cells("dgvFeedFlow").Value = CStr(m_Design.Passes(dPassNo - 1).StagesList(dStageNo - 1).FeedFlow.ValueInUnits(cmbCalcuResultFlowUnit.Text).ToString("#0.0"))
-                                dgvCalculationResult.Rows(dRowNo).Cells("dgvConcFlow").Value = CStr(m_Design.Passes(dPassNo - 1).StagesList(dStageNo - 1).ConcentrateFlow.ValueInUnits(cmbCalcuResultFlowUnit.Text).ToString("#0.0"))
+                                dgvCalculationResult.Rows(dRowNo).Cells("dgvFeedFlow").Value = m_Design.Passes(dPassNo - 1).StagesList(dStageNo - 1).FeedFlow.ValueInUnits(cmbCalcuResultFlowUnit.Text).ToString("#0.0")
+                                dgvCalculationResult.Rows(dRowNo).Cells("dgvConcFlow").Value = m_Design.Passes(dPassNo - 1).StagesList(dStageNo - 1).ConcentrateFlow.ValueInUnits(cmbCalcuResultFlowUnit.Text).ToString("#0.0")
                             Case "gpm"
-                                dgvCalculationResult.Rows(dRowNo).Cells("dgvFeedFlow").Value = CStr(m_Design.Passes(dPassNo - 1).StagesList(dStageNo - 1).FeedFlow.ValueInUnits(cmbCalcuResultFlowUnit.Text).ToString("#0.00"))
-                                dgvCalculationResult.Rows(dRowNo).Cells("dgvConcFlow").Value = CStr(m_Design.Passes(dPassNo - 1).StagesList(dStageNo - 1).ConcentrateFlow.ValueInUnits(cmbCalcuResultFlowUnit.Text).ToString("#0.00"))
+                                dgvCalculationResult.Rows(dRowNo).Cells("dgvFeedFlow").Value = m_Design.Passes(dPassNo - 1).StagesList(dStageNo - 1).FeedFlow.ValueInUnits(cmbCalcuResultFlowUnit.Text).ToString("#0.00")
+                                dgvCalculationResult.Rows(dRowNo).Cells("dgvConcFlow").Value = m_Design.Passes(dPassNo - 1).StagesList(dStageNo - 1).ConcentrateFlow.ValueInUnits(cmbCalcuResultFlowUnit.Text).ToString("#0.00")
                             Case "migd"
-                                dgvCalculationResult.Rows(dRowNo).Cells("dgvFeedFlow").Value = CStr(m_Design.Passes(dPassNo - 1).StagesList(dStageNo - 1).FeedFlow.ValueInUnits(cmbCalcuResultFlowUnit.Text).ToString("#0.000"))
-                                dgvCalculationResult.Rows(dRowNo).Cells("dgvConcFlow").Value = CStr(m_Design.Passes(dPassNo - 1).StagesList(dStageNo - 1).ConcentrateFlow.ValueInUnits(cmbCalcuResultFlowUnit.Text).ToString("#0.000"))
+                                dgvCalculationResult.Rows(dRowNo).Cells("dgvFeedFlow").Value = m_Design.Passes(dPassNo - 1).StagesList(dStageNo - 1).FeedFlow.ValueInUnits(cmbCalcuResultFlowUnit.Text).ToString("#0.000")
+                                dgvCalculationResult.Rows(dRowNo).Cells("dgvConcFlow").Value = m_Design.Passes(dPassNo - 1).StagesList(dStageNo - 1).ConcentrateFlow.ValueInUnits(cmbCalcuResultFlowUnit.Text).ToString("#0.000")
                             Case "mgd"
-                                dgvCalculationResult.Rows(dRowNo).Cells("dgvFeedFlow").Value = CStr(m_Design.Passes(dPassNo - 1).StagesList(dStageNo - 1).FeedFlow.ValueInUnits(cmbCalcuResultFlowUnit.Text).ToString("#0.000"))
-                                dgvCalculationResult.Rows(dRowNo).Cells("dgvConcFlow").Value = CStr(m_Design.Passes(dPassNo - 1).StagesList(dStageNo - 1).ConcentrateFlow.ValueInUnits(cmbCalcuResultFlowUnit.Text).ToString("#0.000"))
+                                dgvCalculationResult.Rows(dRowNo).Cells("dgvFeedFlow").Value = m_Design.Passes(dPassNo - 1).StagesList(dStageNo - 1).FeedFlow.ValueInUnits(cmbCalcuResultFlowUnit.Text).ToString("#0.000")
+                                dgvCalculationResult.Rows(dRowNo).Cells("dgvConcFlow").Value = m_Design.Passes(dPassNo - 1).StagesList(dStageNo - 1).ConcentrateFlow.ValueInUnits(cmbCalcuResultFlowUnit.Text).ToString("#0.000")
                             Case "m3/h"
-                                dgvCalculationResult.Rows(dRowNo).Cells("dgvFeedFlow").Value = CStr(m_Design.Passes(dPassNo - 1).StagesList(dStageNo - 1).FeedFlow.ValueInUnits(cmbCalcuResultFlowUnit.Text).ToString("#0.00"))
-                                dgvCalculationResult.Rows(dRowNo).Cells("dgvConcFlow").Value = CStr(m_Design.Passes(dPassNo - 1).StagesList(dStageNo - 1).ConcentrateFlow.ValueInUnits(cmbCalcuResultFlowUnit.Text).ToString("#0.00"))
+                                dgvCalculationResult.Rows(dRowNo).Cells("dgvFeedFlow").Value = m_Design.Passes(dPassNo - 1).StagesList(dStageNo - 1).FeedFlow.ValueInUnits(cmbCalcuResultFlowUnit.Text).ToString("#0.00")
+                                dgvCalculationResult.Rows(dRowNo).Cells("dgvConcFlow").Value = m_Design.Passes(dPassNo - 1).StagesList(dStageNo - 1).ConcentrateFlow.ValueInUnits(cmbCalcuResultFlowUnit.Text).ToString("#0.00")
                             Case "m3/d"
-                                dgvCalculationResult.Rows(dRowNo).Cells("dgvFeedFlow").Value = CStr(m_Design.Passes(dPassNo - 1).StagesList(dStageNo - 1).FeedFlow.ValueInUnits(cmbCalcuResultFlowUnit.Text).ToString("#0.0"))
-                                dgvCalculationResult.Rows(dRowNo).Cells("dgvConcFlow").Value = CStr(m_Design.Passes(dPassNo - 1).StagesList(dStageNo - 1).ConcentrateFlow.ValueInUnits(cmbCalcuResultFlowUnit.Text).ToString("#0.0"))
+                                dgvCalculationResult.Rows(dRowNo).Cells("dgvFeedFlow").Value = m_Design.Passes(dPassNo - 1).StagesList(dStageNo - 1).FeedFlow.ValueInUnits(cmbCalcuResultFlowUnit.Text).ToString("#0.0")
+                                dgvCalculationResult.Rows(dRowNo).Cells("dgvConcFlow").Value = m_Design.Passes(dPassNo - 1).StagesList(dStageNo - 1).ConcentrateFlow.ValueInUnits(cmbCalcuResultFlowUnit.Text).ToString("#0.0")
                             Case "mld"
-                                dgvCalculationResult.Rows(dRowNo).Cells("dgvFeedFlow").Value = CStr(m_Design.Passes(dPassNo - 1).StagesList(dStageNo - 1).FeedFlow.ValueInUnits(cmbCalcuResultFlowUnit.Text).ToString("#0.000"))
-                                dgvCalculationResult.Rows(dRowNo).Cells("dgvConcFlow").Value = CStr(m_Design.Passes(dPassNo - 1).StagesList(dStageNo - 1).ConcentrateFlow.ValueInUnits(cmbCalcuResultFlowUnit.Text).ToString("#0.000"))
+                                dgvCalculationResult.Rows(dRowNo).Cells("dgvFeedFlow").Value = m_Design.Passes(dPassNo - 1).StagesList(dStageNo - 1).FeedFlow.ValueInUnits(cmbCalcuResultFlowUnit.Text).ToString("#0.000")
+                                dgvCalculationResult.Rows(dRowNo).Cells("dgvConcFlow").Value = m_Design.Passes(dPassNo - 1).StagesList(dStageNo - 1).ConcentrateFlow.ValueInUnits(cmbCalcuResultFlowUnit.Text).ToString("#0.000")
                         End Select
                     Catch ex As Exception
 
