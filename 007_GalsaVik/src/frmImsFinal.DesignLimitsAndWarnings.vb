@@ -299,7 +299,7 @@ Partial Public Class frmImsFinal
         ' Max comes from the user's level and Max2 from level 4. A field the user has not edited
         ' takes the level 4 value as its default.
         tbFluxDecline1.Max = gLimits.GetValue("Flux_Decline_%", wt.WaterType, gLevel, "")
-        tbFluxDecline1.Max2 = gLimits.GetValue("Flux_Decline_%", wt.WaterType, 4, "")
+        tbFluxDecline1.Max2 = gLimits.GetValue("Flux_Decline_%", wt.WaterType, enmValidation.eCustom, "")
         If tbFluxDecline1.IsEdited = False Then
             tbFluxDecline1.Value = gLimits.GetValue("Flux_Decline_%", wt.WaterType, 4, "")
         Else
@@ -325,7 +325,7 @@ Partial Public Class frmImsFinal
         End If
 
         tbSPincrease1.Max = gLimits.GetValue("Salt_Passage_Increase", wt.WaterType, gLevel, "")
-        tbSPincrease1.Max2 = gLimits.GetValue("Salt_Passage_Increase", wt.WaterType, 4, "")
+        tbSPincrease1.Max2 = gLimits.GetValue("Salt_Passage_Increase", wt.WaterType, enmValidation.eCustom, "")
 
         If tbSPincrease1.IsEdited = False Then
             tbSPincrease1.Value = gLimits.GetValue("Salt_Passage_Increase", wt.WaterType, 4, "")
@@ -359,7 +359,7 @@ Partial Public Class frmImsFinal
             ' feed water type is.
             wt.SetWaterTypeValue("RO Permeate")
             tbFluxDecline2.Max = gLimits.GetValue("Flux_Decline_%", wt.WaterType, gLevel, "")
-            tbFluxDecline2.Max2 = gLimits.GetValue("Flux_Decline_%", wt.WaterType, 4, "")
+            tbFluxDecline2.Max2 = gLimits.GetValue("Flux_Decline_%", wt.WaterType, enmValidation.eCustom, "")
 
             If tbFluxDecline2.IsEdited = False Then
                 tbFluxDecline2.Value = gLimits.GetValue("Flux_Decline_%", wt.WaterType, 4, "")
@@ -384,7 +384,7 @@ Partial Public Class frmImsFinal
             End If
 
             tbSPincrease2.Max = gLimits.GetValue("Salt_Passage_Increase", wt.WaterType, gLevel, "")
-            tbSPincrease2.Max2 = gLimits.GetValue("Salt_Passage_Increase", wt.WaterType, 4, "")
+            tbSPincrease2.Max2 = gLimits.GetValue("Salt_Passage_Increase", wt.WaterType, enmValidation.eCustom, "")
 
             If tbSPincrease2.IsEdited = False Then
                 tbSPincrease2.Value = gLimits.GetValue("Salt_Passage_Increase", wt.WaterType, 4, "")

@@ -314,12 +314,12 @@ Partial Public Class frmImsFinal
             ' Max uses the current gLevel and Max2 uses level 4. Both limits are set before the
             ' value, and pass 1 takes its water type from tmpwatertype1.
             tbFluxDecline1.Max = gLimits.GetValue("Flux_Decline_%", cwaterType2.WaterType, gLevel, "")
-            tbFluxDecline1.Max2 = gLimits.GetValue("Flux_Decline_%", cwaterType2.WaterType, 4, "")
+            tbFluxDecline1.Max2 = gLimits.GetValue("Flux_Decline_%", cwaterType2.WaterType, enmValidation.eCustom, "")
             tbFluxDecline1.Value = .FluxDeclinePercentage
 
 
             tbSPincrease1.Max = gLimits.GetValue("Salt_Passage_Increase", cwaterType2.WaterType, gLevel, "")
-            tbSPincrease1.Max2 = gLimits.GetValue("Salt_Passage_Increase", cwaterType2.WaterType, 4, "")
+            tbSPincrease1.Max2 = gLimits.GetValue("Salt_Passage_Increase", cwaterType2.WaterType, enmValidation.eCustom, "")
             tbSPincrease1.Value = .SPIncrease
             If .FForFluxLoss = 0 Then
                 lblFoulingFactor.Text = FluxLossText
@@ -778,11 +778,11 @@ Partial Public Class frmImsFinal
                 ' type is.
                 cwaterType2.SetWaterTypeValue("RO Permeate")
                 tbFluxDecline2.Max = gLimits.GetValue("Flux_Decline_%", cwaterType2.WaterType, gLevel, "")
-                tbFluxDecline2.Max2 = gLimits.GetValue("Flux_Decline_%", cwaterType2.WaterType, 4, "")
+                tbFluxDecline2.Max2 = gLimits.GetValue("Flux_Decline_%", cwaterType2.WaterType, enmValidation.eCustom, "")
                 tbFluxDecline2.Value = .FluxDeclinePercentage
 
                 tbSPincrease2.Max = gLimits.GetValue("Salt_Passage_Increase", cwaterType2.WaterType, gLevel, "")
-                tbSPincrease2.Max2 = gLimits.GetValue("Salt_Passage_Increase", cwaterType2.WaterType, 4, "")
+                tbSPincrease2.Max2 = gLimits.GetValue("Salt_Passage_Increase", cwaterType2.WaterType, enmValidation.eCustom, "")
                 tbSPincrease2.Value = .SPIncrease
                 tbFoulingFactor2.Value = GetFluxLoss(tbFluxDecline2.Value, tbElementAge2.Value, 2)
             End With

@@ -302,10 +302,10 @@ Partial Public Class frmImsFinal
             WaterTypeObj2 = New clsWaterTypes
             WaterTypeObj2.SetWaterTypeValue("RO Permeate")
             tbFluxDecline2.Max = gLimits.GetValue("Flux_Decline_%", WaterTypeObj2.WaterType, gLevel, "")
-            tbFluxDecline2.Max2 = gLimits.GetValue("Flux_Decline_%", WaterTypeObj2.WaterType, 4, "")
+            tbFluxDecline2.Max2 = gLimits.GetValue("Flux_Decline_%", WaterTypeObj2.WaterType, enmValidation.eCustom, "")
             tbFluxDecline2.Value = gLimits.GetValue("Flux_Decline_%", WaterTypeObj2.WaterType, 4, "")
             tbSPincrease2.Max = gLimits.GetValue("Salt_Passage_Increase", WaterTypeObj2.WaterType, gLevel, "")
-            tbSPincrease2.Max2 = gLimits.GetValue("Salt_Passage_Increase", WaterTypeObj2.WaterType, 4, "")
+            tbSPincrease2.Max2 = gLimits.GetValue("Salt_Passage_Increase", WaterTypeObj2.WaterType, enmValidation.eCustom, "")
             tbSPincrease2.Value = gLimits.GetValue("Salt_Passage_Increase", WaterTypeObj2.WaterType, 4, "")
             ppm2 = 0
             lbhr2 = 0
