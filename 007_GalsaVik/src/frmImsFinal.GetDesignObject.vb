@@ -217,9 +217,9 @@ Partial Public Class frmImsFinal
                 ' The flag is reversed against FluxDeclineUnit: it is 0 when the label shows
                 ' FluxLossText and 1 for any other text.
                 If Me.lblFoulingFactor.Text = FluxLossText Then
-                    .FForFluxLoss = 0
+                    .FForFluxLoss = FoulingFactorType.FluxLoss
                 Else
-                    .FForFluxLoss = 1
+                    .FForFluxLoss = FoulingFactorType.FFFactor
                 End If
                 ' The fouling factor comes from the stored original value, not from a control on
                 ' the form.
@@ -500,9 +500,9 @@ Partial Public Class frmImsFinal
                     .MembraneAgeUnit = Me.lblYearsDays.Text
                     .MembraneAge = Me.tbElementAge2.Value
                     If Me.lblFoulingFactor.Text = FluxLossText Then
-                        .FForFluxLoss = 0
+                        .FForFluxLoss = FoulingFactorType.FluxLoss
                     Else
-                        .FForFluxLoss = 1
+                        .FForFluxLoss = FoulingFactorType.FFFactor
                     End If
                     .FoulingFactor = Org_foulingFactorValue2
                     .PermeatePressureUnit = Me.lblPermeatePressUnitPass1.Text

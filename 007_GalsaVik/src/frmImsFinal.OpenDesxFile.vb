@@ -298,7 +298,7 @@ Partial Public Class frmImsFinal
             ' pass holds.
             If (DesxFileName.EndsWith(".des") = True) Then
                 .FluxDeclineUnit = 1
-                .FForFluxLoss = 1
+                .FForFluxLoss = FoulingFactorType.FFFactor
             End If
 
 
@@ -321,7 +321,7 @@ Partial Public Class frmImsFinal
             tbSPincrease1.Max = gLimits.GetValue("Salt_Passage_Increase", cwaterType2.WaterType, gLevel, "")
             tbSPincrease1.Max2 = gLimits.GetValue("Salt_Passage_Increase", cwaterType2.WaterType, enmValidation.eCustom, "")
             tbSPincrease1.Value = .SPIncrease
-            If .FForFluxLoss = 0 Then
+            If .FForFluxLoss = FoulingFactorType.FluxLoss Then
                 lblFoulingFactor.Text = FluxLossText
             Else
                 lblFoulingFactor.Text = FoulingFactorText
