@@ -548,7 +548,7 @@ Public Class clsZenneTia
         Dim membraneTdsFactor As Double
         Dim myarray As clsXLSReader
         Dim pressureDrop As Double
-        Dim numberbondframes As Double
+        Dim pnetnSum As Double
         Dim LP As Double
         Dim family As Integer
         Dim ff_stg_all As Integer
@@ -586,7 +586,7 @@ Public Class clsZenneTia
         Dim Osmoin, osmoStart, PF0, permFlowOut As Double
         Dim rejConc(50) As Single
         Dim piout_ion(50) As Single
-        Dim ePTi11 As Double
+        Dim feedPressureOut As Double
         Dim dropOut As Double
         Dim RCONST(50) As Single
         Dim RCONsec(50) As Double
@@ -613,7 +613,7 @@ Public Class clsZenneTia
         CorrFactors.Add("SP_factor_fluroide", 1)
         Dim betaCorr As Double = 1
         Dim factorsFilled As Boolean = False
-        Dim bpostrtrap As Boolean = False
+        Dim fixedPressureMode As Boolean = False
 
         OsmoPressure = ROStreams.OsmoticPressure.Value(ImsdObjects.PressureUnits.psi)
         lTDS = ROStreams.Tds
@@ -634,9 +634,9 @@ Public Class clsZenneTia
 
         Dim loopCondition As Integer = 0
         Dim debugRow As Integer = 1
-        Dim porta_palmo As Double = 1
-        Dim memcao1 As Double = 1
-        Dim memcao2 As Double = 0
+        Dim elementFactorSwc As Double = 1
+        Dim elementFactorSan As Double = 1
+        Dim elementFactorLeak As Double = 0
         Dim fcw(7) As Object
         Dim permMix(50) As Single
         Dim permMixTds As Single = 0
@@ -650,13 +650,13 @@ Public Class clsZenneTia
         Osmoin = osmoStart
         permOsmoPressure = 0
         ' Any positive input feed pressure switches the whole run to fixed-pressure mode
-        ' (bpostrtrap).
+        ' (fixedPressureMode).
         If c_Pass.InputFeedPressure.Value(ImsdObjects.PressureUnits.psi) > 0 Then
-            bpostrtrap = True
+            fixedPressureMode = True
         End If
 
         If InternationNo = 1 Then
-            If bpostrtrap Then
+            If fixedPressureMode Then
                 FP = c_Pass.InputFeedPressure.Value(ImsdObjects.PressureUnits.psi)
                 FPnano = FP
             Else
@@ -706,9 +706,9 @@ Public Class clsZenneTia
         CalTDSosmpr(piout1_2, lTDS, OsmoPressure, False)
         Osmoin = OsmoPressure
         If InternationNo = 1 Then NF_OSPRx = Osmoin
-        ePTi11 = FP
+        feedPressureOut = FP
 
-        RPA(1, 1) = ePTi11
+        RPA(1, 1) = feedPressureOut
         PFtotal = 0
         Dim elementPnetn(9) As Double
         Dim stageBeta(7) As Object
@@ -727,7 +727,7 @@ Public Class clsZenneTia
             EQTY = EQTY + (stg.TubesList.Count * stg.TubesList(0).MembraneList.Count)
         Next
         Dim tubeCount As Integer = 0
-        Dim wer(9) As Double
+        Dim elementAtc(9) As Double
         Dim SCCX(7, 8) As Double
         Dim saltColumn As Integer
         Dim QTF(7, 8) As Double
@@ -763,31 +763,31 @@ Public Class clsZenneTia
                 Dim tmpelement As ImsdDatabase.clsElements = c_ImsdData.ElementList.ElementDataByID(elementNo)
                 CorrFactors("factor_1") = tmpelement.factor_1
                 ' TEMPARATURE CORRECTION
-                modCorrectionFactors.Temperature_CorrectionFactors(elementNo, c_ImsdData, c_Input.Inputs.Temperature.Celsius, CorrFactors("SP_TempFactor_U"), CorrFactors("SP_TempFactor_Tcff"), CorrFactors("SP_TempFactor_Boron"), porta_palmo, memcao1, memcao2)
-                wer(cm) = tmpelement.atc
+                modCorrectionFactors.Temperature_CorrectionFactors(elementNo, c_ImsdData, c_Input.Inputs.Temperature.Celsius, CorrFactors("SP_TempFactor_U"), CorrFactors("SP_TempFactor_Tcff"), CorrFactors("SP_TempFactor_Boron"), elementFactorSwc, elementFactorSan, elementFactorLeak)
+                elementAtc(cm) = tmpelement.atc
                 If tmpelement.Ename.Contains("XP1") Then
                     Dim ln_ As Single = Log(c_Input.Inputs.Temperature.Celsius)
                     Dim rs_ As Single = 2023.956819 + 523.9097227 * c_Input.Inputs.Temperature.Celsius - 54.4116285 * c_Input.Inputs.Temperature.Celsius * ln_ + 0.008158153 * c_Input.Inputs.Temperature.Celsius ^ 2.5 - 1386.44763 * c_Input.Inputs.Temperature.Celsius / ln_
-                    wer(cm) *= rs_
+                    elementAtc(cm) *= rs_
                 End If
                 elementPnetn(cm) = tmpelement.pnetn
 
                 If tmpelement.Family = 5 Or tmpelement.Family = 15 Then
                     If c_Input.Inputs.Temperature.Celsius > 25 Then
-                        SES(cstg, cm) = wer(cm) / CorrFactors("SP_TempFactor_Tcff") * CorrFactors("factor_1") * fouling_memb_factor
+                        SES(cstg, cm) = elementAtc(cm) / CorrFactors("SP_TempFactor_Tcff") * CorrFactors("factor_1") * fouling_memb_factor
                     Else
                         If tmpelement.code.Contains("SWC4") Or tmpelement.code.Contains("SWC5") Then
                             CorrFactors("SP_TempFactor_Tcff") = Exp(((-52 * c_Input.Inputs.Temperature.Celsius) + 3810) * ((1 / (273.0 + c_Input.Inputs.Temperature.Celsius)) - 1 / 298))
-                            SES(cstg, cm) = wer(cm) / CorrFactors("SP_TempFactor_Tcff") * CorrFactors("factor_1") * fouling_memb_factor
+                            SES(cstg, cm) = elementAtc(cm) / CorrFactors("SP_TempFactor_Tcff") * CorrFactors("factor_1") * fouling_memb_factor
                         Else
-                            SES(cstg, cm) = wer(cm) / CorrFactors("SP_TempFactor_Tcff") * CorrFactors("factor_1") * fouling_memb_factor
+                            SES(cstg, cm) = elementAtc(cm) / CorrFactors("SP_TempFactor_Tcff") * CorrFactors("factor_1") * fouling_memb_factor
                         End If
                     End If
                     ' Salt passage fraction from nominal rejection, e.g. calc_nrej 99.7 gives
                     ' 0.003.
                     SCCX(cstg, cm) = 1 - (tmpelement.calc_nrej / 100)
                 Else
-                    SES(cstg, cm) = wer(cm) / CorrFactors("SP_TempFactor_Tcff") * fouling_memb_factor
+                    SES(cstg, cm) = elementAtc(cm) / CorrFactors("SP_TempFactor_Tcff") * fouling_memb_factor
                     SCCX(cstg, cm) = 1 - (tmpelement.calc_nrej / 100)
                     If tmpelement.code.ToUpper.Contains("SANRO") And Not (tmpelement.code.Contains("HS2")) Then
                         SCCX(cstg, cm) = SCCX(cstg, cm) * tmpelement.SP_factor
@@ -798,7 +798,7 @@ Public Class clsZenneTia
                 If tmpelement.code.Contains("HYDRA") = False Then
                     ' HYDRA elements keep the bare passage fraction; their passage is instead
                     ' multiplied by 4 in the ion loop.
-                    SCCX(cstg, cm) = SCCX(cstg, cm) * wer(cm) * elementPnetn(cm) * tmpelement.area * 0.00001
+                    SCCX(cstg, cm) = SCCX(cstg, cm) * elementAtc(cm) * elementPnetn(cm) * tmpelement.area * 0.00001
                 End If
                 ' Non-hybrid stages use the last element's SES and SCCX for every element of the
                 ' stage. Hybrid stages use each element's own values.
@@ -818,24 +818,24 @@ Public Class clsZenneTia
             tubeCount = c_Pass.StagesList(ssim).Count
 
             stagewiseFF(ssim) = 0
-            numberbondframes = 0
+            pnetnSum = 0
             For smem = 1 To c_Pass.StagesList(ssim).TubesList(0).MembraneList.Count
                 elementNo = c_Pass.StagesList(ssim).TubesList.First.MembraneList(smem - 1).ElementId
-                numberbondframes += c_ImsdData.ElementList.ElementDataByID(elementNo).pnetn
-                Dim particularela As ImsdDatabase.clsElements = c_ImsdData.ElementList.ElementDataByID(elementNo)
+                pnetnSum += c_ImsdData.ElementList.ElementDataByID(elementNo).pnetn
+                Dim stageElementData As ImsdDatabase.clsElements = c_ImsdData.ElementList.ElementDataByID(elementNo)
 
                 If c_Pass.StagesList(ssim).IsHybrid = True Then
-                    stagewiseFF(ssim) += 0.0144 * SES(ssim + 1, smem) * particularela.area * tubeCount * particularela.pnetn
+                    stagewiseFF(ssim) += 0.0144 * SES(ssim + 1, smem) * stageElementData.area * tubeCount * stageElementData.pnetn
                 Else
-                    stagewiseFF(ssim) += 0.0144 * stagewisespif(ssim + 1) * particularela.area * tubeCount * particularela.pnetn
+                    stagewiseFF(ssim) += 0.0144 * stagewisespif(ssim + 1) * stageElementData.area * tubeCount * stageElementData.pnetn
                 End If
 
-                particularela = Nothing
+                stageElementData = Nothing
                 ff_stg_all = ff_stg_all + c_ImsdData.ElementList.ElementDataByID(elementNo).area
             Next
 
             totaloadings += stagewiseFF(ssim)
-            totaloadings1 += stagewiseFF(ssim) * (numberbondframes / c_Pass.StagesList(ssim).TubesList(0).MembraneList.Count)
+            totaloadings1 += stagewiseFF(ssim) * (pnetnSum / c_Pass.StagesList(ssim).TubesList(0).MembraneList.Count)
 
         Next
 
@@ -861,7 +861,7 @@ Public Class clsZenneTia
 
         ' countpp and countppStep are used only in the family-20 call of NFengine.Calculate and in
         ' its retuning after each outer iteration.
-        Dim countpp As Single = PF / 1440 / EQTY / 330 / (wer(1) * 0.00001)
+        Dim countpp As Single = PF / 1440 / EQTY / 330 / (elementAtc(1) * 0.00001)
         Dim countppStep As Single = countpp * 0.09
         Dim STROF1 As Double = PF / 1440 / EQTY
 
@@ -874,10 +874,10 @@ Public Class clsZenneTia
         Dim elementRecovery As Double
         Dim avgFlow As Double
         Dim elementDone As Boolean
-        Dim deltasbsk1 As Single
-        Dim pGgocco, pAvgpcco As Single
-        Dim sieve_real_1_power As Double
-        Dim pcx10_sup As Double
+        Dim feedOverPermeate As Single
+        Dim recoveryGap, recoveryTolerance As Single
+        Dim concentrateFraction As Double
+        Dim convergedPermFlow As Double
         Dim ionFactor As Double
         Dim elementData As ImsdDatabase.clsElements
         Dim elementCode As String
@@ -929,7 +929,7 @@ RestartPass:
                 ' STROF1 starts each element at the mean permeate per element, PF / 1440 / EQTY;
                 ' PF 100 and 20 elements give 0.00347.
                 STROF1 = PF / 1440 / EQTY
-                If bpostrtrap Then
+                If fixedPressureMode Then
                     elementFeedPressure = FP
                 Else
                     ' Fixed-pressure mode feeds at FP. Otherwise the start pressure is the mean of
@@ -1040,8 +1040,8 @@ RestartPass:
                                     End If
                                 End If
                             Else
-                                deltasbsk1 = STRO1 - STROF1
-                                If deltasbsk1 < 0 Then
+                                feedOverPermeate = STRO1 - STROF1
+                                If feedOverPermeate < 0 Then
                                     STRO1 = stageFeedFlow / c_Pass.StagesList(NBP - 1).TubesList.Count
                                 End If
                             End If
@@ -1049,7 +1049,7 @@ RestartPass:
                             ' Fixed-pressure mode has no bisection. Four fixed-point passes refine
                             ' Beta and recovery from the set pressure, and then the element is
                             ' accepted whatever the remaining gap.
-                            If bpostrtrap = True Then
+                            If fixedPressureMode = True Then
                                 STROF1 = PF / 1440 / EQTY
                                 trialCounter += 1
                                 elementRecovery = 0
@@ -1159,7 +1159,7 @@ IterateElement:
                             End If
 
                             ' DP Correction Goes here
-                            If bpostrtrap = False Then
+                            If fixedPressureMode = False Then
                                 ' A negative NDP means the trial recovery is too high, so the
                                 ' upper bound drops to it. Once the bracket is narrower than
                                 ' 0.0001, the element is accepted with a tiny positive NDP
@@ -1203,9 +1203,9 @@ ElementPressureSet:
                             ' the computed permeate, accepted at 1%. A trial of 0.10 against
                             ' 0.1008 gives 0.008 and is accepted; 0.10 against 0.102 gives 0.0198
                             ' and the bracket moves.
-                            pGgocco = 2 * Math.Abs(elementRecovery - STROF1 / STRO1) / (STROF1 / STRO1 + elementRecovery)
-                            pAvgpcco = 0.01
-                            If pGgocco > pAvgpcco Then
+                            recoveryGap = 2 * Math.Abs(elementRecovery - STROF1 / STRO1) / (STROF1 / STRO1 + elementRecovery)
+                            recoveryTolerance = 0.01
+                            If recoveryGap > recoveryTolerance Then
                                 ' The new bracket lies between the trial value and the implied
                                 ' recovery, capped at 1.
                                 If STROF1 / STRO1 > elementRecovery Then
@@ -1240,8 +1240,8 @@ ElementConverged:
                             End If
 
                             modCorrectionFactors.Membrane_tds_CorrectionFactors(REC, CorrFactors("sp_esp"), lTDS, elementNo, c_ImsdData, membraneTdsFactor, c_Input.Inputs.Temperature.Celsius)
-                            sieve_real_1_power = 1 - elementRecovery
-                            pcx10_sup = STROF1
+                            concentrateFraction = 1 - elementRecovery
+                            convergedPermFlow = STROF1
                             ionFactor = 1
                             elementData = c_ImsdData.ElementList.ElementDataByID(elementNo)
                             elementCode = c_ImsdData.ElementList.ElementDataByID(elementNo).code
@@ -1352,7 +1352,7 @@ ElementConverged:
                                     ' current element. Ions 0–49 of this element were already
                                     ' calculated with the values left from the previous call, so
                                     ' moving this call changes results.
-                                    modCorrectionFactors.Temperature_CorrectionFactors(elementNo, c_ImsdData, c_Input.Inputs.Temperature.Celsius, CorrFactors("SP_TempFactor_U"), CorrFactors("SP_TempFactor_Tcff"), CorrFactors("SP_TempFactor_Boron"), porta_palmo, memcao1, memcao2)
+                                    modCorrectionFactors.Temperature_CorrectionFactors(elementNo, c_ImsdData, c_Input.Inputs.Temperature.Celsius, CorrFactors("SP_TempFactor_U"), CorrFactors("SP_TempFactor_Tcff"), CorrFactors("SP_TempFactor_Boron"), elementFactorSwc, elementFactorSan, elementFactorLeak)
                                     saltPassage = saltPassage * CorrFactors("Ph_Corr_Boron") * CorrFactors("SP_TempFactor_U") / CorrFactors("SP_TempFactor_Boron")
                                 End If
                                 saltPassage = saltPassage * tds_balance_factor(ion)
@@ -1373,10 +1373,10 @@ ElementConverged:
                                 End If
                                 If ion = 49 Then
                                     CorrFactors("Silica_factor") = elementData.Silica_factor
-                                    piout_ion(49) = piout1_2(49) * (1 - sieve_real_1_power ^ saltPassage) / (pcx10_sup * elementRecovery) * CorrFactors("WasteWaterFact") * CorrFactors("Silica_factor")
+                                    piout_ion(49) = piout1_2(49) * (1 - concentrateFraction ^ saltPassage) / (convergedPermFlow * elementRecovery) * CorrFactors("WasteWaterFact") * CorrFactors("Silica_factor")
                                 End If
                                 If ion = 50 Then
-                                    piout_ion(50) = piout1_2(50) * (1 - sieve_real_1_power ^ saltPassage) / (pcx10_sup * elementRecovery)
+                                    piout_ion(50) = piout1_2(50) * (1 - concentrateFraction ^ saltPassage) / (convergedPermFlow * elementRecovery)
                                     If (elementFamily = 5 Or elementFamily = 15) And c_Input.Inputs.Temperature.Celsius > 25 Then
                                         ' The ratio equals exp(850 × (1/298 − 1/(273 + T))). It is
                                         ' 1 at 25 °C and about 1.097 at 35 °C.
@@ -1398,10 +1398,10 @@ ElementConverged:
                                 ' ions below 48 get divalentFactor. Ions 48–50 were set above and
                                 ' are not overwritten here.
                                 If ion = 34 Then
-                                    piout_ion(ion) = piout1_2(ion) * (1 - sieve_real_1_power ^ saltPassage) / (pcx10_sup * elementRecovery) * elementData.SP_factor * CorrFactors("WasteWaterFact") * CorrFactors("SP_factor_fluroide")
+                                    piout_ion(ion) = piout1_2(ion) * (1 - concentrateFraction ^ saltPassage) / (convergedPermFlow * elementRecovery) * elementData.SP_factor * CorrFactors("WasteWaterFact") * CorrFactors("SP_factor_fluroide")
                                 Else
                                     If ion < 48 Then
-                                        piout_ion(ion) = piout1_2(ion) * (1 - sieve_real_1_power ^ saltPassage) / (pcx10_sup * elementRecovery) * elementData.SP_factor * CorrFactors("WasteWaterFact") * divalentFactor
+                                        piout_ion(ion) = piout1_2(ion) * (1 - concentrateFraction ^ saltPassage) / (convergedPermFlow * elementRecovery) * elementData.SP_factor * CorrFactors("WasteWaterFact") * divalentFactor
                                     End If
                                 End If
                                 rejConc(ion) = (piout1_2(ion) * stageFeedFlow - permIonLoad(ion) - stagePermIonLoad(ion) - piout_ion(ion) * STROF1 * c_Pass.StagesList(NBP - 1).TubesList.Count) / ((STRO1 - STROF1) * c_Pass.StagesList(NBP - 1).TubesList.Count)
@@ -1433,7 +1433,7 @@ ElementConverged:
                             Next
                             ' The next element's bisection starts from half to 1.5 times this
                             ' element's recovery, capped at 1.
-                            If bpostrtrap = False Then
+                            If fixedPressureMode = False Then
                                 recoveryLow = 0.5 * STROF1 / STRO1
                                 recoveryHigh = 1.5 * STROF1 / STRO1
                                 If recoveryHigh > 1 Then
@@ -1487,7 +1487,7 @@ CheckElementDone:
                             End If
                             ' Stores this element's results. Flows are multiplied by 1440 back
                             ' from the element-loop scale.
-                            ePTi11 = elementFeedPressure
+                            feedPressureOut = elementFeedPressure
                             dropOut = pressureDrop
                             PF0 = STRO1
                             QP0 = STRO1 - STROF1
@@ -1497,7 +1497,7 @@ CheckElementDone:
                             DPA(NBP, jq) = dropOut
                             FFA(NBP, jq) = PF0 * 1440
                             RFA(NBP, jq) = QP0 * 1440
-                            FPA(NBP, jq) = ePTi11
+                            FPA(NBP, jq) = feedPressureOut
                             RPA(NBP, jq) = pin_1
                             PFA(NBP, jq) = permFlowOut * 1440
                             NDPA(NBP, jq) = ndpValue.Value
@@ -1573,8 +1573,8 @@ CheckElementDone:
                                 stagePermSum(NBP) = stagePermSum(NBP) + elemPermIonLoad(i)
                                 elemPermIonLoad(i) = 0
                             Next
-                            Dim mycell As String = InternationNo & " " & NBP & " " & jq & " " & ePTi11 & " " & PF0 * 1440 & " " & permFlowOut * 1440 & " " & TDS
-                            Debug.Print(mycell)
+                            Dim debugLine As String = InternationNo & " " & NBP & " " & jq & " " & feedPressureOut & " " & PF0 * 1440 & " " & permFlowOut * 1440 & " " & TDS
+                            Debug.Print(debugLine)
                         Next
                     End If
 
@@ -1598,13 +1598,13 @@ CheckElementDone:
                             rejectasfeedpressure = elementFeedPressure
                         Else
                             elementFeedPressure = pin_1 + SBP(NBP) - PressureDropDifference
-                            ePTi11 = pin_1 + SBP(NBP) - PressureDropDifference
-                            rejectasfeedpressure = ePTi11
+                            feedPressureOut = pin_1 + SBP(NBP) - PressureDropDifference
+                            rejectasfeedpressure = feedPressureOut
                         End If
                     End If
 
                     fcw(NBP + 1) = elementFeedPressure
-                    If bpostrtrap = False Then
+                    If fixedPressureMode = False Then
                         If elementFeedPressure < 0 Then
                             elementFeedPressure = 0
                         End If
@@ -1654,7 +1654,7 @@ CheckElementDone:
             End While
 
             ' Outer correction step. The run is converged when pass permeate is within 0.1% of PF.
-            If bpostrtrap = False Then
+            If fixedPressureMode = False Then
                 If c_Design.Is_nano Then
                     nfPermeateFlow = nfPermeateFlow + passPermeateFlow * 1440
                     ' For NF families other than 20, FPnano steps up 5 psi when permeate is short
@@ -1749,15 +1749,15 @@ CheckElementDone:
         ' The stored input feed pressure changes only when FeedPressureAdjust is set.
         c_Pass.InputFeedPressure.Value(ImsdObjects.PressureUnits.psi) = IIf(c_Design.FeedPressureAdjust, FP, c_Pass.InputFeedPressure.Value(ImsdObjects.PressureUnits.psi))
 
-        Dim IpumPRemp_N As Double = 0
+        Dim pass2FeedPressure As Double = 0
 
         ' Without an interpass pump, pass 2's feed pressure is added to pass 1's reported feed and
         ' concentrate pressures.
         If c_Design.InterPassPump Then
-            IpumPRemp_N = 0
+            pass2FeedPressure = 0
         Else
             If c_Design.Passes.Count > 1 Then
-                IpumPRemp_N = c_Design.Passes(1).FeedPressure.Value(ImsdObjects.PressureUnits.psi)
+                pass2FeedPressure = c_Design.Passes(1).FeedPressure.Value(ImsdObjects.PressureUnits.psi)
             End If
         End If
 
@@ -1901,7 +1901,7 @@ CheckElementDone:
             Next i
         End If
 
-        Dim XAQTP_AA(7, 8, 51) As Object
+        Dim passPermConc(7, 8, 51) As Object
         Dim QCF_X(7, 8) As Single
         Dim QTF_X(7, 8) As Single
         Dim pomcalc As New IMSD2.ClsCalc
@@ -1912,7 +1912,7 @@ CheckElementDone:
                 End If
 
                 ' Cumulative sums carry on from the end of the previous stage, and stage 1 starts
-                ' at 0. XAQTP_AA is therefore the mixed permeate of the pass up to each element.
+                ' at 0. passPermConc is therefore the mixed permeate of the pass up to each element.
                 QCF_X(Cstage_Bal, 0) = lastFlowSum
                 QTF_X(Cstage_Bal, 0) = lastLoadSum
                 QCF_X(1, 0) = 0
@@ -1925,7 +1925,7 @@ CheckElementDone:
                     QTF_X(Cstage_Bal, Cmem1) = QTF_X(Cstage_Bal, Cmem1 - 1) + elementIonLoad(Cstage_Bal, Cmem1, zs) * TQTY(Cstage_Bal)
                     lastLoadSum = QTF_X(Cstage_Bal, Cmem1)
 
-                    XAQTP_AA(Cstage_Bal, Cmem1, zs) = QTF_X(Cstage_Bal, Cmem1) / QCF_X(Cstage_Bal, Cmem1)
+                    passPermConc(Cstage_Bal, Cmem1, zs) = QTF_X(Cstage_Bal, Cmem1) / QCF_X(Cstage_Bal, Cmem1)
                 Next
             Next
         Next
@@ -1968,8 +1968,8 @@ CheckElementDone:
                     memb1.ConcOsmoPressure.Value(ImsdObjects.PressureUnits.psi) = concOsmo(lop, CMembraneTuber1)
 
                     For CPermeateI1 = 0 To 50
-                        memb1.Permeate.Ion(CPermeateI1) = XAQTP_AA(lop, CMembraneTuber1, CPermeateI1)
-                        memb1.PermeatePass.Ion(CPermeateI1) = XAQTP_AA(lop, CMembraneTuber1, CPermeateI1)
+                        memb1.Permeate.Ion(CPermeateI1) = passPermConc(lop, CMembraneTuber1, CPermeateI1)
+                        memb1.PermeatePass.Ion(CPermeateI1) = passPermConc(lop, CMembraneTuber1, CPermeateI1)
                     Next
 
                     For CPermeateI1 = 0 To 50
@@ -2014,11 +2014,11 @@ CheckElementDone:
 
             stage1.FeedFlow.Value(ImsdObjects.FlowUnits.gpm) = Math.Round(FFA(lop, 1), 2)
             stage1.Feed.Flow.Value(ImsdObjects.FlowUnits.gpm) = Math.Round(FFA(lop, 1), 2)
-            stage1.FeedPressure.Value(ImsdObjects.PressureUnits.psi) = Math.Round(FPA(lop, 1), 2) + If(PassNo = 1, IpumPRemp_N, 0)
-            stage1.Feed.Pressure.Value(ImsdObjects.PressureUnits.psi) = Math.Round(FPA(lop, 1), 2) + If(PassNo = 1, IpumPRemp_N, 0)
+            stage1.FeedPressure.Value(ImsdObjects.PressureUnits.psi) = Math.Round(FPA(lop, 1), 2) + If(PassNo = 1, pass2FeedPressure, 0)
+            stage1.Feed.Pressure.Value(ImsdObjects.PressureUnits.psi) = Math.Round(FPA(lop, 1), 2) + If(PassNo = 1, pass2FeedPressure, 0)
             If PassNo = 1 Then
-                stage1.RejectPressure.Value(ImsdObjects.PressureUnits.psi) = Math.Round(RPA(lop, stage1.TubesList(0).MembraneList.Count), 2) + IpumPRemp_N
-                stage1.Concentrate.Pressure.Value(ImsdObjects.PressureUnits.psi) = Math.Round(RPA(lop, stage1.TubesList(0).MembraneList.Count), 2) + IpumPRemp_N
+                stage1.RejectPressure.Value(ImsdObjects.PressureUnits.psi) = Math.Round(RPA(lop, stage1.TubesList(0).MembraneList.Count), 2) + pass2FeedPressure
+                stage1.Concentrate.Pressure.Value(ImsdObjects.PressureUnits.psi) = Math.Round(RPA(lop, stage1.TubesList(0).MembraneList.Count), 2) + pass2FeedPressure
             Else
                 stage1.RejectPressure.Value(ImsdObjects.PressureUnits.psi) = Math.Round(RPA(lop, stage1.TubesList(0).MembraneList.Count), 2)
                 stage1.Concentrate.Pressure.Value(ImsdObjects.PressureUnits.psi) = Math.Round(RPA(lop, stage1.TubesList(0).MembraneList.Count), 2)
@@ -2032,13 +2032,13 @@ CheckElementDone:
 
 
         ' Fixed-pressure mode reports the computed permeate; target-flow mode reports the target.
-        If bpostrtrap Then
+        If fixedPressureMode Then
             c_Pass.PermeateFlow.Value(ImsdObjects.FlowUnits.gpm) = PermeateFlowwhenInputFeedPressure
         Else
             c_Pass.PermeateFlow.Value(ImsdObjects.FlowUnits.gpm) = PF
         End If
         If PassNo = 1 Then
-            c_Pass.FeedPressure.Value(ImsdObjects.PressureUnits.psi) = FP + IpumPRemp_N
+            c_Pass.FeedPressure.Value(ImsdObjects.PressureUnits.psi) = FP + pass2FeedPressure
         Else
             c_Pass.FeedPressure.Value(ImsdObjects.PressureUnits.psi) = FP
         End If
