@@ -731,10 +731,10 @@ Public Class clsZenneTia
         Dim SCCX(7, 8) As Double
         Dim saltColumn As Integer
         Dim QTF(7, 8) As Double
-        Dim kik1(51) As Double
-        Dim kik2(51) As Double
-        Dim PFrtarev(51) As Double
-        Dim PORWARDFEED(51) As Double
+        Dim frontIonLoad(51) As Double
+        Dim backIonLoad(51) As Double
+        Dim frontConc(51) As Double
+        Dim backConc(51) As Double
         Dim elementNo As Integer
 
         Dim Stg_membrane_age As Double = c_Design.Passes(PassNo - 1).MembraneAge
@@ -2172,86 +2172,86 @@ CheckElementDone:
             Debug.Print("Error: " + ex.Message)
         End Try
 
-        ' Split partial pass. Pass 1 permeate is split in element order into a front part of wrze1
-        ' (pass 1 permeate minus pass 2 feed) and a back part of sjds2 (pass 2 feed).
+        ' Split partial pass. Pass 1 permeate is split in element order into a front part of frontFlow
+        ' (pass 1 permeate minus pass 2 feed) and a back part of backFlow (pass 2 feed).
         If PassNo = 1 And c_Design.SplitPartialPass1Flow.Value(ImsdObjects.FlowUnits.gpm) > 0 Then
-            Dim sjds2 As Double = c_Design.Passes(1).FeedFlow.Value(ImsdObjects.FlowUnits.gpm)
+            Dim backFlow As Double = c_Design.Passes(1).FeedFlow.Value(ImsdObjects.FlowUnits.gpm)
 
-            Dim wrze1 As Double = c_Design.Passes(0).PermeateFlow.Value(ImsdObjects.FlowUnits.gpm) - sjds2
-            Dim dex1 As Double = 0
-            Dim dex2 As Double = 0
+            Dim frontFlow As Double = c_Design.Passes(0).PermeateFlow.Value(ImsdObjects.FlowUnits.gpm) - backFlow
+            Dim frontFlowSum As Double = 0
+            Dim backFlowSum As Double = 0
             For ackx = 0 To 50
-                kik1(ackx) = 0
-                kik2(ackx) = 0
+                frontIonLoad(ackx) = 0
+                backIonLoad(ackx) = 0
             Next
 
-            Dim frontcount2 As Integer = 0
-            Dim frontcount3 As Integer = 0
-            Dim vystrq1 As Integer = 1
+            Dim straddleElement As Integer = 0
+            Dim straddleStage As Integer = 0
+            Dim stageIndex As Integer = 1
             For Each YT1 In c_Design.Passes(0).StagesList
                 Dim tubechk As ImsdObjects.clsTube = YT1.TubesList.FirstOrDefault
-                Dim crtq1 = 1
+                Dim elementIndex = 1
                 For Each YT2 In tubechk.MembraneList
-                    ' Elements are added to the front part until wrze1 is reached. frontcount3 and
-                    ' frontcount2 end at the element that straddles the split.
-                    If dex1 < wrze1 Then
-                        dex1 += QTF(vystrq1, crtq1)
+                    ' Elements are added to the front part until frontFlow is reached. straddleStage and
+                    ' straddleElement end at the element that straddles the split.
+                    If frontFlowSum < frontFlow Then
+                        frontFlowSum += QTF(stageIndex, elementIndex)
                         For ackx = 0 To 50
-                            kik1(ackx) += QTF(vystrq1, crtq1) * PCA(vystrq1, crtq1, ackx)
+                            frontIonLoad(ackx) += QTF(stageIndex, elementIndex) * PCA(stageIndex, elementIndex, ackx)
                         Next
-                        frontcount2 = crtq1
-                        frontcount3 = vystrq1
+                        straddleElement = elementIndex
+                        straddleStage = stageIndex
                     Else
-                        dex2 += QTF(vystrq1, crtq1)
+                        backFlowSum += QTF(stageIndex, elementIndex)
                         For ackx = 0 To 50
-                            kik2(ackx) += QTF(vystrq1, crtq1) * PCA(vystrq1, crtq1, ackx)
+                            backIonLoad(ackx) += QTF(stageIndex, elementIndex) * PCA(stageIndex, elementIndex, ackx)
                         Next
                     End If
-                    crtq1 += 1
+                    elementIndex += 1
                 Next
-                vystrq1 += 1
+                stageIndex += 1
             Next
-            ' Fraction of the straddling element that belongs to the front part. Example: wrze1 30
+            ' Fraction of the straddling element that belongs to the front part. Example: frontFlow 30
             ' with element permeates 20 and 15 gives (30 − 20) / 15 = 0.667.
-            Dim cxf1 As Single = (wrze1 - (dex1 - QTF(frontcount3, frontcount2))) / QTF(frontcount3, frontcount2)
+            Dim straddleFraction As Single = (frontFlow - (frontFlowSum - QTF(straddleStage, straddleElement))) / QTF(straddleStage, straddleElement)
 
-            Dim REJCONCSSS(50) As Single
-            vystrq1 = 1
+            Dim frontLoadBeforeStraddle(50) As Single
+            stageIndex = 1
             For Each YT1 In c_Design.Passes(0).StagesList
                 Dim tubechk As ImsdObjects.clsTube = YT1.TubesList.FirstOrDefault
                 Dim cstgmem = 1
                 For Each YT2 In tubechk.MembraneList
-                    If vystrq1 = frontcount3 And cstgmem = frontcount2 Then Exit For
+                    If stageIndex = straddleStage And cstgmem = straddleElement Then Exit For
                     For ackx = 0 To 50
-                        REJCONCSSS(ackx) += QTF(vystrq1, cstgmem) * PCA(vystrq1, cstgmem, ackx)
+                        frontLoadBeforeStraddle(ackx) += QTF(stageIndex, cstgmem) * PCA(stageIndex, cstgmem, ackx)
                     Next
                     cstgmem += 1
                 Next
-                If vystrq1 = frontcount3 Then Exit For
-                vystrq1 += 1
+                If stageIndex = straddleStage Then Exit For
+                stageIndex += 1
             Next
-            If dex1 > wrze1 Then
+            If frontFlowSum > frontFlow Then
                 For ackx = 0 To 50
-                    PFrtarev(ackx) = (PCA(frontcount3, frontcount2, ackx) * (QTF(frontcount3, frontcount2) * cxf1) + REJCONCSSS(ackx)) / wrze1
+                    frontConc(ackx) = (PCA(straddleStage, straddleElement, ackx) * (QTF(straddleStage, straddleElement) * straddleFraction) + frontLoadBeforeStraddle(ackx)) / frontFlow
                     ' The back stream follows from the mass balance: pass permeate load less front
-                    ' load, divided by sjds2.
-                    PORWARDFEED(ackx) = (RCONST(ackx) * c_Design.Passes(0).PermeateFlow.Value(ImsdObjects.FlowUnits.gpm) - PFrtarev(ackx) * wrze1) / sjds2
+                    ' load, divided by backFlow.
+                    backConc(ackx) = (RCONST(ackx) * c_Design.Passes(0).PermeateFlow.Value(ImsdObjects.FlowUnits.gpm) - frontConc(ackx) * frontFlow) / backFlow
                 Next
             End If
 
 
-            Dim sieve_FFF_partial_pass As Single
-            sieve_FFF_partial_pass = c_Design.SplitPartialPass1Flow.Value(ImsdObjects.FlowUnits.gpm) / c_Design.NoTrainsPass1
+            Dim splitFlowPerTrain As Single
+            splitFlowPerTrain = c_Design.SplitPartialPass1Flow.Value(ImsdObjects.FlowUnits.gpm) / c_Design.NoTrainsPass1
 
             ' With no split flow, the back stream is a copy of the pass permeate.
-            If sieve_FFF_partial_pass > 0 Then
+            If splitFlowPerTrain > 0 Then
 
                 For FFD = 0 To 50
-                    FrontFlowStream.Ion(FFD) = PFrtarev(FFD)
-                    BackFlowStream.Ion(FFD) = PORWARDFEED(FFD)
+                    FrontFlowStream.Ion(FFD) = frontConc(FFD)
+                    BackFlowStream.Ion(FFD) = backConc(FFD)
                 Next
-                FrontFlowStream.Flow.Value(ImsdObjects.FlowUnits.gpm) = wrze1
-                BackFlowStream.Flow.Value(ImsdObjects.FlowUnits.gpm) = sjds2
+                FrontFlowStream.Flow.Value(ImsdObjects.FlowUnits.gpm) = frontFlow
+                BackFlowStream.Flow.Value(ImsdObjects.FlowUnits.gpm) = backFlow
 
                 FrontFlowStream.Temperature.Celsius = c_Input.Inputs.Temperature.Celsius
                 BackFlowStream.Temperature.Celsius = c_Input.Inputs.Temperature.Celsius
