@@ -863,15 +863,15 @@ Public Class clsCalculationEngine
                     ' Both flows are rounded to one decimal so near-equal values compare equal. If
                     ' recycle 19 is zero, reject 12 is 16 + 18. If it differs from the pass-2
                     ' reject flow, all three are summed. If it equals that flow, 12 is 16 + 19.
-                    Dim n22 As Single = CSng(Val(ROStreams(19).Flow.Value(FlowUnits.GPM)).ToString("0.0"))
+                    Dim recycleFlow As Single = CSng(Val(ROStreams(19).Flow.Value(FlowUnits.GPM)).ToString("0.0"))
 
-                    Dim strr17RejectFlow As Single = CSng(Val(c_Design.Passes.Item(1).RejectFlow.Value(FlowUnits.GPM)).ToString("0.0"))
+                    Dim pass2RejectFlow As Single = CSng(Val(c_Design.Passes.Item(1).RejectFlow.Value(FlowUnits.GPM)).ToString("0.0"))
 
 
                     If c_Design.Passes.Item(1).RecirculationFlowpass2.Value(FlowUnits.GPM) > 0 Then
-                        If n22 = 0 Then
+                        If recycleFlow = 0 Then
                             ROStreams(12).Flow.Value(FlowUnits.GPM) = ROStreams(16).Flow.Value(FlowUnits.GPM) + ROStreams(18).Flow.Value(FlowUnits.GPM)
-                        ElseIf n22 <> strr17RejectFlow Then
+                        ElseIf recycleFlow <> pass2RejectFlow Then
                             ROStreams(12).Flow.Value(FlowUnits.GPM) = ROStreams(16).Flow.Value(FlowUnits.GPM) + ROStreams(18).Flow.Value(FlowUnits.GPM) + ROStreams(19).Flow.Value(FlowUnits.GPM)
                         Else
                             ROStreams(12).Flow.Value(FlowUnits.GPM) = ROStreams(16).Flow.Value(FlowUnits.GPM) + ROStreams(19).Flow.Value(FlowUnits.GPM)
@@ -1074,28 +1074,28 @@ Public Class clsCalculationEngine
 
         ROStreams(23).pH = ROStreams(11).pH
 
-        Dim ff17r As Single = c_Design.Passes.Item(0).RejectFlow.Value(FlowUnits.GPM)
-        ROStreams(23).Flow.Value(FlowUnits.GPM) = ff17r
-        Dim mxll As Single = ff17r * ERDlkg
+        Dim pass1RejectFlow As Single = c_Design.Passes.Item(0).RejectFlow.Value(FlowUnits.GPM)
+        ROStreams(23).Flow.Value(FlowUnits.GPM) = pass1RejectFlow
+        Dim leakageFlow As Single = pass1RejectFlow * ERDlkg
         ' Stream 25 loses the leakage share of the design reject flow, e.g. 50 gpm at 2% removes 1
         ' gpm.
-        ROStreams(25).Flow.Value(FlowUnits.GPM) = ROStreams(25).Flow.Value(FlowUnits.GPM) - mxll
-        ROStreams(11).Flow.Value(FlowUnits.GPM) = ff17r
+        ROStreams(25).Flow.Value(FlowUnits.GPM) = ROStreams(25).Flow.Value(FlowUnits.GPM) - leakageFlow
+        ROStreams(11).Flow.Value(FlowUnits.GPM) = pass1RejectFlow
 
         Call ROStreams(49).CopyStream(ROStreams(11))
         Call ROStreams(50).CopyStream(ROStreams(25))
-        Dim Ixcv As Single
+        Dim flowBeforeLeakage As Single
 
         ' With no volumetric mixing, stream 49 carries zero flow and 26 takes the composition of
         ' 25 alone.
         If ERDVm = 0 Then
-            ROStreams(49).Flow.Value(FlowUnits.GPM) = ff17r * ERDVm
+            ROStreams(49).Flow.Value(FlowUnits.GPM) = pass1RejectFlow * ERDVm
             Call ROStreams(26).AddStreams(ROStreams(25), ROStreams(49), False, False)
         Else
-            Ixcv = ROStreams(25).Flow.Value(FlowUnits.GPM) + mxll
+            flowBeforeLeakage = ROStreams(25).Flow.Value(FlowUnits.GPM) + leakageFlow
 
-            ROStreams(49).Flow.Value(FlowUnits.GPM) = Ixcv * (100 - c_Design.ERDPressureWorkExchanger.VolumetricMixing) / 100
-            ROStreams(50).Flow.Value(FlowUnits.GPM) = Ixcv * c_Design.ERDPressureWorkExchanger.VolumetricMixing / 100
+            ROStreams(49).Flow.Value(FlowUnits.GPM) = flowBeforeLeakage * (100 - c_Design.ERDPressureWorkExchanger.VolumetricMixing) / 100
+            ROStreams(50).Flow.Value(FlowUnits.GPM) = flowBeforeLeakage * c_Design.ERDPressureWorkExchanger.VolumetricMixing / 100
 
             Call ROStreams(23).AddStreams(ROStreams(50), ROStreams(49), False, False)
             ROStreams(50).Flow.Value(FlowUnits.GPM) = ROStreams(25).Flow.Value(FlowUnits.GPM) * (100 - c_Design.ERDPressureWorkExchanger.VolumetricMixing) / 100
