@@ -71,8 +71,8 @@ Module modCalculatePH
         OutCalcData.HCO3 = c_Input.Inputs.Ion(ImsdObjects.ionIndices.HCO3)
         OutCalcData.IonicStrength = c_Input.Inputs.IonicStrength
 
-        Dim feedOurAtPH As New IMSD2.ClsModuleData
-        feedOurAtPH = oCalc.Calculate(IMSD2.OperationType.FeedPH, WTType, OutCalcData, Nothing, Nothing, 0, 0)
+        Dim feedOutAtPH As New IMSD2.ClsModuleData
+        feedOutAtPH = oCalc.Calculate(IMSD2.OperationType.FeedPH, WTType, OutCalcData, Nothing, Nothing, 0, 0)
 
         Dim absOut As New IMSD2.ClsModuleData
         ' The target-pH data goes first and the inlet data second. The result supplies both the
@@ -255,19 +255,19 @@ Module modCalculatePH
         FeedOut = oCalc.Calculate(IMSD2.OperationType.FeedPH, WTType, InCalcData, Nothing, Nothing, 0, 0)
         inStream.SetpHCalcDataObj(FeedOut)
 
-        Dim OurCalcData As New IMSD2.ClsModuleData
-        OurCalcData.pH = c_Design.Passes(1).PH
-        OurCalcData.Temp = c_Input.Inputs.Temperature.Celsius
-        OurCalcData.TDS = c_Input.Inputs.Tds
-        OurCalcData.Boron = c_Input.Inputs.Ion(ImsdObjects.ionIndices.B)
-        OurCalcData.HCO3 = c_Input.Inputs.Ion(ImsdObjects.ionIndices.HCO3)
-        OurCalcData.IonicStrength = c_Input.Inputs.IonicStrength
+        Dim OutCalcData As New IMSD2.ClsModuleData
+        OutCalcData.pH = c_Design.Passes(1).PH
+        OutCalcData.Temp = c_Input.Inputs.Temperature.Celsius
+        OutCalcData.TDS = c_Input.Inputs.Tds
+        OutCalcData.Boron = c_Input.Inputs.Ion(ImsdObjects.ionIndices.B)
+        OutCalcData.HCO3 = c_Input.Inputs.Ion(ImsdObjects.ionIndices.HCO3)
+        OutCalcData.IonicStrength = c_Input.Inputs.IonicStrength
 
-        Dim feedOurAtPH As New IMSD2.ClsModuleData
-        feedOurAtPH = oCalc.Calculate(IMSD2.OperationType.FeedPH, WTType, OurCalcData, Nothing, Nothing, 0, 0)
+        Dim feedOutAtPH As New IMSD2.ClsModuleData
+        feedOutAtPH = oCalc.Calculate(IMSD2.OperationType.FeedPH, WTType, OutCalcData, Nothing, Nothing, 0, 0)
 
         Dim absOut As New IMSD2.ClsModuleData
-        absOut = oCalc.Calculate(IMSD2.OperationType.ConcentratePH, WTType, OurCalcData, InCalcData, Nothing, 0, 0)
+        absOut = oCalc.Calculate(IMSD2.OperationType.ConcentratePH, WTType, OutCalcData, InCalcData, Nothing, 0, 0)
 
         outStream.SetpHCalcDataObj(absOut)
 
