@@ -50,14 +50,9 @@ Partial Public Class frmFloatingDiagram
     Private Stream39Ph As Single
     Private Pass2Ph As Single
 
-    'Code added on 6/18 for TT 1285
     Private FirstConYLocation As Single
-    'Code added on 6/22 for tt# 1321
     Private ERDPxFinalConPoint, ERDTurboFinalConPoint As Single
-    'code added on 3/12/2012 for TT # 1704
     Public bPostTreatment As Boolean
-
-    'End of added code #1321.
 
 #End Region
 
