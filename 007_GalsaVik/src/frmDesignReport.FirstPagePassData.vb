@@ -67,35 +67,35 @@ Partial Public Class frmDesignReport
 
                 If i = 1 Then
                     .Add()
-                    .Item(ctr).Item("fldName") = CStr(gLanguage.GetValue(LangSelected, "Permeate flow/train"))
-                    .Item(ctr).Item("fldPass2Value") = CStr(m_Design.Passes(i - 1).PermeateFlow.ValueInUnits(refDesForm.cmbPermeateFlow.Text).ToString(strFormatFlow))
-                    .Item(ctr).Item("fldUnit") = CStr(refDesForm.cmbPermeateFlow.Text)
+                    .Item(ctr).Item("fldName") = gLanguage.GetValue(LangSelected, "Permeate flow/train")
+                    .Item(ctr).Item("fldPass2Value") = m_Design.Passes(i - 1).PermeateFlow.ValueInUnits(refDesForm.cmbPermeateFlow.Text).ToString(strFormatFlow)
+                    .Item(ctr).Item("fldUnit") = refDesForm.cmbPermeateFlow.Text
 
                     ctr += 1
                     ' The total product and train count rows appear only when there is more than
                     ' one train.
                     If nooftrain > 1 Then
                         .Add()
-                        .Item(ctr).Item("fldName") = CStr(gLanguage.GetValue(LangSelected, "Total product flow"))
-                        .Item(ctr).Item("fldPass2Value") = CStr(Val(gMainForm.tbTotalProduct.Value).ToString("#0.00"))
-                        .Item(ctr).Item("fldUnit") = CStr(refDesForm.cmbPermeateFlow.Text)
+                        .Item(ctr).Item("fldName") = gLanguage.GetValue(LangSelected, "Total product flow")
+                        .Item(ctr).Item("fldPass2Value") = Val(gMainForm.tbTotalProduct.Value).ToString("#0.00")
+                        .Item(ctr).Item("fldUnit") = refDesForm.cmbPermeateFlow.Text
 
                         ctr += 1
 
                         .Add()
-                        .Item(ctr).Item("fldName") = CStr(gLanguage.GetValue(LangSelected, "Number of trains"))
-                        .Item(ctr).Item("fldPass2Value") = CStr(Val(gMainForm.tbNumberTrainsCommonForPass.Value).ToString("#0"))
-                        .Item(ctr).Item("fldUnit") = CStr("")
+                        .Item(ctr).Item("fldName") = gLanguage.GetValue(LangSelected, "Number of trains")
+                        .Item(ctr).Item("fldPass2Value") = Val(gMainForm.tbNumberTrainsCommonForPass.Value).ToString("#0")
+                        .Item(ctr).Item("fldUnit") = ""
 
                         ctr += 1
                     End If
 
                     .Add()
-                    .Item(ctr).Item("fldName") = CStr(gLanguage.GetValue(LangSelected, "Raw water flow/train"))
+                    .Item(ctr).Item("fldName") = gLanguage.GetValue(LangSelected, "Raw water flow/train")
                     ' Stream 1 gives the raw water flow per train, shown in the permeate flow
                     ' unit.
-                    .Item(ctr).Item("fldPass2Value") = CStr(CType(ROStreams(1), clsImsdPoint).Flow.ValueInUnits(refDesForm.cmbPermeateFlow.Text).ToString(strFormatFlow))
-                    .Item(ctr).Item("fldUnit") = CStr(refDesForm.cmbPermeateFlow.Text)
+                    .Item(ctr).Item("fldPass2Value") = CType(ROStreams(1), clsImsdPoint).Flow.ValueInUnits(refDesForm.cmbPermeateFlow.Text).ToString(strFormatFlow)
+                    .Item(ctr).Item("fldUnit") = refDesForm.cmbPermeateFlow.Text
 
                     ctr += 1
                     ' The pass 1 permeate share sent to pass 2 is listed only for two passes with
@@ -105,9 +105,9 @@ Partial Public Class frmDesignReport
                         If gMainForm.rbPartialPass2.Checked Or gMainForm.rbSplitPartial.Checked Then
 
                             .Add()
-                            .Item(ctr).Item("fldName") = CStr(gLanguage.GetValue(LangSelected, "P1 Permeate to P2 Feed"))
-                            .Item(ctr).Item("fldPass2Value") = CStr(Val(gMainForm.PercentagePass1PermeateGoingToPass2Feed).ToString("#0.0"))
-                            .Item(ctr).Item("fldUnit") = CStr("%")
+                            .Item(ctr).Item("fldName") = gLanguage.GetValue(LangSelected, "P1 Permeate to P2 Feed")
+                            .Item(ctr).Item("fldPass2Value") = Val(gMainForm.PercentagePass1PermeateGoingToPass2Feed).ToString("#0.0")
+                            .Item(ctr).Item("fldUnit") = "%"
 
                             ctr += 1
                         End If
@@ -115,16 +115,16 @@ Partial Public Class frmDesignReport
                     End If
 
                     .Add()
-                    .Item(ctr).Item("fldName") = CStr(gLanguage.GetValue(LangSelected, "Permeate recovery"))
+                    .Item(ctr).Item("fldName") = gLanguage.GetValue(LangSelected, "Permeate recovery")
                     ' With concentrate recirculation, recovery comes from the ratio of stream 9
                     ' flow to stream 5 flow in the same unit. For example, 45 over 100 gives
                     ' "45.00".
                     If refDesForm.rbConcRec.Checked Then
-                        .Item(ctr).Item("fldPass2Value") = CStr(Val((CType(ROStreams(9), clsImsdPoint).Flow.ValueInUnits(refDesForm.cmbPermeateFlow.Text) / CType(ROStreams(5), clsImsdPoint).Flow.ValueInUnits(refDesForm.cmbPermeateFlow.Text)) * 100).ToString("#0.00"))
+                        .Item(ctr).Item("fldPass2Value") = Val((CType(ROStreams(9), clsImsdPoint).Flow.ValueInUnits(refDesForm.cmbPermeateFlow.Text) / CType(ROStreams(5), clsImsdPoint).Flow.ValueInUnits(refDesForm.cmbPermeateFlow.Text)) * 100).ToString("#0.00")
                     Else
-                        .Item(ctr).Item("fldPass2Value") = CStr(m_Design.Passes(i - 1).PermeateRecoveryPercentage.ToString("#0.00"))
+                        .Item(ctr).Item("fldPass2Value") = m_Design.Passes(i - 1).PermeateRecoveryPercentage.ToString("#0.00")
                     End If
-                    .Item(ctr).Item("fldUnit") = CStr("%")
+                    .Item(ctr).Item("fldUnit") = "%"
 
                     ctr += 1
 
@@ -133,9 +133,9 @@ Partial Public Class frmDesignReport
                     ' ratio.
                     If refDesForm.rbConcRec.Checked Then
                         .Add()
-                        .Item(ctr).Item("fldName") = CStr(gLanguage.GetValue(LangSelected, "Total system recovery"))
-                        .Item(ctr).Item("fldPass2Value") = CStr(m_Design.Passes(i - 1).PermeateRecoveryPercentage.ToString("#0.00"))
-                        .Item(ctr).Item("fldUnit") = CStr("%")
+                        .Item(ctr).Item("fldName") = gLanguage.GetValue(LangSelected, "Total system recovery")
+                        .Item(ctr).Item("fldPass2Value") = m_Design.Passes(i - 1).PermeateRecoveryPercentage.ToString("#0.00")
+                        .Item(ctr).Item("fldUnit") = "%"
 
                         ctr += 1
                     End If
@@ -144,17 +144,17 @@ Partial Public Class frmDesignReport
                     ' 110 in the permeate flow unit.
                     If refDesForm.rbPerBlend.Checked Then
                         .Add()
-                        .Item(ctr).Item("fldName") = CStr(gLanguage.GetValue(LangSelected, "Blended flow"))
-                        .Item(ctr).Item("fldPass2Value") = CStr(Val(m_Design.Passes(i - 1).PermeateFlow.ValueInUnits(refDesForm.cmbPermeateFlow.Text) + tempFlow.ValueInUnits(refDesForm.cmbBlendingFlowUnit.Text)).ToString(strFormatFlow))
-                        .Item(ctr).Item("fldUnit") = CStr(refDesForm.cmbPermeateFlow.Text)
+                        .Item(ctr).Item("fldName") = gLanguage.GetValue(LangSelected, "Blended flow")
+                        .Item(ctr).Item("fldPass2Value") = Val(m_Design.Passes(i - 1).PermeateFlow.ValueInUnits(refDesForm.cmbPermeateFlow.Text) + tempFlow.ValueInUnits(refDesForm.cmbBlendingFlowUnit.Text)).ToString(strFormatFlow)
+                        .Item(ctr).Item("fldUnit") = refDesForm.cmbPermeateFlow.Text
 
                         ctr += 1
                     End If
 
                     .Add()
-                    .Item(ctr).Item("fldName") = CStr(gLanguage.GetValue(LangSelected, "Element age"))
-                    .Item(ctr).Item("fldPass2Value") = CStr(Val(refDesForm.tbElementAge1.Value).ToString("#0.0"))
-                    .Item(ctr).Item("fldUnit") = CStr(CType(refDesForm.lblYearsDays, Label).Text)
+                    .Item(ctr).Item("fldName") = gLanguage.GetValue(LangSelected, "Element age")
+                    .Item(ctr).Item("fldPass2Value") = Val(refDesForm.tbElementAge1.Value).ToString("#0.0")
+                    .Item(ctr).Item("fldUnit") = CType(refDesForm.lblYearsDays, Label).Text
 
                     ctr += 1
 
@@ -163,10 +163,10 @@ Partial Public Class frmDesignReport
                     ' The row name joins the translated "Flux decline %" with the unit label and
                     ' is then looked up again for translation. The unit column stays empty because
                     ' the unit is already in the name.
-                    Dim tempFluxStr As String = CStr(gLanguage.GetValue(LangSelected, "Flux decline %")) & ", " & CStr(CType(refDesForm.lblFluxDeclineUnit, Label).Text)
+                    Dim tempFluxStr As String = gLanguage.GetValue(LangSelected, "Flux decline %") & ", " & CType(refDesForm.lblFluxDeclineUnit, Label).Text
 
-                    .Item(ctr).Item("fldName") = CStr(gLanguage.GetValue(LangSelected, (tempFluxStr)))
-                    .Item(ctr).Item("fldPass2Value") = CStr(m_Design.Passes(i - 1).FluxDeclinePercentage.ToString("#0.0"))
+                    .Item(ctr).Item("fldName") = gLanguage.GetValue(LangSelected, (tempFluxStr))
+                    .Item(ctr).Item("fldPass2Value") = m_Design.Passes(i - 1).FluxDeclinePercentage.ToString("#0.0")
 
                     .Item(ctr).Item("fldUnit") = ""
 
@@ -175,22 +175,22 @@ Partial Public Class frmDesignReport
                     .Add()
                     ' The fouling factor row takes its name from the label text on the design
                     ' form, so the name follows whatever that label shows.
-                    .Item(ctr).Item("fldName") = CStr(gLanguage.GetValue(LangSelected, CStr(CType(refDesForm.lblFoulingFactor, Label).Text)))
-                    .Item(ctr).Item("fldPass2Value") = CStr(Val(refDesForm.tbFoulingFactor1.Value).ToString("#0.00"))
+                    .Item(ctr).Item("fldName") = gLanguage.GetValue(LangSelected, CType(refDesForm.lblFoulingFactor, Label).Text)
+                    .Item(ctr).Item("fldPass2Value") = Val(refDesForm.tbFoulingFactor1.Value).ToString("#0.00")
 
                     ' The unit stays blank when FForFluxLoss is 1. Any other value shows the
                     ' figure as a percent.
                     If m_Design.Passes(i - 1).FForFluxLoss = 1 Then
-                        .Item(ctr).Item("fldUnit") = CStr("")
+                        .Item(ctr).Item("fldUnit") = ""
                     Else
-                        .Item(ctr).Item("fldUnit") = CStr("%")
+                        .Item(ctr).Item("fldUnit") = "%"
                     End If
                     ctr += 1
 
                     .Add()
-                    .Item(ctr).Item("fldName") = CStr(gLanguage.GetValue(LangSelected, "SP increase, per year"))
-                    .Item(ctr).Item("fldPass2Value") = CStr(m_Design.Passes(i - 1).SPIncrease.ToString("#0.0"))
-                    .Item(ctr).Item("fldUnit") = CStr(" %")
+                    .Item(ctr).Item("fldName") = gLanguage.GetValue(LangSelected, "SP increase, per year")
+                    .Item(ctr).Item("fldPass2Value") = m_Design.Passes(i - 1).SPIncrease.ToString("#0.0")
+                    .Item(ctr).Item("fldUnit") = " %"
 
                     ctr += 1
 
@@ -202,16 +202,16 @@ Partial Public Class frmDesignReport
                         If gLevel = 1 Or gLevel = 5 Then
 
                             .Add()
-                            .Item(ctr).Item("fldName") = CStr(gLanguage.GetValue(LangSelected, "Stage 2 bypass flow"))
+                            .Item(ctr).Item("fldName") = gLanguage.GetValue(LangSelected, "Stage 2 bypass flow")
 
                             ' gpd, gpm, mgd and migd count as US units, so the bypass flow is
                             ' shown in gpm. Every other choice shows it in m3/h.
                             If refDesForm.cmbPermeateFlow.Text = "gpd" Or refDesForm.cmbPermeateFlow.Text = "gpm" Or refDesForm.cmbPermeateFlow.Text = "mgd" Or refDesForm.cmbPermeateFlow.Text = "migd" Then
-                                .Item(ctr).Item("fldPass2Value") = CStr(m_Design.Stage2BypassFlow.ValueInUnits("gpm").ToString("#0.00"))
-                                .Item(ctr).Item("fldUnit") = CStr("gpm")
+                                .Item(ctr).Item("fldPass2Value") = m_Design.Stage2BypassFlow.ValueInUnits("gpm").ToString("#0.00")
+                                .Item(ctr).Item("fldUnit") = "gpm"
                             Else
-                                .Item(ctr).Item("fldPass2Value") = CStr(m_Design.Stage2BypassFlow.ValueInUnits("m3/h").ToString("#0.00"))
-                                .Item(ctr).Item("fldUnit") = CStr("m3/h")
+                                .Item(ctr).Item("fldPass2Value") = m_Design.Stage2BypassFlow.ValueInUnits("m3/h").ToString("#0.00")
+                                .Item(ctr).Item("fldUnit") = "m3/h"
                             End If
 
                             ctr += 1
@@ -224,9 +224,9 @@ Partial Public Class frmDesignReport
                     ' than one stage.
                     If m_Design.Passes(0).StagesList.Count <> 1 Then
                         .Add()
-                        .Item(ctr).Item("fldName") = CStr(gLanguage.GetValue(LangSelected, "Inter-stage pipe loss"))
-                        .Item(ctr).Item("fldPass2Value") = CStr(refDesForm.tbInterStagePipeLossDesign.Value.ToString("#0.000"))
-                        .Item(ctr).Item("fldUnit") = CStr(CType(refDesForm.lblInterStagePipeLossUnitDesign, Label).Text)
+                        .Item(ctr).Item("fldName") = gLanguage.GetValue(LangSelected, "Inter-stage pipe loss")
+                        .Item(ctr).Item("fldPass2Value") = refDesForm.tbInterStagePipeLossDesign.Value.ToString("#0.000")
+                        .Item(ctr).Item("fldUnit") = CType(refDesForm.lblInterStagePipeLossUnitDesign, Label).Text
                         ctr += 1
                     End If
 
@@ -300,30 +300,30 @@ Partial Public Class frmDesignReport
                     ' Rows 0 to 3 are always present and written by index. Pass 2 depends on these
                     ' exact positions.
                     .Add()
-                    .Item(0).Item("fldName") = CStr(gLanguage.GetValue(LangSelected, "Calculated by"))
-                    .Item(0).Item("fldPass1Value") = CStr(refDesForm.tbCalculatedby2.Text)
+                    .Item(0).Item("fldName") = gLanguage.GetValue(LangSelected, "Calculated by")
+                    .Item(0).Item("fldPass1Value") = refDesForm.tbCalculatedby2.Text
                     .Item(0).Item("LimitFlag") = False
                     '------------------------------------------------ For first pass -------------------------------------------------------------- '
                     .Add()
                     ' With i = 1, stream i + 4 is stream 5, which is also the denominator of the
                     ' recovery ratio in the right table.
-                    .Item(1).Item("fldName") = CStr(gLanguage.GetValue(LangSelected, "HP Pump flow"))
-                    .Item(1).Item("fldPass1Value") = CStr(CType(ROStreams(i + 4), clsImsdPoint).Flow.ValueInUnits(PermeateFlowUnitGPM).ToString("#0.00"))
-                    .Item(1).Item("fldUnit") = CStr(PermeateFlowUnitGPM)
+                    .Item(1).Item("fldName") = gLanguage.GetValue(LangSelected, "HP Pump flow")
+                    .Item(1).Item("fldPass1Value") = CType(ROStreams(i + 4), clsImsdPoint).Flow.ValueInUnits(PermeateFlowUnitGPM).ToString("#0.00")
+                    .Item(1).Item("fldUnit") = PermeateFlowUnitGPM
                     .Item(1).Item("LimitFlag") = False
 
                     .Add()
-                    .Item(2).Item("fldName") = CStr(gLanguage.GetValue(LangSelected, "Feed pressure"))
-                    .Item(2).Item("fldPass1Value") = CStr(m_Design.Passes(i - 1).FeedPressure.ValueInUnits(PressureUnit).ToString("#0.0"))
-                    .Item(2).Item("fldUnit") = CStr(PressureUnit)
+                    .Item(2).Item("fldName") = gLanguage.GetValue(LangSelected, "Feed pressure")
+                    .Item(2).Item("fldPass1Value") = m_Design.Passes(i - 1).FeedPressure.ValueInUnits(PressureUnit).ToString("#0.0")
+                    .Item(2).Item("fldUnit") = PressureUnit
                     .Item(2).Item("LimitFlag") = False
 
                     .Add()
-                    .Item(3).Item("fldName") = CStr(gLanguage.GetValue(LangSelected, "Feed temperature"))
+                    .Item(3).Item("fldName") = gLanguage.GetValue(LangSelected, "Feed temperature")
                     ' The temperature goes into the pass 2 column in Celsius, with Fahrenheit
                     ' added in the unit text.
-                    .Item(3).Item("fldPass2Value") = CStr(CType(m_inputs, clsImsdPoint).Temperature.Celsius.ToString("#0.0"))
-                    .Item(3).Item("fldUnit") = CStr("°C" & "(" & CType(m_inputs, clsImsdPoint).Temperature.Farenheit.ToString("#0.0") & "°F)")
+                    .Item(3).Item("fldPass2Value") = CType(m_inputs, clsImsdPoint).Temperature.Celsius.ToString("#0.0")
+                    .Item(3).Item("fldUnit") = "°C" & "(" & CType(m_inputs, clsImsdPoint).Temperature.Farenheit.ToString("#0.0") & "°F)"
                     .Item(3).Item("LimitFlag") = False
 
                     Dim RecFlow1 As Integer
@@ -334,9 +334,9 @@ Partial Public Class frmDesignReport
 
                     If refDesForm.rbConcRec.Checked Then
                         .Add()
-                        .Item(RecFlow1).Item("fldName") = CStr(gLanguage.GetValue(LangSelected, "Concentrate recirculation"))
-                        .Item(RecFlow1).Item("fldPass1Value") = CStr(m_Design.Passes(i - 1).RecirculationFlow.ValueInUnits(refDesForm.cmbPermeateFlow.Text).ToString(strFormatFlow))
-                        .Item(RecFlow1).Item("fldUnit") = CStr(refDesForm.cmbPermeateFlow.Text)
+                        .Item(RecFlow1).Item("fldName") = gLanguage.GetValue(LangSelected, "Concentrate recirculation")
+                        .Item(RecFlow1).Item("fldPass1Value") = m_Design.Passes(i - 1).RecirculationFlow.ValueInUnits(refDesForm.cmbPermeateFlow.Text).ToString(strFormatFlow)
+                        .Item(RecFlow1).Item("fldUnit") = refDesForm.cmbPermeateFlow.Text
                         .Item(RecFlow1).Item("LimitFlag") = False
 
                         RecFlow1 += 1
@@ -347,9 +347,9 @@ Partial Public Class frmDesignReport
                     ' recirculation flow.
                     If gMainForm.tbRecFlow2.Value > 0 Then
                         .Add()
-                        .Item(RecFlow1).Item("fldName") = CStr(gLanguage.GetValue(LangSelected, "Recirculation flow to pass 1"))
-                        .Item(RecFlow1).Item("fldPass1Value") = CStr("")
-                        .Item(RecFlow1).Item("fldUnit") = CStr(refDesForm.cmbPermeateFlow.Text)
+                        .Item(RecFlow1).Item("fldName") = gLanguage.GetValue(LangSelected, "Recirculation flow to pass 1")
+                        .Item(RecFlow1).Item("fldPass1Value") = ""
+                        .Item(RecFlow1).Item("fldUnit") = refDesForm.cmbPermeateFlow.Text
                         .Item(RecFlow1).Item("LimitFlag") = False
                         RecFlow1 += 1
 
@@ -357,9 +357,9 @@ Partial Public Class frmDesignReport
 
 
                     .Add()
-                    .Item(RecFlow1).Item("fldName") = CStr(gLanguage.GetValue(LangSelected, "Feed water pH"))
-                    .Item(RecFlow1).Item("fldPass1Value") = CStr(m_Design.Passes(i - 1).pH.ToString("#0.00"))
-                    .Item(RecFlow1).Item("fldUnit") = CStr("")
+                    .Item(RecFlow1).Item("fldName") = gLanguage.GetValue(LangSelected, "Feed water pH")
+                    .Item(RecFlow1).Item("fldPass1Value") = m_Design.Passes(i - 1).pH.ToString("#0.00")
+                    .Item(RecFlow1).Item("fldUnit") = ""
                     .Item(RecFlow1).Item("LimitFlag") = False
 
                     RecFlow1 += 1
@@ -368,13 +368,13 @@ Partial Public Class frmDesignReport
                     ' With a zero dose, the chemical type is shown instead of a dose. The label
                     ' built here is still kept for the pass 2 row name.
                     If refDesForm.tbChemDose1.Value = 0 Then
-                        tmpChemDoseText = CStr(gLanguage.GetValue(LangSelected, "Chem dose, ") & refDesForm.cmbChemicalDoseRateUnit.Text & ", " & "-")
+                        tmpChemDoseText = gLanguage.GetValue(LangSelected, "Chem dose, ") & refDesForm.cmbChemicalDoseRateUnit.Text & ", " & "-"
                         .Item(RecFlow1).Item("fldPass1Value") = CStr(m_Design.Passes(i - 1).ChemicalType)
                         .Item(RecFlow1).Item("LimitFlag") = False
                     Else
-                        tmpChemDoseText = CStr(gLanguage.GetValue(LangSelected, "Chem dose, ") & refDesForm.cmbChemicalDoseRateUnit.Text & ", " & refDesForm.nudChemConc1.Value & " %")
-                        .Item(RecFlow1).Item("fldName") = CStr(tmpChemDoseText)
-                        .Item(RecFlow1).Item("fldPass1Value") = CStr(refDesForm.tbChemDose1.Value.ToString("#0.0") & " " & refDesForm.cmbChemType1.Text)
+                        tmpChemDoseText = gLanguage.GetValue(LangSelected, "Chem dose, ") & refDesForm.cmbChemicalDoseRateUnit.Text & ", " & refDesForm.nudChemConc1.Value & " %"
+                        .Item(RecFlow1).Item("fldName") = tmpChemDoseText
+                        .Item(RecFlow1).Item("fldPass1Value") = refDesForm.tbChemDose1.Value.ToString("#0.0") & " " & refDesForm.cmbChemType1.Text
                         .Item(RecFlow1).Item("LimitFlag") = False
                     End If
 
@@ -391,46 +391,46 @@ Partial Public Class frmDesignReport
 
                                 Case refDesForm.ERDTypePx
                                     .Add()
-                                    .Item(RecFlow1).Item("fldName") = CStr(gLanguage.GetValue(LangSelected, "Leakage"))
+                                    .Item(RecFlow1).Item("fldName") = gLanguage.GetValue(LangSelected, "Leakage")
                                     ' ERD settings are written to the pass 2 column, the same as
                                     ' the temperature row.
                                     .Item(RecFlow1).Item("fldPass2Value") = m_Design.ERDPressureWorkExchanger.Leakage
-                                    .Item(RecFlow1).Item("fldUnit") = CStr("%")
+                                    .Item(RecFlow1).Item("fldUnit") = "%"
                                     .Item(RecFlow1).Item("LimitFlag") = False
 
                                     RecFlow1 += 1
                                     .Add()
-                                    .Item(RecFlow1).Item("fldName") = CStr(gLanguage.GetValue(LangSelected, "Volumetric mixing"))
+                                    .Item(RecFlow1).Item("fldName") = gLanguage.GetValue(LangSelected, "Volumetric mixing")
                                     .Item(RecFlow1).Item("fldPass2Value") = m_Design.ERDPressureWorkExchanger.VolumetricMixing
-                                    .Item(RecFlow1).Item("fldUnit") = CStr("%")
+                                    .Item(RecFlow1).Item("fldUnit") = "%"
                                     .Item(RecFlow1).Item("LimitFlag") = False
 
                                     RecFlow1 += 1
                                     .Add()
-                                    .Item(RecFlow1).Item("fldName") = CStr(gLanguage.GetValue(LangSelected, "H.P. differential"))
-                                    .Item(RecFlow1).Item("fldPass2Value") = CStr(m_Design.ERDPressureWorkExchanger.HPDifferential.ValueInUnits(CType(refDesForm.lblERDHpDiffUnit, Label).Text).ToString("0.00"))
+                                    .Item(RecFlow1).Item("fldName") = gLanguage.GetValue(LangSelected, "H.P. differential")
+                                    .Item(RecFlow1).Item("fldPass2Value") = m_Design.ERDPressureWorkExchanger.HPDifferential.ValueInUnits(CType(refDesForm.lblERDHpDiffUnit, Label).Text).ToString("0.00")
                                     .Item(RecFlow1).Item("fldUnit") = CType(refDesForm.lblERDHpDiffUnit, Label).Text
                                     .Item(RecFlow1).Item("LimitFlag") = False
 
                                     RecFlow1 += 1
                                     .Add()
-                                    .Item(RecFlow1).Item("fldName") = CStr(gLanguage.GetValue(LangSelected, "Boost pressure"))
-                                    .Item(RecFlow1).Item("fldPass2Value") = CStr(m_Design.ERDPressureWorkExchanger.BoostPressure.ValueInUnits(CType(refDesForm.lblERDHpDiffUnit, Label).Text).ToString("0.00"))
+                                    .Item(RecFlow1).Item("fldName") = gLanguage.GetValue(LangSelected, "Boost pressure")
+                                    .Item(RecFlow1).Item("fldPass2Value") = m_Design.ERDPressureWorkExchanger.BoostPressure.ValueInUnits(CType(refDesForm.lblERDHpDiffUnit, Label).Text).ToString("0.00")
                                     .Item(RecFlow1).Item("fldUnit") = CType(refDesForm.lblERDHpDiffUnit, Label).Text
                                     .Item(RecFlow1).Item("LimitFlag") = False
                                     RecFlow1 += 1
 
                                 Case refDesForm.ERDTypeTurbo
                                     .Add()
-                                    .Item(RecFlow1).Item("fldName") = CStr(gLanguage.GetValue(LangSelected, "Turbine exhaust pressure"))
-                                    .Item(RecFlow1).Item("fldPass2Value") = CStr(m_Design.ERDTurbo.TurbineExaustPressure.ValueInUnits(CType(refDesForm.lblERDTurbineExaustPreUnit, Label).Text).ToString("0.00"))
+                                    .Item(RecFlow1).Item("fldName") = gLanguage.GetValue(LangSelected, "Turbine exhaust pressure")
+                                    .Item(RecFlow1).Item("fldPass2Value") = m_Design.ERDTurbo.TurbineExaustPressure.ValueInUnits(CType(refDesForm.lblERDTurbineExaustPreUnit, Label).Text).ToString("0.00")
                                     .Item(RecFlow1).Item("fldUnit") = CType(refDesForm.lblERDTurbineExaustPreUnit, Label).Text
                                     .Item(RecFlow1).Item("LimitFlag") = False
 
                                     RecFlow1 += 1
                                     .Add()
-                                    .Item(RecFlow1).Item("fldName") = CStr(gLanguage.GetValue(LangSelected, "Turbo boost pressure"))
-                                    .Item(RecFlow1).Item("fldPass2Value") = CStr(m_Design.ERDTurbo.BoostProvidedByTurbo.ValueInUnits(CType(refDesForm.lblERDBoostProByTurboUnit, Label).Text).ToString("0.00"))
+                                    .Item(RecFlow1).Item("fldName") = gLanguage.GetValue(LangSelected, "Turbo boost pressure")
+                                    .Item(RecFlow1).Item("fldPass2Value") = m_Design.ERDTurbo.BoostProvidedByTurbo.ValueInUnits(CType(refDesForm.lblERDBoostProByTurboUnit, Label).Text).ToString("0.00")
                                     .Item(RecFlow1).Item("fldUnit") = CType(refDesForm.lblERDBoostProByTurboUnit, Label).Text
                                     .Item(RecFlow1).Item("LimitFlag") = False
 
@@ -441,16 +441,16 @@ Partial Public Class frmDesignReport
                         Else
 
                             .Add()
-                            .Item(RecFlow1).Item("fldName") = CStr(gLanguage.GetValue(LangSelected, "Turbine exhaust pressure"))
-                            .Item(RecFlow1).Item("fldPass2Value") = CStr(m_Design.ERDTurbo.TurbineExaustPressure.ValueInUnits(CType(refDesForm.lblERDTurbineExaustPreUnit, Label).Text).ToString("0.00"))
+                            .Item(RecFlow1).Item("fldName") = gLanguage.GetValue(LangSelected, "Turbine exhaust pressure")
+                            .Item(RecFlow1).Item("fldPass2Value") = m_Design.ERDTurbo.TurbineExaustPressure.ValueInUnits(CType(refDesForm.lblERDTurbineExaustPreUnit, Label).Text).ToString("0.00")
                             .Item(RecFlow1).Item("fldUnit") = CType(refDesForm.lblERDTurbineExaustPreUnit, Label).Text
                             .Item(RecFlow1).Item("LimitFlag") = False
 
                             RecFlow1 += 1
 
                             .Add()
-                            .Item(RecFlow1).Item("fldName") = CStr(gLanguage.GetValue(LangSelected, "Turbo boost pressure"))
-                            .Item(RecFlow1).Item("fldPass2Value") = CStr(m_Design.ERDTurbo.BoostProvidedByTurbo.ValueInUnits(CType(refDesForm.lblERDBoostProByTurboUnit, Label).Text).ToString("0.00"))
+                            .Item(RecFlow1).Item("fldName") = gLanguage.GetValue(LangSelected, "Turbo boost pressure")
+                            .Item(RecFlow1).Item("fldPass2Value") = m_Design.ERDTurbo.BoostProvidedByTurbo.ValueInUnits(CType(refDesForm.lblERDBoostProByTurboUnit, Label).Text).ToString("0.00")
                             .Item(RecFlow1).Item("fldUnit") = CType(refDesForm.lblERDBoostProByTurboUnit, Label).Text
                             .Item(RecFlow1).Item("LimitFlag") = False
                             RecFlow1 += 1
@@ -462,17 +462,17 @@ Partial Public Class frmDesignReport
                     ' The specific energy row is left blank for pass 1. Pass 2 writes its value
                     ' here.
                     .Add()
-                    .Item(RecFlow1).Item("fldName") = CStr(gLanguage.GetValue(LangSelected, "Specific energy"))
-                    .Item(RecFlow1).Item("fldPass1Value") = CStr("")
-                    .Item(RecFlow1).Item("fldUnit") = CStr(CType(refDesForm.lblPwrSpecificEnergyUnit, Label).Text)
+                    .Item(RecFlow1).Item("fldName") = gLanguage.GetValue(LangSelected, "Specific energy")
+                    .Item(RecFlow1).Item("fldPass1Value") = ""
+                    .Item(RecFlow1).Item("fldUnit") = CType(refDesForm.lblPwrSpecificEnergyUnit, Label).Text
                     .Item(RecFlow1).Item("LimitFlag") = False
 
                     RecFlow1 += 1
 
                     .Add()
-                    .Item(RecFlow1).Item("fldName") = CStr(gLanguage.GetValue(LangSelected, "Pass NDP"))
-                    .Item(RecFlow1).Item("fldPass1Value") = CStr(m_Design.Passes(i - 1).NDP.ValueInUnits(PressureUnit).ToString("#0.0"))
-                    .Item(RecFlow1).Item("fldUnit") = CStr(PressureUnit)
+                    .Item(RecFlow1).Item("fldName") = gLanguage.GetValue(LangSelected, "Pass NDP")
+                    .Item(RecFlow1).Item("fldPass1Value") = m_Design.Passes(i - 1).NDP.ValueInUnits(PressureUnit).ToString("#0.0")
+                    .Item(RecFlow1).Item("fldUnit") = PressureUnit
                     .Item(RecFlow1).Item("LimitFlag") = False
 
                     RecFlow1 += 1
@@ -487,12 +487,12 @@ Partial Public Class frmDesignReport
                     End If
 
                     .Add()
-                    .Item(RecFlow1).Item("fldName") = CStr(gLanguage.GetValue(LangSelected, "Average flux rate"))
-                    .Item(RecFlow1).Item("fldPass1Value") = CStr(CType(refDesForm.tbAverageFluxRate1, TextBox).Text)
+                    .Item(RecFlow1).Item("fldName") = gLanguage.GetValue(LangSelected, "Average flux rate")
+                    .Item(RecFlow1).Item("fldPass1Value") = CType(refDesForm.tbAverageFluxRate1, TextBox).Text
                     ' The Actual column keeps the numeric value next to the formatted text, and
                     ' LimitVal holds the limit in the same flux unit.
                     .Item(RecFlow1).Item("fldPass1ValueActual") = refDesForm.tbAverageFluxRate1.Value
-                    .Item(RecFlow1).Item("fldUnit") = CStr(CType(refDesForm.lblAvgFluxUnit, Label).Text)
+                    .Item(RecFlow1).Item("fldUnit") = CType(refDesForm.lblAvgFluxUnit, Label).Text
                     ' The flux limit is flagged only when gLevel is below 3.
                     If gLevel >= 3 Then
                         .Item(RecFlow1).Item("LimitFlag") = False
@@ -506,18 +506,18 @@ Partial Public Class frmDesignReport
                 Else
                     '------------------------------------------------ For second pass -------------------------------------------------------------- '
 
-                    .Item(0).Item("fldPass2Value") = CStr("")
+                    .Item(0).Item("fldPass2Value") = ""
                     .Item(0).Item("LimitFlag2") = False
 
                     ' Pass 2 HP pump flow comes from stream 8, shown in the same unit as pass 1's
                     ' stream 5.
-                    .Item(1).Item("fldPass2Value") = CStr(CType(ROStreams(8), clsImsdPoint).Flow.ValueInUnits(PermeateFlowUnitGPM).ToString("#0.00"))
+                    .Item(1).Item("fldPass2Value") = CType(ROStreams(8), clsImsdPoint).Flow.ValueInUnits(PermeateFlowUnitGPM).ToString("#0.00")
                     .Item(1).Item("LimitFlag2") = False
 
-                    .Item(2).Item("fldPass2Value") = CStr(m_Design.Passes(i - 1).FeedPressure.ValueInUnits(PressureUnit).ToString("#0.0"))
+                    .Item(2).Item("fldPass2Value") = m_Design.Passes(i - 1).FeedPressure.ValueInUnits(PressureUnit).ToString("#0.0")
                     .Item(2).Item("LimitFlag2") = False
 
-                    .Item(3).Item("fldPass2Value") = CStr(CType(m_inputs, clsImsdPoint).Temperature.Celsius.ToString("#0.0"))
+                    .Item(3).Item("fldPass2Value") = CType(m_inputs, clsImsdPoint).Temperature.Celsius.ToString("#0.0")
                     .Item(3).Item("LimitFlag2") = False
 
                     ' RecFlow2 walks the rows pass 1 created. Each condition below must mirror
@@ -526,19 +526,19 @@ Partial Public Class frmDesignReport
                     Dim RecFlow2 As Integer = 4
 
                     If refDesForm.rbConcRec.Checked Then
-                        .Item(RecFlow2).Item("fldPass2Value") = CStr(m_Design.Passes(i - 1).RecirculationFlowpass2.ValueInUnits(refDesForm.cmbPermeateFlow.Text).ToString(strFormatFlow))
+                        .Item(RecFlow2).Item("fldPass2Value") = m_Design.Passes(i - 1).RecirculationFlowpass2.ValueInUnits(refDesForm.cmbPermeateFlow.Text).ToString(strFormatFlow)
                         .Item(RecFlow2).Item("LimitFlag2") = False
                         RecFlow2 += 1
 
                     End If
 
                     If gMainForm.tbRecFlow2.Value > 0 Then
-                        .Item(RecFlow2).Item("fldPass2Value") = CStr(m_Design.Passes(i - 1).RecirculationFlow.ValueInUnits(refDesForm.cmbPermeateFlow.Text).ToString(strFormatFlow))
+                        .Item(RecFlow2).Item("fldPass2Value") = m_Design.Passes(i - 1).RecirculationFlow.ValueInUnits(refDesForm.cmbPermeateFlow.Text).ToString(strFormatFlow)
                         .Item(RecFlow2).Item("LimitFlag2") = False
                         RecFlow2 += 1
                     End If
 
-                    .Item(RecFlow2).Item("fldPass2Value") = CStr(m_Design.Passes(i - 1).pH.ToString("#0.00"))
+                    .Item(RecFlow2).Item("fldPass2Value") = m_Design.Passes(i - 1).pH.ToString("#0.00")
                     .Item(RecFlow2).Item("LimitFlag2") = False
                     RecFlow2 += 1
 
@@ -546,13 +546,13 @@ Partial Public Class frmDesignReport
                         ' This overwrites the pass 1 row name with "pass 1 label / pass 2
                         ' concentration". It relies on tmpChemDoseText having been set while pass
                         ' 1 was written.
-                        .Item(RecFlow2).Item("fldName") = CStr(tmpChemDoseText & " /  - ")
+                        .Item(RecFlow2).Item("fldName") = tmpChemDoseText & " /  - "
                         .Item(RecFlow2).Item("fldPass2Value") = CStr(m_Design.Passes(i - 1).ChemicalType)
                         .Item(RecFlow2).Item("LimitFlag2") = False
                     Else
-                        .Item(RecFlow2).Item("fldName") = CStr(tmpChemDoseText & " / " & refDesForm.nudChemConc2.Value & " %")
-                        .Item(RecFlow2).Item("fldPass2Value") = CStr(refDesForm.tbChemDose2.Value.ToString("#0.0"))
-                        .Item(RecFlow2).Item("fldUnit") = CStr(refDesForm.cmbChemType2.Text)
+                        .Item(RecFlow2).Item("fldName") = tmpChemDoseText & " / " & refDesForm.nudChemConc2.Value & " %"
+                        .Item(RecFlow2).Item("fldPass2Value") = refDesForm.tbChemDose2.Value.ToString("#0.0")
+                        .Item(RecFlow2).Item("fldUnit") = refDesForm.cmbChemType2.Text
                         .Item(RecFlow2).Item("LimitFlag2") = False
 
                     End If
@@ -594,11 +594,11 @@ Partial Public Class frmDesignReport
 
                     ' Fills the row pass 1 left blank, using the pass 2 pumping specific energy in
                     ' the unit shown on the label.
-                    .Item(RecFlow2).Item("fldPass2Value") = CStr(Val(m_PowerCalculation.pwrPumpingSpecificEnergyForPass2.ValueInUnits(CType(refDesForm.lblPwrSpecificEnergyUnit, Label).Text)).ToString("#0.00"))
+                    .Item(RecFlow2).Item("fldPass2Value") = Val(m_PowerCalculation.pwrPumpingSpecificEnergyForPass2.ValueInUnits(CType(refDesForm.lblPwrSpecificEnergyUnit, Label).Text)).ToString("#0.00")
                     .Item(RecFlow2).Item("LimitFlag2") = False
                     RecFlow2 += 1
 
-                    .Item(RecFlow2).Item("fldPass2Value") = CStr(m_Design.Passes(i - 1).NDP.ValueInUnits(PressureUnit).ToString("#0.0"))
+                    .Item(RecFlow2).Item("fldPass2Value") = m_Design.Passes(i - 1).NDP.ValueInUnits(PressureUnit).ToString("#0.0")
                     .Item(RecFlow2).Item("LimitFlag2") = False
                     RecFlow2 += 1
 
@@ -613,7 +613,7 @@ Partial Public Class frmDesignReport
                         AvgFluxRangeLimit = CSng(tempFlux.ValueInUnits(CType(refDesForm.lblAvgFluxUnit, Label).Text))
                     End If
 
-                    .Item(RecFlow2).Item("fldPass2Value") = CStr(CType(refDesForm.tbAverageFluxRate2, TextBox).Text)
+                    .Item(RecFlow2).Item("fldPass2Value") = CType(refDesForm.tbAverageFluxRate2, TextBox).Text
                     .Item(RecFlow2).Item("fldPass2ValueActual") = refDesForm.tbAverageFluxRate2.Value
 
 

@@ -429,7 +429,7 @@ Partial Public Class frmDesignReport
 
                     .Add()
                     .Item(i)("fldName") = gLanguage.GetValue(LangSelected, "Average flux rate")
-                    .Item(i)("fldPass2Value") = CStr(refDesForm.tbAverageFluxRate1.Text)
+                    .Item(i)("fldPass2Value") = refDesForm.tbAverageFluxRate1.Text
                     ' Keeps the numeric value for the limit comparison, while fldPass2Value keeps
                     ' the text as displayed.
                     .Item(i)("fldPass2ValueActual") = refDesForm.tbAverageFluxRate1.Value
