@@ -154,7 +154,7 @@ Partial Public Class frmDesignReport
                     .Add()
                     .Item(ctr).Item("fldName") = gLanguage.GetValue(LangSelected, "Element age")
                     .Item(ctr).Item("fldPass2Value") = Val(refDesForm.tbElementAge1.Value).ToString("#0.0")
-                    .Item(ctr).Item("fldUnit") = CType(refDesForm.lblYearsDays, Label).Text
+                    .Item(ctr).Item("fldUnit") = refDesForm.lblYearsDays.Text
 
                     ctr += 1
 
@@ -163,7 +163,7 @@ Partial Public Class frmDesignReport
                     ' The row name joins the translated "Flux decline %" with the unit label and
                     ' is then looked up again for translation. The unit column stays empty because
                     ' the unit is already in the name.
-                    Dim tempFluxStr As String = gLanguage.GetValue(LangSelected, "Flux decline %") & ", " & CType(refDesForm.lblFluxDeclineUnit, Label).Text
+                    Dim tempFluxStr As String = gLanguage.GetValue(LangSelected, "Flux decline %") & ", " & refDesForm.lblFluxDeclineUnit.Text
 
                     .Item(ctr).Item("fldName") = gLanguage.GetValue(LangSelected, (tempFluxStr))
                     .Item(ctr).Item("fldPass2Value") = m_Design.Passes(i - 1).FluxDeclinePercentage.ToString("#0.0")
@@ -175,7 +175,7 @@ Partial Public Class frmDesignReport
                     .Add()
                     ' The fouling factor row takes its name from the label text on the design
                     ' form, so the name follows whatever that label shows.
-                    .Item(ctr).Item("fldName") = gLanguage.GetValue(LangSelected, CType(refDesForm.lblFoulingFactor, Label).Text)
+                    .Item(ctr).Item("fldName") = gLanguage.GetValue(LangSelected, refDesForm.lblFoulingFactor.Text)
                     .Item(ctr).Item("fldPass2Value") = Val(refDesForm.tbFoulingFactor1.Value).ToString("#0.00")
 
                     ' The unit stays blank when FForFluxLoss is 1. Any other value shows the
@@ -226,7 +226,7 @@ Partial Public Class frmDesignReport
                         .Add()
                         .Item(ctr).Item("fldName") = gLanguage.GetValue(LangSelected, "Inter-stage pipe loss")
                         .Item(ctr).Item("fldPass2Value") = refDesForm.tbInterStagePipeLossDesign.Value.ToString("#0.000")
-                        .Item(ctr).Item("fldUnit") = CType(refDesForm.lblInterStagePipeLossUnitDesign, Label).Text
+                        .Item(ctr).Item("fldUnit") = refDesForm.lblInterStagePipeLossUnitDesign.Text
                         ctr += 1
                     End If
 
@@ -283,10 +283,10 @@ Partial Public Class frmDesignReport
         ' The flux limit is read in gfd. When the average flux label shows another unit, it is
         ' converted through clsFlux so that LimitVal matches the shown flux.
         Dim AvgFluxRangeLimit As Single = CSng(gLimits.GetValue("system_avg_flux", waterObj.WaterType, gLevel, "gfd"))
-        If Not CType(refDesForm.lblAvgFluxUnit, Label).Text = "gfd" Then
+        If Not refDesForm.lblAvgFluxUnit.Text = "gfd" Then
             Dim tempFlux As New clsFlux
             tempFlux.ValueInUnits("gfd") = gLimits.GetValue("system_avg_flux", waterObj.WaterType, gLevel, "gfd")
-            AvgFluxRangeLimit = CSng(tempFlux.ValueInUnits(CType(refDesForm.lblAvgFluxUnit, Label).Text))
+            AvgFluxRangeLimit = CSng(tempFlux.ValueInUnits(refDesForm.lblAvgFluxUnit.Text))
         End If
 
         ' Called before any flow is formatted with strFormatFlow.
@@ -387,7 +387,7 @@ Partial Public Class frmDesignReport
 
                         If refDesForm.nudStagesPass1.Value = 1 Then
 
-                            Select Case CType(refDesForm.lblERDType, Label).Text
+                            Select Case refDesForm.lblERDType.Text
 
                                 Case refDesForm.ERDTypePx
                                     .Add()
@@ -408,30 +408,30 @@ Partial Public Class frmDesignReport
                                     RecFlow1 += 1
                                     .Add()
                                     .Item(RecFlow1).Item("fldName") = gLanguage.GetValue(LangSelected, "H.P. differential")
-                                    .Item(RecFlow1).Item("fldPass2Value") = m_Design.ERDPressureWorkExchanger.HPDifferential.ValueInUnits(CType(refDesForm.lblERDHpDiffUnit, Label).Text).ToString("0.00")
-                                    .Item(RecFlow1).Item("fldUnit") = CType(refDesForm.lblERDHpDiffUnit, Label).Text
+                                    .Item(RecFlow1).Item("fldPass2Value") = m_Design.ERDPressureWorkExchanger.HPDifferential.ValueInUnits(refDesForm.lblERDHpDiffUnit.Text).ToString("0.00")
+                                    .Item(RecFlow1).Item("fldUnit") = refDesForm.lblERDHpDiffUnit.Text
                                     .Item(RecFlow1).Item("LimitFlag") = False
 
                                     RecFlow1 += 1
                                     .Add()
                                     .Item(RecFlow1).Item("fldName") = gLanguage.GetValue(LangSelected, "Boost pressure")
-                                    .Item(RecFlow1).Item("fldPass2Value") = m_Design.ERDPressureWorkExchanger.BoostPressure.ValueInUnits(CType(refDesForm.lblERDHpDiffUnit, Label).Text).ToString("0.00")
-                                    .Item(RecFlow1).Item("fldUnit") = CType(refDesForm.lblERDHpDiffUnit, Label).Text
+                                    .Item(RecFlow1).Item("fldPass2Value") = m_Design.ERDPressureWorkExchanger.BoostPressure.ValueInUnits(refDesForm.lblERDHpDiffUnit.Text).ToString("0.00")
+                                    .Item(RecFlow1).Item("fldUnit") = refDesForm.lblERDHpDiffUnit.Text
                                     .Item(RecFlow1).Item("LimitFlag") = False
                                     RecFlow1 += 1
 
                                 Case refDesForm.ERDTypeTurbo
                                     .Add()
                                     .Item(RecFlow1).Item("fldName") = gLanguage.GetValue(LangSelected, "Turbine exhaust pressure")
-                                    .Item(RecFlow1).Item("fldPass2Value") = m_Design.ERDTurbo.TurbineExaustPressure.ValueInUnits(CType(refDesForm.lblERDTurbineExaustPreUnit, Label).Text).ToString("0.00")
-                                    .Item(RecFlow1).Item("fldUnit") = CType(refDesForm.lblERDTurbineExaustPreUnit, Label).Text
+                                    .Item(RecFlow1).Item("fldPass2Value") = m_Design.ERDTurbo.TurbineExaustPressure.ValueInUnits(refDesForm.lblERDTurbineExaustPreUnit.Text).ToString("0.00")
+                                    .Item(RecFlow1).Item("fldUnit") = refDesForm.lblERDTurbineExaustPreUnit.Text
                                     .Item(RecFlow1).Item("LimitFlag") = False
 
                                     RecFlow1 += 1
                                     .Add()
                                     .Item(RecFlow1).Item("fldName") = gLanguage.GetValue(LangSelected, "Turbo boost pressure")
-                                    .Item(RecFlow1).Item("fldPass2Value") = m_Design.ERDTurbo.BoostProvidedByTurbo.ValueInUnits(CType(refDesForm.lblERDBoostProByTurboUnit, Label).Text).ToString("0.00")
-                                    .Item(RecFlow1).Item("fldUnit") = CType(refDesForm.lblERDBoostProByTurboUnit, Label).Text
+                                    .Item(RecFlow1).Item("fldPass2Value") = m_Design.ERDTurbo.BoostProvidedByTurbo.ValueInUnits(refDesForm.lblERDBoostProByTurboUnit.Text).ToString("0.00")
+                                    .Item(RecFlow1).Item("fldUnit") = refDesForm.lblERDBoostProByTurboUnit.Text
                                     .Item(RecFlow1).Item("LimitFlag") = False
 
                                     RecFlow1 += 1
@@ -442,16 +442,16 @@ Partial Public Class frmDesignReport
 
                             .Add()
                             .Item(RecFlow1).Item("fldName") = gLanguage.GetValue(LangSelected, "Turbine exhaust pressure")
-                            .Item(RecFlow1).Item("fldPass2Value") = m_Design.ERDTurbo.TurbineExaustPressure.ValueInUnits(CType(refDesForm.lblERDTurbineExaustPreUnit, Label).Text).ToString("0.00")
-                            .Item(RecFlow1).Item("fldUnit") = CType(refDesForm.lblERDTurbineExaustPreUnit, Label).Text
+                            .Item(RecFlow1).Item("fldPass2Value") = m_Design.ERDTurbo.TurbineExaustPressure.ValueInUnits(refDesForm.lblERDTurbineExaustPreUnit.Text).ToString("0.00")
+                            .Item(RecFlow1).Item("fldUnit") = refDesForm.lblERDTurbineExaustPreUnit.Text
                             .Item(RecFlow1).Item("LimitFlag") = False
 
                             RecFlow1 += 1
 
                             .Add()
                             .Item(RecFlow1).Item("fldName") = gLanguage.GetValue(LangSelected, "Turbo boost pressure")
-                            .Item(RecFlow1).Item("fldPass2Value") = m_Design.ERDTurbo.BoostProvidedByTurbo.ValueInUnits(CType(refDesForm.lblERDBoostProByTurboUnit, Label).Text).ToString("0.00")
-                            .Item(RecFlow1).Item("fldUnit") = CType(refDesForm.lblERDBoostProByTurboUnit, Label).Text
+                            .Item(RecFlow1).Item("fldPass2Value") = m_Design.ERDTurbo.BoostProvidedByTurbo.ValueInUnits(refDesForm.lblERDBoostProByTurboUnit.Text).ToString("0.00")
+                            .Item(RecFlow1).Item("fldUnit") = refDesForm.lblERDBoostProByTurboUnit.Text
                             .Item(RecFlow1).Item("LimitFlag") = False
                             RecFlow1 += 1
 
@@ -464,7 +464,7 @@ Partial Public Class frmDesignReport
                     .Add()
                     .Item(RecFlow1).Item("fldName") = gLanguage.GetValue(LangSelected, "Specific energy")
                     .Item(RecFlow1).Item("fldPass1Value") = ""
-                    .Item(RecFlow1).Item("fldUnit") = CType(refDesForm.lblPwrSpecificEnergyUnit, Label).Text
+                    .Item(RecFlow1).Item("fldUnit") = refDesForm.lblPwrSpecificEnergyUnit.Text
                     .Item(RecFlow1).Item("LimitFlag") = False
 
                     RecFlow1 += 1
@@ -480,19 +480,19 @@ Partial Public Class frmDesignReport
                     ' The same water type is used as before the loop, so this gives the same limit
                     ' as that lookup.
                     AvgFluxRangeLimit = CSng(gLimits.GetValue("system_avg_flux", waterObj.WaterType, gLevel, "gfd"))
-                    If Not CType(refDesForm.lblAvgFluxUnit, Label).Text = "gfd" Then
+                    If Not refDesForm.lblAvgFluxUnit.Text = "gfd" Then
                         Dim tempFlux As New clsFlux
                         tempFlux.ValueInUnits("gfd") = gLimits.GetValue("system_avg_flux", waterObj.WaterType, gLevel, "gfd")
-                        AvgFluxRangeLimit = CSng(tempFlux.ValueInUnits(CType(refDesForm.lblAvgFluxUnit, Label).Text))
+                        AvgFluxRangeLimit = CSng(tempFlux.ValueInUnits(refDesForm.lblAvgFluxUnit.Text))
                     End If
 
                     .Add()
                     .Item(RecFlow1).Item("fldName") = gLanguage.GetValue(LangSelected, "Average flux rate")
-                    .Item(RecFlow1).Item("fldPass1Value") = CType(refDesForm.tbAverageFluxRate1, TextBox).Text
+                    .Item(RecFlow1).Item("fldPass1Value") = refDesForm.tbAverageFluxRate1.Text
                     ' The Actual column keeps the numeric value next to the formatted text, and
                     ' LimitVal holds the limit in the same flux unit.
                     .Item(RecFlow1).Item("fldPass1ValueActual") = refDesForm.tbAverageFluxRate1.Value
-                    .Item(RecFlow1).Item("fldUnit") = CType(refDesForm.lblAvgFluxUnit, Label).Text
+                    .Item(RecFlow1).Item("fldUnit") = refDesForm.lblAvgFluxUnit.Text
                     ' The flux limit is flagged only when gLevel is below 3.
                     If gLevel >= 3 Then
                         .Item(RecFlow1).Item("LimitFlag") = False
@@ -564,7 +564,7 @@ Partial Public Class frmDesignReport
 
                         If refDesForm.nudStagesPass1.Value = 1 Then
 
-                            Select Case CType(refDesForm.lblERDType, Label).Text
+                            Select Case refDesForm.lblERDType.Text
 
                                 Case refDesForm.ERDTypePx
                                     .Item(RecFlow2).Item("LimitFlag2") = False
@@ -594,7 +594,7 @@ Partial Public Class frmDesignReport
 
                     ' Fills the row pass 1 left blank, using the pass 2 pumping specific energy in
                     ' the unit shown on the label.
-                    .Item(RecFlow2).Item("fldPass2Value") = Val(m_PowerCalculation.pwrPumpingSpecificEnergyForPass2.ValueInUnits(CType(refDesForm.lblPwrSpecificEnergyUnit, Label).Text)).ToString("#0.00")
+                    .Item(RecFlow2).Item("fldPass2Value") = Val(m_PowerCalculation.pwrPumpingSpecificEnergyForPass2.ValueInUnits(refDesForm.lblPwrSpecificEnergyUnit.Text)).ToString("#0.00")
                     .Item(RecFlow2).Item("LimitFlag2") = False
                     RecFlow2 += 1
 
@@ -607,13 +607,13 @@ Partial Public Class frmDesignReport
                     waterObj.SetWaterTypeValue("RO Permeate")
 
                     AvgFluxRangeLimit = CSng(gLimits.GetValue("system_avg_flux", waterObj.WaterType, gLevel, "gfd"))
-                    If Not CType(refDesForm.lblAvgFluxUnit, Label).Text = "gfd" Then
+                    If Not refDesForm.lblAvgFluxUnit.Text = "gfd" Then
                         Dim tempFlux As New clsFlux
                         tempFlux.ValueInUnits("gfd") = gLimits.GetValue("system_avg_flux", waterObj.WaterType, gLevel, "gfd")
-                        AvgFluxRangeLimit = CSng(tempFlux.ValueInUnits(CType(refDesForm.lblAvgFluxUnit, Label).Text))
+                        AvgFluxRangeLimit = CSng(tempFlux.ValueInUnits(refDesForm.lblAvgFluxUnit.Text))
                     End If
 
-                    .Item(RecFlow2).Item("fldPass2Value") = CType(refDesForm.tbAverageFluxRate2, TextBox).Text
+                    .Item(RecFlow2).Item("fldPass2Value") = refDesForm.tbAverageFluxRate2.Text
                     .Item(RecFlow2).Item("fldPass2ValueActual") = refDesForm.tbAverageFluxRate2.Value
 
 

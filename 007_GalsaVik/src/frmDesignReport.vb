@@ -192,7 +192,7 @@ Partial Public Class frmDesignReport
             .Item(0)("fldName") = gLanguage.GetValue(LangSelected, "Temperature") & " : "
             ' Val turns the entered value into a number before formatting, giving one decimal,
             ' e.g. 25.0.
-            .Item(0)("fldPass1Value") = Val(CType(refDesForm.tbTemp, TorroNex.imsTextBox).Value).ToString("#0.0")
+            .Item(0)("fldPass1Value") = Val(refDesForm.tbTemp.Value).ToString("#0.0")
             .Item(0)("fldUnit") = refDesForm.lblTempUnits.Text
         End With
     End Sub
@@ -215,10 +215,10 @@ Partial Public Class frmDesignReport
             ' Two or more passes show both ages in one cell, e.g. "2.0/1.5".
             If gPassCount.PassCount = 1 Then
                 .Item(0)("fldName") = gLanguage.GetValue(LangSelected, "Element age") & ", P1 : "
-                .Item(0)("fldPass1Value") = Val(CType(refDesForm.tbElementAge1, TorroNex.imsTextBox).Value).ToString("#0.0")
+                .Item(0)("fldPass1Value") = Val(refDesForm.tbElementAge1.Value).ToString("#0.0")
             Else
                 .Item(0)("fldName") = gLanguage.GetValue(LangSelected, "Element age") & ", P1/P2 : "
-                .Item(0)("fldPass1Value") = Val(CType(refDesForm.tbElementAge1, TorroNex.imsTextBox).Value).ToString("#0.0") & "/" & Val(CType(refDesForm.tbElementAge2, TorroNex.imsTextBox).Value).ToString("#0.0")
+                .Item(0)("fldPass1Value") = Val(refDesForm.tbElementAge1.Value).ToString("#0.0") & "/" & Val(refDesForm.tbElementAge2.Value).ToString("#0.0")
             End If
             .Item(0)("fldUnit") = refDesForm.lblYearsDays.Text
         End With
@@ -369,44 +369,44 @@ Partial Public Class frmDesignReport
 
                                     .Add()
                                     .Item(i)("fldName") = gLanguage.GetValue(LangSelected, "H.P. differential")
-                                    .Item(i)("fldPass2Value") = (m_Design.ERDPressureWorkExchanger.HPDifferential.ValueInUnits((CType(refDesForm.lblERDHpDiffUnit, Label).Text))).ToString("0.00")
-                                    .Item(i)("fldUnit") = (CType(refDesForm.lblERDHpDiffUnit, Label).Text)
+                                    .Item(i)("fldPass2Value") = (m_Design.ERDPressureWorkExchanger.HPDifferential.ValueInUnits((refDesForm.lblERDHpDiffUnit.Text))).ToString("0.00")
+                                    .Item(i)("fldUnit") = (refDesForm.lblERDHpDiffUnit.Text)
                                     .Item(i)("LimitFlag") = False
                                     i += 1
 
                                     .Add()
                                     .Item(i)("fldName") = gLanguage.GetValue(LangSelected, "Boost pressure")
-                                    .Item(i)("fldPass2Value") = (m_Design.ERDPressureWorkExchanger.BoostPressure.ValueInUnits((CType(refDesForm.lblERDHpDiffUnit, Label).Text))).ToString("0.00")
-                                    .Item(i)("fldUnit") = (CType(refDesForm.lblERDHpDiffUnit, Label).Text)
+                                    .Item(i)("fldPass2Value") = (m_Design.ERDPressureWorkExchanger.BoostPressure.ValueInUnits((refDesForm.lblERDHpDiffUnit.Text))).ToString("0.00")
+                                    .Item(i)("fldUnit") = (refDesForm.lblERDHpDiffUnit.Text)
                                     .Item(i)("LimitFlag") = False
                                     i += 1
                                 Case refDesForm.ERDTypeTurbo
                                     .Add()
                                     .Item(i)("fldName") = gLanguage.GetValue(LangSelected, "Turbine exhaust pressure")
-                                    .Item(i)("fldPass2Value") = (m_Design.ERDTurbo.TurbineExaustPressure.ValueInUnits((CType(refDesForm.lblERDTurbineExaustPreUnit, Label).Text))).ToString("0.00")
-                                    .Item(i)("fldUnit") = (CType(refDesForm.lblERDTurbineExaustPreUnit, Label).Text)
+                                    .Item(i)("fldPass2Value") = (m_Design.ERDTurbo.TurbineExaustPressure.ValueInUnits((refDesForm.lblERDTurbineExaustPreUnit.Text))).ToString("0.00")
+                                    .Item(i)("fldUnit") = (refDesForm.lblERDTurbineExaustPreUnit.Text)
                                     .Item(i)("LimitFlag") = False
                                     i += 1
 
                                     .Add()
                                     .Item(i)("fldName") = gLanguage.GetValue(LangSelected, "Turbo boost pressure")
-                                    .Item(i)("fldPass2Value") = (m_Design.ERDTurbo.BoostProvidedByTurbo.ValueInUnits((CType(refDesForm.lblERDBoostProByTurboUnit, Label).Text))).ToString("0.00")
-                                    .Item(i)("fldUnit") = (CType(refDesForm.lblERDBoostProByTurboUnit, Label).Text)
+                                    .Item(i)("fldPass2Value") = (m_Design.ERDTurbo.BoostProvidedByTurbo.ValueInUnits((refDesForm.lblERDBoostProByTurboUnit.Text))).ToString("0.00")
+                                    .Item(i)("fldUnit") = (refDesForm.lblERDBoostProByTurboUnit.Text)
                                     .Item(i)("LimitFlag") = False
                                     i += 1
                             End Select
                         Else
                             .Add()
                             .Item(i)("fldName") = gLanguage.GetValue(LangSelected, "Turbine exhaust pressure")
-                            .Item(i)("fldPass2Value") = (m_Design.ERDTurbo.TurbineExaustPressure.ValueInUnits((CType(refDesForm.lblERDTurbineExaustPreUnit, Label).Text))).ToString("0.00")
-                            .Item(i)("fldUnit") = (CType(refDesForm.lblERDTurbineExaustPreUnit, Label).Text)
+                            .Item(i)("fldPass2Value") = (m_Design.ERDTurbo.TurbineExaustPressure.ValueInUnits((refDesForm.lblERDTurbineExaustPreUnit.Text))).ToString("0.00")
+                            .Item(i)("fldUnit") = (refDesForm.lblERDTurbineExaustPreUnit.Text)
                             .Item(i)("LimitFlag") = False
                             i += 1
 
                             .Add()
                             .Item(i)("fldName") = gLanguage.GetValue(LangSelected, "Turbo boost pressure")
-                            .Item(i)("fldPass2Value") = (m_Design.ERDTurbo.BoostProvidedByTurbo.ValueInUnits((CType(refDesForm.lblERDBoostProByTurboUnit, Label).Text))).ToString("0.00")
-                            .Item(i)("fldUnit") = (CType(refDesForm.lblERDBoostProByTurboUnit, Label).Text)
+                            .Item(i)("fldPass2Value") = (m_Design.ERDTurbo.BoostProvidedByTurbo.ValueInUnits((refDesForm.lblERDBoostProByTurboUnit.Text))).ToString("0.00")
+                            .Item(i)("fldUnit") = (refDesForm.lblERDBoostProByTurboUnit.Text)
                             .Item(i)("LimitFlag") = False
                             i += 1
 
@@ -415,8 +415,8 @@ Partial Public Class frmDesignReport
 
                     .Add()
                     .Item(i)("fldName") = gLanguage.GetValue(LangSelected, "Specific energy")
-                    .Item(i)("fldPass2Value") = Val(m_PowerCalculation.pwrPumpingSpecificEnergy.ValueInUnits(CType(refDesForm.lblPwrSpecificEnergyUnit, Label).Text)).ToString("#0.00")
-                    .Item(i)("fldUnit") = (CType(refDesForm.lblPwrSpecificEnergyUnit, Label).Text)
+                    .Item(i)("fldPass2Value") = Val(m_PowerCalculation.pwrPumpingSpecificEnergy.ValueInUnits(refDesForm.lblPwrSpecificEnergyUnit.Text)).ToString("#0.00")
+                    .Item(i)("fldUnit") = (refDesForm.lblPwrSpecificEnergyUnit.Text)
                     .Item(i)("LimitFlag") = False
                     i += 1
 
@@ -433,7 +433,7 @@ Partial Public Class frmDesignReport
                     ' Keeps the numeric value for the limit comparison, while fldPass2Value keeps
                     ' the text as displayed.
                     .Item(i)("fldPass2ValueActual") = refDesForm.tbAverageFluxRate1.Value
-                    .Item(i)("fldUnit") = (CType(refDesForm.lblAvgFluxUnit, Label).Text)
+                    .Item(i)("fldUnit") = (refDesForm.lblAvgFluxUnit.Text)
                     ' A flagged row is compared with LimitVal in the report. From level 3 upward,
                     ' average flux is shown without the limit check.
                     If gLevel >= 3 Then
