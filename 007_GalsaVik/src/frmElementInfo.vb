@@ -154,13 +154,13 @@ Public Class frmElementInfo
         Next
 
         'Stage 2, pass 1
-        Dim UMem As clsElements
+        Dim Stage2Pass1Element As clsElements
 
         If gMainForm.tbEleTypeStg2Pass1.Visible Then
             For Each EleInfo In gMainForm.tbEleTypeStg2Pass1.ElementsList
-                UMem = ImsdData.ElementList.ElementDataByID(EleInfo.id)
+                Stage2Pass1Element = ImsdData.ElementList.ElementDataByID(EleInfo.id)
                 newUniqueMembrane = New clsUniqueMembrane
-                newUniqueMembrane.Element.CopyData(UMem)
+                newUniqueMembrane.Element.CopyData(Stage2Pass1Element)
                 newUniqueMembrane.PassNo = 1
                 newUniqueMembrane.StageNo = 2
                 AddUniqueMembrane(newUniqueMembrane.Element, 2, 1, 1)
@@ -168,13 +168,13 @@ Public Class frmElementInfo
         End If
 
         'Stage 3, pass 1
-        Dim SUMem As clsElements
+        Dim Stage3Pass1Element As clsElements
 
         If gMainForm.tbEleTypeStg3Pass1.Visible Then
             For Each EleInfo In gMainForm.tbEleTypeStg3Pass1.ElementsList
-                SUMem = ImsdData.ElementList.ElementDataByID(EleInfo.id)
+                Stage3Pass1Element = ImsdData.ElementList.ElementDataByID(EleInfo.id)
                 newUniqueMembrane = New clsUniqueMembrane
-                newUniqueMembrane.Element.CopyData(SUMem)
+                newUniqueMembrane.Element.CopyData(Stage3Pass1Element)
                 newUniqueMembrane.PassNo = 1
                 newUniqueMembrane.StageNo = 3
                 AddUniqueMembrane(newUniqueMembrane.Element, 3, 1, 1)
@@ -183,13 +183,13 @@ Public Class frmElementInfo
 
 
         'Stage 4, pass 1
-        Dim TUMem As clsElements
+        Dim Stage4Pass1Element As clsElements
 
         If gMainForm.tbEleTypeStg4Pass1.Visible Then
             For Each EleInfo In gMainForm.tbEleTypeStg4Pass1.ElementsList
-                TUMem = ImsdData.ElementList.ElementDataByID(EleInfo.id)
+                Stage4Pass1Element = ImsdData.ElementList.ElementDataByID(EleInfo.id)
                 newUniqueMembrane = New clsUniqueMembrane
-                newUniqueMembrane.Element.CopyData(TUMem)
+                newUniqueMembrane.Element.CopyData(Stage4Pass1Element)
                 newUniqueMembrane.PassNo = 1
                 newUniqueMembrane.StageNo = 4
                 AddUniqueMembrane(newUniqueMembrane.Element, 4, 1, 1)
@@ -198,13 +198,13 @@ Public Class frmElementInfo
 
 
         'Stage 5, pass 1
-        Dim FUMem As clsElements
+        Dim Stage5Pass1Element As clsElements
 
         If gMainForm.tbEleTypeStg5Pass1.Visible Then
             For Each EleInfo In gMainForm.tbEleTypeStg5Pass1.ElementsList
-                FUMem = ImsdData.ElementList.ElementDataByID(EleInfo.id)
+                Stage5Pass1Element = ImsdData.ElementList.ElementDataByID(EleInfo.id)
                 newUniqueMembrane = New clsUniqueMembrane
-                newUniqueMembrane.Element.CopyData(FUMem)
+                newUniqueMembrane.Element.CopyData(Stage5Pass1Element)
                 newUniqueMembrane.PassNo = 1
                 newUniqueMembrane.StageNo = 5
                 AddUniqueMembrane(newUniqueMembrane.Element, 5, 1, 1)
@@ -213,13 +213,13 @@ Public Class frmElementInfo
 
 
         'Stage 6, pass 1
-        Dim SIUMem As clsElements
+        Dim Stage6Pass1Element As clsElements
 
         If gMainForm.tbEleTypeStg6Pass1.Visible Then
             For Each EleInfo In gMainForm.tbEleTypeStg6Pass1.ElementsList
-                SIUMem = ImsdData.ElementList.ElementDataByID(EleInfo.id)
+                Stage6Pass1Element = ImsdData.ElementList.ElementDataByID(EleInfo.id)
                 newUniqueMembrane = New clsUniqueMembrane
-                newUniqueMembrane.Element.CopyData(SIUMem)
+                newUniqueMembrane.Element.CopyData(Stage6Pass1Element)
                 newUniqueMembrane.PassNo = 1
                 newUniqueMembrane.StageNo = 6
                 AddUniqueMembrane(newUniqueMembrane.Element, 6, 1, 1)
@@ -227,7 +227,7 @@ Public Class frmElementInfo
         End If
 
         'Stage 1, pass 2
-        Dim SEUMem As clsElements
+        Dim Stage1Pass2Element As clsElements
 
         ' Pass 2 stage 1 is added only when its box is visible and its text is not empty. The
         ' other stages check visibility alone.
@@ -235,9 +235,9 @@ Public Class frmElementInfo
             If gMainForm.tbElementTypeStg1Pass2.Visible Then
                 If gMainForm.tbElementTypeStg1Pass2.Text <> "" Then
                     For Each EleInfo In gMainForm.tbElementTypeStg1Pass2.ElementsList
-                        SEUMem = ImsdData.ElementList.ElementDataByID(EleInfo.id)
+                        Stage1Pass2Element = ImsdData.ElementList.ElementDataByID(EleInfo.id)
                         newUniqueMembrane = New clsUniqueMembrane
-                        newUniqueMembrane.Element.CopyData(SEUMem)
+                        newUniqueMembrane.Element.CopyData(Stage1Pass2Element)
                         newUniqueMembrane.PassNo = 2
                         newUniqueMembrane.StageNo = 1
                         AddUniqueMembrane(newUniqueMembrane.Element, 1, 2, 1)
@@ -248,13 +248,13 @@ Public Class frmElementInfo
 
 
         'Stage 2, pass2
-        Dim SVUMem As clsElements
+        Dim Stage2Pass2Element As clsElements
 
         If gMainForm.tbElementTypeStg2Pass2.Visible Then
             For Each EleInfo In gMainForm.tbElementTypeStg2Pass2.ElementsList
-                SVUMem = ImsdData.ElementList.ElementDataByID(EleInfo.id)
+                Stage2Pass2Element = ImsdData.ElementList.ElementDataByID(EleInfo.id)
                 newUniqueMembrane = New clsUniqueMembrane
-                newUniqueMembrane.Element.CopyData(SVUMem)
+                newUniqueMembrane.Element.CopyData(Stage2Pass2Element)
                 newUniqueMembrane.PassNo = 2
                 newUniqueMembrane.StageNo = 2
                 AddUniqueMembrane(newUniqueMembrane.Element, 2, 2, 1)
@@ -263,13 +263,13 @@ Public Class frmElementInfo
 
 
         'Stage 3, pass 2
-        Dim SWUMem As clsElements
+        Dim Stage3Pass2Element As clsElements
 
         If gMainForm.tbElementTypeStg3Pass2.Visible Then
             For Each EleInfo In gMainForm.tbElementTypeStg3Pass2.ElementsList
-                SWUMem = ImsdData.ElementList.ElementDataByID(EleInfo.id)
+                Stage3Pass2Element = ImsdData.ElementList.ElementDataByID(EleInfo.id)
                 newUniqueMembrane = New clsUniqueMembrane
-                newUniqueMembrane.Element.CopyData(SWUMem)
+                newUniqueMembrane.Element.CopyData(Stage3Pass2Element)
                 newUniqueMembrane.PassNo = 2
                 newUniqueMembrane.StageNo = 3
                 AddUniqueMembrane(newUniqueMembrane.Element, 3, 2, 1)
@@ -278,13 +278,13 @@ Public Class frmElementInfo
 
 
         'Stage 4, pass 2
-        Dim SXUMem As clsElements
+        Dim Stage4Pass2Element As clsElements
 
         If gMainForm.tbElementTypeStg4Pass2.Visible Then
             For Each EleInfo In gMainForm.tbElementTypeStg4Pass2.ElementsList
-                SXUMem = ImsdData.ElementList.ElementDataByID(EleInfo.id)
+                Stage4Pass2Element = ImsdData.ElementList.ElementDataByID(EleInfo.id)
                 newUniqueMembrane = New clsUniqueMembrane
-                newUniqueMembrane.Element.CopyData(SXUMem)
+                newUniqueMembrane.Element.CopyData(Stage4Pass2Element)
                 newUniqueMembrane.PassNo = 2
                 newUniqueMembrane.StageNo = 4
                 AddUniqueMembrane(newUniqueMembrane.Element, 4, 2, 1)
@@ -293,13 +293,13 @@ Public Class frmElementInfo
 
 
         'Stage 5, pass 2
-        Dim SYUMem As clsElements
+        Dim Stage5Pass2Element As clsElements
 
         If gMainForm.tbElementTypeStg5Pass2.Visible Then
             For Each EleInfo In gMainForm.tbElementTypeStg5Pass2.ElementsList
-                SYUMem = ImsdData.ElementList.ElementDataByID(EleInfo.id)
+                Stage5Pass2Element = ImsdData.ElementList.ElementDataByID(EleInfo.id)
                 newUniqueMembrane = New clsUniqueMembrane
-                newUniqueMembrane.Element.CopyData(SYUMem)
+                newUniqueMembrane.Element.CopyData(Stage5Pass2Element)
                 newUniqueMembrane.PassNo = 2
                 newUniqueMembrane.StageNo = 5
                 AddUniqueMembrane(newUniqueMembrane.Element, 5, 2, 1)
@@ -308,13 +308,13 @@ Public Class frmElementInfo
 
 
         'Stage 6, pass 2
-        Dim SZUMem As clsElements
+        Dim Stage6Pass2Element As clsElements
 
         If gMainForm.tbElementTypeStg6Pass2.Visible Then
             For Each EleInfo In gMainForm.tbElementTypeStg6Pass2.ElementsList
-                SZUMem = ImsdData.ElementList.ElementDataByID(EleInfo.id)
+                Stage6Pass2Element = ImsdData.ElementList.ElementDataByID(EleInfo.id)
                 newUniqueMembrane = New clsUniqueMembrane
-                newUniqueMembrane.Element.CopyData(SZUMem)
+                newUniqueMembrane.Element.CopyData(Stage6Pass2Element)
                 newUniqueMembrane.PassNo = 2
                 newUniqueMembrane.StageNo = 6
                 AddUniqueMembrane(newUniqueMembrane.Element, 6, 2, 1)
