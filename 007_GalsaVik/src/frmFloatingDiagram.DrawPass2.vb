@@ -1251,7 +1251,7 @@ Partial Public Class frmFloatingDiagram
 
             If LastRejectConPointPass1 > LastRejectConPointPass2 Then
 
-                Dim REFJ2 As Integer = 0
+                Dim rejectNumberTop As Integer = 0
                 doReject2_panel33.SetProperties(FinalPermeatePoint, currTop, 60, 8, 8, 60, Color.Lime, Color.White, DrawObjects.ObjectDirection.Horizontal, "")
                 AddControlInContainer(doReject2_panel33, pnlDia, False)
                 FinalPermeatePoint = FinalPermeatePoint + doReject2_panel33.Width
@@ -1260,8 +1260,8 @@ Partial Public Class frmFloatingDiagram
                 ' This centres the 19-high label on the horizontal. For example, currTop 500 gives
                 ' 500 - 9.5 + 2 = 492.5, which is stored as 492 because Integer assignment rounds
                 ' halves to even.
-                REFJ2 = currTop - doReject_R2S2.Height / 2 + 2
-                doReject_R2S2.Top = REFJ2
+                rejectNumberTop = currTop - doReject_R2S2.Height / 2 + 2
+                doReject_R2S2.Top = rejectNumberTop
                 doReject_R2S2.ControlId = "056"
                 doReject_R2S2.StreamNumber = 18
                 AddControlInContainer(doReject_R2S2, pnlDia, False)
@@ -1272,20 +1272,20 @@ Partial Public Class frmFloatingDiagram
 
                 ' The arrow's length is chosen so it ends at the right end of the product arrow.
                 ' For example, a product end of 900 and a cursor of 560 give 340.
-                doConnecting_S7_RCV2.SetProperties(FinalPermeatePoint, REFJ2 + 3, 106, 12, 4, currentheight - FinalPermeatePoint, Color.Lime, Color.White, DrawObjects.ObjectDirection.Horizontal, "")
+                doConnecting_S7_RCV2.SetProperties(FinalPermeatePoint, rejectNumberTop + 3, 106, 12, 4, currentheight - FinalPermeatePoint, Color.Lime, Color.White, DrawObjects.ObjectDirection.Horizontal, "")
                 doConnecting_S7_RCV2.EndArrow = True
                 AddControlInContainer(doConnecting_S7_RCV2, pnlDia, False)
 
             Else
 
-                Dim REFJ2 As Integer = 0
+                Dim rejectNumberTop As Integer = 0
                 doReject2_panel33.SetProperties(FinalPermeatePoint, currTop, 60, 8, 8, 60, Color.Lime, Color.White, DrawObjects.ObjectDirection.Horizontal, "")
                 AddControlInContainer(doReject2_panel33, pnlDia, False)
                 FinalPermeatePoint = FinalPermeatePoint + doReject2_panel33.Width
 
                 doReject_R2S2.SetProperties(FinalPermeatePoint, 0, 22, 19, 1, 0, Color.Black, Color.White, DrawObjects.ObjectDirection.Horizontal, "56")
-                REFJ2 = currTop - doReject_R2S2.Height / 2 + 2
-                doReject_R2S2.Top = REFJ2
+                rejectNumberTop = currTop - doReject_R2S2.Height / 2 + 2
+                doReject_R2S2.Top = rejectNumberTop
                 doReject_R2S2.ControlId = "056"
                 doReject_R2S2.StreamNumber = 18
                 AddControlInContainer(doReject_R2S2, pnlDia, False)
@@ -1294,7 +1294,7 @@ Partial Public Class frmFloatingDiagram
                 Dim currentheight As Integer = 0
                 currentheight = doConnecting_S7_Prod.Left + doConnecting_S7_Prod.Width
 
-                doConnecting_S7_RCV2.SetProperties(FinalPermeatePoint, REFJ2 + 3, 106, 12, 4, currentheight - FinalPermeatePoint, Color.Lime, Color.White, DrawObjects.ObjectDirection.Horizontal, "")
+                doConnecting_S7_RCV2.SetProperties(FinalPermeatePoint, rejectNumberTop + 3, 106, 12, 4, currentheight - FinalPermeatePoint, Color.Lime, Color.White, DrawObjects.ObjectDirection.Horizontal, "")
                 doConnecting_S7_RCV2.EndArrow = True
                 AddControlInContainer(doConnecting_S7_RCV2, pnlDia, False)
 
@@ -1381,13 +1381,13 @@ Partial Public Class frmFloatingDiagram
                 doReject2_panel5.SetProperties(FinalPermeatePoint, currTop, firstelbowX, 8, 8, firstelbowX, Color.Lime, Color.White, DrawObjects.ObjectDirection.Horizontal, "")
                 AddControlInContainer(doReject2_panel5, pnlDia, False)
                 FinalPermeatePoint = FinalPermeatePoint + doReject2_panel5.Width
-                Dim codelay As Single = 0
-                codelay = doConnecting_S1_SS_Rej.Left + doConnecting_S1_SS_Rej.Width / 2 - 1.5
+                Dim rejectVerticalLeft As Single = 0
+                rejectVerticalLeft = doConnecting_S1_SS_Rej.Left + doConnecting_S1_SS_Rej.Width / 2 - 1.5
                 ' The vertical from the reject arrow is redrawn to reach this leg, from
                 ' LastRejectConPointPass2 down to 8 px above the leg's bottom. For example, leg
                 ' Top 480, Height 8 and LastRejectConPointPass2 420 give 480 + 8 - 420 - 8 = 60.
                 conline = doReject2_panel5.Top + doReject2_panel5.Height - LastRejectConPointPass2 - 8
-                doReject2_panel3.SetProperties(codelay, LastRejectConPointPass2, arrWdh, conline, 8, conline, Color.Lime, Color.White, DrawObjects.ObjectDirection.Vertical, "")
+                doReject2_panel3.SetProperties(rejectVerticalLeft, LastRejectConPointPass2, arrWdh, conline, 8, conline, Color.Lime, Color.White, DrawObjects.ObjectDirection.Vertical, "")
                 AddControlInContainer(doReject2_panel3, pnlDia, False)
 
                 ' In this case the 60-wide segment, the stream-18 label and the discharge arrow
@@ -1431,10 +1431,10 @@ Partial Public Class frmFloatingDiagram
                 doReject2_panel5.SetProperties(FinalPermeatePoint, currTop, firstelbowX + 80, 8, 8, firstelbowX + 80, Color.Lime, Color.White, DrawObjects.ObjectDirection.Horizontal, "")
                 AddControlInContainer(doReject2_panel5, pnlDia, False)
                 FinalPermeatePoint = FinalPermeatePoint + doReject2_panel5.Width
-                Dim codelay As Single = 0
-                codelay = doConnecting_S1_SS_Rej.Left + doConnecting_S1_SS_Rej.Width / 2 - 1.5
+                Dim rejectVerticalLeft As Single = 0
+                rejectVerticalLeft = doConnecting_S1_SS_Rej.Left + doConnecting_S1_SS_Rej.Width / 2 - 1.5
                 conline = doReject2_panel5.Top + doReject2_panel5.Height - LastRejectConPointPass2 - 8
-                doReject2_panel3.SetProperties(codelay, LastRejectConPointPass2, arrWdh, conline, 8, conline, Color.Lime, Color.White, DrawObjects.ObjectDirection.Vertical, "")
+                doReject2_panel3.SetProperties(rejectVerticalLeft, LastRejectConPointPass2, arrWdh, conline, 8, conline, Color.Lime, Color.White, DrawObjects.ObjectDirection.Vertical, "")
                 AddControlInContainer(doReject2_panel3, pnlDia, False)
 
                 doReject_R2S2.SetProperties(FinalPermeatePoint, 0, 22, 19, 1, 0, Color.Black, Color.White, DrawObjects.ObjectDirection.Horizontal, "56")
@@ -1504,14 +1504,14 @@ Partial Public Class frmFloatingDiagram
 
             If LastRejectConPointPass1 > LastRejectConPointPass2 Then
 
-                Dim REFJ2 As Integer = 0
+                Dim rejectNumberTop As Integer = 0
                 doReject2_panel33.SetProperties(FinalPermeatePoint, currTop, 60, 8, 8, 60, Color.Lime, Color.White, DrawObjects.ObjectDirection.Horizontal, "")
                 AddControlInContainer(doReject2_panel33, pnlDia, False)
                 FinalPermeatePoint = FinalPermeatePoint + doReject2_panel33.Width
 
                 doReject_R2S2.SetProperties(FinalPermeatePoint, 0, 22, 19, 1, 0, Color.Black, Color.White, DrawObjects.ObjectDirection.Horizontal, "56")
-                REFJ2 = currTop - doReject_R2S2.Height / 2 + 2
-                doReject_R2S2.Top = REFJ2
+                rejectNumberTop = currTop - doReject_R2S2.Height / 2 + 2
+                doReject_R2S2.Top = rejectNumberTop
                 doReject_R2S2.ControlId = "056"
                 doReject_R2S2.StreamNumber = 18
                 AddControlInContainer(doReject_R2S2, pnlDia, False)
@@ -1520,19 +1520,19 @@ Partial Public Class frmFloatingDiagram
                 Dim currentheight As Integer = 0
                 currentheight = doConnecting_S7_Prod.Left + doConnecting_S7_Prod.Width
 
-                doConnecting_S7_RCV2.SetProperties(FinalPermeatePoint, REFJ2 + 3, 106, 12, 4, currentheight - FinalPermeatePoint, Color.Lime, Color.White, DrawObjects.ObjectDirection.Horizontal, "")
+                doConnecting_S7_RCV2.SetProperties(FinalPermeatePoint, rejectNumberTop + 3, 106, 12, 4, currentheight - FinalPermeatePoint, Color.Lime, Color.White, DrawObjects.ObjectDirection.Horizontal, "")
                 doConnecting_S7_RCV2.EndArrow = True
                 AddControlInContainer(doConnecting_S7_RCV2, pnlDia, False)
             Else
 
-                Dim REFJ2 As Integer = 0
+                Dim rejectNumberTop As Integer = 0
                 doReject2_panel33.SetProperties(FinalPermeatePoint, currTop, 60, 8, 8, 60, Color.Lime, Color.White, DrawObjects.ObjectDirection.Horizontal, "")
                 AddControlInContainer(doReject2_panel33, pnlDia, False)
                 FinalPermeatePoint = FinalPermeatePoint + doReject2_panel33.Width
 
                 doReject_R2S2.SetProperties(FinalPermeatePoint, 0, 22, 19, 1, 0, Color.Black, Color.White, DrawObjects.ObjectDirection.Horizontal, "56")
-                REFJ2 = currTop - doReject_R2S2.Height / 2 + 2
-                doReject_R2S2.Top = REFJ2
+                rejectNumberTop = currTop - doReject_R2S2.Height / 2 + 2
+                doReject_R2S2.Top = rejectNumberTop
                 doReject_R2S2.ControlId = "056"
                 doReject_R2S2.StreamNumber = 18
                 AddControlInContainer(doReject_R2S2, pnlDia, False)
@@ -1541,7 +1541,7 @@ Partial Public Class frmFloatingDiagram
                 Dim currentheight As Integer = 0
                 currentheight = doConnecting_S7_Prod.Left + doConnecting_S7_Prod.Width
 
-                doConnecting_S7_RCV2.SetProperties(FinalPermeatePoint, REFJ2 + 3, 106, 12, 4, currentheight - FinalPermeatePoint, Color.Lime, Color.White, DrawObjects.ObjectDirection.Horizontal, "")
+                doConnecting_S7_RCV2.SetProperties(FinalPermeatePoint, rejectNumberTop + 3, 106, 12, 4, currentheight - FinalPermeatePoint, Color.Lime, Color.White, DrawObjects.ObjectDirection.Horizontal, "")
                 doConnecting_S7_RCV2.EndArrow = True
                 AddControlInContainer(doConnecting_S7_RCV2, pnlDia, False)
 
@@ -1625,10 +1625,10 @@ Partial Public Class frmFloatingDiagram
                 doReject2_panel5.SetProperties(FinalPermeatePoint, currTop, firstelbowX, 8, 8, firstelbowX, Color.Lime, Color.White, DrawObjects.ObjectDirection.Horizontal, "")
                 AddControlInContainer(doReject2_panel5, pnlDia, False)
                 FinalPermeatePoint = FinalPermeatePoint + doReject2_panel5.Width
-                Dim codelay As Single = 0
-                codelay = doConnecting_S1_SS_Rej.Left + doConnecting_S1_SS_Rej.Width / 2 - 1.5
+                Dim rejectVerticalLeft As Single = 0
+                rejectVerticalLeft = doConnecting_S1_SS_Rej.Left + doConnecting_S1_SS_Rej.Width / 2 - 1.5
                 conline = doReject2_panel5.Top + doReject2_panel5.Height - LastRejectConPointPass2 - 8
-                doReject2_panel3.SetProperties(codelay, LastRejectConPointPass2, arrWdh, conline, 8, conline, Color.Lime, Color.White, DrawObjects.ObjectDirection.Vertical, "")
+                doReject2_panel3.SetProperties(rejectVerticalLeft, LastRejectConPointPass2, arrWdh, conline, 8, conline, Color.Lime, Color.White, DrawObjects.ObjectDirection.Vertical, "")
                 AddControlInContainer(doReject2_panel3, pnlDia, False)
 
                 doReject2_panel33.SetProperties(FinalPermeatePoint, currTop, 60, 8, 8, 60, Color.Lime, Color.White, DrawObjects.ObjectDirection.Horizontal, "")
@@ -1665,10 +1665,10 @@ Partial Public Class frmFloatingDiagram
                 doReject2_panel5.SetProperties(FinalPermeatePoint, currTop, firstelbowX + 80, 8, 8, firstelbowX + 80, Color.Lime, Color.White, DrawObjects.ObjectDirection.Horizontal, "")
                 AddControlInContainer(doReject2_panel5, pnlDia, False)
                 FinalPermeatePoint = FinalPermeatePoint + doReject2_panel5.Width
-                Dim codelay As Single = 0
-                codelay = doConnecting_S1_SS_Rej.Left + doConnecting_S1_SS_Rej.Width / 2 - 1.5
+                Dim rejectVerticalLeft As Single = 0
+                rejectVerticalLeft = doConnecting_S1_SS_Rej.Left + doConnecting_S1_SS_Rej.Width / 2 - 1.5
                 conline = doReject2_panel5.Top + doReject2_panel5.Height - LastRejectConPointPass2 - 8
-                doReject2_panel3.SetProperties(codelay, LastRejectConPointPass2, arrWdh, conline, 8, conline, Color.Lime, Color.White, DrawObjects.ObjectDirection.Vertical, "")
+                doReject2_panel3.SetProperties(rejectVerticalLeft, LastRejectConPointPass2, arrWdh, conline, 8, conline, Color.Lime, Color.White, DrawObjects.ObjectDirection.Vertical, "")
                 AddControlInContainer(doReject2_panel3, pnlDia, False)
 
                 doReject_R2S2.SetProperties(FinalPermeatePoint, 0, 22, 19, 1, 0, Color.Black, Color.White, DrawObjects.ObjectDirection.Horizontal, "56")
@@ -1758,12 +1758,12 @@ Partial Public Class frmFloatingDiagram
                 doReject2_panel5.SetProperties(FinalPermeatePoint, currTop, firstelbowX, 8, 8, firstelbowX, Color.Lime, Color.White, DrawObjects.ObjectDirection.Horizontal, "")
                 AddControlInContainer(doReject2_panel5, pnlDia, False)
                 FinalPermeatePoint = FinalPermeatePoint + doReject2_panel5.Width
-                Dim codelay As Single = 0
-                codelay = doConnecting_S1_SS_Rej.Left + doConnecting_S1_SS_Rej.Width / 2 - 1.5
+                Dim rejectVerticalLeft As Single = 0
+                rejectVerticalLeft = doConnecting_S1_SS_Rej.Left + doConnecting_S1_SS_Rej.Width / 2 - 1.5
                 ' Here the vertical stops 2 px above the leg's bottom, where the other branches
                 ' stop 8 px above it.
                 conline = doReject2_panel5.Top + doReject2_panel5.Height - LastRejectConPointPass2 - 2
-                doReject2_panel3.SetProperties(codelay, LastRejectConPointPass2, arrWdh, conline, 8, conline, Color.Lime, Color.White, DrawObjects.ObjectDirection.Vertical, "")
+                doReject2_panel3.SetProperties(rejectVerticalLeft, LastRejectConPointPass2, arrWdh, conline, 8, conline, Color.Lime, Color.White, DrawObjects.ObjectDirection.Vertical, "")
                 AddControlInContainer(doReject2_panel3, pnlDia, False)
             Else
 
@@ -1786,10 +1786,10 @@ Partial Public Class frmFloatingDiagram
                 doReject2_panel5.SetProperties(FinalPermeatePoint, currTop, firstelbowX + 5, 8, 8, firstelbowX + 5, Color.Lime, Color.White, DrawObjects.ObjectDirection.Horizontal, "")
                 AddControlInContainer(doReject2_panel5, pnlDia, False)
                 FinalPermeatePoint = FinalPermeatePoint + doReject2_panel5.Width
-                Dim codelay As Single = 0
-                codelay = doConnecting_S1_SS_Rej.Left + doConnecting_S1_SS_Rej.Width / 2 - 1.5
+                Dim rejectVerticalLeft As Single = 0
+                rejectVerticalLeft = doConnecting_S1_SS_Rej.Left + doConnecting_S1_SS_Rej.Width / 2 - 1.5
                 conline = doReject2_panel5.Top + doReject2_panel5.Height - LastRejectConPointPass2 - 2
-                doReject2_panel3.SetProperties(codelay, LastRejectConPointPass2, arrWdh, conline, 8, conline, Color.Lime, Color.White, DrawObjects.ObjectDirection.Vertical, "")
+                doReject2_panel3.SetProperties(rejectVerticalLeft, LastRejectConPointPass2, arrWdh, conline, 8, conline, Color.Lime, Color.White, DrawObjects.ObjectDirection.Vertical, "")
                 AddControlInContainer(doReject2_panel3, pnlDia, False)
 
 
