@@ -1267,12 +1267,12 @@ Partial Public Class frmFloatingDiagram
                 AddControlInContainer(doReject_R2S2, pnlDia, False)
                 FinalPermeatePoint = FinalPermeatePoint + doReject_R2S2.Width
 
-                Dim currentheight As Integer = 0
-                currentheight = doConnecting_S7_Prod.Left + doConnecting_S7_Prod.Width
+                Dim productArrowRight As Integer = 0
+                productArrowRight = doConnecting_S7_Prod.Left + doConnecting_S7_Prod.Width
 
                 ' The arrow's length is chosen so it ends at the right end of the product arrow.
                 ' For example, a product end of 900 and a cursor of 560 give 340.
-                doConnecting_S7_RCV2.SetProperties(FinalPermeatePoint, rejectNumberTop + 3, 106, 12, 4, currentheight - FinalPermeatePoint, Color.Lime, Color.White, DrawObjects.ObjectDirection.Horizontal, "")
+                doConnecting_S7_RCV2.SetProperties(FinalPermeatePoint, rejectNumberTop + 3, 106, 12, 4, productArrowRight - FinalPermeatePoint, Color.Lime, Color.White, DrawObjects.ObjectDirection.Horizontal, "")
                 doConnecting_S7_RCV2.EndArrow = True
                 AddControlInContainer(doConnecting_S7_RCV2, pnlDia, False)
 
@@ -1291,10 +1291,10 @@ Partial Public Class frmFloatingDiagram
                 AddControlInContainer(doReject_R2S2, pnlDia, False)
                 FinalPermeatePoint = FinalPermeatePoint + doReject_R2S2.Width
 
-                Dim currentheight As Integer = 0
-                currentheight = doConnecting_S7_Prod.Left + doConnecting_S7_Prod.Width
+                Dim productArrowRight As Integer = 0
+                productArrowRight = doConnecting_S7_Prod.Left + doConnecting_S7_Prod.Width
 
-                doConnecting_S7_RCV2.SetProperties(FinalPermeatePoint, rejectNumberTop + 3, 106, 12, 4, currentheight - FinalPermeatePoint, Color.Lime, Color.White, DrawObjects.ObjectDirection.Horizontal, "")
+                doConnecting_S7_RCV2.SetProperties(FinalPermeatePoint, rejectNumberTop + 3, 106, 12, 4, productArrowRight - FinalPermeatePoint, Color.Lime, Color.White, DrawObjects.ObjectDirection.Horizontal, "")
                 doConnecting_S7_RCV2.EndArrow = True
                 AddControlInContainer(doConnecting_S7_RCV2, pnlDia, False)
 
@@ -1403,12 +1403,12 @@ Partial Public Class frmFloatingDiagram
                 doReject_R2S2.StreamNumber = 18
                 AddControlInContainer(doReject_R2S2, pnlDia, False)
                 FinalPermeatePoint = FinalPermeatePoint + doReject_R2S2.Width
-                Dim currentheight As Integer = 0
-                currentheight = doConnecting_S7_Prod.Left + doConnecting_S7_Prod.Width
+                Dim productArrowRight As Integer = 0
+                productArrowRight = doConnecting_S7_Prod.Left + doConnecting_S7_Prod.Width
 
                 ' As in the first branch, the discharge arrow ends at the right end of the product
                 ' arrow.
-                doConnecting_S7_RCV2.SetProperties(FinalPermeatePoint, reject2 + 3, 106, 12, 4, currentheight - FinalPermeatePoint, Color.Lime, Color.White, DrawObjects.ObjectDirection.Horizontal, "")
+                doConnecting_S7_RCV2.SetProperties(FinalPermeatePoint, reject2 + 3, 106, 12, 4, productArrowRight - FinalPermeatePoint, Color.Lime, Color.White, DrawObjects.ObjectDirection.Horizontal, "")
                 doConnecting_S7_RCV2.EndArrow = True
                 AddControlInContainer(doConnecting_S7_RCV2, pnlDia, False)
             Else
@@ -1444,10 +1444,10 @@ Partial Public Class frmFloatingDiagram
                 doReject_R2S2.StreamNumber = 18
                 AddControlInContainer(doReject_R2S2, pnlDia, False)
                 FinalPermeatePoint = FinalPermeatePoint + doReject_R2S2.Width
-                Dim currentheight As Integer = 0
-                currentheight = doConnecting_S7_Prod.Left + doConnecting_S7_Prod.Width
+                Dim productArrowRight As Integer = 0
+                productArrowRight = doConnecting_S7_Prod.Left + doConnecting_S7_Prod.Width
 
-                doConnecting_S7_RCV2.SetProperties(FinalPermeatePoint, reject2 + 3, 106, 12, 4, currentheight - FinalPermeatePoint, Color.Lime, Color.White, DrawObjects.ObjectDirection.Horizontal, "")
+                doConnecting_S7_RCV2.SetProperties(FinalPermeatePoint, reject2 + 3, 106, 12, 4, productArrowRight - FinalPermeatePoint, Color.Lime, Color.White, DrawObjects.ObjectDirection.Horizontal, "")
                 doConnecting_S7_RCV2.EndArrow = True
                 AddControlInContainer(doConnecting_S7_RCV2, pnlDia, False)
             End If
@@ -1517,10 +1517,10 @@ Partial Public Class frmFloatingDiagram
                 AddControlInContainer(doReject_R2S2, pnlDia, False)
                 FinalPermeatePoint = FinalPermeatePoint + doReject_R2S2.Width
 
-                Dim currentheight As Integer = 0
-                currentheight = doConnecting_S7_Prod.Left + doConnecting_S7_Prod.Width
+                Dim productArrowRight As Integer = 0
+                productArrowRight = doConnecting_S7_Prod.Left + doConnecting_S7_Prod.Width
 
-                doConnecting_S7_RCV2.SetProperties(FinalPermeatePoint, rejectNumberTop + 3, 106, 12, 4, currentheight - FinalPermeatePoint, Color.Lime, Color.White, DrawObjects.ObjectDirection.Horizontal, "")
+                doConnecting_S7_RCV2.SetProperties(FinalPermeatePoint, rejectNumberTop + 3, 106, 12, 4, productArrowRight - FinalPermeatePoint, Color.Lime, Color.White, DrawObjects.ObjectDirection.Horizontal, "")
                 doConnecting_S7_RCV2.EndArrow = True
                 AddControlInContainer(doConnecting_S7_RCV2, pnlDia, False)
             Else
@@ -1538,10 +1538,10 @@ Partial Public Class frmFloatingDiagram
                 AddControlInContainer(doReject_R2S2, pnlDia, False)
                 FinalPermeatePoint = FinalPermeatePoint + doReject_R2S2.Width
 
-                Dim currentheight As Integer = 0
-                currentheight = doConnecting_S7_Prod.Left + doConnecting_S7_Prod.Width
+                Dim productArrowRight As Integer = 0
+                productArrowRight = doConnecting_S7_Prod.Left + doConnecting_S7_Prod.Width
 
-                doConnecting_S7_RCV2.SetProperties(FinalPermeatePoint, rejectNumberTop + 3, 106, 12, 4, currentheight - FinalPermeatePoint, Color.Lime, Color.White, DrawObjects.ObjectDirection.Horizontal, "")
+                doConnecting_S7_RCV2.SetProperties(FinalPermeatePoint, rejectNumberTop + 3, 106, 12, 4, productArrowRight - FinalPermeatePoint, Color.Lime, Color.White, DrawObjects.ObjectDirection.Horizontal, "")
                 doConnecting_S7_RCV2.EndArrow = True
                 AddControlInContainer(doConnecting_S7_RCV2, pnlDia, False)
 
@@ -1641,10 +1641,10 @@ Partial Public Class frmFloatingDiagram
                 doReject_R2S2.StreamNumber = 18
                 AddControlInContainer(doReject_R2S2, pnlDia, False)
                 FinalPermeatePoint = FinalPermeatePoint + doReject_R2S2.Width
-                Dim currentheight As Integer = 0
-                currentheight = doConnecting_S7_Prod.Left + doConnecting_S7_Prod.Width
+                Dim productArrowRight As Integer = 0
+                productArrowRight = doConnecting_S7_Prod.Left + doConnecting_S7_Prod.Width
 
-                doConnecting_S7_RCV2.SetProperties(FinalPermeatePoint, reject2 + 3, 106, 12, 4, currentheight - FinalPermeatePoint, Color.Lime, Color.White, DrawObjects.ObjectDirection.Horizontal, "")
+                doConnecting_S7_RCV2.SetProperties(FinalPermeatePoint, reject2 + 3, 106, 12, 4, productArrowRight - FinalPermeatePoint, Color.Lime, Color.White, DrawObjects.ObjectDirection.Horizontal, "")
                 doConnecting_S7_RCV2.EndArrow = True
                 AddControlInContainer(doConnecting_S7_RCV2, pnlDia, False)
             Else
@@ -1678,10 +1678,10 @@ Partial Public Class frmFloatingDiagram
                 doReject_R2S2.StreamNumber = 18
                 AddControlInContainer(doReject_R2S2, pnlDia, False)
                 FinalPermeatePoint = FinalPermeatePoint + doReject_R2S2.Width
-                Dim currentheight As Integer = 0
-                currentheight = doConnecting_S7_Prod.Left + doConnecting_S7_Prod.Width
+                Dim productArrowRight As Integer = 0
+                productArrowRight = doConnecting_S7_Prod.Left + doConnecting_S7_Prod.Width
 
-                doConnecting_S7_RCV2.SetProperties(FinalPermeatePoint, reject2 + 3, 106, 12, 4, currentheight - FinalPermeatePoint, Color.Lime, Color.White, DrawObjects.ObjectDirection.Horizontal, "")
+                doConnecting_S7_RCV2.SetProperties(FinalPermeatePoint, reject2 + 3, 106, 12, 4, productArrowRight - FinalPermeatePoint, Color.Lime, Color.White, DrawObjects.ObjectDirection.Horizontal, "")
                 doConnecting_S7_RCV2.EndArrow = True
                 AddControlInContainer(doConnecting_S7_RCV2, pnlDia, False)
             End If
