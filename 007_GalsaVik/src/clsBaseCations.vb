@@ -97,10 +97,10 @@ Public Class clsBaseCations
     ''' </summary>
     Public Property CaPpm() As Single
         Get
-            Return Me.Segment.Ion(0)
+            Return Me.Segment.Ion(ION_CONST_Ca)
         End Get
         Set(ByVal value As Single)
-            Me.Segment.Ion(0) = value
+            Me.Segment.Ion(ION_CONST_Ca) = value
             Me.NotifyPropertyChanged("CaPpm")
             ' Ion setters raise "Totals", and NotifyPropertyChanged raises TotalsInMeqLitre and
             ' TotalsInPpmCaCO3 along with it.
@@ -113,20 +113,20 @@ Public Class clsBaseCations
 
     Public Property CaAsCaCo3() As Single
         Get
-            Return Me.Segment.IonCaCO3(0)
+            Return Me.Segment.IonCaCO3(ION_CONST_Ca)
         End Get
         Set(ByVal value As Single)
-            Me.Segment.IonCaCO3(0) = value
+            Me.Segment.IonCaCO3(ION_CONST_Ca) = value
             Me.NotifyPropertyChanged("CaAsCaCo3")
             Me.NotifyPropertyChanged("Totals")
         End Set
     End Property
     Public Property MgPpm() As Single
         Get
-            Return Me.Segment.Ion(1)
+            Return Me.Segment.Ion(ION_CONST_Mg)
         End Get
         Set(ByVal value As Single)
-            Me.Segment.Ion(1) = value
+            Me.Segment.Ion(ION_CONST_Mg) = value
             Me.NotifyPropertyChanged("MgPpm")
             Me.NotifyPropertyChanged("Totals")
         End Set
@@ -135,10 +135,10 @@ Public Class clsBaseCations
 
     Public Property MgAsCaCo3() As Single
         Get
-            Return Me.Segment.IonCaCO3(1)
+            Return Me.Segment.IonCaCO3(ION_CONST_Mg)
         End Get
         Set(ByVal value As Single)
-            Me.Segment.IonCaCO3(1) = value
+            Me.Segment.IonCaCO3(ION_CONST_Mg) = value
             Me.NotifyPropertyChanged("MgAsCaCo3")
             Me.NotifyPropertyChanged("Totals")
         End Set
@@ -146,10 +146,10 @@ Public Class clsBaseCations
 
     Public Property NaPpm() As Single
         Get
-            Return Me.Segment.Ion(2)
+            Return Me.Segment.Ion(ION_CONST_Na)
         End Get
         Set(ByVal value As Single)
-            Me.Segment.Ion(2) = value
+            Me.Segment.Ion(ION_CONST_Na) = value
             Me.NotifyPropertyChanged("NaPpm")
             Me.NotifyPropertyChanged("Totals")
         End Set
@@ -158,10 +158,10 @@ Public Class clsBaseCations
 
     Public Property NaAsCaCo3() As Single
         Get
-            Return Me.Segment.IonCaCO3(2)
+            Return Me.Segment.IonCaCO3(ION_CONST_Na)
         End Get
         Set(ByVal value As Single)
-            Me.Segment.IonCaCO3(2) = value
+            Me.Segment.IonCaCO3(ION_CONST_Na) = value
             Me.NotifyPropertyChanged("NaAsCaCo3")
             Me.NotifyPropertyChanged("Totals")
         End Set
@@ -169,10 +169,10 @@ Public Class clsBaseCations
 
     Public Property KPpm() As Single
         Get
-            Return Me.Segment.Ion(3)
+            Return Me.Segment.Ion(ION_CONST_K)
         End Get
         Set(ByVal value As Single)
-            Me.Segment.Ion(3) = value
+            Me.Segment.Ion(ION_CONST_K) = value
             Me.NotifyPropertyChanged("KPpm")
             Me.NotifyPropertyChanged("Totals")
         End Set
@@ -181,10 +181,10 @@ Public Class clsBaseCations
 
     Public Property KAsCaCo3() As Single
         Get
-            Return Me.Segment.IonCaCO3(3)
+            Return Me.Segment.IonCaCO3(ION_CONST_K)
         End Get
         Set(ByVal value As Single)
-            Me.Segment.IonCaCO3(3) = value
+            Me.Segment.IonCaCO3(ION_CONST_K) = value
             Me.NotifyPropertyChanged("KAsCaCo3")
             Me.NotifyPropertyChanged("Totals")
         End Set
@@ -192,10 +192,10 @@ Public Class clsBaseCations
 
     Public Property NH4Ppm() As Single
         Get
-            Return Me.Segment.Ion(4)
+            Return Me.Segment.Ion(ION_CONST_NH4)
         End Get
         Set(ByVal value As Single)
-            Me.Segment.Ion(4) = value
+            Me.Segment.Ion(ION_CONST_NH4) = value
             Me.NotifyPropertyChanged("NH4Ppm")
             Me.NotifyPropertyChanged("Totals")
         End Set
@@ -204,10 +204,10 @@ Public Class clsBaseCations
 
     Public Property NH4AsCaCo3() As Single
         Get
-            Return Me.Segment.IonCaCO3(4)
+            Return Me.Segment.IonCaCO3(ION_CONST_NH4)
         End Get
         Set(ByVal value As Single)
-            Me.Segment.IonCaCO3(4) = value
+            Me.Segment.IonCaCO3(ION_CONST_NH4) = value
             Me.NotifyPropertyChanged("NH4AsCaCo3")
             Me.NotifyPropertyChanged("Totals")
         End Set
@@ -218,10 +218,10 @@ Public Class clsBaseCations
             ' The value goes through a string and back to Single, which rounds it to three
             ' decimals, so 0.04567 is returned as 0.046. Ca to NH4, Sr and H are returned
             ' unrounded, and Ba, Ra and U round only their ppm value.
-            Return Me.Segment.Ion(5).ToString("#0.000")
+            Return Me.Segment.Ion(ION_CONST_Ba).ToString("#0.000")
         End Get
         Set(ByVal value As Single)
-            Me.Segment.Ion(5) = value
+            Me.Segment.Ion(ION_CONST_Ba) = value
             Me.NotifyPropertyChanged("BaPpm")
             Me.NotifyPropertyChanged("Totals")
         End Set
@@ -230,10 +230,10 @@ Public Class clsBaseCations
 
     Public Property BaAsCaCo3() As Single
         Get
-            Return Me.Segment.IonCaCO3(5)
+            Return Me.Segment.IonCaCO3(ION_CONST_Ba)
         End Get
         Set(ByVal value As Single)
-            Me.Segment.IonCaCO3(5) = value
+            Me.Segment.IonCaCO3(ION_CONST_Ba) = value
             Me.NotifyPropertyChanged("BaAsCaCo3")
             Me.NotifyPropertyChanged("Totals")
         End Set
@@ -241,10 +241,10 @@ Public Class clsBaseCations
 
     Public Property SrPpm() As Single
         Get
-            Return Me.Segment.Ion(6)
+            Return Me.Segment.Ion(ION_CONST_Sr)
         End Get
         Set(ByVal value As Single)
-            Me.Segment.Ion(6) = value
+            Me.Segment.Ion(ION_CONST_Sr) = value
             Me.NotifyPropertyChanged("SrPpm")
             Me.NotifyPropertyChanged("Totals")
         End Set
@@ -253,10 +253,10 @@ Public Class clsBaseCations
 
     Public Property SrAsCaCo3() As Single
         Get
-            Return Me.Segment.IonCaCO3(6)
+            Return Me.Segment.IonCaCO3(ION_CONST_Sr)
         End Get
         Set(ByVal value As Single)
-            Me.Segment.IonCaCO3(6) = value
+            Me.Segment.IonCaCO3(ION_CONST_Sr) = value
             Me.NotifyPropertyChanged("SrAsCaCo3")
             Me.NotifyPropertyChanged("Totals")
         End Set
@@ -383,10 +383,10 @@ Public Class clsBaseCations
 
     Public Property CuPpm() As Single
         Get
-            Return Me.Segment.Ion(13).ToString("#0.000")
+            Return Me.Segment.Ion(ION_CONST_Cu).ToString("#0.000")
         End Get
         Set(ByVal value As Single)
-            Me.Segment.Ion(13) = value
+            Me.Segment.Ion(ION_CONST_Cu) = value
             Me.NotifyPropertyChanged("CuPpm")
             Me.NotifyPropertyChanged("Totals")
         End Set
@@ -395,10 +395,10 @@ Public Class clsBaseCations
 
     Public Property CuAsCaCo3() As Single
         Get
-            Return Me.Segment.IonCaCO3(13).ToString("#0.00")
+            Return Me.Segment.IonCaCO3(ION_CONST_Cu).ToString("#0.00")
         End Get
         Set(ByVal value As Single)
-            Me.Segment.IonCaCO3(13) = value
+            Me.Segment.IonCaCO3(ION_CONST_Cu) = value
             Me.NotifyPropertyChanged("CuAsCaCo3")
             Me.NotifyPropertyChanged("Totals")
         End Set
@@ -406,10 +406,10 @@ Public Class clsBaseCations
 
     Public Property CrPpm() As Single
         Get
-            Return Me.Segment.Ion(14).ToString("#0.000")
+            Return Me.Segment.Ion(ION_CONST_Cr).ToString("#0.000")
         End Get
         Set(ByVal value As Single)
-            Me.Segment.Ion(14) = value
+            Me.Segment.Ion(ION_CONST_Cr) = value
             Me.NotifyPropertyChanged("CrPpm")
             Me.NotifyPropertyChanged("Totals")
         End Set
@@ -418,10 +418,10 @@ Public Class clsBaseCations
 
     Public Property CrAsCaCo3() As Single
         Get
-            Return Me.Segment.IonCaCO3(14).ToString("#0.00")
+            Return Me.Segment.IonCaCO3(ION_CONST_Cr).ToString("#0.00")
         End Get
         Set(ByVal value As Single)
-            Me.Segment.IonCaCO3(14) = value
+            Me.Segment.IonCaCO3(ION_CONST_Cr) = value
             Me.NotifyPropertyChanged("CrAsCaCo3")
             Me.NotifyPropertyChanged("Totals")
         End Set
@@ -429,10 +429,10 @@ Public Class clsBaseCations
 
     Public Property MnPpm() As Single
         Get
-            Return Me.Segment.Ion(15).ToString("#0.000")
+            Return Me.Segment.Ion(ION_CONST_Mn).ToString("#0.000")
         End Get
         Set(ByVal value As Single)
-            Me.Segment.Ion(15) = value
+            Me.Segment.Ion(ION_CONST_Mn) = value
             Me.NotifyPropertyChanged("MnPpm")
             Me.NotifyPropertyChanged("Totals")
         End Set
@@ -441,10 +441,10 @@ Public Class clsBaseCations
 
     Public Property MnAsCaCo3() As Single
         Get
-            Return Me.Segment.IonCaCO3(15).ToString("#0.00")
+            Return Me.Segment.IonCaCO3(ION_CONST_Mn).ToString("#0.00")
         End Get
         Set(ByVal value As Single)
-            Me.Segment.IonCaCO3(15) = value
+            Me.Segment.IonCaCO3(ION_CONST_Mn) = value
             Me.NotifyPropertyChanged("MnAsCaCo3")
             Me.NotifyPropertyChanged("Totals")
         End Set
@@ -452,10 +452,10 @@ Public Class clsBaseCations
 
     Public Property FePpm() As Single
         Get
-            Return Me.Segment.Ion(16).ToString("#0.000")
+            Return Me.Segment.Ion(ION_CONST_Fe).ToString("#0.000")
         End Get
         Set(ByVal value As Single)
-            Me.Segment.Ion(16) = value
+            Me.Segment.Ion(ION_CONST_Fe) = value
             Me.NotifyPropertyChanged("FePpm")
             Me.NotifyPropertyChanged("Totals")
         End Set
@@ -464,10 +464,10 @@ Public Class clsBaseCations
 
     Public Property FeAsCaCo3() As Single
         Get
-            Return Me.Segment.IonCaCO3(16).ToString("#0.00")
+            Return Me.Segment.IonCaCO3(ION_CONST_Fe).ToString("#0.00")
         End Get
         Set(ByVal value As Single)
-            Me.Segment.IonCaCO3(16) = value
+            Me.Segment.IonCaCO3(ION_CONST_Fe) = value
             Me.NotifyPropertyChanged("FeAsCaCo3")
             Me.NotifyPropertyChanged("Totals")
         End Set
@@ -475,10 +475,10 @@ Public Class clsBaseCations
 
     Public Property CoPpm() As Single
         Get
-            Return Me.Segment.Ion(17).ToString("#0.000")
+            Return Me.Segment.Ion(ION_CONST_Co).ToString("#0.000")
         End Get
         Set(ByVal value As Single)
-            Me.Segment.Ion(17) = value
+            Me.Segment.Ion(ION_CONST_Co) = value
             Me.NotifyPropertyChanged("CoPpm")
             Me.NotifyPropertyChanged("Totals")
         End Set
@@ -487,10 +487,10 @@ Public Class clsBaseCations
 
     Public Property CoAsCaCo3() As Single
         Get
-            Return Me.Segment.IonCaCO3(17).ToString("#0.00")
+            Return Me.Segment.IonCaCO3(ION_CONST_Co).ToString("#0.00")
         End Get
         Set(ByVal value As Single)
-            Me.Segment.IonCaCO3(17) = value
+            Me.Segment.IonCaCO3(ION_CONST_Co) = value
             Me.NotifyPropertyChanged("CoAsCaCo3")
             Me.NotifyPropertyChanged("Totals")
         End Set
@@ -498,10 +498,10 @@ Public Class clsBaseCations
 
     Public Property NiPpm() As Single
         Get
-            Return Me.Segment.Ion(18).ToString("#0.000")
+            Return Me.Segment.Ion(ION_CONST_Ni).ToString("#0.000")
         End Get
         Set(ByVal value As Single)
-            Me.Segment.Ion(18) = value
+            Me.Segment.Ion(ION_CONST_Ni) = value
             Me.NotifyPropertyChanged("NiPpm")
             Me.NotifyPropertyChanged("Totals")
         End Set
@@ -510,10 +510,10 @@ Public Class clsBaseCations
 
     Public Property NiAsCaCo3() As Single
         Get
-            Return Me.Segment.IonCaCO3(18).ToString("#0.00")
+            Return Me.Segment.IonCaCO3(ION_CONST_Ni).ToString("#0.00")
         End Get
         Set(ByVal value As Single)
-            Me.Segment.IonCaCO3(18) = value
+            Me.Segment.IonCaCO3(ION_CONST_Ni) = value
             Me.NotifyPropertyChanged("NiAsCaCo3")
             Me.NotifyPropertyChanged("Totals")
         End Set
@@ -521,10 +521,10 @@ Public Class clsBaseCations
 
     Public Property MoPpm() As Single
         Get
-            Return Me.Segment.Ion(19).ToString("#0.000")
+            Return Me.Segment.Ion(ION_CONST_Mo).ToString("#0.000")
         End Get
         Set(ByVal value As Single)
-            Me.Segment.Ion(19) = value
+            Me.Segment.Ion(ION_CONST_Mo) = value
             Me.NotifyPropertyChanged("MoPpm")
             Me.NotifyPropertyChanged("Totals")
         End Set
@@ -533,10 +533,10 @@ Public Class clsBaseCations
 
     Public Property MoAsCaCo3() As Single
         Get
-            Return Me.Segment.IonCaCO3(19).ToString("#0.00")
+            Return Me.Segment.IonCaCO3(ION_CONST_Mo).ToString("#0.00")
         End Get
         Set(ByVal value As Single)
-            Me.Segment.IonCaCO3(19) = value
+            Me.Segment.IonCaCO3(ION_CONST_Mo) = value
             Me.NotifyPropertyChanged("MoAsCaCo3")
             Me.NotifyPropertyChanged("Totals")
         End Set
@@ -544,10 +544,10 @@ Public Class clsBaseCations
 
     Public Property AgPpm() As Single
         Get
-            Return Me.Segment.Ion(20).ToString("#0.000")
+            Return Me.Segment.Ion(ION_CONST_Ag).ToString("#0.000")
         End Get
         Set(ByVal value As Single)
-            Me.Segment.Ion(20) = value
+            Me.Segment.Ion(ION_CONST_Ag) = value
             Me.NotifyPropertyChanged("AgPpm")
             Me.NotifyPropertyChanged("Totals")
         End Set
@@ -556,10 +556,10 @@ Public Class clsBaseCations
 
     Public Property AgAsCaCo3() As Single
         Get
-            Return Me.Segment.IonCaCO3(20).ToString("#0.00")
+            Return Me.Segment.IonCaCO3(ION_CONST_Ag).ToString("#0.00")
         End Get
         Set(ByVal value As Single)
-            Me.Segment.IonCaCO3(20) = value
+            Me.Segment.IonCaCO3(ION_CONST_Ag) = value
             Me.NotifyPropertyChanged("AgAsCaCo3")
             Me.NotifyPropertyChanged("Totals")
         End Set
@@ -567,10 +567,10 @@ Public Class clsBaseCations
 
     Public Property AlPpm() As Single
         Get
-            Return Me.Segment.Ion(21).ToString("#0.000")
+            Return Me.Segment.Ion(ION_CONST_Al).ToString("#0.000")
         End Get
         Set(ByVal value As Single)
-            Me.Segment.Ion(21) = value
+            Me.Segment.Ion(ION_CONST_Al) = value
             Me.NotifyPropertyChanged("AlPpm")
             Me.NotifyPropertyChanged("Totals")
         End Set
@@ -579,10 +579,10 @@ Public Class clsBaseCations
 
     Public Property AlAsCaCo3() As Single
         Get
-            Return Me.Segment.IonCaCO3(21).ToString("#0.00")
+            Return Me.Segment.IonCaCO3(ION_CONST_Al).ToString("#0.00")
         End Get
         Set(ByVal value As Single)
-            Me.Segment.IonCaCO3(21) = value
+            Me.Segment.IonCaCO3(ION_CONST_Al) = value
             Me.NotifyPropertyChanged("AlAsCaCo3")
             Me.NotifyPropertyChanged("Totals")
         End Set
@@ -591,10 +591,10 @@ Public Class clsBaseCations
 
     Public Property PbPpm() As Single
         Get
-            Return Me.Segment.Ion(22).ToString("#0.000")
+            Return Me.Segment.Ion(ION_CONST_Pb).ToString("#0.000")
         End Get
         Set(ByVal value As Single)
-            Me.Segment.Ion(22) = value
+            Me.Segment.Ion(ION_CONST_Pb) = value
             Me.NotifyPropertyChanged("PbPpm")
             Me.NotifyPropertyChanged("Totals")
         End Set
@@ -603,10 +603,10 @@ Public Class clsBaseCations
 
     Public Property PbAsCaCo3() As Single
         Get
-            Return Me.Segment.IonCaCO3(22).ToString("#0.00")
+            Return Me.Segment.IonCaCO3(ION_CONST_Pb).ToString("#0.00")
         End Get
         Set(ByVal value As Single)
-            Me.Segment.IonCaCO3(22) = value
+            Me.Segment.IonCaCO3(ION_CONST_Pb) = value
             Me.NotifyPropertyChanged("PbAsCaCo3")
             Me.NotifyPropertyChanged("Totals")
         End Set
@@ -615,10 +615,10 @@ Public Class clsBaseCations
 
     Public Property ZnPpm() As Single
         Get
-            Return Me.Segment.Ion(23).ToString("#0.000")
+            Return Me.Segment.Ion(ION_CONST_Zn).ToString("#0.000")
         End Get
         Set(ByVal value As Single)
-            Me.Segment.Ion(23) = value
+            Me.Segment.Ion(ION_CONST_Zn) = value
             Me.NotifyPropertyChanged("ZnPpm")
             Me.NotifyPropertyChanged("Totals")
         End Set
@@ -627,10 +627,10 @@ Public Class clsBaseCations
 
     Public Property ZnAsCaCo3() As Single
         Get
-            Return Me.Segment.IonCaCO3(23).ToString("#0.00")
+            Return Me.Segment.IonCaCO3(ION_CONST_Zn).ToString("#0.00")
         End Get
         Set(ByVal value As Single)
-            Me.Segment.IonCaCO3(23) = value
+            Me.Segment.IonCaCO3(ION_CONST_Zn) = value
             Me.NotifyPropertyChanged("ZnAsCaCo3")
             Me.NotifyPropertyChanged("Totals")
         End Set
@@ -638,10 +638,10 @@ Public Class clsBaseCations
 
     Public Property HPpm() As Single
         Get
-            Return Me.Segment.Ion(24)
+            Return Me.Segment.Ion(ION_CONST_H)
         End Get
         Set(ByVal value As Single)
-            Me.Segment.Ion(24) = value
+            Me.Segment.Ion(ION_CONST_H) = value
             Me.NotifyPropertyChanged("HPpm")
             Me.NotifyPropertyChanged("Totals")
         End Set
@@ -650,10 +650,10 @@ Public Class clsBaseCations
 
     Public Property HAsCaCo3() As Single
         Get
-            Return Me.Segment.IonCaCO3(24)
+            Return Me.Segment.IonCaCO3(ION_CONST_H)
         End Get
         Set(ByVal value As Single)
-            Me.Segment.IonCaCO3(24) = value
+            Me.Segment.IonCaCO3(ION_CONST_H) = value
             Me.NotifyPropertyChanged("HAsCaCo3")
             Me.NotifyPropertyChanged("Totals")
         End Set
