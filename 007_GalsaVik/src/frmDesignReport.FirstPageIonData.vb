@@ -69,18 +69,18 @@ Partial Public Class frmDesignReport
 
         ' Hardness for a stream is the sum of its first two IonCaCO3 entries. For example, entries
         ' of 120 and 40 give a reported hardness of 160.
-        HardnessRaw = ROStreams(RawWaterStreamNo).IonCaCO3(0) + ROStreams(RawWaterStreamNo).IonCaCO3(1)
-        HardnessFeed = ROStreams(FeedWaterStreamNo).IonCaCO3(0) + ROStreams(FeedWaterStreamNo).IonCaCO3(1)
-        HardnessProduct = ROStreams(PermeateWaterStreamNo).IonCaCO3(0) + ROStreams(PermeateWaterStreamNo).IonCaCO3(1)
-        HardnessConc1 = m_Design.Passes(0).StagesList(0).Concentrate.IonCaCO3(0) + m_Design.Passes(0).StagesList(0).Concentrate.IonCaCO3(1)
+        HardnessRaw = ROStreams(RawWaterStreamNo).IonCaCO3(ION_CONST_Ca) + ROStreams(RawWaterStreamNo).IonCaCO3(ION_CONST_Mg)
+        HardnessFeed = ROStreams(FeedWaterStreamNo).IonCaCO3(ION_CONST_Ca) + ROStreams(FeedWaterStreamNo).IonCaCO3(ION_CONST_Mg)
+        HardnessProduct = ROStreams(PermeateWaterStreamNo).IonCaCO3(ION_CONST_Ca) + ROStreams(PermeateWaterStreamNo).IonCaCO3(ION_CONST_Mg)
+        HardnessConc1 = m_Design.Passes(0).StagesList(0).Concentrate.IonCaCO3(ION_CONST_Ca) + m_Design.Passes(0).StagesList(0).Concentrate.IonCaCO3(ION_CONST_Mg)
 
         ' Blended, post-treated and degassed hardness are read even when those streams were not
         ' passed in. With the defaults, they come from ROStreams(0).
-        HardnessBP = ROStreams(BPStream).IonCaCO3(0) + ROStreams(BPStream).IonCaCO3(1)
-        HardnessPT = ROStreams(PTStream).IonCaCO3(0) + ROStreams(PTStream).IonCaCO3(1)
-        HardnessD = ROStreams(DegassedStream).IonCaCO3(0) + ROStreams(DegassedStream).IonCaCO3(1)
+        HardnessBP = ROStreams(BPStream).IonCaCO3(ION_CONST_Ca) + ROStreams(BPStream).IonCaCO3(ION_CONST_Mg)
+        HardnessPT = ROStreams(PTStream).IonCaCO3(ION_CONST_Ca) + ROStreams(PTStream).IonCaCO3(ION_CONST_Mg)
+        HardnessD = ROStreams(DegassedStream).IonCaCO3(ION_CONST_Ca) + ROStreams(DegassedStream).IonCaCO3(ION_CONST_Mg)
 
-        HardnessConc2 = m_Design.Passes(0).StagesList(0).Concentrate.IonCaCO3(0) + m_Design.Passes(0).StagesList(0).Concentrate.IonCaCO3(1)
+        HardnessConc2 = m_Design.Passes(0).StagesList(0).Concentrate.IonCaCO3(ION_CONST_Ca) + m_Design.Passes(0).StagesList(0).Concentrate.IonCaCO3(ION_CONST_Mg)
 
         Dim AlkalinityRaw, AlkalinityFeed, AlkalinityPermeate, AlkalinityConc1 As Single
         Dim AlkalinityConc2, AlkalinityConc3, AlkalinityConc4, AlkalinityConc5, AlkalinityConc6 As Single
@@ -121,35 +121,35 @@ Partial Public Class frmDesignReport
                 AlkalinityConc6 = m_Design.Passes(0).StagesList(5).Concentrate.Alkalinity
                 ' Each stage's hardness uses the same two-entry sum as the streams above, read
                 ' from that stage's concentrate.
-                HardnessConc6 = m_Design.Passes(0).StagesList(5).Concentrate.IonCaCO3(0) + m_Design.Passes(0).StagesList(5).Concentrate.IonCaCO3(1)
+                HardnessConc6 = m_Design.Passes(0).StagesList(5).Concentrate.IonCaCO3(ION_CONST_Ca) + m_Design.Passes(0).StagesList(5).Concentrate.IonCaCO3(ION_CONST_Mg)
             End If
             If Not m_Design.Passes(0).StagesList.Count < 5 Then
                 Conc5 = m_Design.Passes(0).StagesList(4).Concentrate.Ion(N)
                 TdsConc5 = m_Design.Passes(0).StagesList(4).Concentrate.tds
                 PHConc5 = m_Design.Passes(0).StagesList(4).Concentrate.pH
                 AlkalinityConc5 = m_Design.Passes(0).StagesList(4).Concentrate.Alkalinity
-                HardnessConc5 = m_Design.Passes(0).StagesList(4).Concentrate.IonCaCO3(0) + m_Design.Passes(0).StagesList(4).Concentrate.IonCaCO3(1)
+                HardnessConc5 = m_Design.Passes(0).StagesList(4).Concentrate.IonCaCO3(ION_CONST_Ca) + m_Design.Passes(0).StagesList(4).Concentrate.IonCaCO3(ION_CONST_Mg)
             End If
             If Not m_Design.Passes(0).StagesList.Count < 4 Then
                 Conc4 = m_Design.Passes(0).StagesList(3).Concentrate.Ion(N)
                 TdsConc4 = m_Design.Passes(0).StagesList(3).Concentrate.tds
                 PHConc4 = m_Design.Passes(0).StagesList(3).Concentrate.pH
                 AlkalinityConc4 = m_Design.Passes(0).StagesList(3).Concentrate.Alkalinity
-                HardnessConc4 = m_Design.Passes(0).StagesList(3).Concentrate.IonCaCO3(0) + m_Design.Passes(0).StagesList(3).Concentrate.IonCaCO3(1)
+                HardnessConc4 = m_Design.Passes(0).StagesList(3).Concentrate.IonCaCO3(ION_CONST_Ca) + m_Design.Passes(0).StagesList(3).Concentrate.IonCaCO3(ION_CONST_Mg)
             End If
             If Not m_Design.Passes(0).StagesList.Count < 3 Then
                 Conc3 = m_Design.Passes(0).StagesList(2).Concentrate.Ion(N)
                 TdsConc3 = m_Design.Passes(0).StagesList(2).Concentrate.tds
                 PHConc3 = m_Design.Passes(0).StagesList(2).Concentrate.pH
                 AlkalinityConc3 = m_Design.Passes(0).StagesList(2).Concentrate.Alkalinity
-                HardnessConc3 = m_Design.Passes(0).StagesList(2).Concentrate.IonCaCO3(0) + m_Design.Passes(0).StagesList(2).Concentrate.IonCaCO3(1)
+                HardnessConc3 = m_Design.Passes(0).StagesList(2).Concentrate.IonCaCO3(ION_CONST_Ca) + m_Design.Passes(0).StagesList(2).Concentrate.IonCaCO3(ION_CONST_Mg)
             End If
             If Not m_Design.Passes(0).StagesList.Count < 2 Then
                 Conc2 = m_Design.Passes(0).StagesList(1).Concentrate.Ion(N)
                 TdsConc2 = m_Design.Passes(0).StagesList(1).Concentrate.tds
                 PHConc2 = m_Design.Passes(0).StagesList(1).Concentrate.pH
                 AlkalinityConc2 = m_Design.Passes(0).StagesList(1).Concentrate.Alkalinity
-                HardnessConc2 = m_Design.Passes(0).StagesList(1).Concentrate.IonCaCO3(0) + m_Design.Passes(0).StagesList(1).Concentrate.IonCaCO3(1)
+                HardnessConc2 = m_Design.Passes(0).StagesList(1).Concentrate.IonCaCO3(ION_CONST_Ca) + m_Design.Passes(0).StagesList(1).Concentrate.IonCaCO3(ION_CONST_Mg)
             End If
 
             ' The hardness row goes in ahead of ion 0, on the first pass only. Once the loop ends,
@@ -173,7 +173,7 @@ Partial Public Class frmDesignReport
                     ' With more than one pass, the first concentrate column, its hardness, TDS and
                     ' pH come from the last stage of pass 0. The stage 2 to 6 columns still come from
                     ' the first pass.
-                    AddIonData(HardnessText, HardnessRaw, HardnessFeed, HardnessProduct, m_Design.Passes(0).StagesList.Last.Concentrate.IonCaCO3(0) + m_Design.Passes(0).StagesList.Last.Concentrate.IonCaCO3(1), _
+                    AddIonData(HardnessText, HardnessRaw, HardnessFeed, HardnessProduct, m_Design.Passes(0).StagesList.Last.Concentrate.IonCaCO3(ION_CONST_Ca) + m_Design.Passes(0).StagesList.Last.Concentrate.IonCaCO3(ION_CONST_Mg), _
                                ROStreams(RawWaterStreamNo).Tds, ROStreams(FeedWaterStreamNo).Tds, ROStreams(PermeateWaterStreamNo).Tds, _
                                                                m_Design.Passes(0).StagesList.Last.Concentrate.Tds, ROStreams(RawWaterStreamNo).PH, ROStreams(FeedWaterStreamNo).PH, ROStreams(PermeateWaterStreamNo).PH, _
                                 m_Design.Passes(0).StagesList.Last.Concentrate.PH, _

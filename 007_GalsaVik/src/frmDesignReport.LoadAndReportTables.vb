@@ -461,7 +461,7 @@ Partial Public Class frmDesignReport
         Dim Ions As New List(Of KeyValuePair(Of String, Func(Of clsImsdPoint, Single)))
         Dim AddIon = Sub(Name As String, Value As Func(Of clsImsdPoint, Single)) Ions.Add(New KeyValuePair(Of String, Func(Of clsImsdPoint, Single))(Name, Value))
         Dim AddIndex = Sub(Name As String, i As Integer) AddIon(Name, Function(pt) pt.Ion(i))
-        AddIon(HardnessText, Function(pt) pt.IonCaCO3(0) + pt.IonCaCO3(1))
+        AddIon(HardnessText, Function(pt) pt.IonCaCO3(ION_CONST_Ca) + pt.IonCaCO3(ION_CONST_Mg))
         For i As Integer = 0 To 6
             AddIndex(m_imsddata.IonsDataName(i), i)
         Next
