@@ -1,5 +1,5 @@
 #!/usr/bin/env python3
-"""Stand-in for the registration web service that 007_GalsaVik's frmRegister calls through
+"""Stand-in for the registration web service that GalsaVik's frmRegister calls through
 pelderixprojections.wsHydraReg (SOAP 1.1, namespace http://registration.example/). It is not the
 sign-in service: it answers SaveRegistrationInfo, the one operation the program calls, prints
 every registration it gets on stdout, keeps nothing and grants no level and no licence.

@@ -2,7 +2,7 @@
 ' LocalReport), which no package registry here serves. It renders no report definition: it shows
 ' plainly what the program handed it - the parameters and the rows of each data source,
 ' subreports included - in a read-only text box, and its export writes that text to the chosen
-' file. Only the members that 007_GalsaVik's report forms use are here.
+' file. Only the members that GalsaVik's report forms use are here.
 Imports System.Collections.Specialized
 Imports System.ComponentModel
 Imports System.IO

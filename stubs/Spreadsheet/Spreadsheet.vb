@@ -1,5 +1,5 @@
-' Stand-in for the spreadsheet program (Excel) that 003_lsBaseForms' list export and clsXLSReader
-' (007_GalsaVik, 008_ZenneTia) drive through CreateObject("Excel.Application"). There is no COM
+' Stand-in for the spreadsheet program (Excel) that lsBaseForms' list export and clsXLSReader
+' (GalsaVik, ZenneTia) drive through CreateObject("Excel.Application"). There is no COM
 ' here: Mono's CreateObject makes the class whose ProgId fits, found among the assemblies in the
 ' caller's folder. Only what the callers reach late-bound is here: workbooks, sheets, ranges, the
 ' selection and active cell, bold font, column widths, delete, save and close, and a plain window

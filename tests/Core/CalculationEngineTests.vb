@@ -5,11 +5,11 @@ Namespace CoreTests
 
     ''' <summary>
     ''' One pass of one stage, six shipped elements per vessel, built as GetDesignObject builds it and
-    ''' run through clsCalculationEngine on the data files shipped in 007_GalsaVik/src/Data.
+    ''' run through clsCalculationEngine on the data files shipped in GalsaVik/src/Data.
     ''' </summary>
     Public Class CalculationEngineTests
 
-        Private Shared ReadOnly Data As New ImsdDatabase.clsDatabase(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "007_GalsaVik", "src", "Data"))
+        Private Shared ReadOnly Data As New ImsdDatabase.clsDatabase(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "GalsaVik", "src", "Data"))
         ' mg/l by ion index: Ca, Mg, Na, HCO3, SO4, Cl, SiO2.
         Private Shared ReadOnly Brackish As Single() = Ions(0, 60, 1, 20, 2, 300, 31, 200, 32, 150, 33, 450, 49, 15)
         ' Ca, Mg, Na, K, HCO3, SO4, Cl, B.

@@ -4,7 +4,7 @@ Imports ImsdDatabase
 Namespace ImsdDatabaseTests
 
     ''' <summary>
-    ''' clsDatabase over the data files shipped in 007_GalsaVik/src/Data, copied to a temporary
+    ''' clsDatabase over the data files shipped in GalsaVik/src/Data, copied to a temporary
     ''' folder so that custom elements are written there.
     ''' </summary>
     Public Class DatabaseTests
@@ -13,7 +13,7 @@ Namespace ImsdDatabaseTests
         Private ReadOnly m_Folder As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString())
 
         Public Sub New()
-            Dim shipped As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "007_GalsaVik", "src", "Data")
+            Dim shipped As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "GalsaVik", "src", "Data")
             IO.Directory.CreateDirectory(m_Folder)
             For Each f As String In IO.Directory.GetFiles(shipped)
                 IO.File.Copy(f, IO.Path.Combine(m_Folder, IO.Path.GetFileName(f)))

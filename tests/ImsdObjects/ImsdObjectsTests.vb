@@ -5,11 +5,11 @@ Imports ImsdObjects
 Namespace ImsdObjectsTests
 
     ''' <summary>
-    ''' The water of one point, over the data files shipped in 007_GalsaVik/src/Data.
+    ''' The water of one point, over the data files shipped in GalsaVik/src/Data.
     ''' </summary>
     Public Class ImsdObjectsTests
 
-        Private ReadOnly m_Data As New clsDatabase(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "007_GalsaVik", "src", "Data"))
+        Private ReadOnly m_Data As New clsDatabase(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "GalsaVik", "src", "Data"))
 
         ' A TDS typed for a water that held boron gives that TDS (the boron stayed and was added to it).
         <Fact>
