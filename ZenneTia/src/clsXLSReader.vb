@@ -165,16 +165,9 @@ Public Class clsXLSReader
             Try
                 m_ErrorMessage = ""
                 m_ErrorNo = 0
-                Dim cn As String = "A1"
-                If ColNo >= 1 And ColNo <= 26 Then
-                    ' Columns 1 to 26 map to letters A to Z by adding 64 to the number, so column
-                    ' 3 with row "7" gives "C7".
-                    cn = Chr(ColNo + 64) & RowNo
-                Else
-                    ' Numbers above 26 use two or more letters, so column
-                    ' 28 with row "5" gives "AB5".
-                    cn = ColumnLetters(ColNo) & RowNo
-                End If
+                ' Columns 1 to 26 are the letters A to Z and later ones take two or more letters,
+                ' so column 3 with row "7" gives "C7" and column 28 with row "5" gives "AB5".
+                Dim cn As String = ColumnLetters(ColNo) & RowNo
                 xls.Range(cn).Select()
                 If xls.ActiveCell.Value IsNot Nothing Then v = xls.ActiveCell.Value
             Catch e As Exception
@@ -187,12 +180,7 @@ Public Class clsXLSReader
         Set(ByVal value As String)
 
             Try
-                Dim cn As String = "A1"
-                If ColNo >= 1 And ColNo <= 26 Then
-                    cn = Chr(ColNo + 64) & RowNo
-                Else
-                    cn = ColumnLetters(ColNo) & RowNo
-                End If
+                Dim cn As String = ColumnLetters(ColNo) & RowNo
                 xls.Range(cn).Select()
                 xls.ActiveCell.Value = value
             Catch e As Exception
