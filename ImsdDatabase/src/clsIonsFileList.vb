@@ -224,7 +224,7 @@ Public Class clsIonsFileList
         If DataFileName = "" Then Return False
         FILE_NAME = DataFileName
         If System.IO.File.Exists(FILE_NAME) = False Then Return False
-        fs = New System.IO.FileStream(FILE_NAME, System.IO.FileMode.Open, System.IO.FileAccess.ReadWrite, System.IO.FileShare.ReadWrite)
+        fs = New System.IO.FileStream(FILE_NAME, System.IO.FileMode.Truncate, System.IO.FileAccess.ReadWrite, System.IO.FileShare.ReadWrite)
         w = New IO.BinaryWriter(fs)
 
         count = 0
@@ -238,8 +238,6 @@ Public Class clsIonsFileList
         For Each rec As clsIons In m_Records
             WriteRecord(w, rec)
         Next
-        w.Flush()
-        fs.SetLength(fs.Position)
         w.Close()
         fs.Close()
         Return True
