@@ -738,8 +738,6 @@ Public Class NFCalcEngine
                     scpk_elem(i) = 0.0
                 Next
 
-                LMHS(s) = PFStotal(s) * 1000.0F / input.StagesList(stageno).TubesList.Count / n / AperL
-
             Next
             PFtube(s) = 0.0F
             ' Stage permeate is the per-tube sum times the tube count: 6 elements of 0.5 in 4
@@ -991,7 +989,6 @@ Public Class NFCalcEngine
                 scp_stg(s) = scp_stg(s) + scpk_elem(i)
                 scpk_elem(i) = 0.0
             Next
-            LMHS(s) = PFStotal(s) * 1000.0F / input.StagesList(stageno).TubesList.Count / n / AperL
         Next
         PFtube(s) = 0.0F
         For elemNo As Integer = 1 To input.StagesList(s - 1).TubesList(0).MembraneList.Count
