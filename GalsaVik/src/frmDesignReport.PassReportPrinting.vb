@@ -228,19 +228,11 @@ Partial Public Class frmDesignReport
         ' Each name given to LoadSubreportDefinition has to match the subreport name used inside
         ' ERDOnePassReport.rdlc.
         Me.ReportViewer1.LocalReport.LoadSubreportDefinition("PowerSubreport", powerpr)
-        RemoveHandler Me.ReportViewer1.LocalReport.SubreportProcessing, AddressOf SubreportProcessForFirstPage
-        AddHandler Me.ReportViewer1.LocalReport.SubreportProcessing, AddressOf SubreportProcessForFirstPage
         Dim costpr As New StreamReader(asm.GetManifestResourceStream("GalsaVik.CostCalculation.rdlc"))
         Me.ReportViewer1.LocalReport.LoadSubreportDefinition("CostSubreport", costpr)
-        RemoveHandler Me.ReportViewer1.LocalReport.SubreportProcessing, AddressOf SubreportProcessForFirstPage
-        AddHandler Me.ReportViewer1.LocalReport.SubreportProcessing, AddressOf SubreportProcessForFirstPage
         Dim chemprt As New StreamReader(asm.GetManifestResourceStream("GalsaVik.ChemicalRequirement.rdlc"))
         Me.ReportViewer1.LocalReport.LoadSubreportDefinition("ChemicalReqSubreport", chemprt)
-        RemoveHandler Me.ReportViewer1.LocalReport.SubreportProcessing, AddressOf SubreportProcessForFirstPage
-        AddHandler Me.ReportViewer1.LocalReport.SubreportProcessing, AddressOf SubreportProcessForFirstPage
         Dim posttreat As New StreamReader(asm.GetManifestResourceStream("GalsaVik.PostTreatmentReport.rdlc"))
-        RemoveHandler Me.ReportViewer1.LocalReport.SubreportProcessing, AddressOf SubreportProcessForFirstPage
-        AddHandler Me.ReportViewer1.LocalReport.SubreportProcessing, AddressOf SubreportProcessForFirstPage
         Me.ReportViewer1.LocalReport.LoadSubreportDefinition("PostTreatmentSubreport", posttreat)
 
         Dim erdcal As New ReportParameter
