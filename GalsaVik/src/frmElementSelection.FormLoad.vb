@@ -48,18 +48,8 @@ Partial Public Class frmElementSelection
         If isHybrid Then
             'Background screen for hybrid system
             If txtMembraneValue.PassNo = 1 And txtMembraneValue.StageNo = 1 Then
-                ' Only pass 1, stage 1 gets the wide hybrid layout; every hybrid stage gets the hidden count column.
+                ' Only pass 1, stage 1 gets the wide hybrid layout.
                 Me.Size = New Size(980, 478)
-
-                ' Adding the column only when it is absent keeps the name "colCount" unique, so
-                ' the Cells("colCount") lookups below find one column. The narrowest width and
-                ' Visible False keep it as data only.
-                If dgv.Columns.Contains("colCount") = False Then
-                    Dim r As Integer
-                    r = dgv.Columns.Add("colCount", "Cnt")
-                    dgv.Columns(r).Width = dgv.Columns(r).MinimumWidth
-                    dgv.Columns(r).Visible = False
-                End If
 
                 'if selected list count is 0 then move from availableto selected list button is disable
                 If dgvSel.RowCount = 0 Then
@@ -73,13 +63,16 @@ Partial Public Class frmElementSelection
                 btnEleCancel.Location = New Point(706, 443)
                 Me.BackgroundImage = My.Resources.element_selection_BG_R1
                 Me.BackgroundImageLayout = ImageLayout.None
+            End If
 
-                If dgv.Columns.Contains("colCount") = False Then
-                    Dim r As Integer
-                    r = dgv.Columns.Add("colCount", "Cnt")
-                    dgv.Columns(r).Width = dgv.Columns(r).MinimumWidth
-                    dgv.Columns(r).Visible = False
-                End If
+            ' Every hybrid stage gets the hidden count column. Adding it only when it is absent
+            ' keeps the name "colCount" unique, so the Cells("colCount") lookups below find one
+            ' column. The narrowest width and Visible False keep it as data only.
+            If dgv.Columns.Contains("colCount") = False Then
+                Dim r As Integer
+                r = dgv.Columns.Add("colCount", "Cnt")
+                dgv.Columns(r).Width = dgv.Columns(r).MinimumWidth
+                dgv.Columns(r).Visible = False
             End If
 
             ' A hybrid allows up to 8 selected entries, of at most 3 distinct types, as the label
