@@ -409,40 +409,9 @@ Partial Public Class frmImsFinal
 
     Private Sub lblAnionTotalUnit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblAnionTotalUnit.Click
 
-        ' This handler keys on the anion label and switches the main and PT cation and anion labels
-        ' and boxes, then reloads the main totals.
-        If lblAnionTotalUnit.Text = "meq/l" Then
-            lblCationTotalUnit.Text = "mg/l CaCO3"
-            lblAnionTotalUnit.Text = "mg/l CaCO3"
-            lblPTCationTotalUnit.Text = "mg/l CaCO3"
-            lblPTAnionTotalUnit.Text = "mg/l CaCO3"
-            tbTotalCationPpmCaCO3.Visible = True
-            tbTotalCations.Visible = False
-            tbTotalsAnionsPpmCaCO3.Visible = True
-            tbTotalAnions.Visible = False
-            tbPTCationTotalPpmCaCO3.Visible = True
-            tbPTCationTotal.Visible = False
-            tbPTAnionTotalPpmCaCO3.Visible = True
-            tbPTAnionTotal.Visible = False
-        ElseIf lblAnionTotalUnit.Text = "mg/l CaCO3" Then
-            lblCationTotalUnit.Text = "meq/l"
-            lblAnionTotalUnit.Text = "meq/l"
-            lblPTCationTotalUnit.Text = "meq/l"
-            lblPTAnionTotalUnit.Text = "meq/l"
-            tbTotalCationPpmCaCO3.Visible = False
-            tbTotalCations.Visible = True
-            tbTotalsAnionsPpmCaCO3.Visible = False
-            tbTotalAnions.Visible = True
-            tbPTCationTotalPpmCaCO3.Visible = False
-            tbPTCationTotal.Visible = True
-            tbPTAnionTotalPpmCaCO3.Visible = False
-            tbPTAnionTotal.Visible = True
-        End If
-
-        tbTotalCations.Value = ValCations.Totals
-        tbTotalAnions.Value = ValAnions.Totals
-        tbTotalCationPpmCaCO3.Value = ValCations.TotalsInPpmCaCO3
-        tbTotalsAnionsPpmCaCO3.Value = ValAnions.TotalsInPpmCaCO3
+        ' Both total labels always show the same unit, so the anion label switches the cation and
+        ' anion labels and boxes, main and PT, the same way the cation label does.
+        lblCationTotalUnit_Click(sender, e)
 
     End Sub
 
