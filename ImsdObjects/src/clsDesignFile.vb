@@ -677,12 +677,8 @@ Public Class clsDesignFile
                     If fs.Position >= fs.Length Then Exit For
                     'read analysis 
                     Dim anf As New clsAnalysisFile(m_ImsdData)
-                    Try
-                        anf.ReadAnalysis(fs)
-                        Me.AnalysisFileList.Add(anf)
-                    Catch ex As Exception
-                        Throw
-                    End Try
+                    anf.ReadAnalysis(fs)
+                    Me.AnalysisFileList.Add(anf)
 
                 Next
 
@@ -701,12 +697,8 @@ Public Class clsDesignFile
                     If fs.Position >= fs.Length Then Exit For
                     'read analysis 
                     Dim anf As New clsAnalysisFile(m_ImsdData)
-                    Try
-                        anf.ReadAnalysis(fs)
-                        Me.AnalysisFileList.Add(anf)
-                    Catch ex As Exception
-                        Throw
-                    End Try
+                    anf.ReadAnalysis(fs)
+                    Me.AnalysisFileList.Add(anf)
 
                 Next
             End If

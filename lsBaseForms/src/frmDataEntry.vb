@@ -207,64 +207,46 @@ Public Class frmDataEntry
     End Sub
 
     Public Sub SaveDataFields()
-        Try
-            For Each CT As Control In Me.Controls
-                Try
-                    If CT.HasChildren Then
+        For Each CT As Control In Me.Controls
+            If CT.HasChildren Then
 
-                        ChildControlsSaveDataFields(CT)
-                    Else
-                        If TypeOf CT Is lsBaseControls.lsTextBox Then
-                            Dim TX As lsBaseControls.lsTextBox = CType(CT, lsBaseControls.lsTextBox)
-                            If TX.FieldName.Trim <> "" Then
-                                ' The value is trimmed before it is stored, so a whitespace-only
-                                ' entry is written as an empty string, not as DBNull.
-                                m_RowData(TX.FieldName) = TX.Text.Trim()
-                            End If
-
-                        End If
-
+                ChildControlsSaveDataFields(CT)
+            Else
+                If TypeOf CT Is lsBaseControls.lsTextBox Then
+                    Dim TX As lsBaseControls.lsTextBox = CType(CT, lsBaseControls.lsTextBox)
+                    If TX.FieldName.Trim <> "" Then
+                        ' The value is trimmed before it is stored, so a whitespace-only
+                        ' entry is written as an empty string, not as DBNull.
+                        m_RowData(TX.FieldName) = TX.Text.Trim()
                     End If
-                Catch ex As Exception
-                    Throw
-                End Try
 
-            Next
+                End If
 
-        Catch ex As Exception
-            Throw
-        End Try
+            End If
+
+        Next
 
     End Sub
 
     Public Sub ChildControlsSaveDataFields(ByRef parControl As Control)
-        Try
-            For Each CT As Control In parControl.Controls
-                Try
-                    If CT.HasChildren Then
+        For Each CT As Control In parControl.Controls
+            If CT.HasChildren Then
 
-                        ChildControlsSaveDataFields(CT)
-                    Else
+                ChildControlsSaveDataFields(CT)
+            Else
 
-                        If TypeOf CT Is lsBaseControls.lsTextBox Then
-                            Dim TX As lsBaseControls.lsTextBox = CType(CT, lsBaseControls.lsTextBox)
-                            If TX.FieldName.Trim <> "" Then
-                                m_RowData(TX.FieldName) = TX.Text.Trim()
-                            End If
-
-
-                        End If
-
+                If TypeOf CT Is lsBaseControls.lsTextBox Then
+                    Dim TX As lsBaseControls.lsTextBox = CType(CT, lsBaseControls.lsTextBox)
+                    If TX.FieldName.Trim <> "" Then
+                        m_RowData(TX.FieldName) = TX.Text.Trim()
                     End If
-                Catch ex As Exception
-                    Throw
-                End Try
 
-            Next
 
-        Catch ex As Exception
-            Throw
-        End Try
+                End If
+
+            End If
+
+        Next
     End Sub
 
 End Class
