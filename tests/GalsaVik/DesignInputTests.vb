@@ -232,15 +232,8 @@ Namespace GalsaVikTests
             Dim d As frmImsFinal = RunTests.OpenWithDesign()
             DesignRun.Click(d, "lblYearsDays")
             RunTests.Type(d.tbElementAge1, "200")
-            d.tbProjectName2.Text = "Plant A" : d.tbCalculatedby2.Text = "Ada"
-            Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString() & ".desx")
-            ChooseFile("Save As", file)
-            DesignRun.Click(d, "rbmiSaveAs")
-            DesignRun.Click(d, "rbmiNew")
-            Application.DoEvents()
-            ChooseFile("Open", file)
-            DesignRun.Click(gMainForm, "rbmiOpen")
-            Assert.Equal({"days", "200"}, {gMainForm.lblYearsDays.Text, CStr(gMainForm.tbElementAge1.Value)})
+            Dim g As frmImsFinal = ProjectFileTests.SaveNewAndOpen(d)
+            Assert.Equal({"days", "200"}, {g.lblYearsDays.Text, CStr(g.tbElementAge1.Value)})
         End Sub
 
         ' A design whose stage 1 element is not in the element list opens with the program's message

@@ -46,7 +46,7 @@ Namespace GalsaVikTests
         ''' <summary>
         ''' Save As of the design shown, New, then Open of the file: the new window.
         ''' </summary>
-        Private Shared Function SaveNewAndOpen(ByVal f As frmImsFinal) As frmImsFinal
+        Friend Shared Function SaveNewAndOpen(ByVal f As frmImsFinal) As frmImsFinal
             Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString() & ".desx")
             f.tbProjectName2.Text = "Plant A" : f.tbCalculatedby2.Text = "Ada"
             ChooseFile("Save As", file)
