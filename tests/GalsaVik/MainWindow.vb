@@ -17,6 +17,7 @@ Namespace GalsaVikTests
             LoadProgramData(Nothing)
             CreateMainForm("").Show()
             Dim opened As Date = Now
+            If Guard IsNot Nothing Then Guard.Dispose()
             Guard = New Timer With {.Interval = 1000}
             AddHandler Guard.Tick, Sub()
                                        If (Now - opened).TotalMinutes < 2 Then Exit Sub
