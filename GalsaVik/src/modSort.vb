@@ -46,26 +46,20 @@ Module modSort
             Else
                 Dim date1 As Date
                 Dim date2 As Date
-                Try
-
-                    ' Date.TryParse follows the current culture. Dates sort before text, and a pair
-                    ' where neither parses is compared as text.
-                    Dim isDate1 As Boolean = Date.TryParse(CType(x, ListViewItem).SubItems(col).Text, date1)
-                    Dim isDate2 As Boolean = Date.TryParse(CType(y, ListViewItem).SubItems(col).Text, date2)
-                    If isDate1 AndAlso isDate2 Then
-                        returnVal = Date.Compare(date1, date2)
-                    ElseIf isDate1 Then
-                        returnVal = -1
-                    ElseIf isDate2 Then
-                        returnVal = 1
-                    Else
-                        returnVal = [String].Compare(CType(x, ListViewItem).SubItems(col).Text, _
-                        CType(y, ListViewItem).SubItems(col).Text)
-                    End If
-                Catch
+                ' Date.TryParse follows the current culture. Dates sort before text, and a pair
+                ' where neither parses is compared as text.
+                Dim isDate1 As Boolean = Date.TryParse(CType(x, ListViewItem).SubItems(col).Text, date1)
+                Dim isDate2 As Boolean = Date.TryParse(CType(y, ListViewItem).SubItems(col).Text, date2)
+                If isDate1 AndAlso isDate2 Then
+                    returnVal = Date.Compare(date1, date2)
+                ElseIf isDate1 Then
+                    returnVal = -1
+                ElseIf isDate2 Then
+                    returnVal = 1
+                Else
                     returnVal = [String].Compare(CType(x, ListViewItem).SubItems(col).Text, _
                     CType(y, ListViewItem).SubItems(col).Text)
-                End Try
+                End If
 
                 If order = SortOrder.Descending Then
                     returnVal *= -1
