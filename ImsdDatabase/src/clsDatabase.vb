@@ -135,7 +135,6 @@ Public Class clsDatabase
             customList.AddRecord(e)
         Next
         Dim customFile As String = Path.Combine(m_DataFolder, CUSTOM_ELEMENTS_FILE)
-        If File.Exists(customFile) Then File.Delete(customFile)
         Return customList.Save(customFile)
     End Function
 End Class
