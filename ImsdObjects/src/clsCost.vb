@@ -53,7 +53,6 @@ Public Class clsCost
 
         ' The rate is entered as a percent, so 8 becomes 0.08.
         Dim interest As Single = CSng(Val(cstInterestRate) / 100)
-        ' This holds m3/h from PCm3hr, not gallons per day.
         Dim FlowM3h As Single = PCm3hr()
 
         If interest > 0 And FlowM3h > 0 And cstPlantFactor > 0 And cstPlantLife > 0 Then
