@@ -327,6 +327,11 @@ Partial Public Class frmSummaryCalc
                             ElseIf UCase(XlsObj(Chr(i1 + 65) & CStr(4))).Contains(UCase(CType(c, CheckBox).Text)) = True And XlsObj(Chr(i1 + 65) & CStr(4)).Contains("Pass2") Then
                                 bCheck = True
                                 strCheckbox = Chr(i1 + 65)
+                                ' Only the checkbox's own header is hidden here: the pass 2 pH header
+                                ' also holds the pass 1 pH caption, and has a checkbox of its own.
+                                If CType(c, CheckBox).CheckState = CheckState.Unchecked And XlsObj(strCheckbox & CStr(4)) = CType(c, CheckBox).Text & " (Pass2)" Then
+                                    XlsObj.ColumnWidth(strCheckbox) = 0
+                                End If
                                 Exit For
                             End If
                         End If

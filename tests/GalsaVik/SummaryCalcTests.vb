@@ -152,6 +152,26 @@ Namespace GalsaVikTests
             Assert.Equal(70, low)
         End Sub
 
+        ' In two passes each unticked feed pH hides its own sheet column, D for pass 1 and E for
+        ' pass 2, though the pass 2 header holds the pass 1 caption too.
+        <Fact>
+        Public Sub EachUntickedFeedPHHidesItsOwnColumnInTwoPasses()
+            RunTests.TwoPasses(f)
+            For Each pass As Integer In {1, 2}
+                Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString() & ".xls")
+                OnSummary(Sub(s)
+                              s.chkFeedpH1.Checked = pass <> 1
+                              s.chkFeedpH2.Checked = pass <> 2
+                              ChooseFile("Save As", file)
+                              Click(s, "btnSaveInExcel")
+                          End Sub)
+                Using fs As New IO.FileStream(file, IO.FileMode.Open)
+                    Dim sheet As NPOI.SS.UserModel.ISheet = New NPOI.HSSF.UserModel.HSSFWorkbook(fs).GetSheetAt(0)
+                    Assert.Equal({pass = 1, pass = 2}, {sheet.IsColumnHidden(3), sheet.IsColumnHidden(4)})
+                End Using
+            Next
+        End Sub
+
     End Class
 
 End Namespace
