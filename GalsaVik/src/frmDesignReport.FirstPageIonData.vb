@@ -333,11 +333,11 @@ Partial Public Class frmDesignReport
             End If
 
             Dim N2 As Integer
-            ' The second cation uses the same column layout as the first and goes on the row after
-            ' the current n1.
+            ' The second cation uses the same column layout as the first and goes on the next free
+            ' row, whether or not the first cation was chosen.
             If Not refDesForm.cmbCation2.Text = "" Then
 
-                n1 += 1
+                n1 = .Count
                 N2 = FindDynamicIon(refDesForm.cmbCation2.Text)
                 .Add()
                 .Item(n1).Item("IonName") = refDesForm.cmbCation2.Text
@@ -424,10 +424,10 @@ Partial Public Class frmDesignReport
             End If
 
             Dim N3 As Integer
-            ' The third cation follows the same layout and goes on the row after the current n1.
+            ' The third cation follows the same layout and goes on the next free row.
             If Not refDesForm.cmbCation3.Text = "" Then
                 N3 = FindDynamicIon(refDesForm.cmbCation3.Text)
-                n1 += 1
+                n1 = .Count
                 .Add()
                 .Item(n1).Item("IonName") = refDesForm.cmbCation3.Text
                 .Item(n1).Item("RawWaterValue") = ROStreams(RawWaterStreamNo).Ion(N3).ToString("#0.000")

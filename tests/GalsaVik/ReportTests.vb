@@ -226,6 +226,27 @@ Namespace GalsaVikTests
             End Try
         End Sub
 
+        ' A custom cation in the second or in the third picker, the pickers before it left empty:
+        ' the design report gives it its row.
+        <Fact>
+        Public Sub TheDesignReportHoldsACustomCationWhosePickersBeforeAreEmpty()
+            For Each Picker As String In {"2", "3"}
+                Try
+                    Dim f As frmImsFinal = RunTests.OpenWithDesign()
+                    RunTests.Click(RunTests.Box(f, "rbtAnalysis"))
+                    RunTests.Click(RunTests.Box(f, "rbCustomIon"))
+                    CType(RunTests.Box(f, "cmbCation" & Picker), ComboBox).SelectedItem = "Cu"
+                    RunTests.Type(RunTests.Box(f, "tbCIon" & Picker & "Ppm"), "2.5")
+                    RunTests.Click(RunTests.Box(f, "rbtDesign"))
+                    Assert.Empty(RunTests.Run(f))
+                    Dim viewer As ReportViewer = Report(f, "rbDesignPrint")
+                    Assert.Equal(2.5, CDbl(Row(Table(viewer, "IonData"), "IonName", "Cu")("RawWaterValue")), 2)
+                Finally
+                    MainWindow.Close()
+                End Try
+            Next
+        End Sub
+
     End Class
 
 End Namespace
