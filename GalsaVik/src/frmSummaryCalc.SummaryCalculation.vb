@@ -225,12 +225,21 @@ Partial Public Class frmSummaryCalc
             End If
             Dim XlsObj As New clsXLSReader
             ' The same default rule applies as for the CSV file, using ROSummary.xls in the same
-            ' folder.
+            ' folder, and an earlier file is deleted first in the same way, so the sheet starts
+            ' empty rather than under the rows of the earlier summary.
             If filename = "" Then
-                XlsObj.OpenFile(Application.CommonAppDataPath & "\..\ROSummary.xls", "", "", True)
-            Else
-                XlsObj.OpenFile(filename, "", "", True)
+                filename = Application.CommonAppDataPath & "\..\ROSummary.xls"
             End If
+            Try
+                If System.IO.File.Exists(filename) Then
+                    System.IO.File.Delete(filename)
+                End If
+            Catch ex As Exception
+                MsgBox("Error in File generation" + vbCrLf + ex.Message, False + MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, "Summary Calc")
+                lblCalculationStatus.Text = ""
+                Exit Sub
+            End Try
+            XlsObj.OpenFile(filename, "", "", True)
 
             ' Value starts at 1 and rises once per written row, ArrayCtr - 1 times, so it ends
             ' exactly at Maximum. For example, ArrayCtr = 10 gives 1 + 9 = 10.

@@ -172,6 +172,25 @@ Namespace GalsaVikTests
             Next
         End Sub
 
+        ' Saved over an earlier summary of three cases, the sheet holds the new single case alone.
+        <Fact>
+        Public Sub SavedOverAnEarlierSummaryTheSheetHoldsTheNewRowsAlone()
+            Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString() & ".xls")
+            Dim said As New List(Of String)
+            For Each high As Integer In {35, 25}
+                OnSummary(Sub(s)
+                              s.tbTemperatureLow.Value = 25 : s.tbTemperatureHigh.Value = high : s.nudTemp.Value = 5
+                              ChooseFile("Save As", file)
+                              If IO.File.Exists(file) Then AnswerMessage("Save", "OK", said)
+                              Click(s, "btnSaveInExcel")
+                          End Sub)
+            Next
+            Using fs As New IO.FileStream(file, IO.FileMode.Open)
+                ' Rows 1 and 2 name the project, row 4 holds the headers and row 5 the case.
+                Assert.Equal(4, New NPOI.HSSF.UserModel.HSSFWorkbook(fs).GetSheetAt(0).LastRowNum)
+            End Using
+        End Sub
+
     End Class
 
 End Namespace
