@@ -9,7 +9,8 @@ Public Class clsXLSReader
 
     ''' <summary>
     ''' Clears the error state, then starts a new spreadsheet instance. Error 1 means the instance
-    ''' could not start, and error 2 means the file failed to open with bCreate off.
+    ''' could not start, and error 2 means the file failed to open with bCreate off, or failed to
+    ''' open although it is there.
     ''' </summary>
     Function OpenFile(ByVal FileName As String, Optional ByVal Password As String = "", Optional ByVal WriteResPassword As String = "", Optional ByVal bCreate As Boolean = True) As Boolean
         If xls IsNot Nothing Then CloseFile()
@@ -31,9 +32,9 @@ Public Class clsXLSReader
             End If
             bNewFile = False
         Catch ex As Exception
-            ' When opening fails and bCreate is set, a blank workbook takes its place. FileName is
-            ' still kept so SaveFile can write the new workbook under that name.
-            If bCreate Then
+            ' When the file is not there and bCreate is set, a blank workbook takes its place.
+            ' FileName is still kept so SaveFile can write the new workbook under that name.
+            If bCreate And Not System.IO.File.Exists(FileName) Then
                 wrk = xls.Workbooks.add
                 bNewFile = True
             Else

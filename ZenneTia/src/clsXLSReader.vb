@@ -37,9 +37,9 @@ Public Class clsXLSReader
             End If
             bNewFile = False
         Catch e As Exception
-            ' If the open fails and bCreate is set, a blank workbook is used instead, and bNewFile
-            ' tells SaveFile to save it under the stored name.
-            If bCreate = True Then
+            ' If the file is not there and bCreate is set, a blank workbook is used instead, and
+            ' bNewFile tells SaveFile to save it under the stored name.
+            If bCreate = True And Not System.IO.File.Exists(FileName) Then
                 wrk = xls.Workbooks.add()
                 bNewFile = True
             Else

@@ -40,6 +40,20 @@ Namespace GalsaVikTests
             Assert.True(xls.CloseFile())
         End Sub
 
+        ' A file that is there but does not open is no success, and no new workbook takes its place,
+        ' in the program's reader and the engine's alike.
+        <Fact>
+        Public Sub AFileThatIsThereButDoesNotOpenIsNotReportedAsOpened()
+            Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString() & ".xls")
+            IO.File.WriteAllText(file, "not a workbook")
+            Dim xls As New clsXLSReader
+            Assert.False(xls.OpenFile(file))
+            Assert.Equal(2, xls.ErrorNo)
+            Dim engine As New ZenneTia.clsXLSReader
+            Assert.False(engine.OpenFile(file))
+            Assert.Equal(2, engine.ErrorNo)
+        End Sub
+
     End Class
 
 End Namespace
