@@ -182,13 +182,15 @@ Partial Public Class frmSummaryCalc
                 filename = Application.CommonAppDataPath & "\..\ROSummary.csv"
             End If
             ' Deleting first turns a locked file, such as one still open in a spreadsheet, into a
-            ' message and an early exit before any writing starts.
+            ' message and an early exit before any writing starts, with the status left empty so
+            ' the export does not count as done.
             Try
                 If System.IO.File.Exists(filename) Then
                     System.IO.File.Delete(filename)
                 End If
             Catch ex As Exception
                 MsgBox("Error in File generation" + vbCrLf + ex.Message, False + MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, "Summary Calc")
+                lblCalculationStatus.Text = ""
                 Exit Sub
             End Try
 
