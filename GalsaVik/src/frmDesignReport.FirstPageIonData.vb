@@ -532,12 +532,10 @@ Partial Public Class frmDesignReport
                     TdsConc5 = m_Design.Passes(0).StagesList(4).Concentrate.tds
                     PHConc5 = m_Design.Passes(0).StagesList(4).Concentrate.pH
                 End If
-                ' Stage four values for this ion are read only when the condition below holds;
-                ' otherwise they stay at the zero set above.
-                If m_Design.Passes(0).StagesList.Count = 4 Then
+                If Not m_Design.Passes(0).StagesList.Count < 4 Then
                     Conc4 = m_Design.Passes(0).StagesList(3).Concentrate.Ion(N)
                     TdsConc4 = m_Design.Passes(0).StagesList(3).Concentrate.tds
-                    PHConc4 = m_Design.Passes(0).StagesList.Last.Concentrate.pH
+                    PHConc4 = m_Design.Passes(0).StagesList(3).Concentrate.pH
                 End If
                 If Not m_Design.Passes(0).StagesList.Count < 3 Then
                     Conc3 = m_Design.Passes(0).StagesList(2).Concentrate.Ion(N)
@@ -597,7 +595,7 @@ Partial Public Class frmDesignReport
                 If Not m_Design.Passes(0).StagesList.Count < 4 Then
                     Conc4 = m_Design.Passes(0).StagesList(3).Concentrate.Ion(N)
                     TdsConc4 = m_Design.Passes(0).StagesList(3).Concentrate.tds
-                    PHConc4 = m_Design.Passes(0).StagesList.Last.Concentrate.pH
+                    PHConc4 = m_Design.Passes(0).StagesList(3).Concentrate.pH
                 End If
                 If Not m_Design.Passes(0).StagesList.Count < 3 Then
                     Conc3 = m_Design.Passes(0).StagesList(2).Concentrate.Ion(N)
@@ -653,12 +651,10 @@ Partial Public Class frmDesignReport
                     TdsConc5 = m_Design.Passes(0).StagesList(4).Concentrate.tds
                     PHConc5 = m_Design.Passes(0).StagesList(4).Concentrate.pH
                 End If
-                ' Stage four values for ion 45 are read only when the condition below holds;
-                ' otherwise they stay zero.
-                If m_Design.Passes(0).StagesList.Count = 4 Then
+                If Not m_Design.Passes(0).StagesList.Count < 4 Then
                     Conc4 = m_Design.Passes(0).StagesList(3).Concentrate.Ion(N)
                     TdsConc4 = m_Design.Passes(0).StagesList(3).Concentrate.tds
-                    PHConc4 = m_Design.Passes(0).StagesList.Last.Concentrate.pH
+                    PHConc4 = m_Design.Passes(0).StagesList(3).Concentrate.pH
                 End If
                 If Not m_Design.Passes(0).StagesList.Count < 3 Then
                     Conc3 = m_Design.Passes(0).StagesList(2).Concentrate.Ion(N)
@@ -717,7 +713,7 @@ Partial Public Class frmDesignReport
                 If Not m_Design.Passes(0).StagesList.Count < 4 Then
                     Conc4 = m_Design.Passes(0).StagesList(3).Concentrate.Ion(N)
                     TdsConc4 = m_Design.Passes(0).StagesList(3).Concentrate.tds
-                    PHConc4 = m_Design.Passes(0).StagesList.Last.Concentrate.pH
+                    PHConc4 = m_Design.Passes(0).StagesList(3).Concentrate.pH
                 End If
                 If Not m_Design.Passes(0).StagesList.Count < 3 Then
                     Conc3 = m_Design.Passes(0).StagesList(2).Concentrate.Ion(N)

@@ -247,6 +247,33 @@ Namespace GalsaVikTests
             Next
         End Sub
 
+        ' A first pass of five stages of two vessels: the rows of ion 24, 30 to 36, 45, 49 and 50
+        ' give stage 4 the value, TDS and pH of its own concentrate.
+        <Fact>
+        Public Sub FiveStagesGiveEveryIonRowTheFourthStagesConcentrate()
+            Try
+                Dim f As frmImsFinal = RunTests.OpenWithDesign()
+                f.nudStagesPass1.Value = 5
+                RunTests.Type(f.tbVesselsPass1Stg1, "2")
+                Dim id As Integer = ImsdData.ElementList.ElementDataByName("GEN-BW8040-400").id
+                For Each s As String In {"3", "4", "5"}
+                    CType(RunTests.Box(f, "tbEleTypeStg" & s & "Pass1"), TorroNex.imsElementsTextBox).AddElement(id)
+                    RunTests.Type(RunTests.Box(f, "tbVesselsPass1Stg" & s), "2")
+                    RunTests.Type(RunTests.Box(f, "tbElementpVesselsPass1Stg" & s), "6")
+                Next
+                Assert.Empty(RunTests.Run(f))
+                Dim ions As DataTable = Table(Report(f, "rbDesignPrint"), "IonData")
+                Dim stage4 As ImsdObjects.clsImsdPoint = m_Design.Passes(0).StagesList(3).Concentrate
+                Assert.NotEqual(stage4.PH.ToString("0.00"), m_Design.Passes(0).StagesList(4).Concentrate.PH.ToString("0.00"))
+                For Each n As Integer In {24, 30, 31, 32, 33, 34, 35, 36, 45, 49, 50}
+                    Dim r As DataRow = Row(ions, "IonName", ImsdData.IonsDataName(n))
+                    Assert.Equal({stage4.Ion(n).ToString("0.0"), stage4.Tds.ToString("0.00"), stage4.PH.ToString("0.00")}, {"Value4", "TDS4", "Ph4"}.Select(Function(c) CStr(r("ConcentrateWater" & c))))
+                Next
+            Finally
+                MainWindow.Close()
+            End Try
+        End Sub
+
     End Class
 
 End Namespace
