@@ -436,6 +436,7 @@ Public Class clsCalculationEngine
                     .IterationLimit = outercorecycle1
                     .SuggestBoostPressure = Me.SuggestBoostPressure
 
+                    RemoveHandler .CounterChangedEvent, AddressOf Me.CounterChanged
                     AddHandler .CounterChangedEvent, AddressOf Me.CounterChanged
 
                     .BoostProvidedByTurbo = c_Design.ERDTurbo.BoostProvidedByTurbo.Value(PressureUnits.Psi)
@@ -761,6 +762,7 @@ Public Class clsCalculationEngine
                         .IterationLimit = outercorecycle1
 
                         .SuggestBoostPressure = Me.SuggestBoostPressure
+                        RemoveHandler .CounterChangedEvent, AddressOf Me.CounterChanged
                         AddHandler .CounterChangedEvent, AddressOf Me.CounterChanged
                         .PressureDropDifference = pipeLoss.Value
 

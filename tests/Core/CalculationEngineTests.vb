@@ -23,7 +23,7 @@ Namespace CoreTests
             Return mgl
         End Function
 
-        Private Shared Function Run(ByVal element As String, ByVal water As WaterTypes, ByVal mgl As Single(), ByVal recovery As Single, ByVal vessels As Integer, Optional ByVal nano As Boolean = False, Optional ByVal splitFront As Single = 0) As ZenneTia.clsCalculationEngine
+        Private Shared Function Run(ByVal element As String, ByVal water As WaterTypes, ByVal mgl As Single(), ByVal recovery As Single, ByVal vessels As Integer, Optional ByVal nano As Boolean = False, Optional ByVal splitFront As Single = 0, Optional ByVal hook As Action(Of ZenneTia.clsCalculationEngine) = Nothing) As ZenneTia.clsCalculationEngine
             Dim engine As New ZenneTia.clsCalculationEngine(Data)
             With engine.c_Input.Inputs
                 For i As Integer = 0 To 50
@@ -48,6 +48,7 @@ Namespace CoreTests
                 design.DesignOptions.SplitPartial = True
             End If
             engine.c_Design = design
+            If hook IsNot Nothing Then hook(engine)
             engine.Calculate(New clsStream(100) {})
             Return engine
         End Function
@@ -109,6 +110,30 @@ Namespace CoreTests
             Dim first = engine.c_Design.Passes(0).StagesList(0).TubesList(0).MembraneList(0)
             Assert.True(first.Permeate.Flow.ValueInUnits("gpm") * 4 > 10)
             Assert.InRange(engine.ROStreams(20).Ion(33), 0.99 * first.PermeateElement.Ion(33), 1.01 * first.PermeateElement.Ion(33))
+        End Sub
+
+        ' The calculators of both passes serve every outer iteration; each step they report reaches the
+        ' engine's listeners once. Each calculator is counted from the first snapshot that shows it.
+        <Fact>
+        Public Sub EachInnerStepOfBothPassesIsReportedOnce()
+            Dim steps(2), reported(2) As Integer
+            Dim counting(2) As Boolean
+            Run("GEN-BW8040-400", WaterTypes.Brackish_Well_NonFouling, Brackish, 75, 4, splitFront:=10, hook:=
+                Sub(engine)
+                    AddHandler engine.CounterChangedEvent, Sub(counter, passNo, stageNo, elementNo) If counting(passNo) Then reported(passNo) += 1
+                    AddHandler engine.ROStreamSnapshot,
+                        Sub(ByRef sender As ZenneTia.clsCalculationEngine, stageName As String)
+                            For Each p In {1, 2}
+                                Dim calc As ZenneTia.clsZenneTia = If(p = 1, sender.tmpCalIC1, sender.tmpCalIC2)
+                                If calc Is Nothing OrElse counting(p) Then Continue For
+                                counting(p) = True
+                                AddHandler calc.CounterChangedEvent, Sub(counter, stageNo, elementNo) steps(p) += 1
+                            Next
+                        End Sub
+                End Sub)
+            Assert.True(steps(1) > 0 And steps(2) > 0)
+            Assert.Equal(steps(1), reported(1))
+            Assert.Equal(steps(2), reported(2))
         End Sub
 
         <Fact>
