@@ -446,13 +446,12 @@ Public Class clsCalculationEngine
                     '(++++++++++++++++++++START CALC RO 1 INNER LOOP ++++++++++++++++++++++)
                     .ErrorMessage = ""
 
-                    ' Any exception from the inner calculation is discarded. The loop carries on
-                    ' with whatever the streams and pass hold, and .ErrorMessage is the only
-                    ' report.
+                    ' An exception from the inner calculation is reported in .ErrorMessage. The
+                    ' loop carries on with whatever the streams and pass hold.
                     Try
                         Call .CalculateInnerCore()
                     Catch ex As Exception
-
+                        .ErrorMessage = ex.Message
                     End Try
 
                     '(++++++++++++++++++++END CALC RO 1 INNER LOOP ++++++++++++++++++++++)
@@ -771,7 +770,7 @@ Public Class clsCalculationEngine
                         Try
                             Call .CalculateInnerCore()
                         Catch ex As Exception
-
+                            .ErrorMessage = ex.Message
                         End Try
 
 
