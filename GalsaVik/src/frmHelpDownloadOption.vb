@@ -8,6 +8,10 @@ Public Class frmHelpDownloadOption
     ''' </summary>
     Dim Path As String = gAppPath & "WebHelp.zip"
     Dim bFlag As Boolean = False
+    ''' <summary>
+    ''' The running download, which Cancel stops.
+    ''' </summary>
+    Dim wcDownload As WebClient
 
     Public Sub pchanged(ByVal sender As Object, ByVal e As DownloadProgressChangedEventArgs)
         ProgBar.Visible = True
@@ -46,6 +50,7 @@ Public Class frmHelpDownloadOption
             Using wc As New WebClient()
                 AddHandler wc.DownloadProgressChanged, AddressOf pchanged
                 AddHandler wc.DownloadFileCompleted, AddressOf done
+                wcDownload = wc
                 ' The call returns at once; pchanged reports progress and done reports the result
                 ' later, as events.
                 wc.DownloadFileAsync(New Uri("http://downloads.example/help/WebHelp.zip"), Path)
@@ -118,6 +123,7 @@ Public Class frmHelpDownloadOption
         btnDownloadCancel.Visible = False
         ' Set before deleting so progress events still arriving show 0%.
         bFlag = True
+        wcDownload.CancelAsync()
         If System.IO.File.Exists(Path) Then
             System.IO.File.Delete(Path)
         End If

@@ -322,6 +322,48 @@ Namespace GalsaVikTests
             Assert.Matches("^Version : \d+\.\d+\.\d+\." & ImsdData.GetVersion() & "$", version.Trim)
         End Sub
 
+        ' Cancel during a help download (from a slow stand-in server reached as the proxy) stops it:
+        ' the server's sending breaks off (it went on to the end and said "Download completed!").
+        <Fact>
+        Public Sub CancelStopsTheRunningHelpDownload()
+            MainWindow.Open()
+            IO.File.Delete(gAppPath & "WebHelp.zip")
+            Dim server As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+            server.Start()
+            Dim broken As Boolean = False
+            Dim serve As New Threading.Thread(Sub()
+                                                  Using s As IO.Stream = server.AcceptTcpClient().GetStream()
+                                                      s.Read(New Byte(4095) {}, 0, 4096)
+                                                      Dim head As Byte() = Text.Encoding.ASCII.GetBytes("HTTP/1.1 200 OK" & vbCrLf & "Content-Length: 2000000" & vbCrLf & vbCrLf)
+                                                      s.Write(head, 0, head.Length)
+                                                      Try
+                                                          For i As Integer = 1 To 200 : s.Write(New Byte(9999) {}, 0, 10000) : Threading.Thread.Sleep(50) : Next
+                                                      Catch ex As IO.IOException
+                                                          broken = True
+                                                      End Try
+                                                  End Using
+                                              End Sub)
+            serve.Start()
+            Dim proxy As Net.IWebProxy = Net.WebRequest.DefaultWebProxy
+            Net.WebRequest.DefaultWebProxy = New Net.WebProxy("http://127.0.0.1:" & CType(server.LocalEndpoint, Net.IPEndPoint).Port)
+            Dim said As New List(Of String)
+            Try
+                Using d As New frmHelpDownloadOption()
+                    d.Show()
+                    Click(d, "btnHelpDownload")
+                    While Not d.btnDownloadCancel.Visible : Application.DoEvents() : End While
+                    AnswerMessage("GalsaVik", "OK", said)
+                    Click(d, "btnDownloadCancel")
+                    While serve.IsAlive : Application.DoEvents() : End While
+                End Using
+            Finally
+                Net.WebRequest.DefaultWebProxy = proxy
+                server.Stop()
+            End Try
+            Assert.True(broken)
+            Assert.False(IO.File.Exists(gAppPath & "WebHelp.zip"))
+        End Sub
+
     End Class
 
 End Namespace
