@@ -753,4 +753,12 @@ Public Class frmElementInfo
         ToolTip1.SetToolTip(btnSaveCustomElement, "This will save Custom element.")
     End Sub
 
+    ''' <summary>
+    ''' The number boxes call this on their form for an entry out of their range; the message and
+    ''' the title are language keys.
+    ''' </summary>
+    Public Sub ShowErrorMessage(ByVal _ErrMsg As String, ByRef mbs As MsgBoxStyle, ByVal _ErrTitle As String)
+        MsgBox(gLanguage.GetValue(LangSelected, _ErrMsg), mbs, gLanguage.GetValue(LangSelected, _ErrTitle))
+    End Sub
+
 End Class

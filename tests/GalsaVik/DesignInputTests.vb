@@ -269,6 +269,34 @@ Namespace GalsaVikTests
             Assert.Equal({0.0, 0.0}, {f.tbFeedFlow1.Value, f.tbRejectFlow1.Value})
         End Sub
 
+        ''' <summary>
+        ''' Types text into a box of the element information of stage 1 (custom elements allowed)
+        ''' and leaves it; the messages shown and the box's value after.
+        ''' </summary>
+        Private Function TypeInElementInfo(ByVal box As String, ByVal text As String, ByVal said As List(Of String)) As Double
+            gSysdata.SetData("IS_CUSTOM_ELEMENT_ACCESS", "True")
+            f.tbEleTypeStg1Pass1.AddElement(modMain.ImsdData.ElementList.ElementDataByName("GEN-BW8040-400").id)
+            Dim value As Double
+            WhenShown("Element Info", Sub(w)
+                                          Dim tb As TorroNex.imsTextBox = CType(w.Controls.Find(box, True)(0), TorroNex.imsTextBox)
+                                          AnswerMessage(gLanguage.GetValue(LangSelected, "MelriTix"), "OK", said)
+                                          Type(tb, text, CType(w, frmElementInfo).tbTestPressurePsi)
+                                          value = tb.Value
+                                          w.Close()
+                                      End Sub)
+            DesignRun.Raise(f.tbEleTypeStg1Pass1, "OnMouseUp", New MouseEventArgs(MouseButtons.Right, 1, 5, 5, 0))
+            Return value
+        End Function
+
+        ' A diameter of 0 in the element information is refused with the number boxes' message
+        ' (the program ended: the form had no ShowErrorMessage for them).
+        <Fact>
+        Public Sub AZeroDiameterInTheElementInformationIsRefused()
+            Dim said As New List(Of String)
+            Assert.Equal(8, TypeInElementInfo("tbDiameterInch", "0", said))
+            Assert.Equal({"Value less then Minimum: 1"}, said)
+        End Sub
+
     End Class
 
 End Namespace
