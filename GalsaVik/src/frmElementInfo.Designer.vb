@@ -831,7 +831,7 @@ Partial Class frmElementInfo
         Me.tbAreaFt2.Max2 = 1.7976931348623157E+308
         Me.tbAreaFt2.Max3 = 1.7976931348623157E+308
         Me.tbAreaFt2.mcMonthCalender = Nothing
-        Me.tbAreaFt2.Min = 0
+        Me.tbAreaFt2.Min = 1
         Me.tbAreaFt2.Name = "tbAreaFt2"
         Me.tbAreaFt2.NormalForeColor = System.Drawing.Color.Black
         Me.tbAreaFt2.PreClickValidationPassed = False

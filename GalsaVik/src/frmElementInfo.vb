@@ -666,11 +666,13 @@ Public Class frmElementInfo
         ' These assignments go straight into the list entry, so the edit is held in memory even if
         ' Save is never pressed.
         dat.nprod = Me.tbProductionGpd.Value
+        ' A net pressure of 0 is not taken, as the box takes no text that is no number: it shows
+        ' the element's value again. The area's box refuses 0 itself (its minimum is 1).
+        If Me.tbPNetPsi.Value = 0 Then Me.tbPNetPsi.Value = dat.pnetn
         dat.pnetn = Me.tbPNetPsi.Value
         dat.area = Me.tbAreaFt2.Value
         ' Recomputes the ATC coefficient from the three edited boxes. Example: nprod 10000, pnetn
-        ' 200, area 400 gives 10000 * 69.44 / (200 * 400) = 8.68. A pnetn or area of zero makes
-        ' the divisor zero.
+        ' 200, area 400 gives 10000 * 69.44 / (200 * 400) = 8.68.
         dat.atc = (dat.nprod * 69.44) / (dat.pnetn * dat.area)
 
         tbATC.Value = dat.atc

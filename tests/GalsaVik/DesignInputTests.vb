@@ -297,6 +297,15 @@ Namespace GalsaVikTests
             Assert.Equal({"Value less then Minimum: 1"}, said)
         End Sub
 
+        ' So is an area of 0, which the ATC coefficient divides by (it was taken, and the ATC
+        ' became infinite).
+        <Fact>
+        Public Sub AZeroAreaInTheElementInformationIsRefused()
+            Dim said As New List(Of String)
+            Assert.Equal(400, TypeInElementInfo("tbAreaFt2", "0", said))
+            Assert.Equal({"Value less then Minimum: 1"}, said)
+        End Sub
+
     End Class
 
 End Namespace
