@@ -126,7 +126,11 @@ Partial Public Class frmFlowDiagram
         r.Y = 0
         Dim bmp As New Bitmap(r.Width, r.Height)
 
+        ' Drawn while the diagram's stacking is reversed, as for the print (GetFormImage), so the
+        ' front shapes (a stream number over its line) are painted last.
+        Me.Reverse()
         DrawToBitmapWithChildren(Me, bmp, r)
+        Me.Reverse()
         My.Computer.Clipboard.SetImage(bmp)
 
         btnFlDgClipboard.Visible = True
