@@ -38,9 +38,11 @@ Public Class imsTextBox
             End If
 
             ' ReverseMax flips the comparisons, so low values are flagged. Below Max gets the
-            ' error colour, and below Max2 gets orange.
+            ' error colour, and below Max2 gets orange. Value and limits are compared at single
+            ' precision, the one TextChanged reads a typed value at, so a limit typed is not beyond
+            ' itself.
             If ReverseMax = True Then
-                If m_Value < Max Then
+                If CSng(m_Value) < CSng(Max) Then
                     ' A disabled TextBox does not paint its BackColor. The box is enabled but made
                     ' read-only so the warning shows, and IsPermDisabled lets the normal branch
                     ' disable it again.
@@ -51,7 +53,7 @@ Public Class imsTextBox
                     End If
                     BackColor = ErrorForeColorMax
                     ForeColor = Color.White
-                ElseIf m_Value < Max2 Then
+                ElseIf CSng(m_Value) < CSng(Max2) Then
                     If Enabled = False Then
                         IsPermDisabled = True
                         Enabled = True
@@ -68,7 +70,7 @@ Public Class imsTextBox
                     Me.ForeColor = Color.Black
                 End If
             Else
-                If m_Value > Max Then
+                If CSng(m_Value) > CSng(Max) Then
                     If Enabled = False Then
                         IsPermDisabled = True
                         Enabled = True
@@ -76,7 +78,7 @@ Public Class imsTextBox
                     End If
                     BackColor = ErrorForeColorMax
                     Me.ForeColor = Color.White
-                ElseIf m_Value > Max2 Then
+                ElseIf CSng(m_Value) > CSng(Max2) Then
                     If Enabled = False Then
                         IsPermDisabled = True
                         Enabled = True
@@ -99,7 +101,7 @@ Public Class imsTextBox
 
                 ' This runs after the Max checks, so a value below Min ends up blue even if a Max
                 ' branch coloured it first.
-                If m_Value < Min Then
+                If CSng(m_Value) < CSng(Min) Then
                     If Enabled = False Then
                         IsPermDisabled = True
                         Enabled = True
@@ -497,9 +499,10 @@ CheckReadOnly:
                 ExpectedValue = Microsoft.VisualBasic.Conversion.Val(m_Value)
             End If
             ' With ReverseMax, values below Max are the error case. They use the minimum message
-            ' and AllowBelowMinimum, and ResetValueAfterMessage is not consulted.
+            ' and AllowBelowMinimum, and ResetValueAfterMessage is not consulted. The limits are
+            ' compared at single precision, as in the Value setter.
             If Me.ReverseMax = True Then
-                If ExpectedValue < Max Then
+                If CSng(ExpectedValue) < CSng(Max) Then
                     If ShowMinError = True Then
                         If ErrorMessageMinimumValue <> "" Then
                             If ErrorMessageMinimumValue.ToLower.Contains("range") Then
@@ -524,7 +527,7 @@ CheckReadOnly:
                     End If
                 End If
             Else
-                If ExpectedValue > Max Then
+                If CSng(ExpectedValue) > CSng(Max) Then
                     If ShowMaxError = True Then
                         If ErrorMessageMaximumValue <> "" Then
 
@@ -546,7 +549,7 @@ CheckReadOnly:
                     End If
                 End If
             End If
-            If ExpectedValue < Min Then
+            If CSng(ExpectedValue) < CSng(Min) Then
                 If ShowMinError = True Then
                     If ErrorMessageMinimumValue <> "" Then
                         If ErrorMessageMinimumValue.ToLower.Contains("range") Then

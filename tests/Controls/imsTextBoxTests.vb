@@ -1,0 +1,27 @@
+Imports System.ComponentModel
+Imports System.Reflection
+Imports Xunit
+Imports TorroNex
+
+Namespace ControlsTests
+
+    ''' <summary>
+    ''' The number box of the main window, alone; the tests run in a culture whose decimal point is ".".
+    ''' </summary>
+    Public Class imsTextBoxTests
+
+        ' 1.1 typed into a box whose maximum is 1.1 is taken and shown as within its limits (it was
+        ' read at single precision, came out above 1.1 and was refused).
+        <Fact>
+        Public Sub AValueTypedEqualToTheMaximumIsTaken()
+            Dim box As New imsTextBox With {.DecimalPlaces = 2, .Max = 1.1, .ShowMaxError = False}
+            box.Text = "1.1"
+            Dim e As New CancelEventArgs
+            GetType(Control).GetMethod("OnValidating", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(box, {e})
+            Assert.False(e.Cancel)
+            Assert.Equal({"1.10", "White"}, {box.Text, box.BackColor.Name})
+        End Sub
+
+    End Class
+
+End Namespace
