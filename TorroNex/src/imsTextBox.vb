@@ -470,9 +470,10 @@ CheckReadOnly:
                 m_Value = 0
             Else
 
-                ' CSng parses with the current culture at single precision. Text that does not
+                ' CSng parses with the current culture at single precision; with CommaAsDecimal
+                ' the comma is first made the culture's decimal separator. Text that does not
                 ' parse leaves m_Value unchanged, and empty text gives 0.
-                m_Value = CSng(Me.Text)
+                m_Value = CSng(If(CommaAsDecimal, Me.Text.Replace(",", System.Globalization.NumberFormatInfo.CurrentInfo.NumberDecimalSeparator), Me.Text))
             End If
         Catch ex As Exception
         End Try

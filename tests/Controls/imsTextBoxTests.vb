@@ -22,6 +22,14 @@ Namespace ControlsTests
             Assert.Equal({"1.10", "White"}, {box.Text, box.BackColor.Name})
         End Sub
 
+        ' With CommaAsDecimal the comma is the decimal point (it was read as a group separator: 15).
+        <Fact>
+        Public Sub ACommaTypedWithCommaAsDecimalIsTheDecimalPoint()
+            Dim box As New imsTextBox With {.DecimalPlaces = 2, .CommaAsDecimal = True}
+            box.Text = "1,5"
+            Assert.Equal(1.5, box.Value)
+        End Sub
+
     End Class
 
 End Namespace
