@@ -281,6 +281,10 @@ Public Class imsTextBox
                 ' will not be measured in seconds.
                 tmrFlash.Interval = 200
                 tmrFlash.Start()
+            ElseIf tmrFlash IsNot Nothing AndAlso tmrFlash.Enabled Then
+                ' Turning it off ends a flashing as its last tick does, without taking the focus.
+                tmrFlash.Stop()
+                BackColor = Color.White
             End If
         End Set
     End Property

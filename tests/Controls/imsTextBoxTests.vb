@@ -30,6 +30,20 @@ Namespace ControlsTests
             Assert.Equal(1.5, box.Value)
         End Sub
 
+        ' Flashing set False stops the flashing: the colour changes no more (it went on for FlashSecs).
+        <Fact>
+        Public Sub FlashingSetFalseStopsTheFlashing()
+            Dim box As New imsTextBox With {.Flashing = True}
+            box.Flashing = False
+            Dim changes As Integer = 0
+            AddHandler box.BackColorChanged, Sub() changes += 1
+            Dim until As Date = Now.AddMilliseconds(700)
+            Do While Now < until
+                Application.DoEvents()
+            Loop
+            Assert.Equal(0, changes)
+        End Sub
+
     End Class
 
 End Namespace
