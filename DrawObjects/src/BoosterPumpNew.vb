@@ -49,11 +49,7 @@ Partial Public Class BoosterPumpNew
             Return m_ctrl
         End Get
         Set(value As Control)
-            ' The assigned value is not stored. m_ctrl is taken from ConnectorReject, and only
-            ' when that is set.
-            If (Not ConnectorReject Is Nothing) Then
-                m_ctrl = ConnectorReject
-            End If
+            m_ctrl = value
         End Set
     End Property
 

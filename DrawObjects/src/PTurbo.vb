@@ -77,19 +77,12 @@ Public Class PTurbo
         End Set
     End Property
 
-    ''' <summary>
-    ''' The assigned value is not kept. The setter copies ConnectorReject, and only when it is set,
-    ''' so the getter returns the reject connector as of the last assignment made while
-    ''' ConnectorReject was not Nothing.
-    ''' </summary>
     Public Overloads Property connectorRej() As System.Windows.Forms.Control Implements ControlInterface.connectorRej
         Get
             connectorRej = Me.m_ctrl
         End Get
         Set(ByVal Value As System.Windows.Forms.Control)
-            If Not Me.ConnectorReject Is Nothing Then
-                m_ctrl = CType(ConnectorReject, System.Windows.Forms.Control)
-            End If
+            m_ctrl = Value
         End Set
     End Property
 

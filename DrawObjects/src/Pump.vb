@@ -91,10 +91,7 @@ Public Class Pump
             connectorRej = Me.m_ctrl
         End Get
         Set(ByVal Value As System.Windows.Forms.Control)
-            If Not Me.ConnectorReject Is Nothing Then
-                ' The assigned Value is not kept; ConnectorReject is stored only when it is set.
-                m_ctrl = Me.ConnectorReject
-            End If
+            m_ctrl = Value
         End Set
     End Property
 

@@ -25,20 +25,12 @@ Public Class Turbo
     Public Property connect As Control Implements ControlInterface.connect
     Public Property connectUp As Control Implements ControlInterface.connectUp
 
-    ''' <summary>
-    ''' The setter ignores value and only copies ConnectorReject when that is set, so assign
-    ''' ConnectorReject first.
-    ''' </summary>
     Public Property connectorRej As Control Implements ControlInterface.connectorRej
         Get
             Return m_ctrl
         End Get
         Set(value As Control)
-            If ConnectorReject IsNot Nothing Then
-                ' Throws InvalidCastException if the object behind ConnectorReject is not a
-                ' Control.
-                m_ctrl = CType(ConnectorReject, Control)
-            End If
+            m_ctrl = value
         End Set
     End Property
 

@@ -34,17 +34,12 @@ Public Class TurboNew
     Private _ControlStyle As Integer = 1
     Private m_ctrl As Control
 
-    ''' <summary>
-    ''' The setter ignores value and only copies connectorReject when that is set.
-    ''' </summary>
     Public Property connectorRej As Control Implements ControlInterface.connectorRej
         Get
             Return m_ctrl
         End Get
         Set(value As Control)
-            If connectorReject IsNot Nothing Then
-                m_ctrl = CType(connectorReject, Control)
-            End If
+            m_ctrl = value
         End Set
     End Property
 

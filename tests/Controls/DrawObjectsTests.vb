@@ -17,6 +17,18 @@ Namespace ControlsTests
             End Using
         End Sub
 
+        ' A control linked as the reject through the shared interface is the one kept (the pumps and
+        ' turbines dropped it, and kept their ConnectorReject or nothing).
+        <Fact>
+        Public Sub ARejectLinkedThroughTheInterfaceIsKept()
+            Using reject As New ConnectorControl
+                For Each symbol As ControlInterface In {New BoosterPumpNew, New Pump, New Turbo, New TurboNew, New PTurbo}
+                    symbol.connectorRej = reject
+                    Assert.Same(reject, symbol.connectorRej)
+                Next
+            End Using
+        End Sub
+
     End Class
 
 End Namespace
