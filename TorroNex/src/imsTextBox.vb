@@ -610,6 +610,9 @@ CheckReadOnly:
             If CommaAsDecimal = True Then
                 MyBase.Text = MyBase.Text.Replace(".", ",")
             End If
+            ' As in Refresh, TextChanged read the text written back rounded; the value stays the
+            ' one entered.
+            m_Value = ExpectedValue
 
         End If
     End Sub
@@ -659,12 +662,16 @@ CheckReadOnly:
             End Try
 
         End If
+        ' Writing the text raises TextChanged, which reads the rounded text back into m_Value;
+        ' the value is kept as it was, so the box shows it rounded but holds it whole.
+        Dim KeptValue As Double = m_Value
         MyBase.Text = Value.ToString(Formatter)
         ' ToString already uses the culture separator. This replace matters when CommaAsDecimal
         ' was set while the culture uses ".".
         If CommaAsDecimal = True Then
             MyBase.Text = MyBase.Text.Replace(".", ",")
         End If
+        m_Value = KeptValue
 
         MyBase.Refresh()
 

@@ -30,6 +30,18 @@ Namespace ControlsTests
             Assert.Equal(1.5, box.Value)
         End Sub
 
+        ' A value keeps the decimals the box doesn't show, set by code or typed into a box whose
+        ' decimals shrink as the number grows (it became the text shown: 1.23, and 1001 for 1000.5).
+        <Fact>
+        Public Sub AValueKeepsTheDecimalsTheBoxDoesNotShow()
+            Dim box As New imsTextBox With {.DecimalPlaces = 2, .Value = 1.2345}
+            Assert.Equal({"1.23", "1.2345"}, {box.Text, box.Value.ToString()})
+            Dim tds As New imsTextBox With {.DecimalPlaces = 3, .FixedDecimal = False}
+            tds.Text = "1000.5"
+            GetType(Control).GetMethod("OnValidating", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(tds, {New CancelEventArgs})
+            Assert.Equal(1000.5, tds.Value)
+        End Sub
+
         ' Flashing set False stops the flashing: the colour changes no more (it went on for FlashSecs).
         <Fact>
         Public Sub FlashingSetFalseStopsTheFlashing()
