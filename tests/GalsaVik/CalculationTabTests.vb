@@ -21,7 +21,7 @@ Namespace GalsaVikTests
         End Function
 
         ''' <summary>
-        ''' Boxes show (and hold) their value rounded to their decimals.
+        ''' Boxes show their value rounded to their decimals.
         ''' </summary>
         Friend Sub Near(ByVal expected As Double, ByVal tb As TorroNex.imsTextBox)
             Assert.InRange(tb.Value, expected - 0.6 * 10 ^ -tb.DecimalPlaces, expected + 0.6 * 10 ^ -tb.DecimalPlaces)
