@@ -215,17 +215,6 @@ Partial Public Class frmSummaryCalc
             tw.Close()
         Else
             'Proceed for Excel generation
-            Me.Cursor = Cursors.WaitCursor
-            If bOpeninExcel = True Then
-                lblCalculationStatus.Text = "Generating Excel sheet....."
-            ElseIf bOpeninCSV Then
-                lblCalculationStatus.Text = "Generating CSV file....."
-            ElseIf bSaveinCSV Then
-                lblCalculationStatus.Text = "Saving CSV file....."
-            ElseIf bSaveinExcel Then
-                lblCalculationStatus.Text = "Saving Excel sheet....."
-            End If
-            Dim XlsObj As New clsXLSReader
             ' The same default rule applies as for the CSV file, using ROSummary.xls in the same
             ' folder, and an earlier file is deleted first in the same way, so the sheet starts
             ' empty rather than under the rows of the earlier summary.
@@ -241,6 +230,17 @@ Partial Public Class frmSummaryCalc
                 lblCalculationStatus.Text = ""
                 Exit Sub
             End Try
+            Me.Cursor = Cursors.WaitCursor
+            If bOpeninExcel = True Then
+                lblCalculationStatus.Text = "Generating Excel sheet....."
+            ElseIf bOpeninCSV Then
+                lblCalculationStatus.Text = "Generating CSV file....."
+            ElseIf bSaveinCSV Then
+                lblCalculationStatus.Text = "Saving CSV file....."
+            ElseIf bSaveinExcel Then
+                lblCalculationStatus.Text = "Saving Excel sheet....."
+            End If
+            Dim XlsObj As New clsXLSReader
             XlsObj.OpenFile(filename, "", "", True)
 
             ' Value starts at 1 and rises once per written row, ArrayCtr - 1 times, so it ends
